@@ -1,0 +1,57 @@
+Partial Class frmPanelBuilder
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents ToolTip As System.Windows.Forms.ToolTip
+    Friend WithEvents Timer As System.Windows.Forms.Timer
+    Protected WithEvents mnuPopupTile As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents mnuTileColor As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuTileToDefault As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuDefaultToTile As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator12 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuEditColor As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuCatalogView_Tile As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuInsertTile As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuDeleteTile As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator11 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuTileProperties As System.Windows.Forms.ToolStripMenuItem
+    Protected WithEvents mnuPopupPanel As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents mnuCPanel As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuCatalogView_Panel As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnucPanelColor As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuCEditPanelColor As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuCPanelColorToDef As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuCDefToPanelColor As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator10 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuCRemoveTop As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuCRemoveAll As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuCClearAll As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator8 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuCMatch As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator9 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuCProperties As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents cboTypes As System.Windows.Forms.ComboBox
+    Friend WithEvents txtPanelTypeDescription As System.Windows.Forms.TextBox
+    Friend WithEvents PanelTypeTooBar As System.Windows.Forms.ToolStrip
+    Friend WithEvents btnSavePanelType As System.Windows.Forms.ToolStripButton
+    Friend WithEvents btnOpenPanelType As System.Windows.Forms.ToolStripButton
+    Friend WithEvents btnPreviewPanelType As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripButton6 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents mnuDeleteType As System.Windows.Forms.ToolStripButton
+    Friend WithEvents mnuRefreshType As System.Windows.Forms.ToolStripButton
+    Friend WithEvents Label175 As System.Windows.Forms.Label
+    Friend WithEvents lstTypeslist As System.Windows.Forms.ListBox
+    Friend WithEvents FlowLayoutPanel1 As System.Windows.Forms.FlowLayoutPanel
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents C1DockingTab As C1.Win.C1Command.C1DockingTab
+    Friend WithEvents c1dtpPanelTypes As C1.Win.C1Command.C1DockingTabPage
+    Friend WithEvents c1dtpProperties As C1.Win.C1Command.C1DockingTabPage
+    Friend WithEvents lblProperties As System.Windows.Forms.Label
+    Friend WithEvents ToptrimPropertyGrid As System.Windows.Forms.PropertyGrid
+    Friend WithEvents ElementPropertyGrid As System.Windows.Forms.PropertyGrid
+    Friend WithEvents PanelPropertyGrid As System.Windows.Forms.PropertyGrid
+    Protected WithEvents mnuMain As System.Windows.Forms.MenuStrip
+    Public WithEvents mnuFile As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuNew As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuOpen As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuSave As System.Windows.Forms.ToolStripMenuItem
+End Class

@@ -1,0 +1,50 @@
+Partial Class frmPanelBuilder
+    Inherits System.Windows.Forms.Form
+
+    Public WithEvents InsidePower_1 As System.Windows.Forms.Label
+    Public WithEvents InsidePower_0 As System.Windows.Forms.Label
+    Public WithEvents BaseRail_WallOutlet_1 As System.Windows.Forms.Label
+    Public WithEvents OutsidePanel_2 As System.Windows.Forms.Panel
+    Friend WithEvents outsidePic_2 As System.Windows.Forms.PictureBox
+    Friend WithEvents lblOutside_2 As System.Windows.Forms.Label
+    Public WithEvents picoutsideframebase As System.Windows.Forms.Panel
+    Public WithEvents BaseRail_Info_4 As System.Windows.Forms.Label
+    Public WithEvents BaseRail_Info_1 As System.Windows.Forms.Label
+    Public WithEvents OutsideBaseRail_S1 As System.Windows.Forms.Label
+    Public WithEvents OutsideBaseRail_S2 As System.Windows.Forms.Label
+    Public WithEvents Outsidepower_1 As System.Windows.Forms.Label
+    Public WithEvents Outsidepower_0 As System.Windows.Forms.Label
+    Public WithEvents BaseRail_WallOutlet_0 As System.Windows.Forms.Label
+    Public WithEvents BaseRail_Info_0 As System.Windows.Forms.Label
+    Public WithEvents OutsidePanel_3 As System.Windows.Forms.Panel
+    Friend WithEvents outsidePic_3 As System.Windows.Forms.PictureBox
+    Friend WithEvents lblOutside_3 As System.Windows.Forms.Label
+    Public WithEvents picHeightBox As System.Windows.Forms.Panel
+    Public WithEvents lblBaseHeight As System.Windows.Forms.Label
+    Friend WithEvents lblStackOn As System.Windows.Forms.Label
+    Public WithEvents LabelTotalHeight As System.Windows.Forms.Label
+    Public WithEvents lblTotalHeight As System.Windows.Forms.Label
+    Public WithEvents lblStackHeight As System.Windows.Forms.Label
+    Public WithEvents LabelBaseHeight As System.Windows.Forms.Label
+    Public WithEvents LabelStackHeight As System.Windows.Forms.Label
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents Tab_Page_0 As System.Windows.Forms.TabControl
+    Friend WithEvents TabPage1 As System.Windows.Forms.TabPage
+    Friend WithEvents lblFram40_0 As System.Windows.Forms.Label
+    Friend WithEvents lblFram48_0 As System.Windows.Forms.Label
+    Friend WithEvents lblFram56_0 As System.Windows.Forms.Label
+    Friend WithEvents lblFram32_0 As System.Windows.Forms.Label
+    Friend WithEvents lblFram64_0 As System.Windows.Forms.Label
+    Friend WithEvents lblFram72_0 As System.Windows.Forms.Label
+    Friend WithEvents lblFram80_0 As System.Windows.Forms.Label
+    Public WithEvents _lblComm_22 As System.Windows.Forms.Label
+    Public WithEvents _lblComm_21 As System.Windows.Forms.Label
+    Public WithEvents _lblComm_20 As System.Windows.Forms.Label
+    Public WithEvents _lblComm_17 As System.Windows.Forms.Label
+    Public WithEvents _lblComm_18 As System.Windows.Forms.Label
+    Public WithEvents _lblComm_19 As System.Windows.Forms.Label
+    Public WithEvents _lblComm_3 As System.Windows.Forms.Label
+    Friend WithEvents TabPage2 As System.Windows.Forms.TabPage
+    Friend WithEvents lblFram40_1 As System.Windows.Forms.Label
+    Friend WithEvents lblFram48_1 As System.Windows.Forms.Label
+End Class

@@ -1,0 +1,54 @@
+Partial Class frmBuilder
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Label52 As System.Windows.Forms.Label
+    Friend WithEvents Timer As System.Windows.Forms.Timer
+    Friend WithEvents OutsideStackOn_3 As System.Windows.Forms.Label
+    Friend WithEvents InsideStackOn_0 As System.Windows.Forms.Label
+    Friend WithEvents InsideStackOn_3 As System.Windows.Forms.Label
+    Friend WithEvents InsideStackOn_1 As System.Windows.Forms.Label
+    Friend WithEvents InsideStackOn_2 As System.Windows.Forms.Label
+    Friend WithEvents OutsideStackOn_2 As System.Windows.Forms.Label
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents Tab_Page11 As System.Windows.Forms.TabControl
+    Friend WithEvents TabPage25 As System.Windows.Forms.TabPage
+    Friend WithEvents Label63 As System.Windows.Forms.Label
+    Friend WithEvents Ex_Laminate8 As System.Windows.Forms.PictureBox
+    Friend WithEvents Label75 As System.Windows.Forms.Label
+    Friend WithEvents Ex_Laminate7 As System.Windows.Forms.PictureBox
+    Friend WithEvents Label76 As System.Windows.Forms.Label
+    Friend WithEvents Ex_Laminate6 As System.Windows.Forms.PictureBox
+    Friend WithEvents Label77 As System.Windows.Forms.Label
+    Friend WithEvents Label78 As System.Windows.Forms.Label
+    Friend WithEvents Ex_Laminate5 As System.Windows.Forms.PictureBox
+    Friend WithEvents Ex_Laminate4 As System.Windows.Forms.PictureBox
+    Friend WithEvents Label123 As System.Windows.Forms.Label
+    Friend WithEvents Ex_Laminate2 As System.Windows.Forms.PictureBox
+    Friend WithEvents Ex_Laminate0 As System.Windows.Forms.PictureBox
+    Friend WithEvents MarkInside_1 As System.Windows.Forms.Label
+    Public WithEvents lblStackHeight As System.Windows.Forms.Label
+    Friend WithEvents MarkOutside_6 As System.Windows.Forms.Label
+    Friend WithEvents MarkInside_2 As System.Windows.Forms.Label
+    Public WithEvents picHeightBox As System.Windows.Forms.Panel
+    Friend WithEvents lblNumberOfStack As System.Windows.Forms.Label
+    Public WithEvents lblBaseHeight As System.Windows.Forms.Label
+    Public WithEvents LabelStackHeight As System.Windows.Forms.Label
+    Public WithEvents LabelBaseHeight As System.Windows.Forms.Label
+    Public WithEvents lblTotalHeight As System.Windows.Forms.Label
+    Public WithEvents LabelTotalHeight As System.Windows.Forms.Label
+    Friend WithEvents lstTypesList As System.Windows.Forms.ListBox
+    Friend WithEvents pnlSideLabel As System.Windows.Forms.Panel
+    Friend WithEvents lblSlidingDoorHandedness As System.Windows.Forms.Label
+    Friend WithEvents Label79 As System.Windows.Forms.Label
+    Public WithEvents InsidePanel_2 As System.Windows.Forms.Panel
+    Friend WithEvents cboTypes As System.Windows.Forms.ComboBox
+    Friend WithEvents mnuDeleteType As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripButton1 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents Label96 As System.Windows.Forms.Label
+    Friend WithEvents txtPanelTypeDescription As System.Windows.Forms.TextBox
+    Friend WithEvents btnSavePanelType As System.Windows.Forms.ToolStripButton
+    Friend WithEvents lblProperties As System.Windows.Forms.Label
+    Friend WithEvents mnuRefreshType As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ElementPropertyGrid As System.Windows.Forms.PropertyGrid
+    Friend WithEvents PanelPropertyGrid As System.Windows.Forms.PropertyGrid
+End Class

@@ -1,0 +1,62 @@
+Partial Class frmBuilder
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents c1dtpPanelTypes As C1.Win.C1Command.C1DockingTabPage
+    Friend WithEvents OutsidePanel_0 As Panel
+    Friend WithEvents MarkOutside_3 As Label
+    Friend WithEvents MarkOutside_7 As Label
+    Friend WithEvents MarkOutside_2 As Label
+    Friend WithEvents MarkOutside_1 As Label
+    Friend WithEvents MarkOutside_8 As Label
+    Friend WithEvents MarkOutside_4 As Label
+    Friend WithEvents MarkOutside_5 As Label
+    Friend WithEvents btnPreviewPanelType As ToolStripButton
+    Friend WithEvents c1dtpProperties As C1.Win.C1Command.C1DockingTabPage
+    Friend WithEvents ToptrimPropertyGrid As PropertyGrid
+    Public WithEvents OutsidePanel_2 As Panel
+    Public WithEvents OutsidePanel_raceway As Panel
+    Public WithEvents lblSingleGang_0 As Label
+    Public WithEvents imgKnockouts_0 As Label
+    Public WithEvents imgKnockouts_1 As Label
+    Friend WithEvents btnOpenPanelType As ToolStripButton
+    Friend WithEvents pnlType As Panel
+    Friend WithEvents InsidePanel_raceway As Panel
+    Public WithEvents lblSingleGang_1 As Label
+    Public WithEvents imgKnockouts_2 As Label
+    Public WithEvents imgKnockouts_3 As Label
+    Public WithEvents InsidePanel_1 As Panel
+    Friend WithEvents InsidePanel_0 As Panel
+    Friend WithEvents MarkInside_3 As Label
+    Friend WithEvents MarkInside_4 As Label
+    Friend WithEvents MarkInside_5 As Label
+    Friend WithEvents MarkInside_6 As Label
+    Friend WithEvents MarkInside_7 As Label
+    Friend WithEvents MarkInside_8 As Label
+    Public WithEvents OutsidePanel_1 As Panel
+
+    Friend WithEvents OutsideStackOn_0 As Label
+    Friend WithEvents OutsideStackOn_1 As Label
+    Friend WithEvents PanelTypeTooBar As ToolStrip
+    Friend WithEvents C1DockingTab As C1.Win.C1Command.C1DockingTab
+    Friend WithEvents pnlProperty As System.Windows.Forms.FlowLayoutPanel
+    Friend WithEvents pnlGroup As Panel
+    Friend WithEvents Tab_Page7 As TabControl
+    Friend WithEvents tbglasspanel As TabPage
+    Public WithEvents Label64 As Label
+    Friend WithEvents PanelOptions2 As PictureBox
+    Public WithEvents Label2 As Label
+    Public WithEvents Label46 As Label
+    Public WithEvents Label47 As Label
+    Public WithEvents Label48 As Label
+    Public WithEvents Label49 As Label
+    Friend WithEvents Ex_GlassFrame_RC3 As PictureBox
+    Friend WithEvents Ex_GlassFrame_RC4 As PictureBox
+    Friend WithEvents Ex_GlassFrame_RC2 As PictureBox
+    Friend WithEvents Ex_GlassFrame_RC1 As PictureBox
+    Friend WithEvents Ex_GlassFrame_RC0 As PictureBox
+    Friend WithEvents tbglassNRW As TabPage
+    Public WithEvents Label65 As Label
+    Friend WithEvents PanelOptions5 As PictureBox
+    Public WithEvents Label14 As Label
+    Public WithEvents Label17 As Label
+End Class

@@ -1,0 +1,48 @@
+Imports System.ComponentModel
+''' <summary>
+''' Adds the storage-top fields to the finished-back sheet. Its members match cStorageTopProperty,
+''' so changes should be kept in step.
+''' </summary>
+Public Class cStorageTopProperty_back
+    Inherits cFinishedBackProperty
+
+    Private t As Integer 'table index
+
+    Public Sub New(ByVal baseIndex As Integer, ByVal topIndex As Integer)
+        MyBase.New(baseIndex)
+        ' Negative indexes are clamped to 0 before they are used to index cBase and cStorageTop.
+        x = IIf(baseIndex >= 0, baseIndex, 0)
+        t = IIf(topIndex >= 0, topIndex, 0)
+    End Sub
+    <Description("Read Only"), _
+    Category("Storage Top"), DisplayName("Part Number"), Browsable(True), [ReadOnly](True), DefaultValue("")> _
+    Public ReadOnly Property TopPartNumber() As String
+        Get
+            Return cStorageTop(t).Partnumber
+        End Get
+    End Property
+    <Description("Select Product Options"), _
+    Category("Storage Top"), DisplayName("Options"), Browsable(True), DefaultValue("")> _
+    Public Property topOptions() As String
+        Get
+            Return cStorageTop(t).Options
+        End Get
+        Set(ByVal value As String)
+            cStorageTop(t).Options = value
+        End Set
+    End Property
+    ''' <summary>
+    ''' Setting the type or options does not recompute the top's Partnumber here.
+    ''' </summary>
+    <Description("Rectangular Storage Top"), _
+    Category("Storage Top"), DisplayName("Type"), Browsable(True), ParenthesizePropertyName(True), DefaultValue("")> _
+    Public Property RectStorageTop() As BaseUnitTop.RectangleStorageTop
+        Get
+            Return cStorageTop(t).type
+        End Get
+        Set(ByVal value As BaseUnitTop.RectangleStorageTop)
+            cStorageTop(t).type = value
+        End Set
+    End Property
+
+End Class

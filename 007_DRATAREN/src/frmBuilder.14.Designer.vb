@@ -1,0 +1,49 @@
+Partial Class frmBuilder
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents picKitG_FunctionOption3 As System.Windows.Forms.PictureBox
+    Friend WithEvents picKitG_FunctionOption2 As System.Windows.Forms.PictureBox
+    Friend WithEvents grpstanchionKits As System.Windows.Forms.GroupBox
+    Friend WithEvents picKitH_FunctionOption3 As System.Windows.Forms.PictureBox
+    Friend WithEvents picKitH_FunctionOption2 As System.Windows.Forms.PictureBox
+    Friend WithEvents picKitH_FunctionOption1 As System.Windows.Forms.PictureBox
+    Friend WithEvents picKitM_FunctionOption1 As System.Windows.Forms.PictureBox
+    Friend WithEvents picKitN_FunctionOption1 As System.Windows.Forms.PictureBox
+    Friend WithEvents picKitP_FunctionOption3 As System.Windows.Forms.PictureBox
+    Friend WithEvents picKitP_FunctionOption2 As System.Windows.Forms.PictureBox
+    Friend WithEvents GroupBox13 As System.Windows.Forms.GroupBox
+    Friend WithEvents picKitQ_FunctionOption2 As System.Windows.Forms.PictureBox
+    Friend WithEvents picKitQ_FunctionOption3 As System.Windows.Forms.PictureBox
+    Friend WithEvents Inline As System.Windows.Forms.Label
+    Friend WithEvents Label181 As System.Windows.Forms.Label
+    Friend WithEvents Label180 As System.Windows.Forms.Label
+    Friend WithEvents lblKitP_FunctionOption1 As System.Windows.Forms.Label
+    Friend WithEvents Label189 As System.Windows.Forms.Label
+    Friend WithEvents Label190 As System.Windows.Forms.Label
+    Friend WithEvents Label192 As System.Windows.Forms.Label
+    Friend WithEvents Label193 As System.Windows.Forms.Label
+    Friend WithEvents Label194 As System.Windows.Forms.Label
+    Friend WithEvents Label92 As System.Windows.Forms.Label
+    Friend WithEvents Label93 As System.Windows.Forms.Label
+    Friend WithEvents Label94 As System.Windows.Forms.Label
+    Friend WithEvents Label95 As System.Windows.Forms.Label
+    Friend WithEvents lblPnlRoomLeft As System.Windows.Forms.Label
+    Protected WithEvents mnuPopupStanchionKit As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents mnuPopupHutchShelfRemove As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuStanchionKitProperty As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents cboAccessoryFun As System.Windows.Forms.ComboBox
+    Friend WithEvents Label57 As System.Windows.Forms.Label
+    Friend WithEvents cboKits As System.Windows.Forms.ComboBox
+    Friend WithEvents Label56 As System.Windows.Forms.Label
+    Friend WithEvents grpFuncationOption As System.Windows.Forms.GroupBox
+    Friend WithEvents Kit_G As System.Windows.Forms.Panel
+    Friend WithEvents Kit_H As System.Windows.Forms.Panel
+    Friend WithEvents Label138 As System.Windows.Forms.Label
+    Friend WithEvents Label166 As System.Windows.Forms.Label
+    Friend WithEvents Label195 As System.Windows.Forms.Label
+    Friend WithEvents Kit_N As System.Windows.Forms.Panel
+    Friend WithEvents Kit_M As System.Windows.Forms.Panel
+    Friend WithEvents Kit_P As System.Windows.Forms.Panel
+    Friend WithEvents picKitP_FunctionOption1 As System.Windows.Forms.PictureBox
+    Friend WithEvents Kit_Q As System.Windows.Forms.Panel
+End Class

@@ -1,0 +1,4 @@
+Partial Public Class frmBuilder
+	Inherits System.Windows.Forms.Form
+
+End Class

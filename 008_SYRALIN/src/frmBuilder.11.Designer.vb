@@ -1,0 +1,52 @@
+Partial Class frmBuilder
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents picError2 As PictureBox
+    Friend WithEvents picError5 As PictureBox
+    Friend WithEvents picError6 As PictureBox
+    Friend WithEvents picError7 As PictureBox
+    Friend WithEvents picError8 As PictureBox
+    Friend WithEvents picError4 As PictureBox
+    Friend WithEvents picError3 As PictureBox
+    Friend WithEvents picError1 As PictureBox
+    Friend WithEvents pnlError As System.Windows.Forms.Panel
+    Friend WithEvents optAddLateralFile As System.Windows.Forms.RadioButton
+    Friend WithEvents Label23 As System.Windows.Forms.Label
+    Friend WithEvents Label25 As System.Windows.Forms.Label
+    Friend WithEvents ToolStripSeparator17 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents tblErrorChecker As System.Windows.Forms.ToolStripButton
+    Friend WithEvents mnuTools As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuToolErrorCheck As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuViewError As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Label14 As System.Windows.Forms.Label
+    Friend WithEvents txtCasePropertyType As System.Windows.Forms.TextBox
+    Friend WithEvents pnlDrawerProperty As System.Windows.Forms.Panel
+    Friend WithEvents lblDrawerPropertyWidth As System.Windows.Forms.Label
+    Friend WithEvents lblDrawerPropertyHeight As System.Windows.Forms.Label
+    Friend WithEvents lblDrawerPropertyDepth As System.Windows.Forms.Label
+    Friend WithEvents Label21 As System.Windows.Forms.Label
+    Friend WithEvents Label22 As System.Windows.Forms.Label
+    Friend WithEvents Label20 As System.Windows.Forms.Label
+    Friend WithEvents picShell As System.Windows.Forms.PictureBox
+    Friend WithEvents tabCredenzaWS As System.Windows.Forms.TabPage
+    Friend WithEvents picShelf2 As System.Windows.Forms.PictureBox
+    Friend WithEvents mnuPopUpCaseWorkwallBacker As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents SplitContainer As System.Windows.Forms.SplitContainer
+    Friend WithEvents picShelf1 As System.Windows.Forms.PictureBox
+    Friend WithEvents picShelf0 As System.Windows.Forms.PictureBox
+    Friend WithEvents Label10 As System.Windows.Forms.Label
+    Friend WithEvents Label18 As System.Windows.Forms.Label
+    Friend WithEvents ContextMenuShelves As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents mnuPopupShelvesDelete As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuPopupShelvesDeleteAll As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuPopupShelvesDeleteAllFromRun As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator8 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuPopupShelvesOptions As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuPopupCopyShelf As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ContextMenuLateralFiles As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents mnuPopUPLateralFileEditOptions As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator10 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuPopUpLateralFileDeleteAll As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuPopUpLateralFiledelete As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuEditClearAllShelves As System.Windows.Forms.ToolStripMenuItem
+End Class

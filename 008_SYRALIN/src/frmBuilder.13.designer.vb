@@ -1,0 +1,57 @@
+Partial Class frmBuilder
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents lblBaseAccess1 As System.Windows.Forms.Label
+    Friend WithEvents lblBaseAccess5 As System.Windows.Forms.Label
+    Friend WithEvents lblBaseAccess9 As System.Windows.Forms.Label
+    Friend WithEvents lblBaseAccess4 As System.Windows.Forms.Label
+    Friend WithEvents lblBaseAccess2 As System.Windows.Forms.Label
+    Friend WithEvents lblBaseAccess As System.Windows.Forms.Label
+    Friend WithEvents FlowLayoutPanel1 As System.Windows.Forms.FlowLayoutPanel
+    Friend WithEvents optNoneAccess As System.Windows.Forms.RadioButton
+    Friend WithEvents optBaseAccess As System.Windows.Forms.RadioButton
+    Friend WithEvents optBaseReceptacleInside As System.Windows.Forms.RadioButton
+    Friend WithEvents optDeskReceptacleInside As System.Windows.Forms.RadioButton
+    Friend WithEvents optBaseReceptacleBoth As System.Windows.Forms.RadioButton
+    Friend WithEvents optVerticalDeskHeightBackToBack As System.Windows.Forms.RadioButton
+    Friend WithEvents optBaseReceptacleOut As System.Windows.Forms.RadioButton
+    Friend WithEvents optDeskreceptacleOut As System.Windows.Forms.RadioButton
+    Friend WithEvents pnlBase As System.Windows.Forms.Panel
+    Friend WithEvents Button1 As System.Windows.Forms.Button
+    Friend WithEvents Label27 As System.Windows.Forms.Label
+    Friend WithEvents picBaseClose As System.Windows.Forms.PictureBox
+    Friend WithEvents picErrClose As System.Windows.Forms.PictureBox
+    Friend WithEvents picLight0 As System.Windows.Forms.PictureBox
+    Friend WithEvents picLight9 As System.Windows.Forms.PictureBox
+    Friend WithEvents picLight8 As System.Windows.Forms.PictureBox
+    Friend WithEvents picLight7 As System.Windows.Forms.PictureBox
+    Friend WithEvents picLight6 As System.Windows.Forms.PictureBox
+    Friend WithEvents picLight5 As System.Windows.Forms.PictureBox
+    Friend WithEvents picLight4 As System.Windows.Forms.PictureBox
+    Friend WithEvents picLight3 As System.Windows.Forms.PictureBox
+    Friend WithEvents picLight2 As System.Windows.Forms.PictureBox
+    Friend WithEvents picLight1 As System.Windows.Forms.PictureBox
+    Friend WithEvents Timer As System.Windows.Forms.Timer
+    Friend WithEvents tblSaveAs As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator19 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator12 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents tblHelp As System.Windows.Forms.ToolStripButton
+    Friend WithEvents optRemoveSuspendedShelves As System.Windows.Forms.RadioButton
+    Friend WithEvents optChangeType As System.Windows.Forms.RadioButton
+    Friend WithEvents optHeight30 As System.Windows.Forms.RadioButton
+    Friend WithEvents optheight42 As System.Windows.Forms.RadioButton
+    Friend WithEvents optwidth48 As System.Windows.Forms.RadioButton
+    Friend WithEvents optWidth60 As System.Windows.Forms.RadioButton
+    Friend WithEvents optwidth72 As System.Windows.Forms.RadioButton
+    Friend WithEvents opt30x48 As System.Windows.Forms.RadioButton
+    Friend WithEvents opt30x60 As System.Windows.Forms.RadioButton
+    Friend WithEvents opt30x72 As System.Windows.Forms.RadioButton
+    Friend WithEvents opt42x48 As System.Windows.Forms.RadioButton
+    Friend WithEvents opt42x60 As System.Windows.Forms.RadioButton
+    Friend WithEvents opt42x72 As System.Windows.Forms.RadioButton
+    Friend WithEvents optHeight44 As System.Windows.Forms.RadioButton
+    Friend WithEvents opt44x48 As System.Windows.Forms.RadioButton
+    Friend WithEvents opt44x60 As System.Windows.Forms.RadioButton
+    Friend WithEvents opt44x72 As System.Windows.Forms.RadioButton
+    Friend WithEvents optReferenceTop As System.Windows.Forms.RadioButton
+End Class

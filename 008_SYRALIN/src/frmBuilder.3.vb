@@ -1,0 +1,4 @@
+Partial Public Class frmBuilder
+    Inherits Form
+
+End Class

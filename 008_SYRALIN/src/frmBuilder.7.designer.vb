@@ -1,0 +1,54 @@
+Partial Class frmBuilder
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents toolNew As System.Windows.Forms.ToolStripButton
+    Friend WithEvents toolOpen As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator2 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents toolSave As System.Windows.Forms.ToolStripButton
+    Friend WithEvents StatusStrip As System.Windows.Forms.StatusStrip
+    Friend WithEvents ImageList As System.Windows.Forms.ImageList
+    Friend WithEvents mnuFile As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuFileNew As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuFileOpen As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator1 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuFileSave As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuFileSaveAs As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuEdit As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuView As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuHelp As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents pnlDesigner As System.Windows.Forms.Panel
+    Friend WithEvents pnlDockWindow As System.Windows.Forms.Panel
+    Friend WithEvents ToolStripSeparator3 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents toolOptionWindow As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolTip As System.Windows.Forms.ToolTip
+    Friend WithEvents bntAutoHide As System.Windows.Forms.PictureBox
+    Friend WithEvents bntClose As System.Windows.Forms.PictureBox
+    Friend WithEvents ToolStripSeparator4 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents toolRuler As System.Windows.Forms.ToolStripButton
+    Friend WithEvents lblRoomRight As System.Windows.Forms.Label
+    Friend WithEvents pnlRoom As System.Windows.Forms.Panel
+    Friend WithEvents lblRoomBottom As System.Windows.Forms.Label
+    Friend WithEvents lblRoomTop As System.Windows.Forms.Label
+    Friend WithEvents lblRoomLeft As System.Windows.Forms.Label
+    Friend WithEvents picVtLine As System.Windows.Forms.PictureBox
+    Friend WithEvents szWall As SYRALIN.ctlSizePanel
+    Friend WithEvents tabWorkwall As System.Windows.Forms.TabControl
+    Friend WithEvents tabShell As System.Windows.Forms.TabPage
+    Friend WithEvents tabShelf As System.Windows.Forms.TabPage
+    Friend WithEvents szFile As SYRALIN.ctlSizePanel
+    Friend WithEvents tabFileEnclosure As System.Windows.Forms.TabControl
+    Friend WithEvents tabCase As System.Windows.Forms.TabPage
+    Friend WithEvents tabLateralFile As System.Windows.Forms.TabPage
+    Friend WithEvents picDrawer As System.Windows.Forms.PictureBox
+    Friend WithEvents pnlAutoHideBar As System.Windows.Forms.Panel
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents picTypesLabel As System.Windows.Forms.PictureBox
+    Friend WithEvents Drawer2 As SYRALIN.ctlDrawer
+    Friend WithEvents Drawer3 As SYRALIN.ctlDrawer
+    Friend WithEvents Drawer4 As SYRALIN.ctlDrawer
+    Friend WithEvents Drawer1 As SYRALIN.ctlDrawer
+    Friend WithEvents picCase As System.Windows.Forms.PictureBox
+    Friend WithEvents lblGroupID0 As System.Windows.Forms.Label
+    Friend WithEvents lblReturnSize3 As System.Windows.Forms.Label
+    Friend WithEvents lblReturnSize2 As System.Windows.Forms.Label
+End Class

@@ -1,0 +1,49 @@
+Partial Class frmBuilder
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Ex_OffModularAco0 As System.Windows.Forms.PictureBox
+    Friend WithEvents Tab_Page12 As System.Windows.Forms.TabControl
+    Friend WithEvents TabPage14 As System.Windows.Forms.TabPage
+    Public WithEvents Label40 As System.Windows.Forms.Label
+    Public WithEvents Label41 As System.Windows.Forms.Label
+    Public WithEvents Label43 As System.Windows.Forms.Label
+    Friend WithEvents Ex_Markerboard2 As System.Windows.Forms.PictureBox
+    Friend WithEvents Ex_Markerboard0 As System.Windows.Forms.PictureBox
+    Friend WithEvents Ex_Markerboard3 As System.Windows.Forms.PictureBox
+    Friend WithEvents Tab_Page3 As System.Windows.Forms.TabControl
+    Friend WithEvents TabPage12 As System.Windows.Forms.TabPage
+    Public WithEvents Label35 As System.Windows.Forms.Label
+    Public WithEvents Label36 As System.Windows.Forms.Label
+    Public WithEvents Label38 As System.Windows.Forms.Label
+    Friend WithEvents Ex_Painted2 As System.Windows.Forms.PictureBox
+    Friend WithEvents Ex_Painted0 As System.Windows.Forms.PictureBox
+    Friend WithEvents Ex_Painted3 As System.Windows.Forms.PictureBox
+    Friend WithEvents Tab_Page14 As System.Windows.Forms.TabControl
+    Friend WithEvents TabPage21 As System.Windows.Forms.TabPage
+    Public WithEvents Label86 As System.Windows.Forms.Label
+    Friend WithEvents picSuperBase32 As System.Windows.Forms.PictureBox
+    Friend WithEvents TabPage20 As System.Windows.Forms.TabPage
+    Public WithEvents Label83 As System.Windows.Forms.Label
+    Public WithEvents Label84 As System.Windows.Forms.Label
+    Public WithEvents Label85 As System.Windows.Forms.Label
+    Public WithEvents Label82 As System.Windows.Forms.Label
+    Public WithEvents Label56 As System.Windows.Forms.Label
+    Public WithEvents Label81 As System.Windows.Forms.Label
+    Friend WithEvents picMonolithicBase80 As System.Windows.Forms.PictureBox
+    Friend WithEvents picMonolithicBase53 As System.Windows.Forms.PictureBox
+    Friend WithEvents picMonolithicBase64 As System.Windows.Forms.PictureBox
+    Friend WithEvents picMonolithicBase48 As System.Windows.Forms.PictureBox
+    Friend WithEvents picMonolithicBase42 As System.Windows.Forms.PictureBox
+    Friend WithEvents picMonolithicBase32 As System.Windows.Forms.PictureBox
+    Friend WithEvents Tab_Page2 As System.Windows.Forms.TabControl
+    Friend WithEvents TabPage13 As System.Windows.Forms.TabPage
+    Public WithEvents Label37 As System.Windows.Forms.Label
+    Public WithEvents Label39 As System.Windows.Forms.Label
+    Friend WithEvents Ex_Perforated2 As System.Windows.Forms.PictureBox
+    Friend WithEvents Ex_Perforated0 As System.Windows.Forms.PictureBox
+    Friend WithEvents Tab_Page0 As System.Windows.Forms.TabControl
+    Friend WithEvents TabPage5 As System.Windows.Forms.TabPage
+    Public WithEvents Label15 As System.Windows.Forms.Label
+    Friend WithEvents Ex_Open1 As System.Windows.Forms.PictureBox
+    Public WithEvents Label17 As System.Windows.Forms.Label
+End Class

@@ -1,0 +1,55 @@
+Partial Class frmBuilder
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Ex_Open2 As System.Windows.Forms.PictureBox
+    Friend WithEvents TabPage6 As System.Windows.Forms.TabPage
+    Public WithEvents Label73 As System.Windows.Forms.Label
+    Friend WithEvents Ex_DblGlazed2 As System.Windows.Forms.PictureBox
+    Public WithEvents Label18 As System.Windows.Forms.Label
+    Friend WithEvents Ex_SngGlazed2 As System.Windows.Forms.PictureBox
+    Friend WithEvents Tab_Page7 As System.Windows.Forms.TabControl
+    Friend WithEvents TabPage25 As System.Windows.Forms.TabPage
+    Friend WithEvents picDoorPanel As System.Windows.Forms.PictureBox
+    Public WithEvents Label59 As System.Windows.Forms.Label
+    Friend WithEvents Tab_Page11 As System.Windows.Forms.TabControl
+    Friend WithEvents TabPage9 As System.Windows.Forms.TabPage
+    Public WithEvents Label26 As System.Windows.Forms.Label
+    Public WithEvents Label27 As System.Windows.Forms.Label
+    Public WithEvents Label29 As System.Windows.Forms.Label
+    Friend WithEvents Ex_Translucent2 As System.Windows.Forms.PictureBox
+    Friend WithEvents Ex_Translucent0 As System.Windows.Forms.PictureBox
+    Friend WithEvents Ex_Translucent3 As System.Windows.Forms.PictureBox
+    Friend WithEvents Tab_Page5 As System.Windows.Forms.TabControl
+    Friend WithEvents TabPage19 As System.Windows.Forms.TabPage
+    Friend WithEvents lblStackOn_Indicator0 As System.Windows.Forms.Label
+    Friend WithEvents lblStackOn_Indicator1 As System.Windows.Forms.Label
+    Friend WithEvents lblStackOn_Indicator2 As System.Windows.Forms.Label
+    Public WithEvents Label61 As System.Windows.Forms.Label
+    Public WithEvents Label60 As System.Windows.Forms.Label
+    Friend WithEvents Expl_Stackon2 As System.Windows.Forms.PictureBox
+    Friend WithEvents Expl_Stackon0 As System.Windows.Forms.PictureBox
+    Friend WithEvents Expl_Stackon1 As System.Windows.Forms.PictureBox
+    Public WithEvents Label57 As System.Windows.Forms.Label
+    Friend WithEvents TabPage22 As System.Windows.Forms.TabPage
+    Friend WithEvents lblStackOn_Indicator4 As System.Windows.Forms.Label
+    Friend WithEvents lblStackOn_Indicator3 As System.Windows.Forms.Label
+    Public WithEvents Label63 As System.Windows.Forms.Label
+    Public WithEvents Label62 As System.Windows.Forms.Label
+    Friend WithEvents Expl_Stackon3 As System.Windows.Forms.PictureBox
+    Friend WithEvents Expl_Stackon4 As System.Windows.Forms.PictureBox
+    Friend WithEvents TabPage23 As System.Windows.Forms.TabPage
+    Friend WithEvents lblStackOn_Indicator6 As System.Windows.Forms.Label
+    Friend WithEvents lblStackOn_Indicator5 As System.Windows.Forms.Label
+    Public WithEvents Label68 As System.Windows.Forms.Label
+    Public WithEvents Label72 As System.Windows.Forms.Label
+    Friend WithEvents Expl_Stackon5 As System.Windows.Forms.PictureBox
+    Friend WithEvents Expl_Stackon6 As System.Windows.Forms.PictureBox
+    Friend WithEvents Tab_Page6 As System.Windows.Forms.TabControl
+    Friend WithEvents TabPage24 As System.Windows.Forms.TabPage
+    Public WithEvents Label58 As System.Windows.Forms.Label
+    Public WithEvents Label75 As System.Windows.Forms.Label
+    Friend WithEvents picGlazedPanel80 As System.Windows.Forms.PictureBox
+    Friend WithEvents picGlazedPanel64 As System.Windows.Forms.PictureBox
+    Friend WithEvents Tab_Page15 As System.Windows.Forms.TabControl
+    Friend WithEvents TabPage15 As System.Windows.Forms.TabPage
+End Class
