@@ -227,7 +227,7 @@ Public Class ctlDrawer
         End If
         ' Flipped cases draw no pulls unless NewDepth is DP_42. The flipped DP_22 face is painted
         ' by DrawBacker instead.
-        If Not (_fliped) Or (_fliped And NewDepth = Depth.DP_42) Then
+        If Not (_fliped) Or (_fliped And NewDepth = clsPatterns.Depth.DP_42) Then
             ' C is twice the drawer count and only odd columns are visited, which centres one pull
             ' on each drawer. With Width 61 and C 4, CInt(61/4) is 15, so the pulls land at X 46
             ' and 16.
@@ -261,12 +261,12 @@ Public Class ctlDrawer
         ' with a height of 7.
         PoF = New Rectangle(0, 0, Me.Width - 1, (Me.Height - 1) - 8)
         PoFb = New Rectangle(0, (Height - 1) - 8, Me.Width - 1, 7)
-        If _baseCaseIndex >= 0 And _FileCase.Item(_baseCaseIndex).FEBacker <> Backers.None Then
+        If _baseCaseIndex >= 0 And _FileCase(_baseCaseIndex).FEBacker <> Backers.None Then
             If _fliped Then
-                If NewDepth = Depth.DP_22 Then
-                    If _FileCase.Item(_baseCaseIndex).FEBacker = Backers.Veneer Then
+                If NewDepth = clsPatterns.Depth.DP_22 Then
+                    If _FileCase(_baseCaseIndex).FEBacker = Backers.Veneer Then
                         g.FillRectangle(Brushes.SaddleBrown, PoF)
-                    ElseIf _FileCase.Item(_baseCaseIndex).FEBacker = Backers.Laminate Then
+                    ElseIf _FileCase(_baseCaseIndex).FEBacker = Backers.Laminate Then
                         g.FillRectangle(Brushes.Silver, PoF)
                     End If
                     ' The drawer dividers are drawn again because the backer fill has covered the
@@ -288,7 +288,7 @@ Public Class ctlDrawer
                     End If
                     g.DrawLine(Pens.Black, 0, (Me.Height - 1) - 8, Me.Width - 1, (Me.Height - 1) - 8)
                     ' Only the 126, 144 and 168 case widths get a centre mark on the bottom strip.
-                    If _FileCase.Item(_baseCaseIndex).CaseWidth = CaseWidths.CW_126 Or _FileCase.Item(_baseCaseIndex).CaseWidth = CaseWidths.CW_144 Or _FileCase.Item(_baseCaseIndex).CaseWidth = CaseWidths.CW_168 Then
+                    If _FileCase(_baseCaseIndex).CaseWidth = CaseWidths.CW_126 Or _FileCase(_baseCaseIndex).CaseWidth = CaseWidths.CW_144 Or _FileCase(_baseCaseIndex).CaseWidth = CaseWidths.CW_168 Then
                         g.DrawLine(Pens.Gray, CInt((Me.Width - 1) / 2), Me.Height - 8, CInt((Me.Width - 1) / 2), Me.Height - 1)
                     End If
                 End If
@@ -390,7 +390,7 @@ Public Class ctlDrawer
 
         ' AndAlso keeps _FileCase.Item from being read while _baseCaseIndex is still -1.
         If PatternSide = 2 AndAlso _baseCaseIndex >= 0 Then
-            If _fliped And _FileCase.Item(_baseCaseIndex).FEBacker <> Backers.None And NewDepth = Depth.DP_22 Then
+            If _fliped And _FileCase(_baseCaseIndex).FEBacker <> Backers.None And NewDepth = clsPatterns.Depth.DP_22 Then
                 DrawBacker(g)
             End If
         End If

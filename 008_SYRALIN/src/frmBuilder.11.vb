@@ -340,6 +340,164 @@ Partial Public Class frmBuilder
         ShowOpen()
     End Sub
 
+    Private Sub tblsave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tblsave.Click, menuFileSave.Click
+        If TypeName = "" Then
+            SaveAs()
+        Else
+            SaveFiles(ProjectPath & "\" & TypeName & ".pty", PatternType, False)
+        End If
+    End Sub
+
+    Private Sub tblSaveAs_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tblSaveAs.Click, menuFileSaveAs.Click
+        SaveAs()
+    End Sub
+
+    ''' <summary>
+    ''' Asks for a .pty file in the project folder and saves the layout there under its name.
+    ''' Returns False on Cancel.
+    ''' </summary>
+    Private Function SaveAs() As Boolean
+        Dim dlg As New SaveFileDialog
+
+        With dlg
+            .Title = "Save As"
+            .Filter = "pty files (*.pty)|*.pty|All files (*.*)|*.*"
+            .DefaultExt = "pty"
+            .InitialDirectory = ProjectPath
+            .FileName = TypeName & ".pty"
+            If .ShowDialog = Windows.Forms.DialogResult.OK Then
+                Return SaveFiles(.FileName, PatternType, True)
+            End If
+        End With
+        Return False
+    End Function
+
+    ''' <summary>
+    ''' Writes the layout to filename with the keys OpenPty reads, then the bill of materials to
+    ''' TypeName.sif in the SIF folder. NewName takes the type name from the file name. An empty
+    ''' type name saves nothing and returns False.
+    ''' </summary>
+    Private Function SaveFiles(ByVal filename As String, ByVal PT As clsPatterns.PatternTypes, ByVal NewName As Boolean) As Boolean
+        Dim J As Integer
+        Dim K As String
+
+        If NewName Then
+            K = Mid(filename, Math.Max(InStrRev(filename, "\"), InStrRev(filename, "/")) + 1)
+            If LCase(K).EndsWith(".pty") Then K = K.Substring(0, K.Length - 4)
+            If Trim(K) = "" Then Return False
+            TypeName = K
+        End If
+        If Trim(TypeName) = "" Then Return False
+        ' Only placed slots are written, so no slot of an earlier, longer layout may stay.
+        If IO.File.Exists(filename) Then IO.File.Delete(filename)
+
+        cmm.INI_Write("Project Info", "Name", TypeName, filename)
+        cmm.INI_Write("Project Info", "Type", Patterns.ConvertePaternTypesToString(PT), filename)
+        cmm.INI_Write("Project Info", "Depth", Patterns.ConverteDepthToString(NewDepth), filename)
+        cmm.INI_Write("Project Info", "Height", Patterns.ConverteCaseHeightToString(NewHeight), filename)
+        cmm.INI_Write("Project Info", "Width", Patterns.ConverteCaseWidthToString(NewWidth), filename)
+        cmm.INI_Write("Project Info", "Length", DefinedLength, filename)
+        cmm.INI_Write("Project Info", "LengthLabel", DefinedLengthLabel, filename)
+        cmm.INI_Write("Project Info", "TopPoint", TOPPOINT, filename)
+        cmm.INI_Write("Project Info", "LastCaseRight", LastCaseRight, filename)
+        cmm.INI_Write("Case", "Case Count", CaseCount, filename)
+
+        For J = 0 To 9
+            With _FileCase(J)
+                If .Placed Then
+                    K = "Case_" & J & "_"
+                    cmm.INI_Write("Case", K & "Placed", "TRUE", filename)
+                    cmm.INI_Write("Case", K & "CaseIndex", .CaseIndex, filename)
+                    cmm.INI_Write("Case", K & "Type", CInt(.Type), filename)
+                    cmm.INI_Write("Case", K & "HorizontalType", CInt(.HorizontalType), filename)
+                    cmm.INI_Write("Case", K & "Width", Patterns.ConverteCaseWidthToString(.CaseWidth), filename)
+                    cmm.INI_Write("Case", K & "Top", .Top, filename)
+                    cmm.INI_Write("Case", K & "Left", .Left, filename)
+                    cmm.INI_Write("Case", K & "CaseLocation", .CaseLocation, filename)
+                    cmm.INI_Write("Case", K & "GroupName", .GroupName, filename)
+                    cmm.INI_Write("Case", K & "GroupLabelIndex", .GroupLabelIndex, filename)
+                    cmm.INI_Write("Case", K & "SizeLabelIndex", .SizeLabelIndex, filename)
+                    cmm.INI_Write("Case", K & "PowerLabelIndex", .PowerLabelIndex, filename)
+                    cmm.INI_Write("Case", K & "Power", Patterns.ConvertePowerOptionToString(.HorizontalPower), filename)
+                    cmm.INI_Write("Case", K & "VerticalPower", Patterns.ConvertePowerOptionToString(.VerticalPower), filename)
+                    cmm.INI_Write("Case", K & "leftVerticalPower", Patterns.ConvertePowerOptionToString(.LeftVerticalPower), filename)
+                    cmm.INI_Write("Case", K & "AccessDoorIndex", .AccessDoorIndex, filename)
+                    cmm.INI_Write("Case", K & "VerticalPowerLocation", CInt(.VerticalPowerLocation), filename)
+                    cmm.INI_Write("Case", K & "LeftVericalPowerLocation", CInt(.LeftVerticalPowerLocation), filename)
+                    cmm.INI_Write("Case", K & "FTU", CInt(.FTU), filename)
+                    cmm.INI_Write("Case", K & "IsLastCase", .IsLastCase, filename)
+                    cmm.INI_Write("Case", K & "Error", .CaseError, filename)
+                    cmm.INI_Write("Case", K & "DrawerPlaced", .DrawerPlaced, filename)
+                    cmm.INI_Write("Case", K & "DrawerIndex1", .DrawerIndex1, filename)
+                    cmm.INI_Write("Case", K & "DrawerIndex2", .DrawerIndex2, filename)
+                    cmm.INI_Write("Case", K & "ShelfPlaced", .ShelfPlaced, filename)
+                    cmm.INI_Write("Case", K & "ShelfCounts", .ShelfCounts, filename)
+                    cmm.INI_Write("Case", K & "ShelfCountSide1", .SuspendedShelfRows_Side1, filename)
+                    cmm.INI_Write("Case", K & "ShelfHeightSide1", .SuspendedShelfHeightSide1, filename)
+                    cmm.INI_Write("Case", K & "ShelfCountSide2", .SuspendedShelfRows_Side2, filename)
+                    cmm.INI_Write("Case", K & "ShelfHeightSide2", .SuspendedShelfHeightSide2, filename)
+                    cmm.INI_Write("Case", K & "WorkwallBacker", CInt(.WWBacker), filename)
+                    cmm.INI_Write("Case", K & "WorkwallBackerWidth", CInt(.WWBackerWidth), filename)
+                    cmm.INI_Write("Case", "case_" & J & "_AccentLight", CInt(.AccentLight), filename)
+                    cmm.INI_Write("Case", K & "FEBacker", CInt(.FEBacker), filename)
+                    cmm.INI_Write("Case", K & "SuspendedShelfStyle1", .SuspendedShelfStyle_side1, filename)
+                    cmm.INI_Write("Case", K & "SuspendedShelfStyle2", .SuspendedShelfStyle_side2, filename)
+                    cmm.INI_Write("Case", K & "TopSurfaceMaterial", CInt(.TopSurfaceMaterial), filename)
+                    cmm.INI_Write("Case", K & "LeftLegMaterial", CInt(.LeftLegMaterial), filename)
+                    cmm.INI_Write("Case", K & "RightLegMaterial", CInt(.RightLegMaterial), filename)
+                    cmm.INI_Write("Case", K & "RightLegMaterialsaved", CInt(.RightLegMaterialSaved), filename)
+                    cmm.INI_Write("Case", K & "TopShelf", .TopShelf, filename)
+                End If
+            End With
+        Next J
+
+        If PT = clsPatterns.PatternTypes.Workwall Then
+            cmm.INI_Write("Shelves", "ShelfCount", ShelfCount, filename)
+            For J = 0 To 39
+                With _Shelf(J)
+                    If .Placed Then
+                        K = "Shelves_" & J & "_"
+                        cmm.INI_Write("Shelves", K & "Placed", "TRUE", filename)
+                        cmm.INI_Write("Shelves", K & "Type", CInt(.ShelfType), filename)
+                        cmm.INI_Write("Shelves", K & "Height", Workwall.ConverteShelfHeightToString(.ShelfHeight), filename)
+                        cmm.INI_Write("Shelves", K & "WorkSurfaceHeight", .WorkSurfaceHeight, filename)
+                        cmm.INI_Write("Shelves", K & "TopLocation", .TopLocation, filename)
+                        cmm.INI_Write("Shelves", K & "Option", Workwall.ConverteShelfOptionTostring(.ShelfOption), filename)
+                        cmm.INI_Write("Shelves", K & "Backer", Workwall.ConverteShelfBackerToString(.ShelfBacker), filename)
+                        cmm.INI_Write("Shelves", K & "ShelfDoor", Workwall.ConverteShelfDoorToString(.ShelfDoor), filename)
+                        cmm.INI_Write("Shelves", K & "suspendedShelfLevel", .Level, filename)
+                        cmm.INI_Write("Shelves", K & "doorSets", CInt(.DoorSets), filename)
+                        cmm.INI_Write("Shelves", K & "doorLock", .DoorLock, filename)
+                        cmm.INI_Write("Shelves", K & "BaseCaseIndex", .BaseCaseIndex, filename)
+                        cmm.INI_Write("Shelves", K & "Side", .Side, filename)
+                    End If
+                End With
+            Next J
+        ElseIf PT = clsPatterns.PatternTypes.FileEnclosure Then
+            cmm.INI_Write("Drawer", "_DrawerCount", DrawerCount, filename)
+            For J = 0 To 19
+                With _Drawer(J)
+                    If .Placed Then
+                        K = "Drawer_" & J & "_"
+                        cmm.INI_Write("Drawer", K & "Placed", "TRUE", filename)
+                        cmm.INI_Write("Drawer", K & "Height", Patterns.ConverteCaseHeightToString(.DrawerHeight), filename)
+                        cmm.INI_Write("Drawer", K & "Width", Patterns.ConverteCaseWidthToString(.DrawerWidth), filename)
+                        cmm.INI_Write("Drawer", K & "BaseCaseIndex", .BaseCaseIndex, filename)
+                        cmm.INI_Write("Drawer", K & "Front", FileEnclosure.ConverteFrontToString(.Front), filename)
+                        cmm.INI_Write("Drawer", K & "Pull", FileEnclosure.ConvertePullToString(.Pull), filename)
+                        cmm.INI_Write("Drawer", K & "Side", .Side, filename)
+                        cmm.INI_Write("Drawer", K & "Fliped", .Fliped, filename)
+                    End If
+                End With
+            Next J
+        End If
+
+        If SIFFILes_Dir <> "" Then SaveSIF(SIFFILes_Dir & "\" & TypeName & ".sif")
+        Changed = False
+        Text = GetFormText(TypeName)
+        Return True
+    End Function
+
     ''' <summary>
     ''' Sums the width text of each placed case below CaseCount plus the upright thickness. The
     ''' first case counts two uprights and the others one. With verticalthickness 1 and widths "24",

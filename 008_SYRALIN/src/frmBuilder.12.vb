@@ -240,7 +240,6 @@ Partial Public Class frmBuilder
         End If
 
         mypen.Dispose()
-        g.Dispose()
 
     End Sub
 
@@ -272,7 +271,7 @@ Partial Public Class frmBuilder
         ' outer end.
         mypen.EndCap = diamondCap
         mypen.StartCap = noneCap
-        g.DrawLine(mypen, WhiteSpace + (EndLength) / 2 + StartLength, 450, DefinedLength + WHITE_SPACE + NewDepth, 450)
+        g.DrawLine(mypen, CSng(WhiteSpace + (EndLength) / 2 + StartLength), 450, CSng(DefinedLength + WHITE_SPACE + NewDepth), 450)
 
         With lblLength
             .Text = DefinedLengthLabel
@@ -375,7 +374,7 @@ Partial Public Class frmBuilder
         g.DrawLine(mypen, EndTruLength, 470, BeginSpacer1, 470)
         mypen.EndCap = diamondCap
         mypen.StartCap = noneCap
-        g.DrawLine(mypen, WhiteSpace + (EndTruLength) / 2 + StartTruLength, 470, TrueLength + WHITE_SPACE + NewDepth, 470)
+        g.DrawLine(mypen, CSng(WhiteSpace + (EndTruLength) / 2 + StartTruLength), 470, CSng(TrueLength + WHITE_SPACE + NewDepth), 470)
 
         g.DrawString(TrueLengthLabel, New Font("Arial", 6.75), Brushes.Plum, BeginSpacer1, 465)
 
@@ -760,6 +759,14 @@ Partial Public Class frmBuilder
         ShowToolTip(True, "Click to change run length.")
         StatusHelptext.Text = "Click to Change Total Length."
 
+    End Sub
+
+    ''' <summary>
+    ''' Turns the tooltips on or off and shows the hint in the status bar.
+    ''' </summary>
+    Private Sub ShowToolTip(ByVal show As Boolean, ByVal text As String)
+        ToolTip.Active = show
+        StatusHelptext.Text = text
     End Sub
 
     Private Sub pnlDesigner_SizeChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles pnlDesigner.SizeChanged

@@ -157,7 +157,10 @@ Partial Public Class frmBuilder
                                 , lblPower6.MouseDown _
                                 , lblPower7.MouseDown _
                                 , lblPower8.MouseDown _
-                                , lblPower9.MouseDown
+                                , lblPower9.MouseDown, lblBaseAccess.MouseDown, lblBaseAccess0.MouseDown _
+                                , lblBaseAccess1.MouseDown, lblBaseAccess2.MouseDown, lblBaseAccess3.MouseDown _
+                                , lblBaseAccess4.MouseDown, lblBaseAccess5.MouseDown, lblBaseAccess6.MouseDown _
+                                , lblBaseAccess7.MouseDown, lblBaseAccess8.MouseDown, lblBaseAccess9.MouseDown
 
         MPosition = Me.PointToClient(Control.MousePosition)
         ' The drop point is the click position shifted by the last MouseMove coordinates plus a
@@ -177,7 +180,10 @@ Partial Public Class frmBuilder
                                 , lblPower6.MouseLeave _
                                 , lblPower7.MouseLeave _
                                 , lblPower8.MouseLeave _
-                                , lblPower9.MouseLeave
+                                , lblPower9.MouseLeave, lblBaseAccess.MouseLeave, lblBaseAccess0.MouseLeave _
+                                , lblBaseAccess1.MouseLeave, lblBaseAccess2.MouseLeave, lblBaseAccess3.MouseLeave _
+                                , lblBaseAccess4.MouseLeave, lblBaseAccess5.MouseLeave, lblBaseAccess6.MouseLeave _
+                                , lblBaseAccess7.MouseLeave, lblBaseAccess8.MouseLeave, lblBaseAccess9.MouseLeave
 
         ShowToolTip(False, "")
 
@@ -475,6 +481,39 @@ Partial Public Class frmBuilder
         End With
 
 
+    End Sub
+
+    ''' <summary>
+    ''' Vertical label text: the power letter followed by the location letter, "NN" for none.
+    ''' </summary>
+    Private Function SetPowerAccessLabelText(ByVal pw As PowerOptions, ByVal loc As PowerVerticalLocations) As String
+        Return Patterns.ConvertePowerOptionToLetter(pw) & Patterns.ConverteVerticalPowerLocationToLetter(loc)
+    End Function
+
+    ''' <summary>
+    ''' Shows the marker of the case's left (or right) vertical on the side shown when that
+    ''' vertical is powered. A case with no powered vertical has all its markers hidden.
+    ''' </summary>
+    Private Sub SetVerticalPowerImage(ByVal I As Integer, ByVal left As Boolean)
+        With _FileCase(I)
+            If left Then
+                If .LeftVerticalPower <> PowerOptions.NonePowered Then SetLeftVerticalPowerImage(I, .LeftVerticalPowerLocation, 0, .Height \ 2, PatternSide = Side.Front)
+            ElseIf .VerticalPower <> PowerOptions.NonePowered Then
+                SetRightVerticalPowerImage(I, .VerticalPowerLocation, .Width - 16, .Height \ 2, PatternSide = Side.Front)
+            ElseIf .LeftVerticalPower = PowerOptions.NonePowered Then
+                HideVerticalPowerImage(I)
+            End If
+        End With
+    End Sub
+
+    Private Sub lblBaseAccess_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) _
+                                Handles lblBaseAccess.MouseMove, lblBaseAccess0.MouseMove, lblBaseAccess1.MouseMove _
+                                , lblBaseAccess2.MouseMove, lblBaseAccess3.MouseMove, lblBaseAccess4.MouseMove _
+                                , lblBaseAccess5.MouseMove, lblBaseAccess6.MouseMove, lblBaseAccess7.MouseMove _
+                                , lblBaseAccess8.MouseMove, lblBaseAccess9.MouseMove
+        m_mouseX = e.X
+        m_mouseY = e.Y
+        ShowToolTip(True, "Click to change power location.")
     End Sub
 
 End Class

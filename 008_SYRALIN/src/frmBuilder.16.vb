@@ -147,7 +147,7 @@ Partial Public Class frmBuilder
                             .VerticalPowerLocation = _FileCase(index + 1).VerticalPowerLocation
                             .VerticalPower = _FileCase(index + 1).VerticalPower
                             .VerticalType = _FileCase(index + 1).VerticalType
-                            .VerticalPartnumber = _FileCase(2).VerticalPartnumber
+                            .VerticalPartnumber = _FileCase(index + 1).VerticalPartnumber
                             .WWBacker = _FileCase(index + 1).WWBacker
                             .WWBackerWidth = _FileCase(index + 1).WWBackerWidth
 
@@ -538,15 +538,15 @@ Partial Public Class frmBuilder
     ''' <summary>
     ''' Resets the window title after the layout is emptied.
     ''' </summary>
-    Private Sub mnuPopUpCaseClearAll_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuPopUpCaseClearAll.Click
+    Private Sub mnuPopUpCaseClearAll_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuPopUpCaseClearAll.Click, mnuEditClearAll.Click
         ClearAll()
 
         Me.Text = GetFormText(modPublicVar.TypeName)
     End Sub
 
     ''' <summary>
-    ''' Fills the power choices for the case at index. Widths 126, 144 and 168 are not offered "3
-    ''' Circuit Multiple".
+    ''' Fills the power choices for the case at index. Widths 126, 144 and 168 are not offered
+    ''' "4-circuit".
     ''' </summary>
     Private Sub AddPowerItems(ByVal index As Integer)
         With CType(_FileCase(index), ctlFileCase)
@@ -557,14 +557,14 @@ Partial Public Class frmBuilder
             If .CaseWidth = clsPatterns.CaseWidths.CW_126 Or _
                .CaseWidth = clsPatterns.CaseWidths.CW_144 Or _
                .CaseWidth = clsPatterns.CaseWidths.CW_168 Then
-                cboCasePropertyPower.Items.Add("Non Powered")
-                cboCasePropertyPower.Items.Add("Circuit_3")
-                cboCasePropertyPower.Items.Add("Pass Through")
+                cboCasePropertyPower.Items.Add("None")
+                cboCasePropertyPower.Items.Add("3-circuit")
+                cboCasePropertyPower.Items.Add("Hardwire")
             Else
-                cboCasePropertyPower.Items.Add("Non Powered")
-                cboCasePropertyPower.Items.Add("Circuit_3")
-                cboCasePropertyPower.Items.Add("3 Circuit Multiple")
-                cboCasePropertyPower.Items.Add("Pass Through")
+                cboCasePropertyPower.Items.Add("None")
+                cboCasePropertyPower.Items.Add("3-circuit")
+                cboCasePropertyPower.Items.Add("4-circuit")
+                cboCasePropertyPower.Items.Add("Hardwire")
             End If
         End With
     End Sub

@@ -182,6 +182,18 @@ Partial Public Class frmBuilder
     End Sub
 
     ''' <summary>
+    ''' Clears the credenza tops and floor-supported shelves, then every suspended shelf and each
+    ''' case's shelf totals through the run-wide delete.
+    ''' </summary>
+    Private Sub mnuEditClearAllShelves_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuEditClearAllShelves.Click
+        For I As Integer = 0 To 39
+            If _Shelf(I).Placed And _Shelf(I).ShelfType <> ctlShelves.ShelfTypes.suspended_shelf Then ClearShelf(I)
+        Next
+        mnuPopupShelvesDeleteAllFromRun_Click(sender, e)
+        ShelfCount = 0
+    End Sub
+
+    ''' <summary>
     ''' Removes one suspended shelf of the case: the one with the largest Top, which is the lowest
     ''' on screen. On a tie, the first one by index is taken. Returns its index, or -1 if the case
     ''' has no suspended shelf.
@@ -440,7 +452,7 @@ Partial Public Class frmBuilder
         End If
     End Sub
 
-    Private Sub mnuPopUpLateralFileDeleteAll_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuPopUpLateralFileDeleteAll.Click
+    Private Sub mnuPopUpLateralFileDeleteAll_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuPopUpLateralFileDeleteAll.Click, mnuEditClearAllDrawer.Click
         If DrawerCount > 0 Then
             ClearAllDrawers()
             CheckHorizontalType()
@@ -562,6 +574,31 @@ Partial Public Class frmBuilder
             SetVertIPX()
             CheckVerticalLabel()
         End If
+    End Sub
+
+    ''' <summary>
+    ''' Insertion points along the run, in inches from its start (two pixels an inch): each placed
+    ''' case's horizontal starts at its left edge.
+    ''' </summary>
+    Private Sub SetSubTypeIPX()
+        For I As Integer = 0 To 9
+            If _FileCase(I).Placed Then _FileCase(I).Sub_IPX = (_FileCase(I).Left - WHITE_SPACE) * 0.5
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' The right vertical stands at the case's right edge and the left vertical at its left edge;
+    ''' 0 where the case has none.
+    ''' </summary>
+    Private Sub SetVertIPX()
+        For I As Integer = 0 To 9
+            With _FileCase(I)
+                If .Placed Then
+                    .VT_IPX = If(.VerticalType = clsPatterns.VerticalTypes.VT_None, 0, (.Right - WHITE_SPACE) * 0.5)
+                    .LVT_IPX = If(.LeftVertical, .Sub_IPX, 0)
+                End If
+            End With
+        Next
     End Sub
 
     Private Sub CheckVerticalLabel()

@@ -46,7 +46,7 @@ Partial Public Class frmBuilder
             _CurrentDrawer.Placeable = PlaceMent.NotOk_Place
             Return False
         End If
-        Dim _CurrentCase As ctlWWCase = _FileCase(_CurrentDrawer.BaseCaseIndex)
+        Dim _CurrentCase As ctlFileCase = _FileCase(_CurrentDrawer.BaseCaseIndex)
         ' Verifca se é um caso horizontal
         Select Case _CurrentCase.HorizontalType
             Case HorizontalTypes.Horizontal, HorizontalTypes.Shell
@@ -84,7 +84,7 @@ Partial Public Class frmBuilder
         Else
             ' On the back side (PatternSide 2) a DP_22 depth rejects every shelf type, before any
             ' position test.
-            If PatternSide = 2 And NewDepth = Depth.DP_22 Then
+            If PatternSide = 2 And NewDepth = clsPatterns.Depth.DP_22 Then
                 _CurrentShelf.Placeable = PlaceMent.NotOk_Place
                 Return False
             End If
@@ -124,7 +124,7 @@ Partial Public Class frmBuilder
             _CurrentShelf.Placeable = PlaceMent.NotOk_Place
             Return False
         End If
-        Dim _CurrentCase As ctlWWCase = _FileCase(_CurrentShelf.BaseCaseIndex)
+        Dim _CurrentCase As ctlFileCase = _FileCase(_CurrentShelf.BaseCaseIndex)
         ' Verifca se é um caso horizontal
         If _CurrentCase.HorizontalType = HorizontalTypes.Horizontal Or _CurrentCase.HorizontalType = HorizontalTypes.Shell Then
             If _CurrentShelf.ShelfType = ShelfTypes.Floor_Supported Then
@@ -225,7 +225,7 @@ Partial Public Class frmBuilder
                 'Horizontal suspendido
             ElseIf _CurrentShelf.ShelfType = ShelfTypes.suspended_shelf Then
                 If PatternSide = 2 And _FileCase(_CurrentShelf.BaseCaseIndex).WWBacker <> WorkwallBackers.None Then
-                    If NewDepth = Depth.DP_22 Then
+                    If NewDepth = clsPatterns.Depth.DP_22 Then
                         _CurrentShelf.Placeable = PlaceMent.NotOk_Place
                         Return False
                     End If

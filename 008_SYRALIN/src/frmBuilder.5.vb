@@ -562,7 +562,7 @@ Partial Public Class frmBuilder
         End If
     End Sub
 
-    Private Sub Drawer_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Drawer0.MouseDown, Drawer1.MouseDown, Drawer2.MouseDown, Drawer3.MouseDown, Drawer4.MouseDown, Drawer5.MouseDown, Drawer6.MouseDown, Drawer7.MouseDown, Drawer8.MouseDown, Drawer9.MouseDown, Drawer10.MouseDown, Drawer11.MouseDown, Drawer12.MouseDown, Drawer14.MouseDown, Drawer15.MouseDown, Drawer16.MouseDown, Drawer17.MouseDown, Drawer18.MouseDown, Drawer19.MouseDown
+    Private Sub Drawer_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Drawer0.MouseDown, Drawer1.MouseDown, Drawer2.MouseDown, Drawer3.MouseDown, Drawer4.MouseDown, Drawer5.MouseDown, Drawer6.MouseDown, Drawer7.MouseDown, Drawer8.MouseDown, Drawer9.MouseDown, Drawer10.MouseDown, Drawer11.MouseDown, Drawer12.MouseDown, Drawer13.MouseDown, Drawer14.MouseDown, Drawer15.MouseDown, Drawer16.MouseDown, Drawer17.MouseDown, Drawer18.MouseDown, Drawer19.MouseDown
         HideConfigurationDialog()
 
         ' The slot index is parsed from the control name after its six-character prefix, so

@@ -88,7 +88,7 @@ Partial Public Class frmBuilder
                 CheckHorizontalType()
             Else
                 ClearShelf(CurrentShelfIndex)
-                If (NewDepth = Depth.DP_22) And (PatternSide = 2) And (PatternType = PatternTypes.Workwall) Then _
+                If (NewDepth = clsPatterns.Depth.DP_22) And (PatternSide = 2) And (PatternType = PatternTypes.Workwall) Then _
                     MsgBox("Cannot place shelves to the back side.", MsgBoxStyle.Information, "Zalvovex Patterns")
             End If
             Application.DoEvents()
@@ -124,7 +124,7 @@ Partial Public Class frmBuilder
             End If
         Else
             ClearShelf(CurrentShelfIndex)
-            If Me.PatternSide = 1 Then
+            If PatternSide = 1 Then
                 _FileCase(baseIndex).SuspendedShelfRows_Side1 = 0
                 _FileCase(baseIndex).SuspendedShelfHeightSide1 = 0
                 _FileCase(baseIndex).SuspendedShelfStyle_side1 = ""
@@ -250,7 +250,7 @@ Partial Public Class frmBuilder
                                     ctlShelves.ShelfTypes.SUSPENDED_SHELF Then
                                 With _Shelf(i)
                                     If _Shelf(i).Side = 1 Then
-                                        If NewDepth = Depth.DP_22 Then
+                                        If NewDepth = clsPatterns.Depth.DP_22 Then
                                             If .Level = 1 Then
                                                 .Top = _FileCase(j).Top + TopSurfaceDepth + 6 + 1
                                                 shelfHeight = .Height
@@ -280,7 +280,7 @@ Partial Public Class frmBuilder
                                     ctlShelves.ShelfTypes.SUSPENDED_SHELF Then
                                 With _Shelf(i)
                                     If _Shelf(i).Side = 2 Then
-                                        If NewDepth = Depth.DP_42 Then
+                                        If NewDepth = clsPatterns.Depth.DP_42 Then
                                             If .Level = 1 Then
                                                 .Top = _FileCase(j).Top + TopSurfaceDepth + 6 + 1
                                                 shelfHeight = .Height
@@ -568,7 +568,7 @@ Partial Public Class frmBuilder
     ''' </summary>
     Private Function ResetCaseToTheValidHeight(ByVal currentHeight As Integer) As CaseHeights
 
-        If Not NewDepth = Depth.DP_0 Then
+        If Not NewDepth = clsPatterns.Depth.DP_0 Then
             Dim sfh As Integer = 24
             If PatternType = PatternTypes.FileEnclosure Then
                 If currentHeight <= 67 Then

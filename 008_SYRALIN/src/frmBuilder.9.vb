@@ -402,6 +402,7 @@ Partial Public Class frmBuilder
     End Sub
 
     Private Sub frmBuilder_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        PanelBuilderClosed = False
         Me.Size = New System.Drawing.Size(800, 600)
         TypeName = cmm.INI_Read(iniFileName, "Current Selected Type", iniPath, "")
         Me.Text = GetFormText(TypeName)
@@ -466,7 +467,7 @@ Partial Public Class frmBuilder
         Return False
     End Function
 
-    Private Sub menuFileClose_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles menuFileClose.Click
+    Private Sub menuFileClose_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles menuFileClose.Click, tbBack.Click
         Me.Close()
     End Sub
 

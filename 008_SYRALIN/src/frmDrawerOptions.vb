@@ -27,7 +27,7 @@ Public Class frmDrawerOptions
                 NewFEBacker = clsFileEnclosure.Backers.None
             End If
 
-            Drawer = _Drawer.Item(CurrentDrawerIndex)
+            Drawer = _Drawer(CurrentDrawerIndex)
             ' This only ever sets Changed, so a change flagged earlier stays flagged even when
             ' these values match.
             If NewFront <> Drawer.Front Or NewPull <> Drawer.Pull Or NewFEBacker <> _FileCase(Drawer.BaseCaseIndex).FEBacker Then
@@ -51,11 +51,11 @@ Public Class frmDrawerOptions
         If NewDepth = clsPatterns.Depth.DP_22 Then
             grpBacker.Enabled = True
             ' A backer outside these three leaves the designer default of None checked.
-            If _FileCase.Item(_Drawer.Item(CurrentDrawerIndex).BaseCaseIndex).FEBacker = clsFileEnclosure.Backers.None Then
+            If _FileCase(_Drawer(CurrentDrawerIndex).BaseCaseIndex).FEBacker = clsFileEnclosure.Backers.None Then
                 optNoneBacker.Checked = True
-            ElseIf _FileCase.Item(_Drawer.Item(CurrentDrawerIndex).BaseCaseIndex).FEBacker = clsFileEnclosure.Backers.Veneer Then
+            ElseIf _FileCase(_Drawer(CurrentDrawerIndex).BaseCaseIndex).FEBacker = clsFileEnclosure.Backers.Veneer Then
                 optVeneer.Checked = True
-            ElseIf _FileCase.Item(_Drawer.Item(CurrentDrawerIndex).BaseCaseIndex).FEBacker = clsFileEnclosure.Backers.Laminate Then
+            ElseIf _FileCase(_Drawer(CurrentDrawerIndex).BaseCaseIndex).FEBacker = clsFileEnclosure.Backers.Laminate Then
                 optLaminate.Checked = True
             End If
         Else

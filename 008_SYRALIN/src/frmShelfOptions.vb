@@ -37,7 +37,7 @@ Public Class frmShelfOptions
                 .ShelfOption <> NewShelfOption Or
                 .WorkSurfaceHeight <> NewWorksurfaceHeight Or
                 .ShelfHeight <> NewShelfHeight Or
-                .DoorSets <> NewDoor Or
+                .ShelfDoor <> NewDoor Or .DoorSets <> NewDoorSets Or
                 .DoorLock <> NewDoorLock) Then
 
                 If Not Changed Then Changed = True

@@ -94,6 +94,10 @@ Module modPublicVar
     Public NewRunType As Boolean = True
 
     Public PatternSide As Short = 1
+    Public Enum Side
+        Front = 1
+        Back = 2
+    End Enum
     Public MPosition As Point
 
 
