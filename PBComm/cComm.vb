@@ -159,13 +159,13 @@ Public Class cComm
     End Function
 
     ''' <summary>Deletes a type's files: its .pty in the project folder, its .msb in the 3D-symbol
-    ''' folder, and its .sif files (one per width, named width and type) and .Jpeg picture in the
-    ''' SIF folder.</summary>
+    ''' folder, and its .sif files (the type's name, with a width or none in front) and .Jpeg
+    ''' picture in the SIF folder.</summary>
     Public Sub DeleteFiles(ByVal typeName As String, ByVal projectPath As String, ByVal sym3DPath As String, ByVal sifPath As String)
         DeleteWhere(projectPath, Function(f) String.Equals(f, typeName & ".pty", StringComparison.OrdinalIgnoreCase))
         DeleteWhere(sym3DPath, Function(f) String.Equals(f, typeName & ".msb", StringComparison.OrdinalIgnoreCase))
         DeleteWhere(sifPath, Function(f) String.Equals(f, typeName & ".Jpeg", StringComparison.OrdinalIgnoreCase) _
-            OrElse (f.Length > typeName.Length + 4 AndAlso f.EndsWith(typeName & ".sif", StringComparison.OrdinalIgnoreCase) _
+            OrElse (f.Length >= typeName.Length + 4 AndAlso f.EndsWith(typeName & ".sif", StringComparison.OrdinalIgnoreCase) _
                     AndAlso f.Substring(0, f.Length - typeName.Length - 4).All(AddressOf Char.IsDigit)))
     End Sub
 

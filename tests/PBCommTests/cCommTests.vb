@@ -55,7 +55,7 @@ Public Class cCommTests
         Dim project As String = Directory.CreateDirectory(Path.Combine(folder, "project")).FullName
         Dim sym3D As String = Directory.CreateDirectory(Path.Combine(project, "3DSym")).FullName
         Dim sif As String = Directory.CreateDirectory(Path.Combine(project, "SIF")).FullName
-        Dim files() As String = {Path.Combine(project, "B1.pty"), Path.Combine(sym3D, "B1.msb"), Path.Combine(sif, "24B1.sif"), Path.Combine(sif, "30B1.sif"), Path.Combine(sif, "B1.Jpeg")}
+        Dim files() As String = {Path.Combine(project, "B1.pty"), Path.Combine(sym3D, "B1.msb"), Path.Combine(sif, "24B1.sif"), Path.Combine(sif, "30B1.sif"), Path.Combine(sif, "B1.sif"), Path.Combine(sif, "B1.Jpeg")}
         Dim others() As String = {Path.Combine(project, "AB1.pty"), Path.Combine(sif, "24AB1.sif"), Path.Combine(sif, "AB1.Jpeg")}
         For Each f As String In files.Concat(others)
             File.WriteAllText(f, "")
