@@ -196,7 +196,7 @@ Partial Public Class frmBuilder
         ' A failed placement sets Level to 0, which makes a later SnapTileIntoPlace exit without
         ' placing the tile.
         If Not Result Then
-            cTile(Index).PanelLocation = PBDragButton.PanelLocations.None_Location
+            cTile(Index).PanelLocation = PBDragButton.PanelLocations.None_TL
             cTile(Index).Level = 0
 
             ' Status bar item 0 holds the icon, item 1 the face and item 2 the level.
@@ -209,11 +209,11 @@ Partial Public Class frmBuilder
 
             ' Only the two section locations update the face text; any other location leaves the
             ' previous text in place.
-            If cTile(Index).PanelLocation = PBDragButton.PanelLocations.Inside_Glazed_Section Then
+            If cTile(Index).PanelLocation = PBDragButton.PanelLocations.Inside Then
                 If Me.StatusBar.Items.Item(1).Text <> "Inside" Then
                     Me.StatusBar.Items.Item(1).Text = "Inside"
                 End If
-            ElseIf cTile(Index).PanelLocation = PBDragButton.PanelLocations.Outside_Solid_Section Then
+            ElseIf cTile(Index).PanelLocation = PBDragButton.PanelLocations.Outside Then
                 If Me.StatusBar.Items.Item(1).Text <> "Outside" Then
                     Me.StatusBar.Items.Item(1).Text = "Outside"
                 End If
@@ -254,7 +254,7 @@ Partial Public Class frmBuilder
             ' A tile dropped where it cannot go. When an existing tile is moved (TileEvent True),
             ' the user confirms deletion. A drop from a palette source (TileEvent False) is simply
             ' cleared.
-            If cTile(Index).Placeable = PBDragButton.PlacementConstants.Remove_By_Denial Then
+            If cTile(Index).Placeable = PBDragButton.PlacementConstants.Place_NotOK Then
                 If TileEvent Then
                     answer = MsgBox("Are you sure you want to delete this tile?", MsgBoxStyle.YesNo + MsgBoxStyle.Question, "  Confirm Delete")
                     If answer = vbNo Then
@@ -302,7 +302,7 @@ Partial Public Class frmBuilder
                 CheckForStrays()
                 Captured = False
                 Captured_Index = 100
-            ElseIf cTile(Index).Placeable = PBDragButton.PlacementConstants.Can_Be_Placed Then
+            ElseIf cTile(Index).Placeable = PBDragButton.PlacementConstants.Place_OK Then
 
                 ' TileEvent is passed on so that a moved tile is prompted for a structural pad
                 ' only when its level changes.
@@ -323,7 +323,7 @@ Partial Public Class frmBuilder
 
                         If OppositeSideIndex <> 100 Then
                             If cTile(OppositeSideIndex).Placed Then
-                                If (cTile(OppositeSideIndex).PanelLocation = PBDragButton.PanelLocations.Outside_Solid_Section) Then
+                                If (cTile(OppositeSideIndex).PanelLocation = PBDragButton.PanelLocations.Outside) Then
                                     If (cTile(OppositeSideIndex).PanelInKit) Then
 
                                         ' The catalog answers for this tile are copied onto the
@@ -704,7 +704,7 @@ Partial Public Class frmBuilder
         ' exits after only Left is set, so the tile is not shown, not marked placed, and the
         ' status bar is not cleared.
         With cTile(Index)
-            If TileLocation = PBDragButton.PanelLocations.Inside_Glazed_Section Then
+            If TileLocation = PBDragButton.PanelLocations.Inside Then
                 .Left = insidepanelleft
                 Select Case .Level
                     Case 0
@@ -724,7 +724,7 @@ Partial Public Class frmBuilder
                     Case 7
                         .Top = Tile_Level7
                 End Select
-            ElseIf TileLocation = PBDragButton.PanelLocations.Outside_Solid_Section Then
+            ElseIf TileLocation = PBDragButton.PanelLocations.Outside Then
                 .Left = outsidepanelleft
 
                 Select Case .Level
@@ -749,7 +749,7 @@ Partial Public Class frmBuilder
 
             .Visible = True
 
-            .Placeable = PBDragButton.PlacementConstants.None_Can_Be_Placed
+            .Placeable = PBDragButton.PlacementConstants.Place_Default
             .Placed = True
             .Placed_Type = .Type
 

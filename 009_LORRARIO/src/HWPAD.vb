@@ -118,6 +118,23 @@ Public Class HWPAD
 
     End Enum
 
+    ''' <summary>
+    ''' The attributes of a .msb symbol, numbered as Save_MSB writes them (1 to 11).
+    ''' </summary>
+    Enum Attributes
+        PartNumber = 1
+        Quantity = 2
+        InstallText = 3
+        Enhancement1 = 4
+        Enhancement2 = 5
+        Enhancement3 = 6
+        Enhancement4 = 7
+        PANEL_TYPE_PATH = 8
+        PANEL_NOTE_1 = 9
+        PANEL_NOTE_2 = 10
+        PANEL_NOTE_3 = 11
+    End Enum
+
     Public PriceLine As PBComm.cPriceLineInfoStructure.PriceLine 'v5.3.4.5
     Public PanelInKit As Boolean
     Public PanelOnceInkit As Boolean

@@ -73,7 +73,7 @@ Public Class cPanelFrameProperty
 End Class
 
 Public Class cTopTrimProperty
-    Inherits PBComm.cPanelType
+    Inherits cPanelType
 
     Private _options As String
     Private _Partnumber As String

@@ -8,33 +8,33 @@ Partial Public Class frmBuilder
         sType = Symbol2DName_Prefx(Trim(CStr(PWidth)))
         ' Doors are named by swing and handle alone, and base power and top cap are ignored. A
         ' pair outside these four leaves the result as Nothing.
-        If mDeclare.cPanel.Item(0).Type = cHWPanel.PanelTypes.PT_Door Then
-            If mDeclare.cPanel.Item(0).DoorSwing = cHWPanel.DoorPanelSwing.L And mDeclare.cPanel.Item(0).DoorHandle = cHWPanel.DoorPanelHandle.A Then
+        If mDeclare.cPanel(0).Type = cHWPanel.PanelTypes.PT_Door Then
+            If mDeclare.cPanel(0).DoorSwing = cHWPanel.DoorPanelSwing.L And mDeclare.cPanel(0).DoorHandle = cHWPanel.DoorPanelHandle.A Then
                 PanelBaseSymbol = sType & "DA"
-            ElseIf mDeclare.cPanel.Item(0).DoorSwing = cHWPanel.DoorPanelSwing.L And mDeclare.cPanel.Item(0).DoorHandle = cHWPanel.DoorPanelHandle.K Then
+            ElseIf mDeclare.cPanel(0).DoorSwing = cHWPanel.DoorPanelSwing.L And mDeclare.cPanel(0).DoorHandle = cHWPanel.DoorPanelHandle.K Then
                 PanelBaseSymbol = sType & "DB"
-            ElseIf mDeclare.cPanel.Item(0).DoorSwing = cHWPanel.DoorPanelSwing.R And mDeclare.cPanel.Item(0).DoorHandle = cHWPanel.DoorPanelHandle.A Then
+            ElseIf mDeclare.cPanel(0).DoorSwing = cHWPanel.DoorPanelSwing.R And mDeclare.cPanel(0).DoorHandle = cHWPanel.DoorPanelHandle.A Then
                 PanelBaseSymbol = sType & "DC"
-            ElseIf mDeclare.cPanel.Item(0).DoorSwing = cHWPanel.DoorPanelSwing.R And mDeclare.cPanel.Item(0).DoorHandle = cHWPanel.DoorPanelHandle.K Then
+            ElseIf mDeclare.cPanel(0).DoorSwing = cHWPanel.DoorPanelSwing.R And mDeclare.cPanel(0).DoorHandle = cHWPanel.DoorPanelHandle.K Then
                 PanelBaseSymbol = sType & "DD"
             End If
         Else
             ' The second letter of the suffix records power: "_" for open or unpowered bases and
             ' "P" for powered ones. Open bases use A or O instead of G or F.
-            If mDeclare.cPanel.Item(0).Base_PowerType = cHWPanel.PowerTypes.PW_OpenBase Then
-                If mDeclare.cPanel.Item(0).TopCap = "G" Then '-- HN1803_A_
+            If mDeclare.cPanel(0).Base_PowerType = cHWPanel.PowerTypes.PW_OpenBase Then
+                If mDeclare.cPanel(0).TopCap = "G" Then '-- HN1803_A_
                     PanelBaseSymbol = sType & "A_" ' - Glazed panel
                 Else '-- HN1803_A_
                     PanelBaseSymbol = sType & "O_" ' - All The Rest - FT, FT Cap, Monolithic, PDD Entrance
                 End If  '-- HN1803_A_
-            ElseIf (mDeclare.cPanel.Item(0).Base_PowerType = cHWPanel.PowerTypes.PW_None Or mDeclare.cPanel.Item(0).Base_PowerType = cHWPanel.PowerTypes.PW_NonePoweredNYPA) Then
-                If mDeclare.cPanel.Item(0).TopCap = "G" Then '-- HN1803_A_
+            ElseIf (mDeclare.cPanel(0).Base_PowerType = cHWPanel.PowerTypes.PW_None Or mDeclare.cPanel(0).Base_PowerType = cHWPanel.PowerTypes.PW_NonePoweredNYPA) Then
+                If mDeclare.cPanel(0).TopCap = "G" Then '-- HN1803_A_
                     PanelBaseSymbol = sType & "G_" ' - Glazed panel
                 Else '-- HN1803_A_
                     PanelBaseSymbol = sType & "F_" ' - Fabric (FT, FT Cap, Monolithic, PDD Entrance)
                 End If  '-- HN1803_A_
             Else '-- HN1803_A_
-                If mDeclare.cPanel.Item(0).TopCap = "G" Then '-- HN1803_A_
+                If mDeclare.cPanel(0).TopCap = "G" Then '-- HN1803_A_
                     PanelBaseSymbol = sType & "GP" ' - Glazed panel
                 Else '-- HN1803_A_
                     PanelBaseSymbol = sType & "FP" ' - Fabric (FT, FT Cap, Monolithic, PDD Entrance)
@@ -150,7 +150,7 @@ Partial Public Class frmBuilder
     Public Function SymbolName3D_Base(ByVal bwidth As Integer) As String
         Dim PanelBaseSymbol As String
         Dim pHeight As Integer
-        pHeight = cPanel.Item(0).pHeightSTR
+        pHeight = cPanel(0).pHeightSTR
         ' Height and width are joined with no separator, for example height 40 and width 36 give
         ' "-4036PF3".
         PanelBaseSymbol = "-" & pHeight & bwidth & "PF3"
@@ -159,7 +159,7 @@ Partial Public Class frmBuilder
 
     Public Function SymbolName3D_Glazed(ByVal glzWidth As Integer) As String
         Dim GlazedPanelSymbol As String
-        GlazedPanelSymbol = "-" & CInt(cPanel.Item(0).pHeightSTR) & glzWidth & "PG3"
+        GlazedPanelSymbol = "-" & CInt(cPanel(0).pHeightSTR) & glzWidth & "PG3"
         SymbolName3D_Glazed = GlazedPanelSymbol
     End Function
 
@@ -170,20 +170,20 @@ Partial Public Class frmBuilder
         ' "-8036DA3".
         DoorSymbol = "-80" & DoorWidth
 
-        If mDeclare.cPanel.Item(0).DoorSwing = cHWPanel.DoorPanelSwing.L And mDeclare.cPanel.Item(0).DoorHandle = cHWPanel.DoorPanelHandle.A Then
+        If mDeclare.cPanel(0).DoorSwing = cHWPanel.DoorPanelSwing.L And mDeclare.cPanel(0).DoorHandle = cHWPanel.DoorPanelHandle.A Then
             SymbolName3D_Door = DoorSymbol & "DA3"
-        ElseIf mDeclare.cPanel.Item(0).DoorSwing = cHWPanel.DoorPanelSwing.L And mDeclare.cPanel.Item(0).DoorHandle = cHWPanel.DoorPanelHandle.K Then
+        ElseIf mDeclare.cPanel(0).DoorSwing = cHWPanel.DoorPanelSwing.L And mDeclare.cPanel(0).DoorHandle = cHWPanel.DoorPanelHandle.K Then
             SymbolName3D_Door = DoorSymbol & "DB3"
-        ElseIf mDeclare.cPanel.Item(0).DoorSwing = cHWPanel.DoorPanelSwing.R And mDeclare.cPanel.Item(0).DoorHandle = cHWPanel.DoorPanelHandle.A Then
+        ElseIf mDeclare.cPanel(0).DoorSwing = cHWPanel.DoorPanelSwing.R And mDeclare.cPanel(0).DoorHandle = cHWPanel.DoorPanelHandle.A Then
             SymbolName3D_Door = DoorSymbol & "DC3"
-        ElseIf mDeclare.cPanel.Item(0).DoorSwing = cHWPanel.DoorPanelSwing.R And mDeclare.cPanel.Item(0).DoorHandle = cHWPanel.DoorPanelHandle.K Then
+        ElseIf mDeclare.cPanel(0).DoorSwing = cHWPanel.DoorPanelSwing.R And mDeclare.cPanel(0).DoorHandle = cHWPanel.DoorPanelHandle.K Then
             SymbolName3D_Door = DoorSymbol & "DD3"
         End If
     End Function
 
     Public Function LayerColor3D_Glazed() As String
         'Glass panel to be modelled/left out
-        If mDeclare.cPanel.Item(0).Type = cHWPanel.PanelTypes.PT_GlassPanel Then
+        If mDeclare.cPanel(0).Type = cHWPanel.PanelTypes.PT_GlassPanel Then
         End If
     End Function
 
@@ -211,7 +211,7 @@ Partial Public Class frmBuilder
         ' Slots 0 and 1 are reset on every call. A base pad always sits at Z 6, and the first
         ' stacked level always starts at the current panel height.
         lastLevelDepth(0) = 6
-        lastLevelDepth(1) = CInt(cPanel.Item(0).pHeightSTR)
+        lastLevelDepth(1) = CInt(cPanel(0).pHeightSTR)
 
         If isPad Then
             With mDeclare.cTile(padIndex)
@@ -316,10 +316,10 @@ Partial Public Class frmBuilder
 
 
     Public Function LayerColor3D_Door() As String
-        If mDeclare.cPanel.Item(0).Type = cHWPanel.PanelTypes.PT_Door Then
+        If mDeclare.cPanel(0).Type = cHWPanel.PanelTypes.PT_Door Then
             ' Any surface other than L gets the wood layer. A panel that is not a door returns
             ' Nothing.
-            If mDeclare.cPanel.Item(0).DoorSurface = cHWPanel.DoorPanelSurface.L Then
+            If mDeclare.cPanel(0).DoorSurface = cHWPanel.DoorPanelSurface.L Then
                 LayerColor3D_Door = "HW3DOORLAM-254"
             Else
                 LayerColor3D_Door = "HW3DOORWOOD-044"
@@ -329,8 +329,8 @@ Partial Public Class frmBuilder
 
     Public Function LayerColor3D_TopCap() As String
         ' "W" selects the wood layer. Every other value except "N" gets the painted layer.
-        If Not mDeclare.cPanel.Item(0).TopCap = "N" Then
-            If mDeclare.cPanel.Item(0).TopCap = "W" Then
+        If Not mDeclare.cPanel(0).TopCap = "N" Then
+            If mDeclare.cPanel(0).TopCap = "W" Then
                 LayerColor3D_TopCap = "HW3TOPCAPWOOD-044"
             Else
                 LayerColor3D_TopCap = "HW3TOPCAPPNTD-254"
@@ -427,8 +427,8 @@ Partial Public Class frmBuilder
 
         ' "N" means no top cap and returns Nothing. Top caps use the fixed height prefix 00.
         TheSymbol = "-00" & PWidth
-        If Not mDeclare.cPanel.Item(0).TopCap = "N" Then
-            If mDeclare.cPanel.Item(0).TopCap = "G" Then
+        If Not mDeclare.cPanel(0).TopCap = "N" Then
+            If mDeclare.cPanel(0).TopCap = "G" Then
                 SymbolName3D_TopCap = TheSymbol & "TG3"
             Else
                 SymbolName3D_TopCap = TheSymbol & "T_3"
@@ -583,14 +583,14 @@ Partial Public Class frmBuilder
         Dim v9 As String
         Dim v10 As String
 
-        pHeight = cPanel.Item(0).pHeightSTR
-        tht = cPanel.Item(0).Find_TotalHeight_StackOnsSTR
+        pHeight = cPanel(0).pHeightSTR
+        tht = cPanel(0).Find_TotalHeight_StackOnsSTR
         ' Example: height 40, stack-ons 16, width 36, top cap W, fabric on a powered base, one
         ' stack-on with no 10in or FTC added, and no off-modular or utility bay tiles gives
         ' "36-56-W-K-40-1-16-0-0".
         ourcanopy = pHeight + tht
 
-        If cPanel.Item(0).StackOnCount > 0 Then
+        If cPanel(0).StackOnCount > 0 Then
             ' The 10in flag is checked before the FTC flag, so "10" wins when both are set. "0" is
             ' used only when there are no stack-ons.
             If bool10InchAdded = True Then
@@ -604,26 +604,26 @@ Partial Public Class frmBuilder
             v9 = "0"
         End If
 
-        v10 = cPanel.Item(0).TopCap
+        v10 = cPanel(0).TopCap
         ' Monolithic and glass panels share the M and MO codes, and a door is M whatever its base.
         ' All other types use K, or KO on an open base.
-        If cPanel.Item(0).Type = cHWPanel.PanelTypes.PT_Monolithic Then
-            If cPanel.Item(0).Base_PowerType = cHWPanel.PowerTypes.PW_OpenBase Then
+        If cPanel(0).Type = cHWPanel.PanelTypes.PT_Monolithic Then
+            If cPanel(0).Base_PowerType = cHWPanel.PowerTypes.PW_OpenBase Then
                 Too = "MO"
             Else
                 Too = "M"
             End If
-        ElseIf cPanel.Item(0).Type = cHWPanel.PanelTypes.PT_GlassPanel Then
-            If cPanel.Item(0).Base_PowerType = cHWPanel.PowerTypes.PW_OpenBase Then
+        ElseIf cPanel(0).Type = cHWPanel.PanelTypes.PT_GlassPanel Then
+            If cPanel(0).Base_PowerType = cHWPanel.PowerTypes.PW_OpenBase Then
                 Too = "MO"
             Else
                 Too = "M"
             End If
         Else
-            If cPanel.Item(0).Type = cHWPanel.PanelTypes.PT_Door Then
+            If cPanel(0).Type = cHWPanel.PanelTypes.PT_Door Then
                 Too = "M"
             Else
-                If cPanel.Item(0).Base_PowerType = cHWPanel.PowerTypes.PW_OpenBase Then
+                If cPanel(0).Base_PowerType = cHWPanel.PowerTypes.PW_OpenBase Then
                     Too = "KO"
                 Else
                     Too = "K"
@@ -631,7 +631,7 @@ Partial Public Class frmBuilder
             End If
         End If
 
-        FindAtrValue = Widthh & "-" & ourcanopy & "-" & v10 & "-" & Too & "-" & pHeight & "-" & cPanel.Item(0).StackOnCount & "-" & v9 & "-" & OffModular & "-" & UtilityBay
+        FindAtrValue = Widthh & "-" & ourcanopy & "-" & v10 & "-" & Too & "-" & pHeight & "-" & cPanel(0).StackOnCount & "-" & v9 & "-" & OffModular & "-" & UtilityBay
 
     End Function
 

@@ -7,13 +7,15 @@ Partial Public Class frmBuilder
 	Private Sub Save_MSB(ByVal FilePath As String)
 		Dim panelWidth As Integer
 		FindInsideOutsidePads()
+		If FilePath = "" Then
+			MsgBox("No file path specified to save to.", MsgBoxStyle.Exclamation, "  No Save Path Specified")
+			Exit Sub
+		End If
 		SavedFileName = FindFileName(FilePath)
 		' Drops the last four characters, such as a three-letter extension and its dot, to leave
 		' the base file name.
 		SavedFileName = SavedFileName.Substring(0, Len(SavedFileName) - 4)
-		If FilePath = "" Then
-			MsgBox("No file path specified to save to.", MsgBoxStyle.Exclamation, "  No Save Path Specified")
-		ElseIf Dir(FilePath, FileAttribute.Normal) <> "" Then
+		If Dir(FilePath, FileAttribute.Normal) <> "" Then
 			' Deletes any existing file at the path before it is opened for output.
 			Kill(FilePath)
 		End If

@@ -154,9 +154,9 @@ Partial Public Class frmBuilder
                                     ' numbers are shown. Otherwise the type text is written.
                                     If bool_ShowKitPartNumbers Then
                                         If bool_Tag5_IsColor = True Then
-                                            PrintLine(1, "T5=" & FindColorLabel(cTile(FindPadOnSupperBase(PBDragButton.PanelLocations.Upper01)).ButtonColor,
-                                                                          FindPadOnSupperBase(PBDragButton.PanelLocations.Upper01)) & FindColorLabel(cTile(FindPadOnSupperBase(PBDragButton.PanelLocations.Upper01)).ButtonColor,
-                                                                          FindPad_OppositeSide_Idx(FindPadOnSupperBase(PBDragButton.PanelLocations.Lower))))
+                                            PrintLine(1, "T5=" & FindColorLabel(cTile(FindPadOnSupperBase(PBDragButton.PanelLocations.Outside)).ButtonColor,
+                                                                          FindPadOnSupperBase(PBDragButton.PanelLocations.Outside)) & FindColorLabel(cTile(FindPadOnSupperBase(PBDragButton.PanelLocations.Outside)).ButtonColor,
+                                                                          FindPad_OppositeSide_Idx(FindPadOnSupperBase(PBDragButton.PanelLocations.Outside))))
                                         Else
                                             PrintLine(1, "T5=" & cboTypes.Text)
                                         End If
@@ -228,9 +228,7 @@ Partial Public Class frmBuilder
                                     For o = 1 To .NRCON_Level(j)
 
                                         If .NRCOption.ONs(j, o) <> "" Then
-                                            If i = 0 Then
-                                                If .NRCOption.OGs(j, o) = "Panel Type" Then .NRCOption.ONs(j, o) = strPanelTypeName
-                                            End If
+                                            If .NRCOption.OGs(j, o) = "Panel Type" Then .NRCOption.ONs(j, o) = strPanelTypeName
                                             PrintLine(1, "ON=" & .NRCOption.ONs(j, o))
                                             PrintLine(1, "OD=" & .NRCOption.ODs(j, o))
                                             PrintLine(1, "OG=" & .NRCOption.OGs(j, o))

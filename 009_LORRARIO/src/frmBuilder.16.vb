@@ -32,18 +32,18 @@ Partial Public Class frmBuilder
             End If
 
             'Delete Existing?
-            If ReplaceExistingFile = True Then
+            If cmm.ReplaceExistingFile = True Then
                 ' With ReplaceExistingFile already set, the old files are deleted without asking.
-                Call DeleteFiles(strPanelTypeName, strTheProjectPath, strThe3DSym_Dir, strTheSIFFiles_Dir)
+                Call cmm.DeleteFiles(strPanelTypeName, strTheProjectPath, strThe3DSym_Dir, strTheSIFFiles_Dir)
             ElseIf (Dir(SavePath) <> "") Then
                 'Verify Overwriting wanted?
-                If (ConfirmFileOverwrite(strPanelTypeName, STITLE) = True) Then
+                If (cmm.ConfirmFileOverwrite(strPanelTypeName, STITLE) = True) Then
                     'Overwrite with the replace of the files and SIF.
-                    If (ReplaceExistingFile = True) Then
+                    If (cmm.ReplaceExistingFile = True) Then
                         ' The choice rests on ReplaceExistingFile as it stands after the confirm
                         ' call returns True. If it is still False, this path is not written and
                         ' the save moves to SaveAs.
-                        Call DeleteFiles(strPanelTypeName, strTheProjectPath, strThe3DSym_Dir, strTheSIFFiles_Dir)
+                        Call cmm.DeleteFiles(strPanelTypeName, strTheProjectPath, strThe3DSym_Dir, strTheSIFFiles_Dir)
                     Else
                         'Not going to overwrite. Get a new path for a save as..
                         If (SaveAs() = True) Then

@@ -249,7 +249,7 @@ Partial Public Class frmBuilder
         For I = 0 To 14
             With cTile(I)
                 If .Placed Then
-                    If .PanelLocation = DragButton.PBDragButton.PanelLocations.InSidePanel Then
+                    If .PanelLocation = DragButton.PBDragButton.PanelLocations.Inside Then
                         newTop2(I2) = .Top - 60
                         If TempTextlabel2 = "" Then
                             TempTextlabel2 = newTop2(I2)
@@ -289,7 +289,7 @@ Partial Public Class frmBuilder
         For I = 0 To 14
             With cTile(I)
                 If .Placed Then
-                    If .PanelLocation = DragButton.PBDragButton.PanelLocations.InSidePanel Then
+                    If .PanelLocation = DragButton.PBDragButton.PanelLocations.Inside Then
                         newLabel(iii) = FindColorLabel(.ButtonColor, -1)
                         If TempTextlabel = "" Then
                             TempTextlabel = newLabel(iii)
@@ -298,7 +298,7 @@ Partial Public Class frmBuilder
                         End If
                         iii += 1
                     End If
-                    If .PanelLocation = DragButton.PBDragButton.PanelLocations.OutSidePanel Then
+                    If .PanelLocation = DragButton.PBDragButton.PanelLocations.Outside Then
                         newlabel2(iii2) = FindColorLabel(.ButtonColor, -1)
                         If TempTextlabel2 = "" Then
                             TempTextlabel2 = newlabel2(iii2)
@@ -436,11 +436,11 @@ Partial Public Class frmBuilder
             ElseIf EditFrame Then
                 ' Only the frame at selectedPanelIndex on the popup's side is repainted; a popup
                 ' at any other location changes nothing here.
-                If PopUpLocation = DragButton.PBDragButton.PanelLocations.OutSidePanel Then
+                If PopUpLocation = DragButton.PBDragButton.PanelLocations.Outside Then
                     cPanel(0).PanelColor = cColor.ColorToChangeTo
                     cPanel(0).OutsidePanel_Color = cColor.ColorToChangeTo
                     Outsidepanel(selectedPanelIndex).BackColor = cColor.ColorToChangeTo
-                ElseIf PopUpLocation = DragButton.PBDragButton.PanelLocations.InSidePanel Then
+                ElseIf PopUpLocation = DragButton.PBDragButton.PanelLocations.Inside Then
                     cPanel(0).PanelColor = cColor.ColorToChangeTo
                     cPanel(0).InsidePanel_Color = cColor.ColorToChangeTo
                     Insidepanel(selectedPanelIndex).BackColor = cColor.ColorToChangeTo

@@ -262,26 +262,26 @@ Partial Public Class frmBuilder
                     ' The outside pad is placed before the inside pad. If no slot is free, nothing
                     ' is placed. If only one slot is free, only the outside pad is placed.
                     If index <> 100 Then
-                        PlaceFTCPad(index, HWPAD.TileTypes.Fabric, PanelLocations.Outside_unit)
+                        PlaceFTCPad(index, HWPAD.TileTypes.Fabric, PanelLocations.Outside)
                         index = FindAvailableTileIndex()
                         If index <> 100 Then
-                            PlaceFTCPad(index, HWPAD.TileTypes.Fabric, PanelLocations.Inside_unit)
+                            PlaceFTCPad(index, HWPAD.TileTypes.Fabric, PanelLocations.Inside)
                         End If
                     End If
                 ElseIf cPanel(0).FTCType = cHWPanel.FTCTypes.FT_Fbrc_Wood Then
                     index = FindAvailableTileIndex()
                     If index <> 100 Then
-                        PlaceFTCPad(index, HWPAD.TileTypes.Fabric, PanelLocations.Outside_unit)
+                        PlaceFTCPad(index, HWPAD.TileTypes.Fabric, PanelLocations.Outside)
                         index = FindAvailableTileIndex()
                         If index <> 100 Then
-                            PlaceFTCPad(index, HWPAD.TileTypes.Wood, PanelLocations.Inside_unit)
+                            PlaceFTCPad(index, HWPAD.TileTypes.Wood, PanelLocations.Inside)
                         End If
                     End If
                 ElseIf cPanel(0).FTCType = cHWPanel.FTCTypes.FT_Open_Open Then
                     ' Open/Open uses a single slot, and the open back is placed against it.
                     index = FindAvailableTileIndex()
                     If index <> 100 Then
-                        PlaceFTCPad(index, HWPAD.TileTypes.Open_PT, PanelLocations.Outside_unit)
+                        PlaceFTCPad(index, HWPAD.TileTypes.Open_PT, PanelLocations.Outside)
                         PlaceGlazeOpenBack(index)
                         If boolCatalogView = True Then
                             RunCatalog = True
@@ -292,19 +292,19 @@ Partial Public Class frmBuilder
                 ElseIf cPanel(0).FTCType = cHWPanel.FTCTypes.FT_Wood_Fbrc Then
                     index = FindAvailableTileIndex()
                     If index <> 100 Then
-                        PlaceFTCPad(index, HWPAD.TileTypes.Wood, PanelLocations.Outside_unit)
+                        PlaceFTCPad(index, HWPAD.TileTypes.Wood, PanelLocations.Outside)
                         index = FindAvailableTileIndex()
                         If index <> 100 Then
-                            PlaceFTCPad(index, HWPAD.TileTypes.Fabric, PanelLocations.Inside_unit)
+                            PlaceFTCPad(index, HWPAD.TileTypes.Fabric, PanelLocations.Inside)
                         End If
                     End If
                 ElseIf cPanel(0).FTCType = cHWPanel.FTCTypes.FT_Wood_Wood Then
                     index = FindAvailableTileIndex()
                     If index <> 100 Then
-                        PlaceFTCPad(index, HWPAD.TileTypes.Wood, PanelLocations.Outside_unit)
+                        PlaceFTCPad(index, HWPAD.TileTypes.Wood, PanelLocations.Outside)
                         index = FindAvailableTileIndex()
                         If index <> 100 Then
-                            PlaceFTCPad(index, HWPAD.TileTypes.Wood, PanelLocations.Inside_unit)
+                            PlaceFTCPad(index, HWPAD.TileTypes.Wood, PanelLocations.Inside)
                         End If
                     End If
                 End If
@@ -331,7 +331,7 @@ Partial Public Class frmBuilder
         End With
 
         SnapTileIntoPlace(Index, cTile(Index).PanelLocation, False, False)
-        If Location = PanelLocations.Inside_unit Then
+        If Location = PanelLocations.Inside Then
             If boolCatalogView Then
                 RunCatalog = True
                 GetCatalogReader(Index, cTile(Index).PartNumber, "36", False, False, False)

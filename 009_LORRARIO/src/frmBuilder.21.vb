@@ -55,51 +55,51 @@ Partial Public Class frmBuilder
                         CanNotPlace(Index)
                     Else
                         ' Outside faces are checked as plTop and inside faces as plBottom.
-                        If CheckIf_OK_ToPlaceTile(Index, PanelLocations.plTop) Then
-                            cTile(Index).Placeable = PlacementConstants.plPlaceable
+                        If CheckIf_OK_ToPlaceTile(Index, PanelLocations.Outside) Then
+                            cTile(Index).Placeable = PlacementConstants.Place_OK
                         Else
                             CanNotPlace(Index)
                         End If
                     End If
                 ElseIf TileRight < OppositeSideRight + 3 And TileBottom < outTop + 3 And cTile(Index).Left > (Outsidepanel(1).Left - 3) + panelLeft And cTile(Index).Top > (Outsidepanel(1).Top - 3) + panelTop And Outsidepanel(1).Visible Then
-                    If CheckIf_OK_ToPlaceTile(Index, PanelLocations.plTop) Then
-                        cTile(Index).Placeable = PlacementConstants.plPlaceable
+                    If CheckIf_OK_ToPlaceTile(Index, PanelLocations.Outside) Then
+                        cTile(Index).Placeable = PlacementConstants.Place_OK
                     Else
                         CanNotPlace(Index)
                     End If
                 ElseIf TileRight < OppositeSideRight + 3 And TileBottom < outTop + 3 And cTile(Index).Left > (Outsidepanel(2).Left - 3) + panelLeft And cTile(Index).Top > (Outsidepanel(2).Top - 3) + panelTop And Outsidepanel(2).Visible Then
-                    If CheckIf_OK_ToPlaceTile(Index, PanelLocations.plTop) Then
-                        cTile(Index).Placeable = PlacementConstants.plPlaceable
+                    If CheckIf_OK_ToPlaceTile(Index, PanelLocations.Outside) Then
+                        cTile(Index).Placeable = PlacementConstants.Place_OK
                     Else
                         CanNotPlace(Index)
                     End If
                 ElseIf TileRight < OppositeSideRight + 3 And TileBottom < outTop + 3 And cTile(Index).Left > (Outsidepanel(3).Left - 3) + panelLeft And cTile(Index).Top > (Outsidepanel(3).Top - 3) + panelTop And Outsidepanel(3).Visible Then
-                    If CheckIf_OK_ToPlaceTile(Index, PanelLocations.plTop) Then
-                        cTile(Index).Placeable = PlacementConstants.plPlaceable
+                    If CheckIf_OK_ToPlaceTile(Index, PanelLocations.Outside) Then
+                        cTile(Index).Placeable = PlacementConstants.Place_OK
                     Else
                         CanNotPlace(Index)
                     End If
                 ElseIf TileRight < OppositeSideRight + 3 And TileBottom < outTop + 3 And cTile(Index).Left > (Outsidepanel(4).Left - 3) + panelLeft And cTile(Index).Top > (Outsidepanel(4).Top - 3) + panelTop And Outsidepanel(4).Visible Then
-                    If CheckIf_OK_ToPlaceTile(Index, PanelLocations.plTop) Then
-                        cTile(Index).Placeable = PlacementConstants.plPlaceable
+                    If CheckIf_OK_ToPlaceTile(Index, PanelLocations.Outside) Then
+                        cTile(Index).Placeable = PlacementConstants.Place_OK
                     Else
                         CanNotPlace(Index)
                     End If
                 ElseIf TileRight < OppositeSideRight + 3 And TileBottom < outTop + 3 And cTile(Index).Left > (Outsidepanel(5).Left - 3) + panelLeft And cTile(Index).Top > (Outsidepanel(5).Top - 3) + panelTop And Outsidepanel(5).Visible Then
-                    If CheckIf_OK_ToPlaceTile(Index, PanelLocations.plTop) Then
-                        cTile(Index).Placeable = PlacementConstants.plPlaceable
+                    If CheckIf_OK_ToPlaceTile(Index, PanelLocations.Outside) Then
+                        cTile(Index).Placeable = PlacementConstants.Place_OK
                     Else
                         CanNotPlace(Index)
                     End If
                 ElseIf TileRight < OppositeSideRight + 3 And TileBottom < outTop + 3 And cTile(Index).Left > (Outsidepanel(6).Left - 3) + panelLeft And cTile(Index).Top > (Outsidepanel(6).Top - 3) + panelTop And Outsidepanel(6).Visible Then
-                    If CheckIf_OK_ToPlaceTile(Index, PanelLocations.plTop) Then
-                        cTile(Index).Placeable = PlacementConstants.plPlaceable
+                    If CheckIf_OK_ToPlaceTile(Index, PanelLocations.Outside) Then
+                        cTile(Index).Placeable = PlacementConstants.Place_OK
                     Else
                         CanNotPlace(Index)
                     End If
                 ElseIf TileRight < OppositeSideRight + 3 And TileBottom < outTop + 3 And cTile(Index).Left > (Outsidepanel(7).Left - 3) + panelLeft And cTile(Index).Top > (Outsidepanel(7).Top - 3) + panelTop And Outsidepanel(7).Visible Then
-                    If CheckIf_OK_ToPlaceTile(Index, PanelLocations.plTop) Then
-                        cTile(Index).Placeable = PlacementConstants.plPlaceable
+                    If CheckIf_OK_ToPlaceTile(Index, PanelLocations.Outside) Then
+                        cTile(Index).Placeable = PlacementConstants.Place_OK
                     Else
                         CanNotPlace(Index)
                     End If
@@ -108,51 +108,51 @@ Partial Public Class frmBuilder
                     If cPanel(0).Type = cHWPanel.PanelTypes.PT_Door Then
                         CanNotPlace(Index)
                     Else
-                        If CheckIf_OK_ToPlaceTile(Index, PanelLocations.plBottom) Then
-                            cTile(Index).Placeable = PlacementConstants.plPlaceable
+                        If CheckIf_OK_ToPlaceTile(Index, PanelLocations.Inside) Then
+                            cTile(Index).Placeable = PlacementConstants.Place_OK
                         Else
                             CanNotPlace(Index)
                         End If
                     End If
                 ElseIf TileRight < inRight + 3 And TileBottom < inBottom + 3 And cTile(Index).Left > (Insidepanel(1).Left - 3) + panelLeft And cTile(Index).Top > (Insidepanel(1).Top - 3) + panelTop And Insidepanel(1).Visible Then
-                    If CheckIf_OK_ToPlaceTile(Index, PanelLocations.plBottom) Then
-                        cTile(Index).Placeable = PlacementConstants.plPlaceable
+                    If CheckIf_OK_ToPlaceTile(Index, PanelLocations.Inside) Then
+                        cTile(Index).Placeable = PlacementConstants.Place_OK
                     Else
                         CanNotPlace(Index)
                     End If
                 ElseIf TileRight < inRight + 3 And TileBottom < inBottom + 3 And cTile(Index).Left > (Insidepanel(2).Left - 3) + panelLeft And cTile(Index).Top > (Insidepanel(2).Top - 3) + panelTop And Insidepanel(2).Visible Then
-                    If CheckIf_OK_ToPlaceTile(Index, PanelLocations.plBottom) Then
-                        cTile(Index).Placeable = PlacementConstants.plPlaceable
+                    If CheckIf_OK_ToPlaceTile(Index, PanelLocations.Inside) Then
+                        cTile(Index).Placeable = PlacementConstants.Place_OK
                     Else
                         CanNotPlace(Index)
                     End If
                 ElseIf TileRight < inRight + 3 And TileBottom < inBottom + 3 And cTile(Index).Left > (Insidepanel(3).Left - 3) + panelLeft And cTile(Index).Top > (Insidepanel(3).Top - 3) + panelTop And Insidepanel(3).Visible Then
-                    If CheckIf_OK_ToPlaceTile(Index, PanelLocations.plBottom) Then
-                        cTile(Index).Placeable = PlacementConstants.plPlaceable
+                    If CheckIf_OK_ToPlaceTile(Index, PanelLocations.Inside) Then
+                        cTile(Index).Placeable = PlacementConstants.Place_OK
                     Else
                         CanNotPlace(Index)
                     End If
                 ElseIf TileRight < inRight + 3 And TileBottom < inBottom + 3 And cTile(Index).Left > (Insidepanel(4).Left - 3) + panelLeft And cTile(Index).Top > (Insidepanel(4).Top - 3) + panelTop And Insidepanel(4).Visible Then
-                    If CheckIf_OK_ToPlaceTile(Index, PanelLocations.plBottom) Then
-                        cTile(Index).Placeable = PlacementConstants.plPlaceable
+                    If CheckIf_OK_ToPlaceTile(Index, PanelLocations.Inside) Then
+                        cTile(Index).Placeable = PlacementConstants.Place_OK
                     Else
                         CanNotPlace(Index)
                     End If
                 ElseIf TileRight < inRight + 3 And TileBottom < inBottom + 3 And cTile(Index).Left > (Insidepanel(5).Left - 3) + panelLeft And cTile(Index).Top > (Insidepanel(5).Top - 3) + panelTop And Insidepanel(5).Visible Then
-                    If CheckIf_OK_ToPlaceTile(Index, PanelLocations.plBottom) Then
-                        cTile(Index).Placeable = PlacementConstants.plPlaceable
+                    If CheckIf_OK_ToPlaceTile(Index, PanelLocations.Inside) Then
+                        cTile(Index).Placeable = PlacementConstants.Place_OK
                     Else
                         CanNotPlace(Index)
                     End If
                 ElseIf TileRight < inRight + 3 And TileBottom < inBottom + 3 And cTile(Index).Left > (Insidepanel(6).Left - 3) + panelLeft And cTile(Index).Top > (Insidepanel(6).Top - 3) + panelTop And Insidepanel(6).Visible Then
-                    If CheckIf_OK_ToPlaceTile(Index, PanelLocations.plBottom) Then
-                        cTile(Index).Placeable = PlacementConstants.plPlaceable
+                    If CheckIf_OK_ToPlaceTile(Index, PanelLocations.Inside) Then
+                        cTile(Index).Placeable = PlacementConstants.Place_OK
                     Else
                         CanNotPlace(Index)
                     End If
                 ElseIf TileRight < inRight + 3 And TileBottom < inBottom + 3 And cTile(Index).Left > (Insidepanel(7).Left - 3) + panelLeft And cTile(Index).Top > (Insidepanel(7).Top - 3) + panelTop And Insidepanel(7).Visible Then
-                    If CheckIf_OK_ToPlaceTile(Index, PanelLocations.plBottom) Then
-                        cTile(Index).Placeable = PlacementConstants.plPlaceable
+                    If CheckIf_OK_ToPlaceTile(Index, PanelLocations.Inside) Then
+                        cTile(Index).Placeable = PlacementConstants.Place_OK
                     Else
                         CanNotPlace(Index)
                     End If
@@ -201,8 +201,8 @@ Partial Public Class frmBuilder
     ''' </summary>
     Private Sub CanNotPlace(ByVal Index As Integer)
 
-        cTile(Index).Placeable = PlacementConstants.plCanNotPlace
-        cTile(Index).PanelLocation = PanelLocations.plNoPanel
+        cTile(Index).Placeable = PlacementConstants.Place_NotOK
+        cTile(Index).PanelLocation = PanelLocations.None_TL
         cTile(Index).Level = 0
         With Me.StatusBar
             .Items(2).Text = ""

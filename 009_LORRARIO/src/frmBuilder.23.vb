@@ -398,7 +398,7 @@ Partial Public Class frmBuilder
 
         ' Nothing to edit when the panels are hidden or no side was picked by a right click.
         If Insidepanel(0).Visible = False Then Exit Sub
-        If PopUpLocation = PBDragButton.PanelLocations.NoSelection Then Exit Sub
+        If PopUpLocation = PBDragButton.PanelLocations.None_TL Then Exit Sub
 
         If PopUpLocation = PBDragButton.PanelLocations.Inside Then
             tmpColor = Insidepanel(selectedPanelIndex).BackColor
@@ -409,7 +409,7 @@ Partial Public Class frmBuilder
         boolEditingTileColor = False
         EditTileColor(tmpColor, False, True)
         ' The side is cleared after editing, so the next color edit needs a new right click.
-        PopUpLocation = PBDragButton.PanelLocations.NoSelection
+        PopUpLocation = PBDragButton.PanelLocations.None_TL
 
     End Sub
     ''' <summary>
@@ -455,7 +455,7 @@ Partial Public Class frmBuilder
                     PopUpLocation = PBDragButton.PanelLocations.Inside
                 End If
             Else
-                PopUpLocation = PBDragButton.PanelLocations.NoSelection
+                PopUpLocation = PBDragButton.PanelLocations.None_TL
             End If
         End If
     End Sub
@@ -474,7 +474,7 @@ Partial Public Class frmBuilder
                     PopUpLocation = PBDragButton.PanelLocations.Outside
                 End If
             Else
-                PopUpLocation = PBDragButton.PanelLocations.NoSelection
+                PopUpLocation = PBDragButton.PanelLocations.None_TL
             End If
         End If
     End Sub
@@ -505,7 +505,7 @@ Partial Public Class frmBuilder
                     PopUpLocation = PBDragButton.PanelLocations.Outside
                 End If
             Else
-                PopUpLocation = PBDragButton.PanelLocations.NoSelection
+                PopUpLocation = PBDragButton.PanelLocations.None_TL
             End If
         End If
     End Sub
@@ -589,7 +589,7 @@ Partial Public Class frmBuilder
     ''' </summary>
     Private Sub mnuPopupPanel_Opened(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuPopupPanel.Opened, mnuOptions.DropDownOpened
 
-        If PopUpLocation = PBDragButton.PanelLocations.NoSelection Then
+        If PopUpLocation = PBDragButton.PanelLocations.None_TL Then
             mnuPanelColorOption.Enabled = False
 
         ElseIf cPanel(selectedPanelIndex).Type = cHWPanel.PanelTypes.PT_Monolithic Then

@@ -134,13 +134,13 @@ Partial Public Class frmBuilder
                 ' Monolithic panels get a frame property for the side in PopUpLocation. If it is
                 ' neither side, the grid stays empty. All other types use Cabinet.
                 If cPanel(I).Type = cHWPanel.PanelTypes.PT_Monolithic Then
-                    If PopUpLocation = PanelLocations.FrontSide Then
-                        PanelPropertyGrid.SelectedObject = cPanelFrameProperty.Create(strsifTag3, I, PanelLocations.FrontSide)
-                    ElseIf PopUpLocation = PanelLocations.Backside Then
-                        PanelPropertyGrid.SelectedObject = cPanelFrameProperty.Create(strsifTag3, I, PanelLocations.Backside)
+                    If PopUpLocation = PanelLocations.Outside Then
+                        PanelPropertyGrid.SelectedObject = cPanelFrameProperty.Create(strsifTag3, I, PanelLocations.Outside)
+                    ElseIf PopUpLocation = PanelLocations.Inside Then
+                        PanelPropertyGrid.SelectedObject = cPanelFrameProperty.Create(strsifTag3, I, PanelLocations.Inside)
                     End If
                 Else
-                    PanelPropertyGrid.SelectedObject = cPanelFrameProperty.Create(strsifTag3, I, PanelLocations.Cabinet)
+                    PanelPropertyGrid.SelectedObject = cPanelFrameProperty.Create(strsifTag3, I, PanelLocations.None_TL)
                 End If
 
                 PanelPropertyGrid.Refresh()

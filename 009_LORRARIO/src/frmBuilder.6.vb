@@ -537,7 +537,7 @@ Partial Public Class frmBuilder
 					' A kitted tile at the Front location gets a blank caption and no option
 					' marker.
 					If cTile(i).PanelInKit = True Then
-						If cTile(i).PanelLocation = HWPAD.PanelLocations.Front Then
+						If cTile(i).PanelLocation = HWPAD.PanelLocations.Inside Then
 							cTile(i).Caption = ""
 							cTile(i).picOption.Visible = False
 						Else
@@ -545,7 +545,7 @@ Partial Public Class frmBuilder
 						End If
 						cTile(i).Refresh()
 					Else
-						If cTile(i).PanelLocation = HWPAD.PanelLocations.Front Then
+						If cTile(i).PanelLocation = HWPAD.PanelLocations.Inside Then
 							' Back-type tiles placed at the Front location never show an option
 							' marker.
 							If cTile(i).Type = HWPAD.TileTypes.Open_PT_Back Or cTile(i).Type = HWPAD.TileTypes.Glazed_Back_DblClr Or cTile(i).Type = HWPAD.TileTypes.Glazed_Back_SnglClr Then
@@ -726,7 +726,7 @@ Partial Public Class frmBuilder
 		Dim i As Integer
 		For i = 0 To 14
 			If cTile(i).Placed Then
-				If cTile(i).PanelInKit And cTile(i).PanelLocation = HWPAD.PanelLocations.Front Then
+				If cTile(i).PanelInKit And cTile(i).PanelLocation = HWPAD.PanelLocations.Inside Then
 					cTile(i).picOption.Visible = False
 				Else
 					cTile(i).picOption.Visible = taking

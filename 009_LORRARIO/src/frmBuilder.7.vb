@@ -106,7 +106,7 @@ Partial Public Class frmBuilder
         Menu_Click("StatusBar")
     End Sub
 
-    Private Sub mnuShowTip_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuShowTip.Click
+    Private Sub mnuShowTip_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuShowTip.Click, btToolTip.Click
         boolViewTips = Not (boolViewTips)
         ShowTips()
     End Sub
@@ -339,7 +339,7 @@ Partial Public Class frmBuilder
             With cTile(Index)
                 ' Inside tiles are cleared except open and glazed back types, which are kept as
                 ' they are.
-                If .PanelLocation = DragButton.PBDragButton.PanelLocations.pl_InsidePanel Then
+                If .PanelLocation = DragButton.PBDragButton.PanelLocations.Inside Then
                     If .Placed Then
                         If .Type <> HWPAD.TileTypes.Open_PT_Back And Not .Type = HWPAD.TileTypes.Glazed_Back_SnglClr And Not .Type = HWPAD.TileTypes.Glazed_Back_DblClr Then
                             ClearPad(Index)
@@ -349,7 +349,7 @@ Partial Public Class frmBuilder
             End With
         Next
         For Index = 0 To 14
-            If cTile(Index).Placed And cTile(Index).PanelLocation = DragButton.PBDragButton.PanelLocations.pl_OutSidePanel Then
+            If cTile(Index).Placed And cTile(Index).PanelLocation = DragButton.PBDragButton.PanelLocations.Outside Then
                 ' Open and glazed outside tiles are not copied, so they do not duplicate the
                 ' inside tiles kept above.
                 If cTile(Index).Type <> HWPAD.TileTypes.Open_PT And Not cTile(Index).Type = HWPAD.TileTypes.Glazed_SnglClear And Not cTile(Index).Type = HWPAD.TileTypes.Glazed_DblClear Then
@@ -362,7 +362,7 @@ Partial Public Class frmBuilder
                             .Placed = True
                             ' The copy is already placed, so it is marked as no longer a placement
                             ' target.
-                            .Placeable = DragButton.PBDragButton.PlacementConstants.Invalid
+                            .Placeable = DragButton.PBDragButton.PlacementConstants.Place_Default
                             .Type = cTile(Index).Type
                             .Height = cTile(Index).Height
                             .TileHeight = cTile(Index).TileHeight
@@ -372,7 +372,7 @@ Partial Public Class frmBuilder
                             .StackOnLevel = cTile(Index).StackOnLevel
                             .Level = cTile(Index).Level
 
-                            .PanelLocation = DragButton.PBDragButton.PanelLocations.pl_InsidePanel
+                            .PanelLocation = DragButton.PBDragButton.PanelLocations.Inside
                             .Top = cTile(Index).Top
                             ' Top is copied from the outside tile so the copy sits at the same
                             ' height, while Left moves it onto the inside face.

@@ -1,3 +1,4 @@
+Imports LORRARIO.HWPAD
 Imports System.Math
 Imports System.IO
 Imports System.Drawing.Printing
@@ -37,7 +38,7 @@ Partial Public Class frmBuilder
         If Index_Op <> 100 Then
             ' PanelOnRight is the facing tile's hand. Perforated, Translucent and Scrim use it to
             ' choose which letter leads in a kit number.
-            If cTile(Index_Op).PanelLocation = DragButton.PBDragButton.PanelLocations.Right_Handed Then PanelOnRight = True Else PanelOnRight = False
+            If cTile(Index_Op).PanelLocation = DragButton.PBDragButton.PanelLocations.Outside Then PanelOnRight = True Else PanelOnRight = False
             NoCrossbar = False
         Else
             NoCrossbar = True

@@ -211,7 +211,7 @@ Partial Public Class frmBuilder
             With cTile(PadIndex)
 
                 If .Placed Then
-                    If .PanelLocation = DragButton.PBDragButton.PanelLocations.Inside_Panel Then
+                    If .PanelLocation = DragButton.PBDragButton.PanelLocations.Inside Then
                         ' Levels outside 1 to 7 are ignored. When two tiles share a side and
                         ' level, the one with the higher index wins.
                         If .Level = 1 Then
@@ -229,7 +229,7 @@ Partial Public Class frmBuilder
                         ElseIf .Level = 7 Then
                             PadInside(7) = PadIndex : FoundInside(7) = True
                         End If
-                    ElseIf .PanelLocation = DragButton.PBDragButton.PanelLocations.Outside_Panel Then
+                    ElseIf .PanelLocation = DragButton.PBDragButton.PanelLocations.Outside Then
                         If .Level = 1 Then
                             PadOutside(1) = PadIndex : FoundOutside(1) = True
                         ElseIf .Level = 2 Then
@@ -371,11 +371,11 @@ Partial Public Class frmBuilder
                 ' Only Technolegy_Fab marks a side as ported; Technolegy_Slat does not. The Pow
                 ' and Comm flags are cleared but not set here.
                 If cTile(PadCount).Type = HWPAD.TileTypes.Technolegy_Fab Then
-                    If cTile(PadCount).PanelLocation = DragButton.PBDragButton.PanelLocations.Outside_Panel Then
+                    If cTile(PadCount).PanelLocation = DragButton.PBDragButton.PanelLocations.Outside Then
                         Portedoutside = True
                         Outside_FoundCob = True
 
-                    ElseIf cTile(PadCount).PanelLocation = DragButton.PBDragButton.PanelLocations.Inside_Panel Then
+                    ElseIf cTile(PadCount).PanelLocation = DragButton.PBDragButton.PanelLocations.Inside Then
                         PortedInside = True
                         Inside_FoundCob = True
                     End If

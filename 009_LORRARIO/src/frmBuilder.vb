@@ -87,7 +87,6 @@ Partial Public Class frmBuilder
     Private boolTopperAdded As Boolean
     Private strsifTag3 As String
     Private PanelChanged As Boolean
-    Private selectedPanelIndex As Integer
     Private OptionEditing As Boolean
     Private mouseX As Integer
     Private mouseY As Integer

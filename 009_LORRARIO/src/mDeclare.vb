@@ -7,6 +7,11 @@ Module mDeclare
     Public cPanel(7) As cHWPanel
     Public cTile(19) As HWPAD
     Public cColor As New PBComm.cColorACAD
+    Public Const Idx_All As Integer = 0 ' the base panel, cPanel(0)
+    Public Const Idx_Tile14 As Integer = 14 ' the last tile slot in use
+    Public Const HW_MaxTileCount As Integer = 15 ' tile slots 0 to 14
+    ' Tile level tops before any stack-on is set up (SetupLevel sets them)
+    Public Const noneSL1 As Integer = 0, noneSL2 As Integer = 0, noneSL3 As Integer = 0, noneSL4 As Integer = 0, noneSL5 As Integer = 0, noneSL6 As Integer = 0, noneSL7 As Integer = 0
 
 
     Public Cancel As Boolean

@@ -201,7 +201,7 @@ Module mTileInfo
     End Function
     Public Function ConvertTileLocation_Str(ByVal tl As DragButton.PBDragButton.PanelLocations) As String
         ' Every location other than InCatalog, None included, reads "Out".
-        If tl = DragButton.PBDragButton.PanelLocations.InCatalog Then Return "In" Else Return "Out"
+        If tl = DragButton.PBDragButton.PanelLocations.Inside Then Return "In" Else Return "Out"
     End Function
     ''' <summary>
     ''' Maps a top position to the nearest level, using the midpoints between neighbouring levels;
@@ -258,12 +258,12 @@ Module mTileInfo
 
             .Enabled = True
             .Level = -1
-            .PanelLocation = DragButton.PBDragButton.PanelLocations.None
+            .PanelLocation = DragButton.PBDragButton.PanelLocations.None_TL
             .PartNumber = ""
             .Picture = Nothing
             .PlacedLevel = -1
-            .PlacedLocation = DragButton.PBDragButton.PanelLocations.None
-            .Placeable = DragButton.PBDragButton.PlacementConstants.none
+            .PlacedLocation = DragButton.PBDragButton.PanelLocations.None_TL
+            .Placeable = DragButton.PBDragButton.PlacementConstants.Place_Default
             .Placed = False
             .PanelInKit = False
             .picOption.Image = Nothing
