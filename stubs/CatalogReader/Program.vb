@@ -4,7 +4,7 @@
 ' character 160), and on OK writes the part and the chosen options to the X file in the lines the
 ' builders read (PN= PD= PL= WT= PZ= IM= CG= VO=, then per group G<n>= PO= OG= ON= OD= OL=). Cancel,
 ' or a part that the catalog lacks, leaves the X file empty.
-Module Program
+Public Module Program
 
     Public Sub Main(ByVal args() As String)
         Application.EnableVisualStyles()

@@ -44,7 +44,7 @@ Public Class cCatalogData
 
     ''' <summary>The data file beside this program.</summary>
     Public Shared Function DefaultFile() As String
-        Return Path.Combine(Path.GetDirectoryName(GetType(cCatalogData).Assembly.Location), "Catalog.txt")
+        Return Path.Combine(Path.GetDirectoryName(New Uri(GetType(cCatalogData).Assembly.CodeBase).LocalPath), "Catalog.txt")
     End Function
 
     ''' <summary>The part of the catalog, or Nothing when the catalog has no such part.</summary>
