@@ -447,6 +447,8 @@ Partial Public Class frmBuilder
                     cmm.INI_Write("Case", K & "RightLegMaterial", CInt(.RightLegMaterial), filename)
                     cmm.INI_Write("Case", K & "RightLegMaterialsaved", CInt(.RightLegMaterialSaved), filename)
                     cmm.INI_Write("Case", K & "TopShelf", .TopShelf, filename)
+                    ' Only a power or drawer change sets the stored number; SaveSIF reads it.
+                    .HorizontalTypePartnumber = FindPartnumber_HorizontalType(J)
                 End If
             End With
         Next J

@@ -48,7 +48,6 @@ Public Class frmShelfOptions
 
         ' CancelMe False tells the caller to apply the New values.
         CancelMe = False
-        Me.Dispose()
         Me.Close()
     End Sub
 
@@ -57,7 +56,6 @@ Public Class frmShelfOptions
     ''' </summary>
     Private Sub bntCancel_Click(sender As Object, e As EventArgs) Handles bntCancel.Click
         CancelMe = True
-        Me.Dispose()
         Me.Close()
 
     End Sub
