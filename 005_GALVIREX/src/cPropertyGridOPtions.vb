@@ -129,7 +129,7 @@ Public Class cPanelFrameProperty
 
 End Class
 Public Class cTopTrimProperty
-    Inherits PBComm.cPanelType
+    Inherits cPanelType
     Private _options As String
     Public Sub New(ByVal s As String)
         MyBase.New(s)

@@ -52,8 +52,8 @@ Partial Public Class frmBuilder
                 ' On level 0, glass, glass-without-raceway and sliding-door panels refuse every
                 ' tile. Levels 1 and 2 refuse only on a glass stack.
                 If cPanel(0).Type <> cHCPanel.PanelTypes.PT_Glass And cPanel(0).Type <> cHCPanel.PanelTypes.PT_Glass_NoRaceway And cPanel(0).Type <> cHCPanel.PanelTypes.PT_SlidingDoor Then
-                    If CheckIf_OK_ToPlaceTile(Index, DragButton.PBDragButton.PanelLocations.PL_Outside) Then
-                        cTile(Index).Placeable = DragButton.PBDragButton.PlacementConstants.PC_Place
+                    If CheckIf_OK_ToPlaceTile(Index, DragButton.PBDragButton.PanelLocations.Outside) Then
+                        cTile(Index).Placeable = DragButton.PBDragButton.PlacementConstants.Place_OK
                     Else
                         CanNotPlace(Index)
                     End If
@@ -62,8 +62,8 @@ Partial Public Class frmBuilder
                 End If
             ElseIf tileX < (panelX + 3) And tileY < (panelY + 3) And cTile(Index).Left > (Outsidepanel(1).Left - 3) + panelLeft And cTile(Index).Top > (Outsidepanel(1).Top - 3 + panelTop) And Outsidepanel(1).Visible = True Then
                 If cPanel(1).Type <> cHCPanel.PanelTypes.PT_GlassStack Then
-                    If CheckIf_OK_ToPlaceTile(Index, DragButton.PBDragButton.PanelLocations.PL_Outside) Then
-                        cTile(Index).Placeable = DragButton.PBDragButton.PlacementConstants.PC_Place
+                    If CheckIf_OK_ToPlaceTile(Index, DragButton.PBDragButton.PanelLocations.Outside) Then
+                        cTile(Index).Placeable = DragButton.PBDragButton.PlacementConstants.Place_OK
                     Else
                         CanNotPlace(Index)
                     End If
@@ -72,8 +72,8 @@ Partial Public Class frmBuilder
                 End If
             ElseIf tileX < (panelX + 3) And tileY < (panelY + 3) And cTile(Index).Left > (Outsidepanel(2).Left - 3) + panelLeft And cTile(Index).Top > (Outsidepanel(2).Top - 3 + panelTop) And Outsidepanel(2).Visible = True Then
                 If cPanel(2).Type <> cHCPanel.PanelTypes.PT_GlassStack Then
-                    If CheckIf_OK_ToPlaceTile(Index, DragButton.PBDragButton.PanelLocations.PL_Outside) Then
-                        cTile(Index).Placeable = DragButton.PBDragButton.PlacementConstants.PC_Place
+                    If CheckIf_OK_ToPlaceTile(Index, DragButton.PBDragButton.PanelLocations.Outside) Then
+                        cTile(Index).Placeable = DragButton.PBDragButton.PlacementConstants.Place_OK
                     Else
                         CanNotPlace(Index)
                     End If
@@ -82,8 +82,8 @@ Partial Public Class frmBuilder
                 End If
             ElseIf tileX < (panelinX + 3) And tileY < (panelinY + 3) And cTile(Index).Left > (Insidepanel(0).Left - 3) + panelLeft And cTile(Index).Top > (Insidepanel(0).Top - 3 + panelTop) And Insidepanel(0).Visible = True Then
                 If cPanel(0).Type <> cHCPanel.PanelTypes.PT_Glass And cPanel(0).Type <> cHCPanel.PanelTypes.PT_Glass_NoRaceway And cPanel(0).Type <> cHCPanel.PanelTypes.PT_SlidingDoor Then
-                    If CheckIf_OK_ToPlaceTile(Index, DragButton.PBDragButton.PanelLocations.PL_Inside) Then
-                        cTile(Index).Placeable = DragButton.PBDragButton.PlacementConstants.PC_Place
+                    If CheckIf_OK_ToPlaceTile(Index, DragButton.PBDragButton.PanelLocations.Inside) Then
+                        cTile(Index).Placeable = DragButton.PBDragButton.PlacementConstants.Place_OK
                     Else
                         CanNotPlace(Index)
                     End If
@@ -92,8 +92,8 @@ Partial Public Class frmBuilder
                 End If
             ElseIf tileX < (panelinX + 3) And tileY < (panelinY + 3) And cTile(Index).Left > (Insidepanel(1).Left - 3) + panelLeft And cTile(Index).Top > (Insidepanel(1).Top - 3 + panelTop) And Insidepanel(1).Visible = True Then
                 If cPanel(1).Type <> cHCPanel.PanelTypes.PT_GlassStack Then
-                    If CheckIf_OK_ToPlaceTile(Index, DragButton.PBDragButton.PanelLocations.PL_Inside) Then
-                        cTile(Index).Placeable = DragButton.PBDragButton.PlacementConstants.PC_Place
+                    If CheckIf_OK_ToPlaceTile(Index, DragButton.PBDragButton.PanelLocations.Inside) Then
+                        cTile(Index).Placeable = DragButton.PBDragButton.PlacementConstants.Place_OK
                     Else
                         CanNotPlace(Index)
                     End If
@@ -102,8 +102,8 @@ Partial Public Class frmBuilder
                 End If
             ElseIf tileX < (panelinX + 3) And tileY < (panelinY + 3) And cTile(Index).Left > (Insidepanel(2).Left - 3) + panelLeft And cTile(Index).Top > (Insidepanel(2).Top - 3 + panelTop) And Insidepanel(2).Visible = True Then
                 If cPanel(2).Type <> cHCPanel.PanelTypes.PT_GlassStack Then
-                    If CheckIf_OK_ToPlaceTile(Index, DragButton.PBDragButton.PanelLocations.PL_Inside) Then
-                        cTile(Index).Placeable = DragButton.PBDragButton.PlacementConstants.PC_Place
+                    If CheckIf_OK_ToPlaceTile(Index, DragButton.PBDragButton.PanelLocations.Inside) Then
+                        cTile(Index).Placeable = DragButton.PBDragButton.PlacementConstants.Place_OK
                     Else
                         CanNotPlace(Index)
                     End If
@@ -153,7 +153,7 @@ Partial Public Class frmBuilder
         Dim response As MsgBoxResult = MsgBoxResult.No
         If Dragging Then
             Dragging = False
-            If cTile(Index).Placeable = DragButton.PBDragButton.PlacementConstants.PC_CANT Then
+            If cTile(Index).Placeable = DragButton.PBDragButton.PlacementConstants.Place_NotOK Then
                 ' A cancelled drop of an existing tile asks before deleting. A new tile (TileEvent
                 ' False) that cannot be placed is cleared silently.
                 If TileEvent Then
@@ -179,7 +179,7 @@ Partial Public Class frmBuilder
                 End If
                 Captured = False
                 Captured_Index = 100
-            ElseIf cTile(Index).Placeable = DragButton.PBDragButton.PlacementConstants.PC_Place Then
+            ElseIf cTile(Index).Placeable = DragButton.PBDragButton.PlacementConstants.Place_OK Then
                 ' The tile's Top against the inside panel tops sets the stack level, lowest panel
                 ' first. Inside tops are used for both faces. A tile above panel 2's top keeps its
                 ' old StackOnLevel.
@@ -261,14 +261,14 @@ Partial Public Class frmBuilder
         ' Placed inside tiles are cleared first so their slots in the 20-tile pool can be reused
         ' by the copies.
         For index = 0 To 19
-            If cTile(index).PanelLocation = DragButton.PBDragButton.PanelLocations.PL_Inside Then
+            If cTile(index).PanelLocation = DragButton.PBDragButton.PanelLocations.Inside Then
                 If cTile(index).Placed = True Then
                     ClearTile(index)
                 End If
             End If
         Next index
         For index = 0 To 19
-            If cTile(index).Placed = True And cTile(index).PanelLocation = DragButton.PBDragButton.PanelLocations.PL_Outside Then
+            If cTile(index).Placed = True And cTile(index).PanelLocation = DragButton.PBDragButton.PanelLocations.Outside Then
                 Dim i As Short = FindAvailableTileIndex()
 
                 ' When the pool runs out, the remaining outside tiles stay unmirrored and the
@@ -278,8 +278,8 @@ Partial Public Class frmBuilder
                         .Index = i
                         .Enabled = True
                         .Placed = True
-                        ' PC_None keeps the copy from being treated as part of a drag.
-                        .Placeable = DragButton.PBDragButton.PlacementConstants.PC_None
+                        ' Place_Default keeps the copy from being treated as part of a drag.
+                        .Placeable = DragButton.PBDragButton.PlacementConstants.Place_Default
                         .Type = cTile(index).Type
                         .Height = cTile(index).Height
                         .TileHeight = cTile(index).TileHeight
@@ -288,7 +288,7 @@ Partial Public Class frmBuilder
                         .ACADColor = cTile(index).ACADColor
                         .StackOnLevel = cTile(index).StackOnLevel
                         .Level = cTile(index).Level
-                        .PanelLocation = DragButton.PBDragButton.PanelLocations.PL_Inside
+                        .PanelLocation = DragButton.PBDragButton.PanelLocations.Inside
                         .Top = cTile(index).Top
                         .Left = insidepanelleft
                         ' The Placed* values are the rest position used to restore a tile when a
@@ -361,10 +361,10 @@ Partial Public Class frmBuilder
                 End With
                 ' A tile on neither face leaves the copy's PanelLocation as the slot already had
                 ' it.
-                If cTile(Index).PanelLocation = DragButton.PBDragButton.PanelLocations.PL_Inside Then
-                    .PanelLocation = DragButton.PBDragButton.PanelLocations.PL_Outside
-                ElseIf cTile(Index).PanelLocation = DragButton.PBDragButton.PanelLocations.PL_Outside Then
-                    .PanelLocation = DragButton.PBDragButton.PanelLocations.PL_Inside
+                If cTile(Index).PanelLocation = DragButton.PBDragButton.PanelLocations.Inside Then
+                    .PanelLocation = DragButton.PBDragButton.PanelLocations.Outside
+                ElseIf cTile(Index).PanelLocation = DragButton.PBDragButton.PanelLocations.Outside Then
+                    .PanelLocation = DragButton.PBDragButton.PanelLocations.Inside
                 End If
                 ' The copy is snapped before its options are copied. The option values are
                 ' assigned after placement.

@@ -1,7 +1,7 @@
 Imports System.Drawing.Drawing2D
 Imports System.Drawing.Imaging
 Imports DragButton
-Imports GALVIREXClass.HCPAD
+Imports GALVIREX.HCPAD
 Imports System.Drawing.Text
 
 Partial Public Class frmBuilder
@@ -449,11 +449,11 @@ Partial Public Class frmBuilder
     Private Sub InsidePanel_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles InsidePanel_0.MouseDown, InsidePanel_1.MouseDown, InsidePanel_2.MouseDown
         ' Only the left button inserts; the face is passed so InsertTile knows which side is
         ' targeted.
-        If e.Button = Windows.Forms.MouseButtons.Left Then InsertTile(PBDragButton.PanelLocations.InsidePanel)
+        If e.Button = Windows.Forms.MouseButtons.Left Then InsertTile(PBDragButton.PanelLocations.Inside)
     End Sub
 
     Private Sub OutsidePanel_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles OutsidePanel_0.MouseDown, OutsidePanel_1.MouseDown, OutsidePanel_2.MouseDown
-        If e.Button = Windows.Forms.MouseButtons.Left Then InsertTile(PBDragButton.PanelLocations.OutSidePanel)
+        If e.Button = Windows.Forms.MouseButtons.Left Then InsertTile(PBDragButton.PanelLocations.Outside)
     End Sub
 
     Private Sub OutsidePanel_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles OutsidePanel_0.MouseMove, OutsidePanel_1.MouseMove, OutsidePanel_2.MouseMove

@@ -573,7 +573,10 @@ Partial Public Class frmBuilder
         PicturePanelType()
         ' ImageFormat.Jpeg.ToString gives "Jpeg", so "...\Box" is written as "...\Box.Jpeg".
         strOut = (filePath & "." & FMT.ToString)
-        bmpPanelType.Save(strOut, FMT)
+        ' Written through a file stream, whose path the runtime maps like every other file path.
+        Dim jpegFile As IO.Stream = IO.File.Create(strOut)
+        bmpPanelType.Save(jpegFile, FMT)
+        jpegFile.Close()
     End Sub
     ''' <summary>
     ''' False hides the option markers and True shows them. Only placed tiles and visible outside
@@ -597,7 +600,7 @@ Partial Public Class frmBuilder
     Private Function SaveFiles() As Boolean
         ' The checks run in order: no type, then no project path, then no name. Each returns False
         ' without writing anything.
-        If Me.cPanel(0).Type = cHCPanel.PanelTypes.PT_None Then
+        If cPanel(0).Type = cHCPanel.PanelTypes.PT_None Then
             MsgBox("There is currently no type to save.", MsgBoxStyle.Information, "Save File")
             SaveFiles = False
         ElseIf strTheProjectPath = "" Then

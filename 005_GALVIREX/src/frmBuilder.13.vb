@@ -118,7 +118,7 @@ Partial Public Class frmBuilder
         ' bottom loop below.
         For iTech = 0 To 19
             If cTile(iTech).Placed Then
-                If cTile(iTech).PanelLocation = PanelLocations.OnTop Then
+                If cTile(iTech).PanelLocation = PanelLocations.Outside Then
                     If cTile(iTech).Technology Then
                         Component2D = Component2D + 1 'Top Deck & Tech
                         Exit For
@@ -128,7 +128,7 @@ Partial Public Class frmBuilder
         Next
         For iTech = 0 To 19
             If cTile(iTech).Placed Then
-                If cTile(iTech).PanelLocation = PanelLocations.OnBottom Then
+                If cTile(iTech).PanelLocation = PanelLocations.Inside Then
                     If cTile(iTech).Technology Then
                         Component2D = Component2D + 1 'Work Surface Tech
                         Exit For

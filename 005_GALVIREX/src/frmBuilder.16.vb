@@ -64,7 +64,7 @@ Partial Public Class frmBuilder
 
         For x As Short = 0 To 19
             If cTile(x).Placed Then
-                If cTile(x).PanelLocation = PanelLocations.ElePLMD_Outside Then
+                If cTile(x).PanelLocation = PanelLocations.Outside Then
                     MyAttrib += 1
                     ElmtCtr += 1
                     PrintLine(1, "")
@@ -86,7 +86,7 @@ Partial Public Class frmBuilder
 
         For x As Short = 0 To 19
             If cTile(x).Placed Then
-                If cTile(x).PanelLocation = PanelLocations.ElePLMD_Inside Then
+                If cTile(x).PanelLocation = PanelLocations.Inside Then
                     MyAttrib += 1
                     ElmtCtr += 1
 
@@ -237,7 +237,7 @@ Partial Public Class frmBuilder
 
         For z = 0 To 19 'outside must go first
             If cTile(z).Placed Then
-                If cTile(z).PanelLocation = PanelLocations.ElePLMD_Outside Then
+                If cTile(z).PanelLocation = PanelLocations.Outside Then
                     x += 1
                     SymType = "Element_Outside"
                     ' Pads a one-digit element height to two digits, e.g. "8" gives "08E", the
@@ -251,7 +251,7 @@ Partial Public Class frmBuilder
 
         For z = 0 To 19
             If cTile(z).Placed Then
-                If cTile(z).PanelLocation = PanelLocations.ElePLMD_Inside Then
+                If cTile(z).PanelLocation = PanelLocations.Inside Then
                     x += 1
                     SymType = "Element_Inside"
                     Pheight = If(cTile(z).HeightSTR.Length = 1, Replace(cTile(z).HeightSTR, cTile(z).HeightSTR, "0" & cTile(z).HeightSTR), cTile(z).HeightSTR)

@@ -20,14 +20,14 @@ Partial Public Class frmBuilder
             End If
 
             ' When ReplaceExistingFile is already set, the file is deleted without asking.
-            If ReplaceExistingFile Then
+            If cmm.ReplaceExistingFile Then
                 Kill(FilePath)
             Else
                 If File.Exists(FilePath) Then
-                    If ConfirmFileOverwrite(strPanelTypeName, STITLE) Then
+                    If cmm.ConfirmFileOverwrite(strPanelTypeName, STITLE) Then
                         ' ReplaceExistingFile is read again after the prompt; when it is still
                         ' False the choice goes to SaveAs instead of deleting the file.
-                        If ReplaceExistingFile Then
+                        If cmm.ReplaceExistingFile Then
                             Kill(FilePath)
                         Else
                             ' A True from SaveAs is returned as success, and this call writes
@@ -65,7 +65,7 @@ Partial Public Class frmBuilder
             FileOpen(1, FilePath, OpenMode.Output)
             'PanelBuilder Info
             PrintLine(1, "[PanelBuilder Info]")
-            PrintLine(1, "Name=ProjectPanel for  Contoso Compose")
+            PrintLine(1, "Name=ProjectPanel for  Zalvovex Compose")
             PrintLine(1, "Version=" & strVersion)
             PrintLine(1, "Location=" & My.Application.Info.DirectoryPath)
             PrintLine(1, "INI Location=" & strPathINI)
@@ -111,9 +111,10 @@ Partial Public Class frmBuilder
                 PrintLine(1, 0 & "_trVO=" & cPanel(0).TopTrimOption.VO)
                 If cPanel(0).TopTrim_Gtable_Counter > 0 Then
                     For j = 1 To cPanel(0).TopTrim_Gtable_Counter
-                        ' Both indices are 1-based; ONs, OGs and OLs are read at (group, option).
+                        ' Both indices are 1-based; ONs, ODs, OGs and OLs are read at (group, option).
                         For i = 1 To cPanel(0).TopTrimON_Level(j)
                             PrintLine(1, 0 & "_" & j & "_" & i & "_trON=" & cPanel(0).TopTrimOption.ONs(j, i))
+                            PrintLine(1, 0 & "_" & j & "_" & i & "_trOD=" & cPanel(0).TopTrimOption.ODs(j, i))
                             PrintLine(1, 0 & "_" & j & "_" & i & "_trOG=" & cPanel(0).TopTrimOption.OGs(j, i))
                             PrintLine(1, 0 & "_" & j & "_" & i & "_trOL=" & cPanel(0).TopTrimOption.OLs(j, i))
                         Next

@@ -91,7 +91,7 @@ Partial Public Class frmBuilder
         For I As Int16 = 0 To 19
             If cTile(I).Placed Then
                 If cTile(I).Type = HCPAD.TileTypes.MatchedWoodSet Then
-                    If cTile(I).PanelLocation = DragButton.PBDragButton.PanelLocations.PL_Inside Then
+                    If cTile(I).PanelLocation = DragButton.PBDragButton.PanelLocations.Inside Then
                         Return True
                     End If
                 End If
@@ -104,7 +104,7 @@ Partial Public Class frmBuilder
 
         For I As Int16 = 0 To 19
             If cTile(I).Type = HCPAD.TileTypes.MatchedWoodSet Then
-                If cTile(I).PanelLocation = DragButton.PBDragButton.PanelLocations.PL_Outside Then
+                If cTile(I).PanelLocation = DragButton.PBDragButton.PanelLocations.Outside Then
                     Return True
                 End If
             End If
@@ -346,7 +346,7 @@ Partial Public Class frmBuilder
                 End If
             Next
 
-            If PL = DragButton.PBDragButton.PanelLocations.PL_Inside Then
+            If PL = DragButton.PBDragButton.PanelLocations.Inside Then
                 For I = 0 To 3
                     For J = 0 To 9
                         If cTile(intTileOutside(J)).Placed Then

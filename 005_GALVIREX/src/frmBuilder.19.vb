@@ -97,7 +97,7 @@ Partial Public Class frmBuilder
                             ' An empty PL adds nothing to the total, but its empty PL= line is
                             ' still written.
                             If cPanel(hold).panelPriceLine.PL <> "" Then
-                                ListPriceTotal = ListPriceTotal + ConvertStrToDbl(cPanel(hold).panelPriceLine.PL)
+                                ListPriceTotal = ListPriceTotal + cmm.ConvertStrToDbl(cPanel(hold).panelPriceLine.PL)
                             End If
 
                             PrintLine(1, "PD=" & cPanel(hold).panelPriceLine.PD)
@@ -153,7 +153,7 @@ Partial Public Class frmBuilder
                                         PrintLine(1, "OG=" & cPanel(hold).panelPriceLine.OGs(numbers))
                                         PrintLine(1, "OL=" & cPanel(hold).panelPriceLine.OLs(numbers))
                                         If cPanel(hold).panelPriceLine.OLs(numbers) <> "" Then
-                                            ListPriceTotal = ListPriceTotal + ConvertStrToDbl(cPanel(hold).panelPriceLine.OLs(numbers))
+                                            ListPriceTotal = ListPriceTotal + cmm.ConvertStrToDbl(cPanel(hold).panelPriceLine.OLs(numbers))
                                         End If
                                     End If
                                 Next numbers
@@ -385,7 +385,7 @@ Partial Public Class frmBuilder
                                 .PriceLine = cPriceLine.getPL
 
                                 If .PriceLine.PL <> "" Then
-                                    ListPriceTotal = ListPriceTotal + ConvertStrToDbl(.PriceLine.PL)
+                                    ListPriceTotal = ListPriceTotal + cmm.ConvertStrToDbl(.PriceLine.PL)
                                 End If
 
                                 PrintLine(1, "PD=" & .PriceLine.PD)
@@ -420,7 +420,7 @@ Partial Public Class frmBuilder
                                             PrintLine(1, "OG=" & .PriceLine.OGs(mis))
                                             PrintLine(1, "OL=" & .PriceLine.OLs(mis))
                                             If .PriceLine.OLs(mis) <> "" Then
-                                                ListPriceTotal = ListPriceTotal + ConvertStrToDbl(.PriceLine.OLs(mis))
+                                                ListPriceTotal = ListPriceTotal + cmm.ConvertStrToDbl(.PriceLine.OLs(mis))
                                             End If
                                         End If
                                     Next mis
@@ -522,7 +522,7 @@ Partial Public Class frmBuilder
                         cPanel(0).ToptrimPriceLine = cPriceLine.getPL
 
                         If cPanel(0).ToptrimPriceLine.PL <> "" Then
-                            ListPriceTotal = ListPriceTotal + ConvertStrToDbl(cPanel(0).ToptrimPriceLine.PL)
+                            ListPriceTotal = ListPriceTotal + cmm.ConvertStrToDbl(cPanel(0).ToptrimPriceLine.PL)
                         End If
 
                         PrintLine(1, "PD=" & cPanel(0).ToptrimPriceLine.PD)
@@ -546,7 +546,7 @@ Partial Public Class frmBuilder
                                     PrintLine(1, "OG=" & cPanel(0).ToptrimPriceLine.OGs(numbers))
                                     PrintLine(1, "OL=" & cPanel(0).ToptrimPriceLine.OLs(numbers))
                                     If cPanel(0).ToptrimPriceLine.OLs(numbers) <> "" Then
-                                        ListPriceTotal = ListPriceTotal + ConvertStrToDbl(cPanel(0).ToptrimPriceLine.OLs(numbers))
+                                        ListPriceTotal = ListPriceTotal + cmm.ConvertStrToDbl(cPanel(0).ToptrimPriceLine.OLs(numbers))
                                     End If
                                 End If
                             Next numbers

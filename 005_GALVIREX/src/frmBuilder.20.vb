@@ -463,7 +463,9 @@ Partial Public Class frmBuilder
                     ' An older file is converted, then written back over the same path in the
                     ' current format. The result of that save is returned, so this branch skips
                     ' the list highlight below.
-                    If OpenOldType(FilePath) = True Then
+                    Dim oldTypeRead As Boolean = OpenOldType(FilePath)
+                    ShowOptionWindow = optionvisible
+                    If oldTypeRead = True Then
                         Return Save_PTY(FilePath, True)
                     Else
                         Return False

@@ -59,8 +59,8 @@ Partial Public Class frmBuilder
                         cPanel(0).PartNumber = FindPartNumber_Panel(cPanel(0).Type, ConvertPanelHeight_PH_STR(cPanel(0).pHeight), "xx")
                         Call SetListPanelPartnumber(0, cPanel(0).PartNumber)
 
-                        ' tileop is never assigned in this function, so this always sets
-                        ' ShowOptionWindow to False.
+                        ' tileop is never assigned, so the option window stays off while the
+                        ' rest is read; Load_PTY restores it afterwards.
                         ShowOptionWindow = tileop
                     Else
                         ' After the add, the calls below index by cPanel(0).StackOnCount, not by
@@ -228,31 +228,28 @@ Partial Public Class frmBuilder
         If cPanel(0).FrameON_Counter <= 0 Then
             c = c + 1
 
-            With mPanelBuilder
                 'Panel Part Number
-                ReDim Preserve .PanelOptionPreview(m)
-                ReDim Preserve .PanelOptionPreview(m).PN(c)
-                ReDim Preserve .PanelOptionPreview(m).OC(c)
-                ReDim Preserve .PanelOptionPreview(m).OD(c)
-                ReDim Preserve .PanelOptionPreview(m).UL(c)
-                ReDim Preserve .PanelOptionPreview(m).Side(c)
-                ReDim Preserve .PanelOptionPreview(m).IndexLevel(c)
-            End With
+                ReDim Preserve PanelOptionPreview(m)
+                ReDim Preserve PanelOptionPreview(m).PN(c)
+                ReDim Preserve PanelOptionPreview(m).OC(c)
+                ReDim Preserve PanelOptionPreview(m).OD(c)
+                ReDim Preserve PanelOptionPreview(m).UL(c)
+                ReDim Preserve PanelOptionPreview(m).Side(c)
+                ReDim Preserve PanelOptionPreview(m).IndexLevel(c)
         Else
-            With mPanelBuilder
-                ReDim Preserve .PanelOptionPreview(m)
+                ReDim Preserve PanelOptionPreview(m)
 
                 ' The top cap row is added only when it has options and TopCap is not "N".
                 If cPanel(0).TopTrim_Gtable_Counter > 0 And cPanel(0).TopCap <> "N" Then
                     c = c + 1
-                    ReDim Preserve .PanelOptionPreview(m).PN(c)
-                    ReDim Preserve .PanelOptionPreview(m).OC(c)
-                    ReDim Preserve .PanelOptionPreview(m).OD(c)
-                    ReDim Preserve .PanelOptionPreview(m).UL(c)
-                    ReDim Preserve .PanelOptionPreview(m).Side(c)
-                    ReDim Preserve .PanelOptionPreview(m).IndexLevel(c)
+                    ReDim Preserve PanelOptionPreview(m).PN(c)
+                    ReDim Preserve PanelOptionPreview(m).OC(c)
+                    ReDim Preserve PanelOptionPreview(m).OD(c)
+                    ReDim Preserve PanelOptionPreview(m).UL(c)
+                    ReDim Preserve PanelOptionPreview(m).Side(c)
+                    ReDim Preserve PanelOptionPreview(m).IndexLevel(c)
 
-                    With .PanelOptionPreview(m)
+                    With PanelOptionPreview(m)
                         .PN(c) = cPanel(0).pTopcapPN
                         .Side(c) = " "
                         .IndexLevel(c) = py
@@ -263,25 +260,25 @@ Partial Public Class frmBuilder
 
                             ' Numbers, descriptions and labels are joined with line breaks, with
                             ' no leading break on the first. The three columns line up row by row.
-                            If .PanelOptionPreview(m).OC(c) = "" Then
-                                .PanelOptionPreview(m).OC(c) = cPanel(0).TopTrimOption.ONs(z, q)
+                            If PanelOptionPreview(m).OC(c) = "" Then
+                                PanelOptionPreview(m).OC(c) = cPanel(0).TopTrimOption.ONs(z, q)
                             Else
-                                .PanelOptionPreview(m).OC(c) = .PanelOptionPreview(m).OC(c) &
+                                PanelOptionPreview(m).OC(c) = PanelOptionPreview(m).OC(c) &
                                  Environment.NewLine & cPanel(0).TopTrimOption.ONs(z, q)
 
                             End If
 
-                            If .PanelOptionPreview(m).OD(c) = "" Then
-                                .PanelOptionPreview(m).OD(c) = cPanel(0).TopTrimOption.ODs(z, q)
+                            If PanelOptionPreview(m).OD(c) = "" Then
+                                PanelOptionPreview(m).OD(c) = cPanel(0).TopTrimOption.ODs(z, q)
                             Else
-                                .PanelOptionPreview(m).OD(c) = .PanelOptionPreview(m).OD(c) &
+                                PanelOptionPreview(m).OD(c) = PanelOptionPreview(m).OD(c) &
                                  Environment.NewLine & cPanel(0).TopTrimOption.ODs(z, q)
                             End If
 
-                            If .PanelOptionPreview(m).UL(c) = "" Then
-                                .PanelOptionPreview(m).UL(c) = cPanel(0).TopTrimOption.OLs(z, q)
+                            If PanelOptionPreview(m).UL(c) = "" Then
+                                PanelOptionPreview(m).UL(c) = cPanel(0).TopTrimOption.OLs(z, q)
                             Else
-                                .PanelOptionPreview(m).UL(c) = .PanelOptionPreview(m).UL(c) &
+                                PanelOptionPreview(m).UL(c) = PanelOptionPreview(m).UL(c) &
                                  Environment.NewLine & cPanel(0).TopTrimOption.OLs(z, q)
                             End If
                         Next
@@ -291,14 +288,14 @@ Partial Public Class frmBuilder
                     If Outsidepanel(z).Visible Then
                         If cPanel(z).GTable_Counter > 0 Then
                             c = c + 1
-                            ReDim Preserve .PanelOptionPreview(m).PN(c)
-                            ReDim Preserve .PanelOptionPreview(m).OC(c)
-                            ReDim Preserve .PanelOptionPreview(m).OD(c)
-                            ReDim Preserve .PanelOptionPreview(m).UL(c)
-                            ReDim Preserve .PanelOptionPreview(m).Side(c)
-                            ReDim Preserve .PanelOptionPreview(m).IndexLevel(c)
+                            ReDim Preserve PanelOptionPreview(m).PN(c)
+                            ReDim Preserve PanelOptionPreview(m).OC(c)
+                            ReDim Preserve PanelOptionPreview(m).OD(c)
+                            ReDim Preserve PanelOptionPreview(m).UL(c)
+                            ReDim Preserve PanelOptionPreview(m).Side(c)
+                            ReDim Preserve PanelOptionPreview(m).IndexLevel(c)
 
-                            With .PanelOptionPreview(m)
+                            With PanelOptionPreview(m)
                                 .PN(c) = cPanel(z).PartNumber
                                 .Side(c) = " "
                                 ' Panel slots 0..2 map to levels 11..13. The top cap uses level
@@ -311,7 +308,7 @@ Partial Public Class frmBuilder
                                     ' Unlike the top trim and tile loops, options with an empty
                                     ' number are skipped here.
                                     If cPanel(z).sifData.ONs(q, i) <> "" Then
-                                        With .PanelOptionPreview(m)
+                                        With PanelOptionPreview(m)
                                             If .OC(c) = "" Then
                                                 .OC(c) = cPanel(z).sifData.ONs(q, i)
                                             Else
@@ -388,7 +385,6 @@ Partial Public Class frmBuilder
                         End If
                     End With
                 Next
-            End With
         End If
         ' ItemCount is the last row index, not the row count. For example, a top cap plus one
         ' panel gives c = 1. If no row was added, c stays -1 and ItemCount keeps its old value.

@@ -27,7 +27,7 @@ Partial Public Class frmBuilder
         For i = 0 To 19
             If cTile(i).Placed = True Then
                 If cTile(i).Preconfigured = True Then
-                    If cTile(i).PanelLocation = DragButton.PBDragButton.PanelLocations.IsSteelPanel Then
+                    If cTile(i).PanelLocation = DragButton.PBDragButton.PanelLocations.Inside Then
                         If cTile(i).Set1Color <> MyColor Then
                             ' Positions are the tile's Top minus 60. A tile at Top 156 is recorded
                             ' as 96.
@@ -139,7 +139,7 @@ Partial Public Class frmBuilder
                         End If
                     End If
                 Else
-                    If cTile(i).PanelLocation = DragButton.PBDragButton.PanelLocations.IsSteelPanel Then
+                    If cTile(i).PanelLocation = DragButton.PBDragButton.PanelLocations.Inside Then
                         StrPosistionsset2(count2) = cTile(i).Top - 60
                         If strLabel2 = "" Then
                             strLabel2 = StrPosistionsset2(count2)
@@ -190,7 +190,7 @@ Partial Public Class frmBuilder
         For i = 0 To 19
             If cTile(i).Placed = True Then
                 If cTile(i).Preconfigured = True Then
-                    If cTile(i).PanelLocation = DragButton.PBDragButton.PanelLocations.IsSteelPanel Then
+                    If cTile(i).PanelLocation = DragButton.PBDragButton.PanelLocations.Inside Then
                         If cTile(i).Set1Color <> MyColor Then
                             strPosistions(count) = FindTileColorLabel(cTile(i).Set1Color, i)
                             If strLabel = "" Then
@@ -228,7 +228,7 @@ Partial Public Class frmBuilder
                             count = count + 1
                         End If
                     End If
-                    If cTile(i).PanelLocation = DragButton.PBDragButton.PanelLocations.IsSidePanel Then
+                    If cTile(i).PanelLocation = DragButton.PBDragButton.PanelLocations.Outside Then
                         If cTile(i).Set1Color <> MyColor Then
                             strPosistionsset2(index) = FindTileColorLabel(cTile(i).Set1Color, i)
                             If strLabel2 = "" Then
@@ -267,7 +267,7 @@ Partial Public Class frmBuilder
                         End If
                     End If
                 Else
-                    If cTile(i).PanelLocation = DragButton.PBDragButton.PanelLocations.IsSteelPanel Then
+                    If cTile(i).PanelLocation = DragButton.PBDragButton.PanelLocations.Inside Then
                         strPosistions(count) = FindTileColorLabel(cTile(i).ButtonColor, i)
                         If strLabel = "" Then
                             strLabel = strPosistions(count)
@@ -276,7 +276,7 @@ Partial Public Class frmBuilder
                         End If
                         count = count + 1
                     End If
-                    If cTile(i).PanelLocation = DragButton.PBDragButton.PanelLocations.IsSidePanel Then
+                    If cTile(i).PanelLocation = DragButton.PBDragButton.PanelLocations.Outside Then
                         strPosistionsset2(index) = FindTileColorLabel(cTile(i).ButtonColor, i)
                         If strLabel2 = "" Then
                             strLabel2 = strPosistionsset2(index)

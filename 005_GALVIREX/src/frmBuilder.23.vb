@@ -332,7 +332,7 @@ Partial Public Class frmBuilder
         newProperty = False
     End Sub
 
-    Private Sub lstTypesList_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub lstTypesList_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles lstTypesList.MouseEnter
         ' Expands only from the collapsed height and only when the items need more room; 142 by
         ' 340 is the expanded size.
         If Me.lstTypesList.Height = lstTypeHeight And Me.lstTypesList.PreferredHeight > lstTypeHeight Then
@@ -340,7 +340,7 @@ Partial Public Class frmBuilder
         End If
     End Sub
 
-    Private Sub pnlGroup_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub pnlGroup_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles pnlGroup.MouseEnter
         If lstTypesList.Height > lstTypeHeight Then
             ' Restores the collapsed height stored in lstTypeHeight.
             Me.lstTypesList.Size = New System.Drawing.Size(142, lstTypeHeight)
@@ -431,7 +431,7 @@ Partial Public Class frmBuilder
         End If
     End Sub
 
-    Private Sub mnuOptions_DropDownOpening(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub mnuOptions_DropDownOpening(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuOptions.DropDownOpening
         UpdatePanelOptionMenu()
     End Sub
 #End Region

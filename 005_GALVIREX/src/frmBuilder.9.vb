@@ -84,7 +84,7 @@ Partial Public Class frmBuilder
                 End Select
             End If
             '+ Set text properties.
-            .Placeable = PBDragButton.PlacementConstants.CanPlace
+            .Placeable = PBDragButton.PlacementConstants.Place_OK
             .Placed = True
             .Place_Type = .Type
             '+ Set Placed properties.
@@ -106,8 +106,8 @@ Partial Public Class frmBuilder
     ''' Resetting Level to 0 makes a later SnapTileIntoPlace for this tile exit without placing it.
     ''' </summary>
     Private Sub CanNotPlace(ByVal Index As Integer)
-        cTile(Index).Placeable = PBDragButton.PlacementConstants.CantPlace
-        cTile(Index).PanelLocation = PBDragButton.PanelLocations.None
+        cTile(Index).Placeable = PBDragButton.PlacementConstants.Place_NotOK
+        cTile(Index).PanelLocation = PBDragButton.PanelLocations.None_TL
         cTile(Index).Level = 0
         With Me.StatusBar
             .Items.Item(2).Text = "" '+ Clear Level info.
@@ -327,7 +327,7 @@ Partial Public Class frmBuilder
     ''' </summary>
     Private Function PlaceResult(ByVal Index As Integer, ByVal Result As Boolean, ByVal Location As PBDragButton.PanelLocations) As Boolean
         If Result = False Then
-            cTile(Index).PanelLocation = PBDragButton.PanelLocations.None
+            cTile(Index).PanelLocation = PBDragButton.PanelLocations.None_TL
             cTile(Index).Level = 0
             Me.StatusBar.Items(1).Text = ""
             Me.StatusBar.Items(2).Text = ""
@@ -360,7 +360,7 @@ Partial Public Class frmBuilder
     ''' Same reset as the failure branch of PlaceResult, without returning a value.
     ''' </summary>
     Private Sub PlaceResultFalse(ByVal Index As Integer)
-        cTile(Index).PanelLocation = PBDragButton.PanelLocations.None
+        cTile(Index).PanelLocation = PBDragButton.PanelLocations.None_TL
         cTile(Index).Level = 0
         With Me.StatusBar
             .Items.Item(1).Text = ""

@@ -19,12 +19,12 @@ Partial Public Class frmOptions_Panel
         Dim i1, i2, i3, i4 As Short
         Dim result As MsgBoxResult
         If Not optNoCover_Inside.Checked Then
-            i3 = mPanelBuilder.TileToFloor(DragButton.PBDragButton.PanelLocations.Panel_I)
+            i3 = mPanelBuilder.TileToFloor(DragButton.PBDragButton.PanelLocations.Inside)
             If i3 > -1 Then
                 floorTile_I = True
             End If
         Else
-            i1 = mPanelBuilder.TileAtBottom(DragButton.PBDragButton.PanelLocations.Panel_I)
+            i1 = mPanelBuilder.TileAtBottom(DragButton.PBDragButton.PanelLocations.Inside)
             If i1 > -1 Then
                 foundTile_Wood_I = True
             Else
@@ -32,12 +32,12 @@ Partial Public Class frmOptions_Panel
             End If
         End If
         If Not optNoCover_Outside.Checked Then
-            i4 = mPanelBuilder.TileToFloor(DragButton.PBDragButton.PanelLocations.Panel_O)
+            i4 = mPanelBuilder.TileToFloor(DragButton.PBDragButton.PanelLocations.Outside)
             If i4 > -1 Then
                 floorTile_O = True
             End If
         Else
-            i2 = mPanelBuilder.TileAtBottom(DragButton.PBDragButton.PanelLocations.Panel_O)
+            i2 = mPanelBuilder.TileAtBottom(DragButton.PBDragButton.PanelLocations.Outside)
             If i2 > -1 Then
                 foundTile_Wood_O = True
             Else
@@ -101,11 +101,11 @@ Partial Public Class frmOptions_Panel
         ' re-snapped on its own side of the panel.
         If foundTile_Wood_O And Not removeTile_Wood_O Then
             cTile(i2).Level -= 1
-            x.SnapTileIntoPlace(i2, DragButton.PBDragButton.PanelLocations.Panel_O)
+            x.SnapTileIntoPlace(i2, DragButton.PBDragButton.PanelLocations.Outside)
         End If
         If foundTile_Wood_I And Not removeTile_Wood_I Then
             cTile(i1).Level -= 1
-            x.SnapTileIntoPlace(i1, DragButton.PBDragButton.PanelLocations.Panel_I)
+            x.SnapTileIntoPlace(i1, DragButton.PBDragButton.PanelLocations.Inside)
         End If
     End Sub
 #Region "PowerOptionSelected"

@@ -79,5 +79,10 @@ Module mDeclare
     Public typeChanged As Boolean  ' when make change of type by long press, don't select again.
     Public PMRegistered As Boolean
     Public PanelBuilderClosed As Boolean
+    Public Const MaxTiles As Integer = 20
+    Public Const MaxPanelSides As Integer = 3
+    Public Enum NavigationIndex
+        First = 0
+    End Enum
 
 End Module

@@ -299,7 +299,7 @@ Module mPanelInfo
 
     ''' <summary>
     ''' Case-insensitive; "2" and "1" are accepted as inside and outside. Anything else falls back
-    ''' to Middle.
+    ''' to None_TL.
     ''' </summary>
     Public Function ConvertLocation_STR_PL(ByVal PanelLocation As String) As DragButton.PBDragButton.PanelLocations
 
@@ -310,7 +310,7 @@ Module mPanelInfo
             Case "OUTSIDE", "1"
                 Return DragButton.PBDragButton.PanelLocations.Outside
             Case Else
-                Return DragButton.PBDragButton.PanelLocations.Middle
+                Return DragButton.PBDragButton.PanelLocations.None_TL
 
         End Select
 

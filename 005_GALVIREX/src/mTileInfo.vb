@@ -94,10 +94,10 @@ Module mTileInfo
     End Function
 
     ''' <summary>
-    ''' Only IS_In_Panel2 reads as "In". Every other location, including unset ones, reads as "Out".
+    ''' Only Inside reads as "In". Every other location, including unset ones, reads as "Out".
     ''' </summary>
     Function ConvertTileLocation_Str(ByVal tl As DragButton.PBDragButton.PanelLocations) As String
-        If tl = DragButton.PBDragButton.PanelLocations.IS_In_Panel2 Then
+        If tl = DragButton.PBDragButton.PanelLocations.Inside Then
             Return "In"
         Else
             Return "Out"
