@@ -1,0 +1,193 @@
+Imports System.Reflection
+Imports SYRALIN
+
+''' <summary>
+''' The run builder as 004 opens it (PatternsBuilder is cPBHPT): LaunchPanelBuilder(True) on the
+''' product INI, then the form's own handlers and methods inside its modal loop. The dialogs it
+''' opens get the values a test sets, then their Ok.
+''' </summary>
+Public Class BuilderTests
+
+    Private Shared ReadOnly Root As String = Path.Combine(Path.GetTempPath(), "SYRALINTests")
+    Private Shared ReadOnly Flags As BindingFlags = BindingFlags.Instance Or BindingFlags.Static Or BindingFlags.Public Or BindingFlags.NonPublic
+    Private Shared Answer As Action(Of Form)
+    Private ReadOnly ini As String
+
+    Public Sub New()
+        If Directory.Exists(Root) Then Directory.Delete(Root, True)
+        Environment.SetEnvironmentVariable("XDG_CONFIG_HOME", Folder("config"))
+        ini = New PBComm.cComm().iniPath("SYRALIN")
+        For Each name As String In {"proj", "sym", "sif", Path.GetDirectoryName(ini)}
+            Directory.CreateDirectory(Folder(name))
+        Next
+        File.WriteAllLines(ini, {"[SYRALIN]", "Project Path=" & Folder("proj"), "Project Name=Tests", "3DSym Path=" & Folder("sym"),
+                                 "SIF Path=" & Folder("sif"), "Catalog Code=HPT"})
+    End Sub
+
+    Private Shared Function Folder(name As String) As String
+        Return Path.Combine(Root, name)
+    End Function
+
+    ''' <summary>Launches the builder, runs work once its window is up, then closes it unsaved.</summary>
+    Private Shared Sub Launch(work As Action(Of frmBuilder))
+        Dim failure As Exception = Nothing
+        Using starter As New Timer With {.Interval = 50}, answerer As New Timer With {.Interval = 100}
+            AddHandler answerer.Tick, Sub() AnswerDialogs()
+            AddHandler starter.Tick,
+                Sub()
+                    Dim f As frmBuilder = Application.OpenForms.OfType(Of frmBuilder)().FirstOrDefault()
+                    If f Is Nothing OrElse Not f.Visible Then Return
+                    starter.Stop()
+                    Try
+                        work(f)
+                    Catch ex As Exception
+                        failure = ex
+                    End Try
+                    [Global]("Changed") = False
+                    f.Close()
+                End Sub
+            starter.Start()
+            answerer.Start()
+            Call New cPBHPT().LaunchPanelBuilder(True)
+        End Using
+        If failure IsNot Nothing Then Throw New Exception(failure.ToString())
+    End Sub
+
+    Private Shared Sub AnswerDialogs()
+        For Each dialog As Form In Application.OpenForms.Cast(Of Form)().ToList()
+            If TypeOf dialog Is frmBuilder OrElse Not dialog.Visible Then Continue For
+            If Answer IsNot Nothing Then Answer(dialog)
+            Answer = Nothing
+            Dim ok = All(dialog).OfType(Of Button)().FirstOrDefault(Function(b) {"OK", "YES"}.Contains(b.Text.Replace("&", "").ToUpper()))
+            If ok IsNot Nothing Then ok.PerformClick()
+        Next
+    End Sub
+
+    Private Shared Function All(parent As Control) As IEnumerable(Of Control)
+        Return parent.Controls.Cast(Of Control)().SelectMany(Function(c) {c}.Concat(All(c)))
+    End Function
+
+    Private Shared Function Find(parent As Control, name As String) As Control
+        Return All(parent).First(Function(c) c.Name = name)
+    End Function
+
+    Private Shared Function [Call](target As Object, name As String, ParamArray args() As Object) As Object
+        Return target.GetType().GetMethod(name, Flags).Invoke(target, args)
+    End Function
+
+    Private Shared Property [Global](name As String) As Object
+        Get
+            Return GetType(cPBHPT).Assembly.GetType("SYRALIN.modPublicVar").GetField(name, Flags).GetValue(Nothing)
+        End Get
+        Set(value As Object)
+            GetType(cPBHPT).Assembly.GetType("SYRALIN.modPublicVar").GetField(name, Flags).SetValue(Nothing, value)
+        End Set
+    End Property
+
+    Private Shared Function Cases() As ctlFileCase()
+        Return CType([Global]("_FileCase"), ctlFileCase())
+    End Function
+
+    ''' <summary>Clicks a palette picture; the case dialog gets its default type, or the width given.</summary>
+    Private Shared Sub Place(f As frmBuilder, picture As String, Optional width As String = Nothing)
+        If width IsNot Nothing Then Answer = Sub(d) CType(Find(d, "cboWidth"), ComboBox).SelectedItem = width
+        [Call](f, picture & "_MouseDown", Find(f, picture), New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0))
+    End Sub
+
+    <Fact>
+    Public Sub ARunIsDesignedSavedAndReopenedAsTheSameDesign()
+        Launch(Sub(f)
+                   Place(f, "picCase")
+                   Place(f, "picCase", "72 inch")
+                   Answer = Sub(d)
+                                CType(Find(d, "cboPower"), ComboBox).SelectedItem = "3-circuit"
+                                CType(Find(d, "cboFTU"), ComboBox).SelectedIndex = 1
+                            End Sub
+                   [Call](f, "lblPower_Click", Find(f, "lblPower1"), EventArgs.Empty)
+                   Assert.Equal("3H", Find(f, "lblPower1").Text)
+                   Assert.True(CBool([Call](f, "SaveFiles", Path.Combine(Folder("proj"), "Run.pty"), [Global]("PatternType"), True)))
+                   Assert.False(CBool([Global]("Changed")))
+               End Sub)
+        Dim sif As String() = File.ReadAllLines(Path.Combine(Folder("sif"), "Run.sif"))
+        Assert.Equal("ST=ProjectConfigurator for Zalvovex Patterns - Tests", sif(0))
+        Assert.Equal({"PN=QQHA-0060-00WNNNN", "PN=QQHA-0072-00WN3HN"}, sif.Where(Function(l) l.StartsWith("PN=QQH")))
+        Assert.Contains("PN=QQVA-3000-40WNNNNC", sif)
+
+        Launch(Sub(f)
+                   Assert.False(New cPBHPT().PanelClosed)
+                   Assert.Equal("Run", [Global]("TypeName"))
+                   Assert.Equal(2, [Global]("CaseCount"))
+                   Dim run As ctlFileCase() = Cases()
+                   Assert.Equal({clsPatterns.CaseWidths.CW_60, clsPatterns.CaseWidths.CW_72}, {run(0).CaseWidth, run(1).CaseWidth})
+                   Assert.Equal(clsPatterns.HorizontalTypes.Horizontal, run(1).HorizontalType)
+                   Assert.Equal(clsPatterns.PowerOptions.Circuit_3, run(1).HorizontalPower)
+                   Assert.Equal(clsPatterns.FlipTopLocation.FTU_1, run(1).FTU)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ATypeWithoutANameIsNotSaved()
+        Launch(Sub(f)
+                   Place(f, "picCase")
+                   Assert.False(CBool([Call](f, "SaveFiles", Path.Combine(Folder("proj"), ".pty"), [Global]("PatternType"), True)))
+               End Sub)
+        Assert.Empty(Directory.GetFiles(Folder("proj")))
+    End Sub
+
+    <Fact>
+    Public Sub NewRunTakesTheLengthInInchesAndEmptiesTheRun()
+        Launch(Sub(f)
+                   Place(f, "picCase")
+                   [Global]("Changed") = False
+                   Answer = Sub(d) Find(d, "txtLength").Text = "120"
+                   [Call](f, "toolNew_Click", Nothing, EventArgs.Empty)
+                   Assert.Equal(240.0, [Global]("DefinedLength"))
+                   Assert.Equal("120 in.", [Global]("DefinedLengthLabel"))
+                   Assert.Equal(0, [Global]("CaseCount"))
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ALateralFileGoesOnlyOnAFreeFileEnclosureCase()
+        Launch(Sub(f)
+                   Place(f, "picCase")
+                   [Call](f, "picDrawer_MouseDown", Find(f, "picDrawer"), New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0))
+                   Dim index As Integer = CInt([Global]("CurrentDrawerIndex"))
+                   Dim drawer As ctlDrawer = CType([Global]("_Drawer"), ctlDrawer())(index)
+                   drawer.BaseCaseIndex = -1
+                   Assert.False(CBool([Call](f, "CheckOkPlace", index, True)))
+                   drawer.BaseCaseIndex = 0
+                   f.GetType().GetField("Ok_Place", Flags).SetValue(f, [Call](f, "CheckOkPlace", index, True))
+                   Answer = Sub(d)
+                                Find(d, "cboFronts").Text = "Wood"
+                                Find(d, "cboPull").Text = "Ellipse"
+                            End Sub
+                   [Call](f, "picDrawer_MouseUp", Find(f, "picDrawer"), New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0))
+                   Assert.True(Cases()(0).DrawerPlaced)
+                   Assert.Equal(clsFileEnclosure.PullStyles.Ellipse, drawer.Pull)
+                   Assert.False(CBool([Call](f, "CheckOkPlace", index, True)))
+
+                   Dim thirteen As Control = Find(f, "Drawer13")
+                   GetType(Control).GetMethod("OnMouseDown", Flags).Invoke(thirteen, {New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0)})
+                   Assert.Equal(13, CInt([Global]("CurrentDrawerIndex")))
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ThePropertyPanelPowerChoiceReachesTheCase()
+        Launch(Sub(f)
+                   Place(f, "picShell")
+                   [Global]("CurrentCaseIndex") = 0
+                   [Call](f, "AddPowerItems", 0)
+                   CType(Find(f, "cboCasePropertyPower"), ComboBox).SelectedItem = "4-circuit"
+                   Assert.Equal(clsPatterns.PowerOptions.Circuit_4, Cases()(0).HorizontalPower)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub TheRulerToggleIsKeptInTheProductIni()
+        Launch(Sub(f) [Call](f, "toolRuler_Click", Nothing, EventArgs.Empty))
+        Assert.Equal("True", New PBComm.cComm().INI_Read("Options", "Ruler", ini))
+    End Sub
+
+End Class
