@@ -22,16 +22,16 @@ Public Class PanelBuilder
                 Dim builder As New DRATAREN.cBesideStorage
                 PanelBuilderClosed = builder.PanelClosed
             Case "PPU2"
-                Dim builder As New UniGroupTooBuilder
+                Dim builder As New PPU2.cPBU2
                 PanelBuilderClosed = builder.PanelClosed
             Case "GALVIREX"
-                Dim builder As New ComposeBuilder
+                Dim builder As New GALVIREX.cPBHC
                 PanelBuilderClosed = builder.PanelClosed
             Case "LORRARIO"
-                Dim builder As New PremiseBuilder
+                Dim builder As New LORRARIO.cPBHW
                 PanelBuilderClosed = builder.PanelClosed
             Case "SYRALIN"
-                Dim builder As New PatternsBuilder
+                Dim builder As New SYRALIN.cPBHPT
                 PanelBuilderClosed = builder.PanelClosed
             Case Else
                 Return False
@@ -47,13 +47,13 @@ Public Class PanelBuilder
             Case "DRATAREN"
                 Return DRATAREN.cBesideStorage.PrintPreviewClosed
             Case "GALVIREX"
-                Return ComposeBuilder.PrintPreviewClosed
+                Return GALVIREX.cPBHC.PrintPreviewClosed
             Case "PPU2"
-                Return UniGroupTooBuilder.PrintPreviewClosed
+                Return PPU2.cPBU2.PrintPreviewClosed
             Case "LORRARIO"
-                Return PremiseBuilder.PrintPreviewClosed
+                Return LORRARIO.cPBHW.PrintPreviewClosed
             Case "SYRALIN"
-                Return PatternsBuilder.PrintPreviewClosed
+                Return SYRALIN.cPBHPT.PrintPreviewClosed
         End Select
     End Function
     ''' <summary>
@@ -71,16 +71,16 @@ Public Class PanelBuilder
                     Dim bspb As New DRATAREN.cBesideStorage
                     bspb.RefreshPanelBuilder()
                 Case "GALVIREX"
-                    Dim ccpb As New ComposeBuilder
+                    Dim ccpb As New GALVIREX.cPBHC
                     ccpb.RefreshPanelBuilder()
                 Case "PPU2"
-                    Dim ugpb As New UniGroupTooBuilder
+                    Dim ugpb As New PPU2.cPBU2
                     ugpb.RefreshPanelBuilder()
                 Case "LORRARIO"
-                    Dim pwpb As New PremiseBuilder
+                    Dim pwpb As New LORRARIO.cPBHW
                     pwpb.RefreshPanelBuilder()
                 Case "SYRALIN"
-                    Dim pptRpb As New PatternsBuilder
+                    Dim pptRpb As New SYRALIN.cPBHPT
                     pptRpb.RefreshPanelBuilder()
                 Case Else
                     Exit Sub
@@ -103,19 +103,19 @@ Public Class PanelBuilder
                 bspb.LaunchPanelBuilder(bRegistered, isForSPec)
                 bspb = Nothing
             Case "GALVIREX"
-                Dim ccpb As New ComposeBuilder
+                Dim ccpb As New GALVIREX.cPBHC
                 ccpb.LaunchPanelBuilder(bRegistered, isForSPec)
                 ccpb = Nothing
             Case "PPU2"
-                Dim ugpb As New UniGroupTooBuilder
+                Dim ugpb As New PPU2.cPBU2
                 ugpb.LaunchPanelBuilder(bRegistered, isForSPec)
                 ugpb = Nothing
             Case "LORRARIO"
-                Dim pwpb As New PremiseBuilder
+                Dim pwpb As New LORRARIO.cPBHW
                 pwpb.LaunchPanelBuilder(bRegistered, isForSPec)
                 pwpb = Nothing
             Case "SYRALIN"
-                Dim pptRPB As New PatternsBuilder
+                Dim pptRPB As New SYRALIN.cPBHPT
                 pptRPB.LaunchPanelBuilder(bRegistered, isForSPec)
                 pptRPB = Nothing
             Case Else
@@ -135,19 +135,19 @@ Public Class PanelBuilder
                     Return bspb.PanelBuilderIcon
 
                 Case "GALVIREX"
-                    Dim ccpb As New ComposeBuilder
+                    Dim ccpb As New GALVIREX.cPBHC
                     Return ccpb.PanelBuilderIcon
 
                 Case "PPU2"
-                    Dim ugpb As New UniGroupTooBuilder
+                    Dim ugpb As New PPU2.cPBU2
                     Return ugpb.PanelBuilderIcon
 
                 Case "LORRARIO"
-                    Dim pwpb As New PremiseBuilder
+                    Dim pwpb As New LORRARIO.cPBHW
 
                     Return pwpb.PanelBuilderIcon
                 Case "SYRALIN"
-                    Dim pptRpb As New PatternsBuilder
+                    Dim pptRpb As New SYRALIN.cPBHPT
                     Return pptRpb.PanelBuilderIcon
                 Case Else
 
@@ -172,19 +172,19 @@ Public Class PanelBuilder
                     Return bspb.PanelBuilderBitmap
 
                 Case "GALVIREX"
-                    Dim ccpb As New ComposeBuilder
+                    Dim ccpb As New GALVIREX.cPBHC
                     Return ccpb.PanelBuilderBitmap
 
                 Case "PPU2"
-                    Dim ugpb As New UniGroupTooBuilder
+                    Dim ugpb As New PPU2.cPBU2
                     Return ugpb.PanelBuilderBitmap
 
                 Case "LORRARIO"
-                    Dim pwpb As New PremiseBuilder
+                    Dim pwpb As New LORRARIO.cPBHW
                     Return pwpb.PanelBuilderBitmap
 
                 Case "SYRALIN"
-                    Dim pptRpb As New PatternsBuilder
+                    Dim pptRpb As New SYRALIN.cPBHPT
                     Return pptRpb.PanelBuilderBitmap
                 Case Else
                     Return Nothing
@@ -212,16 +212,16 @@ Public Class PanelBuilder
                     Dim bspb As New DRATAREN.cBesideStorage
                     catalogCode = "RSS"
                 Case "GALVIREX"
-                    Dim ccpb As New ComposeBuilder
+                    Dim ccpb As New GALVIREX.cPBHC
                     catalogCode = "HHN"
                 Case "PPU2"
-                    Dim ugpb As New UniGroupTooBuilder
+                    Dim ugpb As New PPU2.cPBU2
                     catalogCode = "HAW"
                 Case "LORRARIO"
-                    Dim pwpb As New PremiseBuilder
+                    Dim pwpb As New LORRARIO.cPBHW
                     catalogCode = "HAN"
                 Case "SYRALIN"
-                    Dim pptRpb As New PatternsBuilder
+                    Dim pptRpb As New SYRALIN.cPBHPT
                     catalogCode = "HPT"
 
                 Case Else

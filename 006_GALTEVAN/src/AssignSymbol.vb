@@ -687,6 +687,7 @@ Public Class AssignSymbol
                 Dim selSet As SelectionSet = selResPr.Value
                 Dim oEnt As SelectedObject
                 For Each oEnt In selSet
+                    ilFCode = ""
                     If Not IsDBNull(oEnt) Then
 
                         Dim acBlkRef As BlockReference = TryCast(trx.GetObject(oEnt.ObjectId, OpenMode.ForRead), BlockReference)
@@ -792,6 +793,7 @@ Public Class AssignSymbol
                 Dim selSet As SelectionSet = selResPr.Value
                 Dim oEnt As SelectedObject
                 For Each oEnt In selSet
+                    ilFCode = ""
                     If Not IsDBNull(oEnt) Then
                         Dim acCurEnp As SelectedObject = oEnt
                         Dim psIText As String = String.Empty

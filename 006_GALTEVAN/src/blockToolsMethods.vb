@@ -20,7 +20,7 @@ Public Class blockToolsMethods
     Public Shared Function getBlockTableRecordId(ByVal blockName As String, ByVal db As Database) As ObjectId
         Dim selectedDb As Database
         If db Is Nothing Then
-            Dim doc As Document = Application.DocumentManager.MdiActiveDocument
+            Dim doc As Document = Core.Application.DocumentManager.MdiActiveDocument
             selectedDb = doc.Database
         Else
             selectedDb = db
@@ -120,7 +120,7 @@ Public Class blockToolsMethods
         ' A Nothing db means the active document's database.
         Dim selectedDb As Database
         If db Is Nothing Then
-            Dim doc As Document = Application.DocumentManager.MdiActiveDocument
+            Dim doc As Document = Core.Application.DocumentManager.MdiActiveDocument
             selectedDb = doc.Database
         Else
             selectedDb = db

@@ -258,7 +258,7 @@ Public Class frmProjectBuilt
         PbPrj.CurrentSelectedType = ""
         PanelBuilder.DesignPanel = True
         Dim PB As New ProjectPanel.PanelBuilder
-        PB.Design(True, iniFileName, False)
+        PB.Design(boolRegistered, iniFileName, False)
         PB = Nothing
         Me.Cursor = Cursors.Default
 

@@ -27,7 +27,8 @@ Public Class MyCommands
         planName2D = Nothing
         sTITLE = "ProjectPanel for Beside Storage"
 
-        start = StartApp(pmCode, "DRATAREN", sTITLE)
+        start = PanelBuilder.StartApp(pmCode, "DRATAREN", sTITLE)
+        If Not start Then InstanceIsRuning = False
     End Sub
 
     <CommandMethod("PanelBuilder", "SYRALIN", CommandFlags.Modal)> _
@@ -43,7 +44,8 @@ Public Class MyCommands
         planName2D = Nothing
         sTITLE = "ProjectPanel for Patterns"
 
-        start = StartApp(pmCode, "SYRALIN", sTITLE)
+        start = PanelBuilder.StartApp(pmCode, "SYRALIN", sTITLE)
+        If Not start Then InstanceIsRuning = False
     End Sub
 
     <CommandMethod("PanelBuilder", "GALVIREX", CommandFlags.Modal)> _
@@ -61,7 +63,8 @@ Public Class MyCommands
         planName2D = "18"" Wide Plan,24"" Wide Plan,30"" Wide Plan,36"" Wide Plan,42""Wide Plan,48"" Wide Plan,54"" Wide Plan,60"" Wide Plan,72"" Wide Plan"
         sTITLE = "ProjectPanel for Compose"
 
-        start = StartApp(pmCode, "GALVIREX", sTITLE)
+        start = PanelBuilder.StartApp(pmCode, "GALVIREX", sTITLE)
+        If Not start Then InstanceIsRuning = False
     End Sub
 
     <CommandMethod("PanelBuilder", "PPU2", CommandFlags.Modal)> _
@@ -79,7 +82,8 @@ Public Class MyCommands
         planName2D = "24"" Wide Plan,30"" Wide Plan,36"" Wide Plan,42"" Wide Plan,48"" Wide Plan,60"" Wide Plan,36"" Wide Door (Left Swing),36"" Wide Door (Right Swing),42"" Wide Door (Left Swing),42"" Wide Door (Right Swing)"
         sTITLE = "ProjectPanel for UniGroup Too"
 
-        start = StartApp(pmCode, "PPU2", sTITLE)
+        start = PanelBuilder.StartApp(pmCode, "PPU2", sTITLE)
+        If Not start Then InstanceIsRuning = False
     End Sub
 
 
@@ -98,7 +102,8 @@ Public Class MyCommands
         planName2D = "18"" Wide Plan,24"" Wide Plan,30"" Wide Plan,36"" Wide Plan,42""Wide Plan,48"" Wide Plan,60"" Wide Plan,36"" Wide Door (Left Swing),42"" Wide Door (Left Swing),36"" Wide Door (Right Swing),42"" Wide Door (Right Swing)"
         sTITLE = "ProjectPanel for Premise"
 
-        start = StartApp(pmCode, "LORRARIO", sTITLE)
+        start = PanelBuilder.StartApp(pmCode, "LORRARIO", sTITLE)
+        If Not start Then InstanceIsRuning = False
     End Sub
 
 End Class
