@@ -47,9 +47,13 @@ Public Class StartChainTests
     Private Shared Function Run(ByVal action As Action) As String
         Dim original As TextWriter = Console.Out
         Dim written As New StringWriter
+        Dim open As New List(Of Form)
         Using timer As New Timer With {.Interval = 100}
             AddHandler timer.Tick, Sub()
-                                       For Each dialog As Form In Application.OpenForms.Cast(Of Form)().Where(Function(f) f.Modal).ToList()
+                                       ' A dialog is answered once it has been open a whole tick, after its Load and Shown.
+                                       Dim before As List(Of Form) = open
+                                       open = Application.OpenForms.Cast(Of Form)().Where(Function(f) f.Modal).ToList()
+                                       For Each dialog As Form In open.Intersect(before).ToList()
                                            Shown.Add(If(dialog.GetType().Name = "MessageBoxForm", CStr(dialog.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(dialog)), dialog.GetType().FullName))
                                            dialog.Close()
                                        Next
@@ -151,6 +155,18 @@ Public Class StartChainTests
         Assert.Equal("HPT", code)
         Assert.Equal("/other/", cmm.INI_Read("PPU2", "RootDir", ini, ""))
         File.Delete(ini)
+    End Sub
+
+    <Fact>
+    Public Sub DesignSavesTheSelectedTypeAndOpensTheBuilderOfTheProduct()
+        If Not Alone() Then Return
+        NewProject("PPU2", "P1.msb", "P2.msb")
+        Dim window As frmProjectBuilt = Start("PPU2")
+        Project(window).lstTypesBuilt.SetSelected(1, True)
+        Run(Sub() Click(window, "cmdDesign"))
+        Assert.Contains("PPU2.frmPanelBuilder", Shown)
+        Dim cmm As New PBComm.cComm
+        Assert.Equal("P2", cmm.INI_Read("PPU2", "Current Selected Type", cmm.iniPath("PPU2"), ""))
     End Sub
 
     <Fact>
