@@ -196,11 +196,11 @@ Public Class frmPowerLocation
   End Sub
 
   ''' <summary>
-  ''' Picks a default location to match the layout. File enclosures get the access door; otherwise
-  ''' the vertical type picks an inside, back-to-back or outside base receptacle. For a vertical
-  ''' type not listed, the locations are not reset.
+  ''' Any powered option picks a default location to match the layout. File enclosures get the
+  ''' access door; otherwise the vertical type picks an inside, back-to-back or outside base
+  ''' receptacle. For a vertical type not listed, the locations are not reset.
   ''' </summary>
-  Private Sub optChicagoPower_Click(sender As Object, e As EventArgs) Handles optChicagoPower.Click
+  Private Sub optChicagoPower_Click(sender As Object, e As EventArgs) Handles optChicagoPower.Click, opt3Circuit.Click, opt4Circuit.Click
     If PatternType = clsPatterns.PatternTypes.FileEnclosure Then
       SetPowerLocations(clsPatterns.PowerOptions.Hardwire, clsPatterns.PowerVerticalLocations.AccessDoor)
     Else
