@@ -47,13 +47,11 @@ Public Class StartChainTests
     Private Shared Function Run(ByVal action As Action) As String
         Dim original As TextWriter = Console.Out
         Dim written As New StringWriter
-        Dim open As New List(Of Form)
         Using timer As New Timer With {.Interval = 100}
             AddHandler timer.Tick, Sub()
-                                       ' A dialog is answered once it has been open a whole tick, after its Load and Shown.
-                                       Dim before As List(Of Form) = open
-                                       open = Application.OpenForms.Cast(Of Form)().Where(Function(f) f.Modal).ToList()
-                                       For Each dialog As Form In open.Intersect(before).ToList()
+                                       ' Not while a window's own code lets events through (DoEvents in its Load or Shown).
+                                       If New StackTrace().GetFrames().Any(Function(f) f.GetMethod().Name = "DoEvents") Then Return
+                                       For Each dialog As Form In Application.OpenForms.Cast(Of Form)().Where(Function(f) f.Modal).ToList()
                                            Shown.Add(If(dialog.GetType().Name = "MessageBoxForm", CStr(dialog.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(dialog)), dialog.GetType().FullName))
                                            dialog.Close()
                                        Next
