@@ -310,12 +310,12 @@ Partial Public Class frmPanelBuilder
                                         ' Each counter is lowered only while it is above zero, so
                                         ' neither count goes negative.
                                         If cPanel(0).pNumberOfUpInsert_inside > 0 Then
-                                            If .PanelLocation = DragButton.PBDragButton.PanelLocations.PNL_INSIDE Then
+                                            If .PanelLocation = DragButton.PBDragButton.PanelLocations.Inside Then
                                                 cPanel(0).pNumberOfUpInsert_inside = CType(cPanel(0).pNumberOfUpInsert_inside - 1, Short)
                                             End If
                                         End If
                                         If cPanel(0).pNumberOfUpInsert_outside > 0 Then
-                                            If .PanelLocation = DragButton.PBDragButton.PanelLocations.PNL_OUTSIDE Then
+                                            If .PanelLocation = DragButton.PBDragButton.PanelLocations.Outside Then
                                                 cPanel(0).pNumberOfUpInsert_outside = CType(cPanel(0).pNumberOfUpInsert_outside - 1, Short)
                                             End If
                                         End If
@@ -373,31 +373,31 @@ Partial Public Class frmPanelBuilder
             ' passed to CheckIf_OK_ToPlaceTile.
             If Tile_Right < CatalogRight + 3 And Tile_Bottom < CatalogBottom + 3 And cTile(Index).Left > Outsidepanel(0).Left - 3 + panelLeft And cTile(Index).Top > Outsidepanel(0).Top - 3 + panelTop And Outsidepanel(0).Visible = True Then
 
-                If CheckIf_OK_ToPlaceTile(Index, DragButton.PBDragButton.PanelLocations.PNL_OUTSIDE) = True Then
-                    cTile(Index).Placeable = DragButton.PBDragButton.PlacementConstants.PT_PLACED
+                If CheckIf_OK_ToPlaceTile(Index, DragButton.PBDragButton.PanelLocations.Outside) = True Then
+                    cTile(Index).Placeable = DragButton.PBDragButton.PlacementConstants.Place_OK
                 Else
                     CanNotPlace(Index)
                 End If
 
             ElseIf Tile_Right < CatalogRight + 3 And Tile_Bottom < CatalogBottom + 3 And cTile(Index).Left > Outsidepanel(1).Left - 3 + panelLeft And cTile(Index).Top > Outsidepanel(1).Top - 3 + panelTop And Outsidepanel(1).Visible = True Then
-                If CheckIf_OK_ToPlaceTile(Index, DragButton.PBDragButton.PanelLocations.PNL_OUTSIDE) = True Then
-                    cTile(Index).Placeable = DragButton.PBDragButton.PlacementConstants.PT_PLACED
+                If CheckIf_OK_ToPlaceTile(Index, DragButton.PBDragButton.PanelLocations.Outside) = True Then
+                    cTile(Index).Placeable = DragButton.PBDragButton.PlacementConstants.Place_OK
                 Else
                     CanNotPlace(Index)
                 End If
 
             ElseIf Tile_Right < CatalogRight + 3 And Tile_Bottom < CatalogBottom + 3 And cTile(Index).Left > Outsidepanel(2).Left - 3 + panelLeft And cTile(Index).Top > Outsidepanel(2).Top - 3 + panelTop And Outsidepanel(2).Visible = True Then
 
-                If CheckIf_OK_ToPlaceTile(Index, DragButton.PBDragButton.PanelLocations.PNL_OUTSIDE) = True Then
-                    cTile(Index).Placeable = DragButton.PBDragButton.PlacementConstants.PT_PLACED
+                If CheckIf_OK_ToPlaceTile(Index, DragButton.PBDragButton.PanelLocations.Outside) = True Then
+                    cTile(Index).Placeable = DragButton.PBDragButton.PlacementConstants.Place_OK
                 Else
                     CanNotPlace(Index)
                 End If
 
             ElseIf Tile_Right < InsideRight + 3 And Tile_Bottom < InsideBottom + 3 And cTile(Index).Left > Insidepanel(0).Left - 3 + panelLeft And cTile(Index).Top > Insidepanel(0).Top - 3 + panelTop And Insidepanel(0).Visible = True Then
 
-                If CheckIf_OK_ToPlaceTile(Index, DragButton.PBDragButton.PanelLocations.PNL_INSIDE) = True Then
-                    cTile(Index).Placeable = DragButton.PBDragButton.PlacementConstants.PT_PLACED
+                If CheckIf_OK_ToPlaceTile(Index, DragButton.PBDragButton.PanelLocations.Inside) = True Then
+                    cTile(Index).Placeable = DragButton.PBDragButton.PlacementConstants.Place_OK
                 Else
                     CanNotPlace(Index)
                 End If
@@ -405,8 +405,8 @@ Partial Public Class frmPanelBuilder
 
             ElseIf Tile_Right < InsideRight + 3 And Tile_Bottom < InsideBottom + 3 And cTile(Index).Left > Insidepanel(1).Left - 3 + panelLeft And cTile(Index).Top > Insidepanel(1).Top - 3 + panelTop And Insidepanel(1).Visible = True Then
 
-                If CheckIf_OK_ToPlaceTile(Index, DragButton.PBDragButton.PanelLocations.PNL_INSIDE) = True Then
-                    cTile(Index).Placeable = DragButton.PBDragButton.PlacementConstants.PT_PLACED
+                If CheckIf_OK_ToPlaceTile(Index, DragButton.PBDragButton.PanelLocations.Inside) = True Then
+                    cTile(Index).Placeable = DragButton.PBDragButton.PlacementConstants.Place_OK
                 Else
                     CanNotPlace(Index)
                 End If
@@ -414,8 +414,8 @@ Partial Public Class frmPanelBuilder
 
             ElseIf Tile_Right < InsideRight + 3 And Tile_Bottom < InsideBottom + 3 And cTile(Index).Left > Insidepanel(2).Left - 3 + panelLeft And cTile(Index).Top > Insidepanel(2).Top - 3 + panelTop And Insidepanel(2).Visible = True Then
 
-                If CheckIf_OK_ToPlaceTile(Index, DragButton.PBDragButton.PanelLocations.PNL_INSIDE) = True Then
-                    cTile(Index).Placeable = DragButton.PBDragButton.PlacementConstants.PT_PLACED
+                If CheckIf_OK_ToPlaceTile(Index, DragButton.PBDragButton.PanelLocations.Inside) = True Then
+                    cTile(Index).Placeable = DragButton.PBDragButton.PlacementConstants.Place_OK
                 Else
                     CanNotPlace(Index)
                 End If
@@ -474,7 +474,7 @@ Partial Public Class frmPanelBuilder
             ' A tile dropped where it is deletable is cleared at once when it came from the
             ' catalog (TileEvent False). Only a tile already on a panel asks for confirmation
             ' first.
-            If cTile(Index).Placeable = DragButton.PBDragButton.PlacementConstants.PT_DELETABLE Then
+            If cTile(Index).Placeable = DragButton.PBDragButton.PlacementConstants.Place_NotOK Then
                 If TileEvent Then
                     Dim Response As Integer
                     Response = MsgBox("Are you sure you want to delete this tile?", MsgBoxStyle.YesNo + MsgBoxStyle.Question, "  Confirm Delete")
@@ -490,7 +490,7 @@ Partial Public Class frmPanelBuilder
                 Else
                     ClearTile(Index)
                 End If
-            ElseIf cTile(Index).Placeable = DragButton.PBDragButton.PlacementConstants.PT_PLACED Then
+            ElseIf cTile(Index).Placeable = DragButton.PBDragButton.PlacementConstants.Place_OK Then
 
                 ' The type list is emptied before the tile snaps in and is captured.
                 cboTypes.Items.Clear()
@@ -507,10 +507,10 @@ Partial Public Class frmPanelBuilder
                                     If cTile(Index).Type <> U2PAD.TileTypes.Translucent_Base Then
                                         If .Type <> U2PAD.TileTypes.WallCovering_Base Then
                                             If .Type <> U2PAD.TileTypes.Wood_Base Then
-                                                If cTile(Index).PanelLocation = DragButton.PBDragButton.PanelLocations.PNL_INSIDE Then
+                                                If cTile(Index).PanelLocation = DragButton.PBDragButton.PanelLocations.Inside Then
                                                     cPanel(0).pNumberOfUpInsert_inside = CType(cPanel(0).pNumberOfUpInsert_inside + 1, Short)
                                                 End If
-                                                If cTile(Index).PanelLocation = DragButton.PBDragButton.PanelLocations.PNL_OUTSIDE Then
+                                                If cTile(Index).PanelLocation = DragButton.PBDragButton.PanelLocations.Outside Then
                                                     cPanel(0).pNumberOfUpInsert_outside = CType(cPanel(0).pNumberOfUpInsert_outside + 1, Short)
                                                 End If
 

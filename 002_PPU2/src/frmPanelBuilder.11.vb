@@ -11,7 +11,7 @@ Partial Public Class frmPanelBuilder
 		' Every level places the tile one unit inside the chosen frame's left edge, with Top taken
 		' from that level's constant.
 		With cTile(Index)
-			If TileLocation = DragButton.PBDragButton.PanelLocations.Panel_InSide Then
+			If TileLocation = DragButton.PBDragButton.PanelLocations.Inside Then
 				Select Case .Level
 					Case U2PAD.TileLevels.Lideo
 						Exit Sub
@@ -43,7 +43,7 @@ Partial Public Class frmPanelBuilder
 						.Left = insidePanelLeft + 1
 						.Top = Tile_Level9
 				End Select
-            ElseIf TileLocation = DragButton.PBDragButton.PanelLocations.Panel_OutSide Then
+            ElseIf TileLocation = DragButton.PBDragButton.PanelLocations.Outside Then
                 Select Case .Level
                     Case U2PAD.TileLevels.Lideo
                         Exit Sub
@@ -78,7 +78,7 @@ Partial Public Class frmPanelBuilder
             End If
             ' The Placed fields snapshot position, type and level only after the Left and Top
             ' above are set.
-            .Placeable = DragButton.PBDragButton.PlacementConstants.Placeable_Flase
+            .Placeable = DragButton.PBDragButton.PlacementConstants.Place_Default
             .Placed = True
             .PlacedType = .Type
             .PlacedLeft = .Left

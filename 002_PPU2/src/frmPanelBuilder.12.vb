@@ -306,11 +306,11 @@ Partial Public Class frmPanelBuilder
     End Sub
     Private Sub OptionCheckMarkerOff(ByVal taking As Boolean)
         Dim g As Integer
-        For g = 0 To 14
+        For g = 0 To 17
             If cTile(g).Placed Then cTile(g).picOption.Visible = taking
         Next
 
-        For g = 0 To 3
+        For g = 0 To 4
             If Outsidepanel(g).Visible Then
                 outsidePic(g).Visible = taking
             End If
@@ -331,7 +331,7 @@ Partial Public Class frmPanelBuilder
             If cTile(g).Placed = True Then
                 ' The tile height value is turned into its text form and then into a number before
                 ' it is added.
-                If cTile(g).PanelLocation = PanelLocations.Upper Then uPanelLength = uPanelLength + cmm.ConvertStrToInt(mPanelInfo.ConvertPanelHeight_Str(cTile(g).TileHeight))
+                If cTile(g).PanelLocation = PanelLocations.Outside Then uPanelLength = uPanelLength + cmm.ConvertStrToInt(mPanelInfo.ConvertPanelHeight_Str(cTile(g).TileHeight))
             End If
             g = g + 1
         Loop
@@ -339,7 +339,7 @@ Partial Public Class frmPanelBuilder
         g = 0
         Do While g < 18
             If cTile(g).Placed = True Then
-                If cTile(g).PanelLocation = PanelLocations.Lower Then lPanelLength = lPanelLength + cmm.ConvertStrToInt(mPanelInfo.ConvertPanelHeight_Str(cTile(g).TileHeight))
+                If cTile(g).PanelLocation = PanelLocations.Inside Then lPanelLength = lPanelLength + cmm.ConvertStrToInt(mPanelInfo.ConvertPanelHeight_Str(cTile(g).TileHeight))
             End If
             g = g + 1
         Loop

@@ -453,7 +453,7 @@ Partial Public Class frmPanelBuilder
                                 Increase1(X)
                                 Call Component3D_Codes1(SymbolNum, X)
                                 PrintLine(1, "CT=" + Start2D3D + " Core Base")
-                                PrintLine(1, "LC=" + "UTOO3" + LayerColor_BasePanel(cPanel(0).pType))
+                                PrintLine(1, "LC=" + "UTOO3_" + LayerColor_BasePanel(cPanel(0).pType))
                                 PrintLine(1, "SN=" + SymbolName3D_Panel(MSBWidth, cU2Panel.FrameTypes.Core, False))
                                 Call Component3D_Codes2(MSBWidth, MSBHeight, 4, 0)
                             End If

@@ -73,7 +73,7 @@ Partial Public Class frmPanelBuilder
             PrintLine(intFileNumber, "[PanelBuilder Info]")
             PrintLine(intFileNumber, "Project_Name=ProjectPanelU2 - " & strTheProjectName)
             PrintLine(intFileNumber, "Version=" & strVersion)
-            PrintLine(intFileNumber, "Project_Location=" & strTheProjectName)
+            PrintLine(intFileNumber, "Project_Location=" & strTheProjectPath)
             PrintLine(intFileNumber, "PanelType=" & strPanelTypeName)
             PrintLine(intFileNumber, "Panel Type Description=" & cPanel(0).TypeDescription)
             ' The tag section is written only when the tag is non-empty, so readers must treat it

@@ -283,7 +283,7 @@ Partial Public Class frmPanelBuilder
 
 
     Private Sub cboTypes_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs) Handles cboTypes.KeyDown
-        If cboTypes.Text.Length >= 6 Then
+        If cboTypes.Text.Length >= 20 Then
             Call Status_Text_Icon(StatusBar, "Panel type name cannot be longer than 20 characters.", Nothing)
         End If
     End Sub

@@ -423,6 +423,8 @@ Passit:
                 cPanel(i).Index = i
             Next
 
+            ' Ctrl reaches the form's KeyDown and KeyUp first, for the Ctrl-click insert.
+            Me.KeyPreview = True
             'label array setup function
             SetControlArray()
 

@@ -200,7 +200,7 @@ Partial Public Class frmPanelBuilder
         Dim k As Integer = 0
         Do
             If cTile(k).Placed Then
-                If cTile(k).PanelLocation = DragButton.PBDragButton.PanelLocations.Top Then
+                If cTile(k).PanelLocation = DragButton.PBDragButton.PanelLocations.Outside Then
                     ' Positions are tile Top minus 60. For example, bottom tiles at Top 100 and
                     ' 160 with no top tiles give "40,100|".
                     Toplist(Indext) = cTile(k).Top - 60
@@ -248,7 +248,7 @@ Partial Public Class frmPanelBuilder
         Dim k As Integer = 0
         Do
             If cTile(k).Placed Then
-                If cTile(k).PanelLocation = DragButton.PBDragButton.PanelLocations.Top Then
+                If cTile(k).PanelLocation = DragButton.PBDragButton.PanelLocations.Outside Then
                     Toplist(Indext) = FindColorLabel(cTile(k).ButtonColor)
                     ' String that holds the tile color label
                     If StrTopPanel = "" Then
@@ -258,7 +258,7 @@ Partial Public Class frmPanelBuilder
                     End If
                     Indext += 1
                 End If
-                If cTile(k).PanelLocation = DragButton.PBDragButton.PanelLocations.Bottom Then
+                If cTile(k).PanelLocation = DragButton.PBDragButton.PanelLocations.Inside Then
                     Bottomlist(Indexb) = FindColorLabel(cTile(k).ButtonColor)
                     ' String that holds the tile color label
                     If StrBottompanel = "" Then

@@ -152,9 +152,9 @@ Partial Public Class frmPanelBuilder
 
         For intForLoop = 0 To 17
             If cTile(intForLoop).Placed Then
-                If cTile(intForLoop).PanelLocation = DragButton.PBDragButton.PanelLocations.OutsidePad Then
+                If cTile(intForLoop).PanelLocation = DragButton.PBDragButton.PanelLocations.Outside Then
 
-                    ' The loop only copies OutsidePad tiles, so the copies it places as Inside are
+                    ' The loop only copies Outside tiles, so the copies it places as Inside are
                     ' never copied again.
                     intIndex = FindAvailableTileIndex()
 
@@ -446,7 +446,7 @@ Partial Public Class frmPanelBuilder
             Else
                 ' The default colour changes only when the menu came from the design area. A
                 ' panel-face edit leaves it alone.
-                If PopUpLocation = PanelLocations.Design Then
+                If PopUpLocation = PanelLocations.None_TL Then
                     picStatusBarColor.BackColor = cColor.ColorToChangeTo
                 End If
 
@@ -476,10 +476,10 @@ Partial Public Class frmPanelBuilder
         Dim color As Color
         ' With the base panel hidden there is no face to recolour.
         If Insidepanel(0).Visible = False Then Exit Sub
-        If PopUpLocation = PanelLocations.Design Then Exit Sub 'I have no idea when this code would be needed.
+        If PopUpLocation = PanelLocations.None_TL Then Exit Sub 'I have no idea when this code would be needed.
         If PopUpLocation = PanelLocations.Inside Then
             color = Insidepanel(currentPanelIndex).BackColor
-        ElseIf PopUpLocation = PanelLocations.OutsidePad Then
+        ElseIf PopUpLocation = PanelLocations.Outside Then
             color = Outsidepanel(currentPanelIndex).BackColor
         End If
 
@@ -495,25 +495,25 @@ Partial Public Class frmPanelBuilder
                 Outsidepanel(currentPanelIndex).BackColor = cColor.ColorToChangeTo
             End If
 
-        ElseIf PopUpLocation = PanelLocations.OutsidePad Then
+        ElseIf PopUpLocation = PanelLocations.Outside Then
             Outsidepanel(currentPanelIndex).BackColor = cColor.ColorToChangeTo
             If Insidepanel(currentPanelIndex).BackColor = cColor.PreviouseColor Then
                 Insidepanel(currentPanelIndex).BackColor = cColor.ColorToChangeTo
             End If
         End If
-        PopUpLocation = PanelLocations.Design
+        PopUpLocation = PanelLocations.None_TL
 
     End Sub
 
 
     ''' <summary>
-    ''' With PopUpLocation at Design, neither branch runs and nothing changes.
+    ''' With PopUpLocation at None_TL, neither branch runs and nothing changes.
     ''' </summary>
     Private Sub mnuCPanelColorToDef_Click(ByVal sender As Object, ByVal e As EventArgs) Handles mnuCPanelColorToDef.Click
 
         If PopUpLocation = PanelLocations.Inside Then
             Insidepanel(currentPanelIndex).BackColor = picStatusBarColor.BackColor
-        ElseIf PopUpLocation = PanelLocations.OutsidePad Then
+        ElseIf PopUpLocation = PanelLocations.Outside Then
             Outsidepanel(currentPanelIndex).BackColor = picStatusBarColor.BackColor
         End If
 
@@ -523,7 +523,7 @@ Partial Public Class frmPanelBuilder
 
         If PopUpLocation = PanelLocations.Inside Then
             picStatusBarColor.BackColor = Insidepanel(currentPanelIndex).BackColor
-        ElseIf PopUpLocation = PanelLocations.OutsidePad Then
+        ElseIf PopUpLocation = PanelLocations.Outside Then
             picStatusBarColor.BackColor = Outsidepanel(currentPanelIndex).BackColor
         End If
 
@@ -695,11 +695,7 @@ Partial Public Class frmPanelBuilder
 
     End Sub
 
-    ''' <summary>
-    ''' lblFram48_2 is also wired here, so its MouseLeave runs this handler as well as
-    ''' lblFram48_MouseLeave.
-    ''' </summary>
-    Private Sub lblFram40_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblFram40_4.MouseLeave, lblFram40_3.MouseLeave, lblFram40_1.MouseLeave, lblFram40_0.MouseLeave, lblFram48_2.MouseLeave
+    Private Sub lblFram40_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblFram40_4.MouseLeave, lblFram40_3.MouseLeave, lblFram40_1.MouseLeave, lblFram40_0.MouseLeave, lblFram40_2.MouseLeave
         Status_Text_Icon(Me.StatusBar, "", Nothing)
     End Sub
 

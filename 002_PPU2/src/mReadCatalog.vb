@@ -29,7 +29,7 @@ Module mReadCatalog
 			If IsFrame = True Then
 				If isTopTrim Then
 					If (cPanel(Index).TopTrimON_Counter > 0 And cPanel(Index).TopTrimOptions <> "") Then
-						sOptions = cPanel(0).TopTrimOptions
+						sOptions = cPanel(Index).TopTrimOptions
 					End If
 				Else
 					If (cPanel(Index).FrameON_Counter > 0 And cPanel(Index).FrameOptions <> "") Then

@@ -34,8 +34,8 @@ Module mTileInfo
 
 
     Function ConvertTileLocation_Str(ByVal tl As DragButton.PBDragButton.PanelLocations) As String
-        ' Every location other than PL_In, PL_None included, gives "Out".
-        If tl = DragButton.PBDragButton.PanelLocations.PL_In Then Return "In" Else Return "Out"
+        ' Every location other than Inside, None_TL included, gives "Out".
+        If tl = DragButton.PBDragButton.PanelLocations.Inside Then Return "In" Else Return "Out"
 
     End Function
 
@@ -174,7 +174,7 @@ Module mTileInfo
             .Type = U2PAD.TileTypes.None_PT
             .Level = -1
             .StackOnLevel = 0
-            .PanelLocation = DragButton.PBDragButton.PanelLocations.PL_None
+            .PanelLocation = DragButton.PBDragButton.PanelLocations.None_TL
             .PlacedLeft = 0
             .PlacedTop = 0
             .ButtonColor = cColor.tileColorNone
