@@ -302,7 +302,10 @@ Partial Public Class frmPanelBuilder
         Dim SaveName As String
         ' ImageFormat.Jpeg gives the name "Jpeg", so the file is written as filePath & ".Jpeg".
         SaveName = filePath & "." & FMT.ToString
-        bmpPanelType.Save(SaveName, FMT)
+        ' Written through a file stream, whose path the runtime maps like every other file path.
+        Dim jpegFile As IO.Stream = IO.File.Create(SaveName)
+        bmpPanelType.Save(jpegFile, FMT)
+        jpegFile.Close()
     End Sub
     Private Sub OptionCheckMarkerOff(ByVal taking As Boolean)
         Dim g As Integer

@@ -242,6 +242,7 @@ Public Class BuilderTests
             Assert.Equal(2, sif.Count(Function(l) l.StartsWith("PN=E2JF-")))
             Assert.Equal("TL=0", sif.Last())
         Next
+        Assert.True(File.Exists(Path.Combine(Folder("sif"), "T1.Jpeg")))
         Dim msb = File.ReadAllLines(Path.Combine(Folder("sym"), "T1.msb"))
         Assert.Equal({"[Global]", "NumSym=12", "IF=PU", "TY=T1", "MF=HAW"}, msb.Take(5))
     End Sub
@@ -258,7 +259,7 @@ Public Class BuilderTests
                    Find(f, "cboTypes").Text = "T2"
                    [Call](f, "SaveFiles")
                End Sub)
-        Assert.Equal({"42T2.sif", "48T2.sif", "60T2.sif"}, Directory.GetFiles(Folder("sif")).Select(AddressOf Path.GetFileName).OrderBy(Function(n) n))
+        Assert.Equal({"42T2.sif", "48T2.sif", "60T2.sif"}, Directory.GetFiles(Folder("sif"), "*.sif").Select(AddressOf Path.GetFileName).OrderBy(Function(n) n))
         Assert.Contains("PN=E2RC-4-1WI", File.ReadAllLines(Path.Combine(Folder("sif"), "48T2.sif")))
         Assert.Contains("PN=E2BN-430-BE", File.ReadAllLines(Path.Combine(Folder("sif"), "48T2.sif")))
     End Sub
