@@ -188,6 +188,7 @@ Partial Public Class frmBuilder
         ' The timer checks this flag and turns itself off on its next tick.
         PanelBuilderClosed = True
 
+        cPBHC.PrintPreviewClosed = Not PrintPreview
         PrintPreview = False
         cPrint = Nothing
 
@@ -198,8 +199,6 @@ Partial Public Class frmBuilder
         cmm = Nothing
         cCopy = Nothing
         cCursors = Nothing
-        ' PrintPreview was just set to False, so this always reports the preview as closed.
-        cPBHC.PrintPreviewClosed = Not PrintPreview
         Timer.Enabled = False
     End Sub
 
