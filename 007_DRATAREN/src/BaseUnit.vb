@@ -690,7 +690,7 @@ Public Class BaseUnit
             _doorHeight = value
         End Set
     End Property
-    <ComponentModel.Browsable(False)> _
+    <System.ComponentModel.Browsable(False)> _
     Public Property WidthType() As DRATAREN.cStorage.StorageWidthType
         Get
             Return _widthType
@@ -699,7 +699,7 @@ Public Class BaseUnit
             _widthType = value
         End Set
     End Property
-    <ComponentModel.Browsable(False)> _
+    <System.ComponentModel.Browsable(False)> _
     Public Property BaseLocation() As Integer
         Get
             Return _BaseLocation
@@ -753,7 +753,7 @@ Public Class BaseUnit
             Me.Invalidate()
         End Set
     End Property
-    <ComponentModel.Browsable(False)> _
+    <System.ComponentModel.Browsable(False)> _
     Public Property LockOption() As DRATAREN.cStorage.LockOptions
         Get
             Return _lockOption
@@ -762,7 +762,7 @@ Public Class BaseUnit
             _lockOption = value
         End Set
     End Property
-    <ComponentModel.Browsable(False)> _
+    <System.ComponentModel.Browsable(False)> _
     Public Property PullOption() As DRATAREN.cStorage.PullOtions
 
         Get
@@ -772,7 +772,7 @@ Public Class BaseUnit
             _pullOption = value
         End Set
     End Property
-    <ComponentModel.Browsable(False)> _
+    <System.ComponentModel.Browsable(False)> _
     Public Property FrontOption() As DRATAREN.cStorage.MaterialOption
         Get
             Return _frontOption
@@ -798,7 +798,7 @@ Public Class BaseUnit
             Return _color
         End Get
     End Property
-    <ComponentModel.Browsable(False)> _
+    <System.ComponentModel.Browsable(False)> _
     Public Property LegOption() As DRATAREN.cStorage.LegOptons
         Get
             Return _legOption
@@ -994,13 +994,13 @@ Public Class BaseUnit
                 rect = New Rectangle(.Width / 2 + 2, Me.bottomLine - Me.lateralHeight, (.Width / 2) - 6, Me.lateralHeight)
                 Me.myLinearBrush = New LinearGradientBrush(rect, Color.FromArgb(64, 64, 0), Color.FromArgb(224, 224, 224), LinearGradientMode.Horizontal)
                 DrawRectangleShadow(g, rect, Me.myLinearBrush)
-                g.DrawLine(Pens.Black, .Width / 2 + 3, Me.bottomLine - Me.lateralHeight + 1, .Width - 2 - 1, Me.bottomLine - Me.lateralHeight + 1)
-                g.DrawLine(Pens.Black, .Width / 2 + 3, Me.bottomLine - Me.lateralHeight + 3, .Width - 2 - 1, Me.bottomLine - Me.lateralHeight + 3)
+                g.DrawLine(Pens.Black, .Width / 2.0F + 3, Me.bottomLine - Me.lateralHeight + 1, .Width - 2 - 1, Me.bottomLine - Me.lateralHeight + 1)
+                g.DrawLine(Pens.Black, .Width / 2.0F + 3, Me.bottomLine - Me.lateralHeight + 3, .Width - 2 - 1, Me.bottomLine - Me.lateralHeight + 3)
                 rect = New Rectangle(.Width / 2 + 2, Me.bottomLine - Me.lateralHeight - drawerHeight, (.Width / 2) - 6, Me.drawerHeight)
                 Me.myLinearBrush = New LinearGradientBrush(rect, Color.FromArgb(0, 64, 64), Color.FromArgb(224, 224, 224), LinearGradientMode.Horizontal)
                 DrawRectangleShadow(g, rect, Me.myLinearBrush)
-                g.DrawLine(Pens.Black, .Width / 2 + 3, Me.bottomLine - Me.lateralHeight - drawerHeight, .Width - 2 - 1, Me.bottomLine - Me.lateralHeight - drawerHeight)
-                g.DrawLine(Pens.Black, .Width / 2 + 3, Me.bottomLine - Me.lateralHeight - drawerHeight + 2, .Width - 2 - 1, Me.bottomLine - Me.lateralHeight - drawerHeight + 2)
+                g.DrawLine(Pens.Black, .Width / 2.0F + 3, Me.bottomLine - Me.lateralHeight - drawerHeight, .Width - 2 - 1, Me.bottomLine - Me.lateralHeight - drawerHeight)
+                g.DrawLine(Pens.Black, .Width / 2.0F + 3, Me.bottomLine - Me.lateralHeight - drawerHeight + 2, .Width - 2 - 1, Me.bottomLine - Me.lateralHeight - drawerHeight + 2)
                 .FillPolygonShadow(g, New PointF(med + 1, Me.bottomLine - Me.drawerHeight - Me.lateralHeight - 20), New PointF(med + 1, Me.bottomLine - Me.drawerHeight - Me.lateralHeight), New PointF(.Width - 2, Me.bottomLine - Me.lateralHeight - Me.drawerHeight), New PointF(.Width - 20 - 2, Me.bottomLine - Me.drawerHeight - Me.lateralHeight - 20), StoragePaintComponents.Open) 'Open
                 g.DrawString("Open", Me.Font, txtBrush, New Point(.Width / 2 + 5, lblY_Pos))
                 g.DrawString("6'' Drawer", Me.Font, txtBrush, New Point(.Width / 2 + 5, Me.bottomLine - Me.lateralHeight - drawerHeight + 5))
@@ -1055,8 +1055,8 @@ Public Class BaseUnit
             Me.myLinearBrush = New LinearGradientBrush(rect, Color.FromArgb(64, 64, 0), Color.FromArgb(224, 224, 224), LinearGradientMode.Horizontal)
             DrawRectangleShadow(g, rect, Me.myLinearBrush)
             g.DrawLine(Pens.Black, 2, 4, .Width - 2 - 1, 4)
-            g.DrawLine(Pens.Black, 2, .Height / 2 - 10, .Width - 2 - 1, .Height / 2 - 10)
-            g.DrawLine(Pens.Black, 2, .Height / 2 - 10 - 2, .Width - 2 - 1, .Height / 2 - 10 - 2)
+            g.DrawLine(Pens.Black, 2, .Height / 2.0F - 10, .Width - 2 - 1, .Height / 2.0F - 10)
+            g.DrawLine(Pens.Black, 2, .Height / 2.0F - 10 - 2, .Width - 2 - 1, .Height / 2.0F - 10 - 2)
             DrawLocker(g, (.Width / 2) - 4 - 2, (.Height / 2) - 10, LockOption)
             g.DrawString("12'' Lateral Drawer", Me.Font, txtBrush, New Point(7, lblY_Pos))
             g.DrawString("12'' Lateral Drawer", Me.Font, txtBrush, New Point(7, 2 + CInt(.Height / 2) + 5))
@@ -1075,9 +1075,9 @@ Public Class BaseUnit
                 rect = New Rectangle(.Width / 2 + 1, 3, .Width / 2 - 4, bottomLine - 2 - 1)
                 Me.myLinearBrush = New LinearGradientBrush(rect, Color.FromArgb(64, 64, 0), Color.FromArgb(224, 224, 224), LinearGradientMode.Horizontal)
                 DrawRectangleShadow(g, rect, Me.myLinearBrush)
-                g.DrawLine(Pens.Black, .Width / 2 + 2, 4, .Width - 2 - 1, 4)
-                g.DrawLine(Pens.Black, .Width / 2 + 2, Me.Height / 2 - 10, .Width - 2 - 1, Me.Height / 2 - 10)
-                g.DrawLine(Pens.Black, .Width / 2 + 2, Me.Height / 2 - 10 + 2, .Width - 2 - 1, Me.Height / 2 - 10 + 2)
+                g.DrawLine(Pens.Black, .Width / 2.0F + 2, 4, .Width - 2 - 1, 4)
+                g.DrawLine(Pens.Black, .Width / 2.0F + 2, Me.Height / 2.0F - 10, .Width - 2 - 1, Me.Height / 2.0F - 10)
+                g.DrawLine(Pens.Black, .Width / 2.0F + 2, Me.Height / 2.0F - 10 + 2, .Width - 2 - 1, Me.Height / 2.0F - 10 + 2)
                 g.DrawString("Open", Me.Font, txtBrush, New Point(7, lblY_Pos))
                 g.DrawString("12'' Lateral Drawer", Me.Font, txtBrush, New Point(CInt(.Width / 2) + 5, 7))
                 g.DrawString("12'' Lateral Drawer", Me.Font, txtBrush, New Point(CInt(.Width / 2) + 5, Me.Height / 2))
@@ -1088,9 +1088,9 @@ Public Class BaseUnit
                 rect = New Rectangle(2, 3, (.Width - 4) / 2, bottomLine - 2 - 1)
                 Me.myLinearBrush = New LinearGradientBrush(rect, Color.FromArgb(64, 64, 0), Color.FromArgb(224, 224, 224), LinearGradientMode.Horizontal)
                 DrawRectangleShadow(g, rect, Me.myLinearBrush)
-                g.DrawLine(Pens.Black, 2, 4, .Width / 2, 4)
-                g.DrawLine(Pens.Black, 2, .Height / 2 - 10, .Width / 2, .Height / 2 - 10)
-                g.DrawLine(Pens.Black, 2, .Height / 2 - 10 + 2, .Width / 2, .Height / 2 - 10 + 2)
+                g.DrawLine(Pens.Black, 2, 4, .Width / 2.0F, 4)
+                g.DrawLine(Pens.Black, 2, .Height / 2.0F - 10, .Width / 2.0F, .Height / 2.0F - 10)
+                g.DrawLine(Pens.Black, 2, .Height / 2.0F - 10 + 2, .Width / 2.0F, .Height / 2.0F - 10 + 2)
                 g.DrawString("Open", Me.Font, txtBrush, New Point(CInt(.Width / 2) + 5, lblY_Pos))
                 g.DrawString("12'' Lateral Drawer", Me.Font, txtBrush, New Point(7, lblY_Pos))
                 g.DrawString("12'' Lateral Drawer", Me.Font, txtBrush, New Point(7, .Height / 2))
@@ -1127,12 +1127,12 @@ Public Class BaseUnit
                 rect = New Rectangle(2, 3, (.Width - 4) / 2, drawerHeight)
                 Me.myLinearBrush = New LinearGradientBrush(rect, Color.FromArgb(0, 64, 64), Color.FromArgb(224, 224, 224), LinearGradientMode.Horizontal)
                 DrawRectangleShadow(g, rect, Me.myLinearBrush)
-                g.DrawLine(Pens.Black, 2, 4, (.Width - 2) / 2, 4)
+                g.DrawLine(Pens.Black, 2, 4, (.Width - 2) / 2.0F, 4)
                 rect = New Rectangle(2, 2 + drawerHeight, (.Width - 4) / 2, bottomLine - drawerHeight - 2)
                 Me.myLinearBrush = New LinearGradientBrush(rect, Color.FromArgb(64, 64, 0), Color.FromArgb(224, 224, 224), LinearGradientMode.Horizontal)
                 DrawRectangleShadow(g, rect, Me.myLinearBrush)
-                g.DrawLine(Pens.Black, 2, 2 + drawerHeight, (.Width - 2) / 2, 2 + drawerHeight)
-                g.DrawLine(Pens.Black, 2, 2 + drawerHeight + 2, (.Width - 2) / 2, 2 + drawerHeight + 2)
+                g.DrawLine(Pens.Black, 2, 2 + drawerHeight, (.Width - 2) / 2.0F, 2 + drawerHeight)
+                g.DrawLine(Pens.Black, 2, 2 + drawerHeight + 2, (.Width - 2) / 2.0F, 2 + drawerHeight + 2)
                 g.DrawString("Open", Me.Font, txtBrush, New Point(CInt(.Width / 2) + 5, lblY_Pos))
                 g.DrawString("6'' Drawer", Me.Font, txtBrush, New Point(7, lblY_Pos))
                 g.DrawString("12'' Lateral Drawer", Me.Font, txtBrush, New Point(7, 2 + drawerHeight + 5))

@@ -482,8 +482,8 @@ Public Class StanchionKit
                 ' The kit's own part number goes just below the centre, clear of the hutch or
                 ' overhead number at the top.
                 _graphics.DrawString(.Partnumber, Me.Font, System.Drawing.Brushes.White, 0, K1 + 1)
-                If Me.SelectCase() Then Me.OnSelected(_graphics)
-                If Me.MouseOnCase() Then Me.OnCase(_graphics)
+                If Me.SelectCase Then Me.OnSelected(_graphics)
+                If Me.MouseOnCase Then Me.OnCase(_graphics)
             Else
                 ' BW is the usable height. Back parts end 20 pixels higher than front parts.
                 Dim BW As Integer = Me.Height - 2
@@ -1014,8 +1014,8 @@ Public Class StanchionKit
                         _graphics.DrawString(cptn & vbNewLine & ConvertFAccessoryFunction_Str(Me.AccessoryFunctionality) & _
                                              ",  " & ConvertFunctionOption_FO_Str(Me.Orientation), _
                                              Me.Font, Brushes.Black, rc_left)
-                        If Me.SelectCase() Then Me.OnSelected(_graphics)
-                        If Me.MouseOnCase() Then Me.OnCase(_graphics)
+                        If Me.SelectCase Then Me.OnSelected(_graphics)
+                        If Me.MouseOnCase Then Me.OnCase(_graphics)
                     End If
                 Else
                     ' Unplaced kits show the width as Width / 5. A width that is not a multiple of

@@ -5,13 +5,6 @@ Imports PBComm.PBConstants
 Partial Public Class frmBuilder
     Inherits System.Windows.Forms.Form
 
-    ''' <summary>
-    ''' 25 * 12 / 5 evaluates to 60. This is the left margin where the first case starts and where
-    ''' the free edges reset when they drop to zero or below.
-    ''' </summary>
-    Private Const WHITE_SPACE As Integer = 25 * 12 / 5
-
-
 
     Private Sub ClearBaseUnit(ByVal I As Integer)
         Dim X As BaseUnit = cBase(I)

@@ -12,8 +12,7 @@ Partial Public Class frmBuilder
     ''' Set only when MouseDown finds a free slot. The move and up handlers act only while it is
     ''' True.
     ''' </summary>
-    Dim m_Drag As Boolean,
-    m_mouseX As Integer, m_mouseY As Integer
+    Dim m_Drag As Boolean
 
 
 #Region "load form"

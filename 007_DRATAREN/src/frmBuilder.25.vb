@@ -28,7 +28,7 @@ Partial Public Class frmBuilder
                     .Location = New Point(cBase(b + i).Left, lblTotalStorageHeight(b).Top)
                     ' The text is the height followed by two apostrophes and H; a height of 36.5
                     ' shows as 36.5'' H, with the number formatted by the current culture.
-                    .Text = cBase(b).TotalHeight().ToString & "'' H"
+                    .Text = cBase(b).TotalHeight.ToString & "'' H"
                 End With
             Else
                 cBase(b - i).StorageTopIndex = currentBaseTopIndex
@@ -36,7 +36,7 @@ Partial Public Class frmBuilder
                 cBase(b - i).TotalHeight = cBase(b).TotalHeight
                 With lblTotalStorageHeight(b - i)
                     .Location = New Point(cBase(b - i).Left, lblTotalStorageHeight(b).Top)
-                    .Text = cBase(b).TotalHeight().ToString & "'' H"
+                    .Text = cBase(b).TotalHeight.ToString & "'' H"
                 End With
 
             End If
@@ -72,7 +72,7 @@ Partial Public Class frmBuilder
                         ' earlier height. An anchor at 36.5 leaves the unit at 35.41.
                         .TotalHeight = cBase(b).TotalHeight - 1.09
                         lblTotalStorageHeight(b + 3).Location = New Point(.Left, lblTotalStorageHeight(b).Top)
-                        lblTotalStorageHeight(b + 3).Text = .TotalHeight().ToString & "'' H"
+                        lblTotalStorageHeight(b + 3).Text = .TotalHeight.ToString & "'' H"
                         ' -1 marks the slot as no longer holding a unit.
                         cStorageTop(currentBaseTopIndex).spanBaseIndex(3) = -1
                     End If
@@ -86,7 +86,7 @@ Partial Public Class frmBuilder
                         .hasStorageTop = False
                         .TotalHeight = cBase(b).TotalHeight - 1.09
                         lblTotalStorageHeight(b - 3).Location = New Point(.Left, lblTotalStorageHeight(b).Top)
-                        lblTotalStorageHeight(b - 3).Text = .TotalHeight().ToString & "'' H"
+                        lblTotalStorageHeight(b - 3).Text = .TotalHeight.ToString & "'' H"
                         cStorageTop(currentBaseTopIndex).spanBaseIndex(3) = -1
                     End If
                 End With
@@ -111,7 +111,7 @@ Partial Public Class frmBuilder
             cBase(b + theSpan).TotalHeight = cBase(b).TotalHeight
             With lblTotalStorageHeight(b + theSpan)
                 .Location = New Point(cBase(b + theSpan).Left, lblTotalStorageHeight(b).Top)
-                .Text = cBase(b).TotalHeight().ToString & "'' H"
+                .Text = cBase(b).TotalHeight.ToString & "'' H"
             End With
         Else
             cBase(b - theSpan).StorageTopIndex = currentBaseTopIndex
@@ -119,7 +119,7 @@ Partial Public Class frmBuilder
             cBase(b - theSpan).TotalHeight = cBase(b).TotalHeight
             With lblTotalStorageHeight(b - theSpan)
                 .Location = New Point(cBase(b - theSpan).Left, lblTotalStorageHeight(b).Top)
-                .Text = cBase(b).TotalHeight().ToString & "'' H"
+                .Text = cBase(b).TotalHeight.ToString & "'' H"
             End With
         End If
         cStorageTop(currentBaseTopIndex).Span = theSpan
@@ -148,7 +148,7 @@ Partial Public Class frmBuilder
                         .TotalHeight = cBase(b).TotalHeight - 1.09
 
                         lblTotalStorageHeight(b + i).Location = New Point(.Left, lblTotalStorageHeight(b).Top)
-                        lblTotalStorageHeight(b + i).Text = .TotalHeight().ToString & "'' H"
+                        lblTotalStorageHeight(b + i).Text = .TotalHeight.ToString & "'' H"
                         cStorageTop(currentBaseTopIndex).spanBaseIndex(i) = -1
                     End If
                 End With
@@ -160,7 +160,7 @@ Partial Public Class frmBuilder
                         .hasStorageTop = False
                         .TotalHeight = cBase(b).TotalHeight - 1.09
                         lblTotalStorageHeight(b - i).Location = New Point(.Left, lblTotalStorageHeight(b).Top)
-                        lblTotalStorageHeight(b - i).Text = .TotalHeight().ToString & "'' H"
+                        lblTotalStorageHeight(b - i).Text = .TotalHeight.ToString & "'' H"
                         cStorageTop(currentBaseTopIndex).spanBaseIndex(i) = -1
                     End If
                 End With
@@ -189,7 +189,7 @@ Partial Public Class frmBuilder
                         .hasStorageTop = False
                         .TotalHeight = cBase(b).TotalHeight - 1.09
                         lblTotalStorageHeight(b + i).Location = New Point(.Left, lblTotalStorageHeight(b).Top)
-                        lblTotalStorageHeight(b + i).Text = .TotalHeight().ToString & "'' H"
+                        lblTotalStorageHeight(b + i).Text = .TotalHeight.ToString & "'' H"
                         cStorageTop(currentBaseTopIndex).spanBaseIndex(i) = -1
                     End If
                 End With
@@ -201,7 +201,7 @@ Partial Public Class frmBuilder
                         .hasStorageTop = False
                         .TotalHeight = cBase(b).TotalHeight - 1.09
                         lblTotalStorageHeight(b - i).Location = New Point(.Left, lblTotalStorageHeight(b).Top)
-                        lblTotalStorageHeight(b - i).Text = .TotalHeight().ToString & "'' H"
+                        lblTotalStorageHeight(b - i).Text = .TotalHeight.ToString & "'' H"
                         cStorageTop(currentBaseTopIndex).spanBaseIndex(i) = -1
                     End If
                 End With
@@ -221,7 +221,7 @@ Partial Public Class frmBuilder
                 .hasStorageTop = False
                 .TotalHeight = cBase(b).TotalHeight - 1.09
                 lblTotalStorageHeight(n).Location = New Point(.Left, lblTotalStorageHeight(b).Top)
-                lblTotalStorageHeight(n).Text = .TotalHeight().ToString & "'' H"
+                lblTotalStorageHeight(n).Text = .TotalHeight.ToString & "'' H"
                 cStorageTop(currentBaseTopIndex).spanBaseIndex(1) = -1
             End If
         End With
@@ -248,7 +248,7 @@ Partial Public Class frmBuilder
         End With
         With lblTotalStorageHeight(b)
             .Location = New Point(cBase(b).Left, lblTotalStorageHeight(b).Top)
-            .Text = cBase(b).TotalHeight().ToString & "'' H"
+            .Text = cBase(b).TotalHeight.ToString & "'' H"
         End With
 
         If theSpan > 0 Then
@@ -263,7 +263,7 @@ Partial Public Class frmBuilder
                 cBase(n1).TotalHeight = cBase(b).TotalHeight
                 With lblTotalStorageHeight(n1)
                     .Location = New Point(cBase(n1).Left, lblTotalStorageHeight(b).Top)
-                    .Text = cBase(b).TotalHeight().ToString & "'' H"
+                    .Text = cBase(b).TotalHeight.ToString & "'' H"
                 End With
             End If
             If theSpan = 2 Then
@@ -279,7 +279,7 @@ Partial Public Class frmBuilder
                     cBase(n1).TotalHeight = cBase(b).TotalHeight
                     With lblTotalStorageHeight(n1)
                         .Location = New Point(cBase(n1).Left, lblTotalStorageHeight(b).Top)
-                        .Text = cBase(b).TotalHeight().ToString & "'' H"
+                        .Text = cBase(b).TotalHeight.ToString & "'' H"
                     End With
                 End If
                 If n2 >= 0 Then
@@ -292,7 +292,7 @@ Partial Public Class frmBuilder
                     cBase(n2).TotalHeight = cBase(b).TotalHeight
                     With lblTotalStorageHeight(n2)
                         .Location = New Point(cBase(n2).Left, lblTotalStorageHeight(b).Top)
-                        .Text = cBase(b).TotalHeight().ToString & "'' H"
+                        .Text = cBase(b).TotalHeight.ToString & "'' H"
                     End With
                 End If
             End If
@@ -307,7 +307,7 @@ Partial Public Class frmBuilder
                     cBase(n1).TotalHeight = cBase(b).TotalHeight
                     With lblTotalStorageHeight(n1)
                         .Location = New Point(cBase(n1).Left, lblTotalStorageHeight(b).Top)
-                        .Text = cBase(b).TotalHeight().ToString & "'' H"
+                        .Text = cBase(b).TotalHeight.ToString & "'' H"
                     End With
                 End If
                 If n2 >= 0 Then
@@ -320,7 +320,7 @@ Partial Public Class frmBuilder
                     cBase(n2).TotalHeight = cBase(b).TotalHeight
                     With lblTotalStorageHeight(n2)
                         .Location = New Point(cBase(n2).Left, lblTotalStorageHeight(b).Top)
-                        .Text = cBase(b).TotalHeight().ToString & "'' H"
+                        .Text = cBase(b).TotalHeight.ToString & "'' H"
                     End With
                 End If
                 If n3 >= 0 Then
@@ -333,7 +333,7 @@ Partial Public Class frmBuilder
                     cBase(n3).TotalHeight = cBase(b).TotalHeight
                     With lblTotalStorageHeight(n3)
                         .Location = New Point(cBase(n3).Left, lblTotalStorageHeight(b).Top)
-                        .Text = cBase(b).TotalHeight().ToString & "'' H"
+                        .Text = cBase(b).TotalHeight.ToString & "'' H"
                     End With
                 End If
             End If

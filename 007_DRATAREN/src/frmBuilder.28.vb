@@ -164,7 +164,7 @@ Partial Public Class frmBuilder
 
     Private Sub mnuPopupTopOptions_Click(sender As Object, e As EventArgs)
         NewBaseUnit = False
-        Dim TopOP As New frmTopOptions()
+        Dim TopOP As New frmBaseUnitOptions()
         TopOP.ShowDialog()
         ' The dialog is modal, so the chosen part number is copied back into the top and its label
         ' only after the dialog closes.

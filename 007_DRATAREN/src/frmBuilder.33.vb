@@ -500,7 +500,7 @@ Partial Public Class frmBuilder
                 End If
             Case "Save"
                 If SaveFiles() Then
-                    StatusHelptext.Text = "File is aved"
+                    StatusHelptext.Text = "File is Saved"
                 Else
                     StatusHelptext.Text = "File is not Saved"
                 End If
@@ -757,7 +757,7 @@ Partial Public Class frmBuilder
 
         mnuShowTopView.Checked = boolShowTopView
         tblShowTopView.Checked = boolShowTopView
-        cmm.INI_Write("Options", "Show Both Sides", boolShowTopView, strPathINI)
+        cmm.INI_Write("Options", "Show Top View", boolShowTopView, strPathINI)
 
         If boolShowTopView Then
             If baseCount > 0 Then

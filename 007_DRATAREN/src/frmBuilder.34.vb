@@ -75,7 +75,7 @@ Partial Public Class frmBuilder
     End Sub
 
     Private Sub mnuStatusbar_Click(sender As System.Object, e As System.EventArgs) Handles mnuStatusbar.Click
-        Menu_Click("Status")
+        Menu_Click("StatusBar")
     End Sub
     Private Sub mnuHelpAbout_Click(sender As System.Object, e As System.EventArgs) Handles mnuHelpAbout.Click
         Menu_Click("About")

@@ -596,7 +596,7 @@ Partial Public Class frmBuilder
     Private Sub lstTypesList_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles lstTypesList.KeyDown
         Select Case e.KeyCode
             Case Keys.Delete
-                cmm.DeletPanelTypeSelected(lstTypesList, strTheProjectPath, strTheMDBPath, strTheSIFFiles_Dir)
+                cmm.DeletPanelTypeSelected(lstTypesList, strTheProjectPath, strThe3DSym_Dir, strTheSIFFiles_Dir)
 
             Case Keys.Enter
                 If SelectedListIndex >= 0 Then

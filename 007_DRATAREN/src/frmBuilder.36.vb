@@ -4,15 +4,6 @@ Partial Public Class frmBuilder
     Inherits System.Windows.Forms.Form
 #Region "Variable declaration"
 
-    Private stanchionKitOption3, stanchionKitOption2, stanchionKitOption1, _
-                    hutchShelfOption1 As String
-
-    Private lblBasePartNumber(), lblBackPartnumber(), lblTopPartnumber(),
-            lblStanchionKitPartnumber(), lblHutchShelfPartNumber(),
-            lblOverheadPartnumber(), lblAccessoryShelf1Partnumber(),
-            lblAccessoryShelf2Partnumber() As Label
-
-
 #End Region
     Private Function confirmPlanningModel(ByVal str As String) As Boolean
         ' The style flags add up to 1 + 2 = 3, which is YesNoCancel, so the box shows Yes, No and

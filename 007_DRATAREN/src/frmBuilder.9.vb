@@ -553,10 +553,11 @@ Partial Public Class frmBuilder
                     '-------
 
                     Me.Cursor = Cursors.WaitCursor
-                    ' The PTY file goes to the project folder and the MSB file to the 3D symbol
-                    ' folder. Only the PTY result decides FileSaved. The MSB result is ignored.
+                    ' The PTY file goes to the project folder, the MSB file to the 3D symbol folder
+                    ' and the SIF file to the SIF folder. Only the PTY result decides FileSaved.
                     If Save_PTY(strTheProjectPath & "\" & StorageTypeName & ".pty") Then
                         Save_MSB(strThe3DSym_Dir & "\" & StorageTypeName & ".msb")
+                        Save_SIF(strTheSIFFiles_Dir & "\" & StorageTypeName & ".sif")
 
                         Dim newProjExtra As String = StorageTypeName & ".pty"
 

@@ -31,6 +31,14 @@ Namespace C1.Win.C1Command
         Public Property AllowFloat As Boolean = True
         Public Property Id As Integer
 
+        ''' <summary>A docking tab always fills the dock that holds it.</summary>
+        Protected Overrides Sub OnLayout(levent As LayoutEventArgs)
+            MyBase.OnLayout(levent)
+            For Each c As Control In Controls
+                If TypeOf c Is C1DockingTab Then c.Bounds = DisplayRectangle
+            Next
+        End Sub
+
         Public Sub BeginInit() Implements ISupportInitialize.BeginInit
         End Sub
 
@@ -44,7 +52,6 @@ Namespace C1.Win.C1Command
         Implements ISupportInitialize
 
         Public Property Animate As Boolean
-        Public Property AutoHiding As Boolean
         Public Property BorderStyle As BorderStyle
         Public Property CanAutoHide As Boolean
         Public Property Indent As Integer
@@ -87,6 +94,34 @@ Namespace C1.Win.C1Command
                 MyBase.SelectedTab = value
             End Set
         End Property
+
+        Private _autoHiding As Boolean
+        Private dockedWidth As Integer
+
+        ''' <summary>True while the tab is pinned away: its dock shrinks to the tab strip and
+        ''' comes back at its former width when unpinned. A double click on the tabs toggles it
+        ''' when CanAutoHide is set.</summary>
+        Public Property AutoHiding As Boolean
+            Get
+                Return _autoHiding
+            End Get
+            Set(value As Boolean)
+                If value = _autoHiding Then Return
+                _autoHiding = value
+                If Parent Is Nothing Then Return
+                If value Then
+                    dockedWidth = Parent.Width
+                    Parent.Width = ItemSize.Height + 4
+                Else
+                    Parent.Width = dockedWidth
+                End If
+            End Set
+        End Property
+
+        Protected Overrides Sub OnDoubleClick(e As EventArgs)
+            If CanAutoHide Then AutoHiding = Not AutoHiding
+            MyBase.OnDoubleClick(e)
+        End Sub
 
         Public Sub BeginInit() Implements ISupportInitialize.BeginInit
         End Sub

@@ -1,0 +1,217 @@
+Imports System.Reflection
+Imports DRATAREN
+
+''' <summary>
+''' The storage builder as 004 opens it: LaunchPanelBuilder on the product INI, then the form's own
+''' handlers and methods, run inside its modal loop. Dialogs it opens are answered OK or Yes.
+''' </summary>
+Public Class BuilderTests
+
+    Private Shared ReadOnly Root As String = Path.Combine(Path.GetTempPath(), "DRATARENTests")
+    Private Shared ReadOnly Flags As BindingFlags = BindingFlags.Instance Or BindingFlags.Static Or BindingFlags.Public Or BindingFlags.NonPublic
+    Private ReadOnly ini As String
+
+    Public Sub New()
+        If Directory.Exists(Root) Then Directory.Delete(Root, True)
+        Environment.SetEnvironmentVariable("XDG_CONFIG_HOME", Path.Combine(Root, "config"))
+        ini = New PBComm.cComm().iniPath("DRATAREN")
+        For Each folder As String In {"proj", "sym", "sif", Path.GetDirectoryName(ini)}
+            Directory.CreateDirectory(Path.Combine(Root, folder))
+        Next
+        File.WriteAllLines(ini, {"[DRATAREN]", "Project Path=" & Folder("proj"), "Project Name=Tests", "3DSym Path=" & Folder("sym"),
+                                 "SIF Path=" & Folder("sif"), "Catalog Code=RSS", "[Options]", "Catalog View=False"})
+    End Sub
+
+    Private Shared Function Folder(name As String) As String
+        Return Path.Combine(Root, name)
+    End Function
+
+    ''' <summary>Launches the builder and runs work once its window is up, then closes it.</summary>
+    Private Shared Function Launch(work As Action(Of frmBuilder)) As cBesideStorage
+        Dim launcher As New cBesideStorage
+        Dim failure As Exception = Nothing
+        Using starter As New Timer With {.Interval = 50}, answerer As New Timer With {.Interval = 100}
+            AddHandler answerer.Tick, Sub() AnswerDialogs()
+            AddHandler starter.Tick,
+                Sub()
+                    Dim f As frmBuilder = Application.OpenForms.OfType(Of frmBuilder)().FirstOrDefault()
+                    If f Is Nothing OrElse Not f.Visible Then Return
+                    starter.Stop()
+                    Try
+                        work(f)
+                    Catch ex As Exception
+                        failure = ex
+                    End Try
+                    [Global]("typeChanged") = False
+                    f.Close()
+                End Sub
+            starter.Start()
+            answerer.Start()
+            launcher.LaunchPanelBuilder(False)
+        End Using
+        If failure IsNot Nothing Then Throw New Exception(failure.ToString())
+        Return launcher
+    End Function
+
+    Private Shared Sub AnswerDialogs()
+        For Each dialog As Form In Application.OpenForms.Cast(Of Form)().ToList()
+            If TypeOf dialog Is frmBuilder OrElse Not dialog.Visible Then Continue For
+            Dim ok = All(dialog).OfType(Of Button)().FirstOrDefault(Function(b) {"OK", "Yes"}.Contains(b.Text.Replace("&", "")))
+            If ok IsNot Nothing Then ok.PerformClick()
+        Next
+    End Sub
+
+    Private Shared Function All(parent As Control) As IEnumerable(Of Control)
+        Return parent.Controls.Cast(Of Control)().SelectMany(Function(c) {c}.Concat(All(c)))
+    End Function
+
+    Private Shared Function [Call](target As Object, name As String, ParamArray args() As Object) As Object
+        Return target.GetType().GetMethod(name, Flags).Invoke(target, args)
+    End Function
+
+    Private Shared Property [Global](name As String) As Object
+        Get
+            Return GetType(cBesideStorage).Assembly.GetType("DRATAREN.mDeclare").GetField(name).GetValue(Nothing)
+        End Get
+        Set(value As Object)
+            GetType(cBesideStorage).Assembly.GetType("DRATAREN.mDeclare").GetField(name).SetValue(Nothing, value)
+        End Set
+    End Property
+
+    Private Shared Function Find(f As frmBuilder, name As String) As Control
+        Return f.Controls.Find(name, True)(0)
+    End Function
+
+    ''' <summary>Drops a one-high open base unit, as a mouse down on its palette picture does.</summary>
+    Private Shared Sub PlaceOpenBase(f As frmBuilder)
+        [Call](f, "BS_Open1_MouseDown", Find(f, "Single_Open1"), New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0))
+    End Sub
+
+    Private Shared Function BasePartNumber(f As frmBuilder) As String
+        Return DirectCast(f.GetType().GetField("lblBasePartNumber", Flags).GetValue(f), Label())(0).Text
+    End Function
+
+    Private Shared Sub SaveAs(f As frmBuilder, name As String)
+        Find(f, "cboTypes").Text = name
+        [Call](f, "Menu_Click", "Save")
+    End Sub
+
+    Private Shared Function Types(f As frmBuilder) As ListBox
+        Return DirectCast(Find(f, "lstTypesList"), ListBox)
+    End Function
+
+    <Fact>
+    Public Sub LaunchOpensTheBuilderInDemoModeWithItsPicturesAndRemembersTheTypeOnClose()
+        Dim launcher = Launch(
+            Sub(f)
+                [Call](f, "Timer1_Tick", Nothing, EventArgs.Empty)
+                Assert.EndsWith("[ Tests ] - DEMO MODE", f.Text)
+                Assert.NotNull(DirectCast(Find(f, "Single_Open1"), PictureBox).Image)
+                Find(f, "cboTypes").Text = "Kept"
+            End Sub)
+        Assert.True(launcher.PanelClosed)
+        Assert.Equal("Kept", New PBComm.cComm().INI_Read("DRATAREN", "Current Selected Type", ini))
+    End Sub
+
+    <Fact>
+    Public Sub PlacingABaseUnitBuildsItsPartNumbers()
+        Launch(Sub(f)
+                   PlaceOpenBase(f)
+                   Assert.Equal(1, [Global]("baseCount"))
+                   Assert.Equal("QBSO-1724-ZNNNNFN", BasePartNumber(f))
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub SaveWritesTheTypeItsSymbolAndItsSpecification()
+        Launch(Sub(f)
+                   PlaceOpenBase(f)
+                   SaveAs(f, "T1")
+                   Assert.Contains("T1.pty", Types(f).Items.Cast(Of String)())
+               End Sub)
+        Assert.True(File.Exists(Path.Combine(Folder("proj"), "T1.pty")))
+        Dim msb = File.ReadAllLines(Path.Combine(Folder("sym"), "T1.msb"))
+        Assert.Contains("TY=T1", msb)
+        Assert.Contains("SN=-QBSO-1724-ZNNNNFN-3", msb)
+        Dim sif = File.ReadAllLines(Path.Combine(Folder("sif"), "T1.sif"))
+        Assert.Equal({"PN=QBSO-1724-ZNNNNFN", "MC=RSS", "QT=1", "TG=Base Unit"}, sif.Skip(3).Take(4))
+    End Sub
+
+    <Fact>
+    Public Sub ASavedTypeOpensAgainAsTheSameDesignAndOnlyOnce()
+        Launch(Sub(f)
+                   PlaceOpenBase(f)
+                   SaveAs(f, "T1")
+                   [Call](f, "Menu_Click", "New")
+                   Assert.Equal(0, [Global]("baseCount"))
+                   Types(f).SelectedIndex = 0
+                   [Call](f, "OpenPanelTypeSelected")
+                   Assert.Equal(1, [Global]("baseCount"))
+                   Assert.Equal("QBSO-1724-ZNNNNFN", BasePartNumber(f))
+                   Assert.False([Call](f, "Load_PTY", Folder("proj") & "\T1.pty"))
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub TheDeleteKeyRemovesTheTypeAndItsSymbol()
+        Launch(Sub(f)
+                   PlaceOpenBase(f)
+                   SaveAs(f, "T1")
+                   Types(f).SelectedIndex = 0
+                   [Call](f, "lstTypesList_KeyDown", Types(f), New KeyEventArgs(Keys.Delete))
+                   Assert.Empty(Types(f).Items)
+               End Sub)
+        Assert.False(File.Exists(Path.Combine(Folder("proj"), "T1.pty")))
+        Assert.False(File.Exists(Path.Combine(Folder("sym"), "T1.msb")))
+    End Sub
+
+    <Fact>
+    Public Sub SaveRefusesAnEmptyOrSpacedTypeName()
+        Launch(Sub(f)
+                   PlaceOpenBase(f)
+                   Find(f, "cboTypes").Text = ""
+                   Assert.False([Call](f, "SaveFiles"))
+                   Find(f, "cboTypes").Text = "My Type"
+                   Assert.False([Call](f, "SaveFiles"))
+               End Sub)
+        Assert.Empty(Directory.GetFiles(Folder("proj")))
+    End Sub
+
+    <Fact>
+    Public Sub TheStatusBarChoiceFromTheMenuComesBackOnTheNextLaunch()
+        Launch(Sub(f) [Call](f, "mnuStatusbar_Click", Nothing, EventArgs.Empty))
+        Launch(Sub(f) Assert.False(Find(f, "StatusBar").Visible))
+    End Sub
+
+    <Fact>
+    Public Sub BackToBackFlipAddsFillerPanelsAndTheBackSideHoldsNoMoreThanTheFront()
+        Launch(Sub(f)
+                   DirectCast(Find(f, "optBackToBack"), RadioButton).Checked = True
+                   PlaceOpenBase(f)
+                   [Call](f, "lblSide_Click", Nothing, EventArgs.Empty)
+                   Dim filler = DirectCast([Global]("cFillerPanel"), FillerPanel())(0)
+                   Assert.True(filler.Visible)
+                   Assert.Equal("QAFF-0017-AL", filler.Partnumber)
+                   PlaceOpenBase(f)
+                   PlaceOpenBase(f)
+                   Assert.Equal(2, [Global]("baseCount"))
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub OverheadOptionsRebuildTheOverheadPartNumber()
+        Launch(Sub(f)
+                   Dim overhead = DirectCast([Global]("cOverhead"), Overhead())(0)
+                   [Global]("currentOverheadIndex") = 0
+                   overhead.Unit = Overhead.OverheadStorageUnits.DualSidedSlidingDoors
+                   overhead.CaseSurfaceMaterial = Overhead.OverheadSurfaceMaterial.Wood
+                   overhead.DoorLock = cStorage.LockOptions.Locking
+                   [Call](f, "mnuOverheadOption_Click", Nothing, EventArgs.Empty)
+                   Assert.Equal("QUS2-1624-EWSVL", overhead.Partnumber)
+                   overhead.Sliding = cStorage.SlidingDoorProud.Right
+                   [Call](f, "mnuOverheadOption_Click", Nothing, EventArgs.Empty)
+                   Assert.Equal("QUS2-1624-DWSVL", overhead.Partnumber)
+               End Sub)
+    End Sub
+
+End Class
