@@ -429,8 +429,8 @@ Partial Public Class frmBuilder
 			Me.Controls.Add(_picOptionBaseTop)
 			picOptionBaseTop(lCounter) = _picOptionBaseTop
 
-			' Overheads get MouseUp as well as MouseDown, and their own context menu, like base
-			' units. Unlike base units, they have no LostFocus handler and no top-view copy.
+			' Overheads get MouseUp as well as MouseDown, a LostFocus handler and their own context
+			' menu, like base units. Unlike base units, they have no top-view copy.
 			_overhead = New Overhead
 			With _overhead
 				.Name = "overhead" + lCounter.ToString()
@@ -444,6 +444,7 @@ Partial Public Class frmBuilder
 				AddHandler .MouseHover, AddressOf cOverhead_MouseHover
 				AddHandler .MouseLeave, AddressOf cOverhead_MouseLeave
 				AddHandler .MouseUp, AddressOf cOverhead_MouseUp
+				AddHandler .LostFocus, AddressOf cOverhead_LostFocus
 			End With
 			Me.Controls.Add(_overhead)
 			mDeclare.cOverhead(lCounter) = _overhead
@@ -620,9 +621,10 @@ Partial Public Class frmBuilder
 				.Visible = False
 				' A new hutch shelf starts unplaced as well as hidden.
 				.Placed = False
-				' Hutch shelves get only move and leave handlers: no MouseDown and no context
-				' menu.
+				' Hutch shelves get only move, hover and leave handlers: no MouseDown and no
+				' context menu.
 				AddHandler .MouseMove, AddressOf cHutchshelf_MouseMove
+				AddHandler .MouseHover, AddressOf cHutchshelf_MouseHover
 				AddHandler .MouseLeave, AddressOf cHutchShelf_MouseLeave
 			End With
 			Me.Controls.Add(_hutchShelf)

@@ -153,7 +153,7 @@ Public Class BuilderTests
     End Sub
 
     <Fact>
-    Public Sub TheDeleteKeyRemovesTheTypeAndItsSymbol()
+    Public Sub TheDeleteKeyRemovesTheTypeItsSymbolAndItsSpecification()
         Launch(Sub(f)
                    PlaceOpenBase(f)
                    SaveAs(f, "T1")
@@ -163,6 +163,7 @@ Public Class BuilderTests
                End Sub)
         Assert.False(File.Exists(Path.Combine(Folder("proj"), "T1.pty")))
         Assert.False(File.Exists(Path.Combine(Folder("sym"), "T1.msb")))
+        Assert.False(File.Exists(Path.Combine(Folder("sif"), "T1.sif")))
     End Sub
 
     <Fact>
