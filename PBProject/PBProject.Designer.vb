@@ -31,7 +31,7 @@ Partial Class PBProject
         Me.lblProject.AutoEllipsis = True
         Me.lblProject.Location = New System.Drawing.Point(5, 5)
         Me.lblProject.Name = "lblProject"
-        Me.lblProject.Size = New System.Drawing.Size(250, 15)
+        Me.lblProject.Size = New System.Drawing.Size(245, 15)
         Me.lblProject.Text = "Project: (none)"
         '
         'lblTypes
@@ -45,7 +45,7 @@ Partial Class PBProject
         '
         Me.lblWidths.Location = New System.Drawing.Point(180, 25)
         Me.lblWidths.Name = "lblWidths"
-        Me.lblWidths.Size = New System.Drawing.Size(75, 15)
+        Me.lblWidths.Size = New System.Drawing.Size(68, 15)
         Me.lblWidths.Text = "Widths"
         '
         'lstTypesBuilt
@@ -60,30 +60,30 @@ Partial Class PBProject
         '
         Me.lstTypeWidths.Location = New System.Drawing.Point(180, 42)
         Me.lstTypeWidths.Name = "lstTypeWidths"
-        Me.lstTypeWidths.Size = New System.Drawing.Size(75, 184)
+        Me.lstTypeWidths.Size = New System.Drawing.Size(68, 184)
         Me.lstTypeWidths.TabIndex = 1
         '
         'cmdNewProject
         '
-        Me.cmdNewProject.Location = New System.Drawing.Point(262, 2)
+        Me.cmdNewProject.Location = New System.Drawing.Point(254, 2)
         Me.cmdNewProject.Name = "cmdNewProject"
-        Me.cmdNewProject.Size = New System.Drawing.Size(78, 23)
+        Me.cmdNewProject.Size = New System.Drawing.Size(87, 23)
         Me.cmdNewProject.TabIndex = 2
         Me.cmdNewProject.Text = "&New Project"
         '
         'cmdOpenProject
         '
-        Me.cmdOpenProject.Location = New System.Drawing.Point(262, 27)
+        Me.cmdOpenProject.Location = New System.Drawing.Point(254, 27)
         Me.cmdOpenProject.Name = "cmdOpenProject"
-        Me.cmdOpenProject.Size = New System.Drawing.Size(78, 23)
+        Me.cmdOpenProject.Size = New System.Drawing.Size(87, 23)
         Me.cmdOpenProject.TabIndex = 3
         Me.cmdOpenProject.Text = "&Open Project"
         '
         'cmdCloseProject
         '
-        Me.cmdCloseProject.Location = New System.Drawing.Point(262, 52)
+        Me.cmdCloseProject.Location = New System.Drawing.Point(254, 52)
         Me.cmdCloseProject.Name = "cmdCloseProject"
-        Me.cmdCloseProject.Size = New System.Drawing.Size(78, 23)
+        Me.cmdCloseProject.Size = New System.Drawing.Size(87, 23)
         Me.cmdCloseProject.TabIndex = 4
         Me.cmdCloseProject.Text = "&Close Project"
         '
@@ -100,7 +100,7 @@ Partial Class PBProject
         Me.picPanelType.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.picPanelType.Location = New System.Drawing.Point(5, 260)
         Me.picPanelType.Name = "picPanelType"
-        Me.picPanelType.Size = New System.Drawing.Size(250, 255)
+        Me.picPanelType.Size = New System.Drawing.Size(243, 255)
         Me.picPanelType.SizeMode = System.Windows.Forms.PictureBoxSizeMode.Zoom
         '
         'PBProject
