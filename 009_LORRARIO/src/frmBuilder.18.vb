@@ -211,14 +211,13 @@ Partial Public Class frmBuilder
     ''' </summary>
     Private Sub CloseBuilder()
         PanelBuilderClosed = True
+        cPBHW.PrintPreviewClosed = Not printPreview
         printPreview = False
         cPrint = Nothing
         cmm.INI_Write(iniFileName, "Current Selected Type", strPanelTypeName, strPathINI)
         cmm = Nothing
         cCopy = Nothing
         cCursors = Nothing
-        ' printPreview was set to False a few lines up, so this always stores True.
-        cPBHW.PrintPreviewClosed = Not printPreview
         Timer.Enabled = False
     End Sub
 

@@ -54,7 +54,6 @@ Partial Public Class frmBuilder
                     If cPanel(0).Type = cHWPanel.PanelTypes.PT_Door Then
                         CanNotPlace(Index)
                     Else
-                        ' Outside faces are checked as plTop and inside faces as plBottom.
                         If CheckIf_OK_ToPlaceTile(Index, PanelLocations.Outside) Then
                             cTile(Index).Placeable = PlacementConstants.Place_OK
                         Else

@@ -715,7 +715,10 @@ Partial Public Class frmBuilder
 		PicturePanelType()
 		' ImageFormat.Jpeg.ToString() gives "Jpeg", so the path "panel" is saved as "panel.Jpeg".
 		tmpFilePath = filePath & "." & tmpFormat.ToString()
-		bmpPanelType.Save(tmpFilePath, tmpFormat)
+		' Encoded in memory and written by the framework, which maps the "\" path under Mono.
+		Dim jpegBytes As New System.IO.MemoryStream
+		bmpPanelType.Save(jpegBytes, tmpFormat)
+		System.IO.File.WriteAllBytes(tmpFilePath, jpegBytes.ToArray())
 	End Sub
 	
 	''' <summary>

@@ -1,0 +1,277 @@
+Imports System.Reflection
+Imports LORRARIO
+
+''' <summary>
+''' The builder as 004 starts it: the product INI is written where cPBHW reads it, then
+''' LaunchPanelBuilder opens frmBuilder, and each test drives the form's own handlers once it is up.
+''' Dialogs and message boxes are answered by a timer (OK, Yes).
+''' </summary>
+Public Class BuilderTests
+    Implements IDisposable
+    Private Const Flags As BindingFlags = BindingFlags.Instance Or BindingFlags.Static Or BindingFlags.Public Or BindingFlags.NonPublic
+    Private ReadOnly root As String = Path.Combine(Path.GetTempPath(), "lorrario-" & Guid.NewGuid().ToString("N"))
+    Private ReadOnly cmm As New PBComm.cComm
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        If Directory.Exists(root) Then Directory.Delete(root, True)
+    End Sub
+
+    Private Function Folder(name As String) As String
+        Return Path.Combine(root, name)
+    End Function
+
+    Private Sub Run(steps As Action(Of Form), Optional projectSpec As Boolean = False)
+        For Each d In {"Proj", "3DSYM", "SIF"}
+            Directory.CreateDirectory(Folder(d))
+        Next
+        Dim ini As String = cmm.iniPath("LORRARIO")
+        If File.Exists(ini) Then File.Delete(ini)
+        cmm.INI_Write("LORRARIO", "Project Path", Folder("Proj"), ini)
+        cmm.INI_Write("LORRARIO", "Project Name", "Tests", ini)
+        cmm.INI_Write("LORRARIO", "3DSym Path", Folder("3DSYM"), ini)
+        cmm.INI_Write("LORRARIO", "SIF Path", Folder("SIF"), ini)
+        cmm.INI_Write("LORRARIO", "Catalog Code", "HAN", ini)
+        Dim failure As Exception = Nothing
+        Dim start As New Timer With {.Interval = 200}
+        Dim answer As New Timer With {.Interval = 100}
+        AddHandler answer.Tick, AddressOf AnswerDialogs
+        AddHandler start.Tick, Sub()
+                                   ' Shown ends by marking the window visible in the INI; Load's DoEvents runs this timer too.
+                                   Dim builder As Form = Application.OpenForms.OfType(Of frmBuilder)().FirstOrDefault()
+                                   If builder Is Nothing OrElse cmm.INI_Read("Print", "MeVisible", ini, "") <> "True" Then Return
+                                   start.Stop()
+                                   Try
+                                       steps(builder)
+                                   Catch ex As Exception
+                                       failure = If(TypeOf ex Is TargetInvocationException, ex.InnerException, ex)
+                                   End Try
+                                   SetModule("typeChanged", False)
+                                   builder.Close()
+                               End Sub
+        start.Start()
+        answer.Start()
+        Dim launcher As New cPBHW
+        launcher.LaunchPanelBuilder(True, projectSpec)
+        answer.Dispose()
+        start.Dispose()
+        If failure IsNot Nothing Then Throw New Exception(failure.ToString(), failure)
+        Assert.True(launcher.PanelClosed)
+    End Sub
+
+    ''' <summary>Presses OK or Yes on whatever dialog or message box the builder opened.</summary>
+    Private Shared Sub AnswerDialogs(sender As Object, e As EventArgs)
+        For Each dialog As Form In Application.OpenForms.Cast(Of Form)().ToList()
+            If TypeOf dialog Is frmBuilder OrElse Not dialog.Visible Then Continue For
+            Dim buttons = AllControls(dialog).OfType(Of Button)().Where(Function(b) {"OK", "Yes"}.Contains(b.Text.Replace("&", "")))
+            If buttons.Any() Then buttons.First().PerformClick()
+        Next
+    End Sub
+
+    Private Shared Function AllControls(parent As Control) As IEnumerable(Of Control)
+        Return parent.Controls.Cast(Of Control)().SelectMany(Function(c) {c}.Concat(AllControls(c)))
+    End Function
+
+    ''' <summary>Calls a member of the form, or of a module when target is its name.</summary>
+    Private Shared Function Invoke(target As Object, name As String, ParamArray args() As Object) As Object
+        If TypeOf target Is String Then
+            Return GetType(cPBHW).Assembly.GetType("LORRARIO." & CStr(target)).GetMethod(name, Flags).Invoke(Nothing, args)
+        End If
+        Return target.GetType().GetMethod(name, Flags).Invoke(target, args)
+    End Function
+
+    Private Shared Function Member(target As Object, name As String) As Object
+        Dim p As PropertyInfo = target.GetType().GetProperty(name, Flags)
+        If p IsNot Nothing Then Return p.GetValue(target)
+        Return target.GetType().GetField(name, Flags).GetValue(target)
+    End Function
+
+    Private Shared Function ModuleField(name As String) As Object
+        Return GetType(cPBHW).Assembly.GetTypes().Select(Function(t) t.GetField(name, Flags)).First(Function(f) f IsNot Nothing AndAlso f.IsStatic).GetValue(Nothing)
+    End Function
+
+    Private Shared Sub SetModule(name As String, value As Object)
+        GetType(cPBHW).Assembly.GetType("LORRARIO.mDeclare").GetField(name, Flags).SetValue(Nothing, value)
+    End Sub
+
+    Private Shared Function Panel(index As Integer) As cHWPanel
+        Return CType(ModuleField("cPanel"), cHWPanel())(index)
+    End Function
+
+    Private Shared Function Tile(index As Integer) As HWPAD
+        Return CType(ModuleField("cTile"), HWPAD())(index)
+    End Function
+
+    Private Shared Function Mouse() As MouseEventArgs
+        Return New MouseEventArgs(MouseButtons.Left, 1, 1, 1, 0)
+    End Function
+
+    ''' <summary>The user clicks a base frame picture; the options dialog is answered OK.</summary>
+    Private Shared Sub ChooseBase(builder As Form, picture As String)
+        Dim handler As String = If(picture = "picSuperBase32", "picSuperBase32_MouseDown", "picMonolithicBase_MouseDown")
+        Invoke(builder, handler, Member(builder, picture), Mouse())
+    End Sub
+
+    ''' <summary>The user drags a catalog pad onto a face of the base panel and lets go.</summary>
+    Private Shared Function DropPad(builder As Form, padType As HWPAD.TileTypes, height As HWPAD.TileHeights, inside As Boolean) As Integer
+        Dim index As Integer = CInt(Invoke("mTileInfo", "FindAvailableTileIndex"))
+        Invoke(builder, "TileMouseDown", CShort(index), padType, height, Mouse(), False)
+        Dim face As Control = CType(Member(builder, If(inside, "Insidepanel", "Outsidepanel")), Control())(0)
+        Cursor.Position = face.PointToScreen(New Point(-1, -1))
+        ' Each move judges where the pad was, and the first one stops at the status bar.
+        For moves As Integer = 1 To 3
+            Invoke(builder, "TileMouseMove", CShort(index))
+        Next
+        Invoke(builder, "TileMouseUp", index, False)
+        Return index
+    End Function
+
+    <Fact>
+    Public Sub LaunchOpensTheBuilderWithItsPicturesToolBarAndTypeList()
+        Directory.CreateDirectory(Folder("Proj"))
+        File.WriteAllText(Path.Combine(Folder("Proj"), "Kept.pty"), "")
+        Run(Sub(builder)
+                Assert.Equal({"Kept.pty"}, CType(Member(builder, "lstTypesList"), ListBox).Items.Cast(Of String)())
+                Assert.NotNull(CType(Member(builder, "picSuperBase32"), PictureBox).Image)
+                Assert.NotNull(builder.Icon)
+                Dim tags = CType(Member(builder, "MnuToolBar"), ToolStrip).Items.OfType(Of ToolStripButton)().Select(Function(b) CStr(b.Tag))
+                Assert.Equal({"New", "Open", "Save", "Print", "Preview", "PN", "Catalog", "Graph", "Kit", "OnTop", "Status", "ToolTip", "Help", "Exit"}, tags)
+                Assert.Equal(5, CType(Member(builder, "StatusBar"), StatusStrip).Items.Count)
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ChoosingABaseFrameSetsItsHeightAndPartNumber()
+        Run(Sub(builder)
+                ChooseBase(builder, "picMonolithicBase48")
+                Assert.Equal(cHWPanel.PanelTypes.PT_Monolithic, Panel(0).Type)
+                Assert.Equal(cHWPanel.PanelHeights.PH_48, Panel(0).pHeight)
+                Assert.True(CType(Member(builder, "Outsidepanel"), Control())(0).Visible)
+                Assert.Equal(Panel(0).PartNumber, CType(Member(builder, "lblFrame0PN"), Label).Text)
+                Assert.StartsWith("NM", Panel(0).PartNumber)
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub AStackOnIsAddedOnlyOnceABaseIsChosen()
+        Run(Sub(builder)
+                Dim icon = Member(builder, "Expl_Stackon1")
+                Invoke(builder, "Expl_Stackon_MouseMove", icon, Mouse())
+                Invoke(builder, "Expl_Stackon_MouseDown", icon, Mouse())
+                Assert.Equal(0, Panel(0).StackOnCount)
+                ChooseBase(builder, "picSuperBase32")
+                Invoke(builder, "Expl_Stackon_MouseMove", icon, Mouse())
+                Invoke(builder, "Expl_Stackon_MouseDown", icon, Mouse())
+                Assert.Equal(1, Panel(0).StackOnCount)
+                Assert.Equal(cHWPanel.PanelHeights.PH_16, Panel(1).pHeight)
+                Assert.Equal("(1)", CType(Member(builder, "lblNumberOfStack"), Label).Text)
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub APadDroppedOnAFaceIsPlacedAndASecondPadOverItIsRefused()
+        Run(Sub(builder)
+                ChooseBase(builder, "picSuperBase32")
+                Dim first As Integer = DropPad(builder, HWPAD.TileTypes.Fabric, HWPAD.TileHeights.height_32in, False)
+                Assert.True(Tile(first).Placed)
+                Assert.Equal(DragButton.PBDragButton.PanelLocations.Outside, Tile(first).PanelLocation)
+                Assert.Equal(1S, Tile(first).Level)
+                Dim second As Integer = DropPad(builder, HWPAD.TileTypes.Wood, HWPAD.TileHeights.height_32in, False)
+                Assert.False(Tile(second).Placed)
+                Assert.False(Tile(second).Visible)
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub PartNumbersFollowTheFrameAndThePadsOnBothFaces()
+        Run(Sub(builder)
+                ChooseBase(builder, "picSuperBase32")
+                Assert.Equal("NJNN-32xx-SN", Panel(0).PartNumber)
+                DropPad(builder, HWPAD.TileTypes.Fabric, HWPAD.TileHeights.height_32in, False)
+                DropPad(builder, HWPAD.TileTypes.Wood, HWPAD.TileHeights.height_32in, True)
+                Assert.Equal("NJFW-32xx-SN", Invoke(builder, "FindPartNumber_Panel"))
+            End Sub)
+    End Sub
+
+    ''' <summary>A finished super base with fabric on both faces, saved as "T1".</summary>
+    Private Function SaveFinishedType(builder As Form) As Boolean
+        ChooseBase(builder, "picSuperBase32")
+        DropPad(builder, HWPAD.TileTypes.Fabric, HWPAD.TileHeights.height_32in, False)
+        DropPad(builder, HWPAD.TileTypes.Fabric, HWPAD.TileHeights.height_32in, True)
+        CType(Member(builder, "cboTypes"), ComboBox).Text = "T1"
+        Return CBool(Invoke(builder, "SaveFiles"))
+    End Function
+
+    <Fact>
+    Public Sub SavingAFinishedTypeWritesItsPtySifPerAllowedWidthMsbAndPicture()
+        Run(Sub(builder)
+                Assert.True(SaveFinishedType(builder))
+                Assert.True(File.Exists(Path.Combine(Folder("Proj"), "T1.pty")))
+                Assert.True(File.Exists(Path.Combine(Folder("SIF"), "T1.Jpeg")))
+                For Each width In {18, 24, 30, 36, 42, 48, 60}
+                    Dim lines = File.ReadAllLines(Path.Combine(Folder("SIF"), width & "T1.sif"))
+                    Assert.StartsWith("ST=", lines(0))
+                    Assert.Equal("PN=NJFF-32" & width & "-SN", lines(1))
+                    Assert.StartsWith("TL=", lines.Last())
+                Next
+                Assert.False(File.Exists(Path.Combine(Folder("SIF"), "54T1.sif")))
+                Dim msb = File.ReadAllLines(Path.Combine(Folder("3DSYM"), "T1.msb"))
+                Assert.Equal("[Global]", msb(0))
+                Assert.Contains("NumSym=14", msb)
+                Assert.Equal(7, msb.Count(Function(line) line = "ST=2D"))
+                Assert.Contains("AV=36T1.SIF", msb)
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ASavedTypeOpensAgainIntoTheSameDesign()
+        Run(Sub(builder)
+                Assert.True(SaveFinishedType(builder))
+                Dim before = Enumerable.Range(0, 15).Where(Function(i) Tile(i).Placed).Select(Function(i) (Tile(i).Type, Tile(i).PanelLocation, Tile(i).Level, Tile(i).PartNumber)).ToList()
+                Invoke(builder, "Menu_Click", "NEW")
+                Assert.False(Tile(0).Placed)
+                Assert.True(CBool(Invoke(builder, "Load_PTY", Path.Combine(Folder("Proj"), "T1.pty"))))
+                Assert.Equal(cHWPanel.PanelTypes.PT_Super, Panel(0).Type)
+                Assert.Equal("NJFF-32xx-SN", Panel(0).PartNumber)
+                Dim after = Enumerable.Range(0, 15).Where(Function(i) Tile(i).Placed).Select(Function(i) (Tile(i).Type, Tile(i).PanelLocation, Tile(i).Level, Tile(i).PartNumber)).ToList()
+                Assert.Equal(before, after)
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub DeletingTheOpenTypeRemovesItsFilesAndClearsTheDesign()
+        Run(Sub(builder)
+                Assert.True(SaveFinishedType(builder))
+                Dim list = CType(Member(builder, "lstTypesList"), ListBox)
+                list.SelectedItem = "T1.pty"
+                Dim delete = CType(Member(builder, "mnuDeleteType"), ToolStripItem)
+                Invoke(builder, "PanelTypeTooBar_ItemClicked", delete.Owner, New ToolStripItemClickedEventArgs(delete))
+                Assert.Empty(list.Items)
+                Assert.Empty(Directory.GetFiles(root, "*", SearchOption.AllDirectories))
+                Assert.False(Tile(0).Placed)
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub PreviewForTheProjectSpecFillsThePreviewAndWaitsForThePrintWindow()
+        Run(Sub(builder)
+                Assert.True(SaveFinishedType(builder))
+                Invoke(builder, "DoPrintPreview")
+                Assert.False(builder.Visible)
+                Assert.Equal({Folder("Proj") & "\T1.pty"}, CType(ModuleField("PreviewPanelType"), String()))
+                Assert.NotNull(CType(ModuleField("PanelTypeBitmap"), Bitmap())(0))
+                Assert.Equal("False", cmm.INI_Read("Print", "PrintClosed", cmm.iniPath("LORRARIO"), ""))
+            End Sub, projectSpec:=True)
+        Assert.False(cPBHW.PrintPreviewClosed)
+    End Sub
+
+    <Fact>
+    Public Sub AnEmptyTypeNameIsNotSavedAndTheHeightIsOffered()
+        Run(Sub(builder)
+                ChooseBase(builder, "picSuperBase32")
+                CType(Member(builder, "cboTypes"), ComboBox).Text = ""
+                Assert.False(CBool(Invoke(builder, "SaveFiles")))
+                Assert.Empty(Directory.GetFiles(Folder("Proj")))
+                Assert.Equal("32", CType(Member(builder, "cboTypes"), ComboBox).Text)
+            End Sub)
+    End Sub
+End Class
