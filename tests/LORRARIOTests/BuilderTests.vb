@@ -25,7 +25,9 @@ Public Class BuilderTests
             Directory.CreateDirectory(Folder(d))
         Next
         Dim ini As String = cmm.iniPath("LORRARIO")
-        If File.Exists(ini) Then File.Delete(ini)
+        cmm.INI_Write("LORRARIO", "Current Selected Type", "", ini)
+        cmm.INI_Write("Print", "MeVisible", "False", ini)
+        cmm.INI_Write("Options", "Catalog View", "False", ini)
         cmm.INI_Write("LORRARIO", "Project Path", Folder("Proj"), ini)
         cmm.INI_Write("LORRARIO", "Project Name", "Tests", ini)
         cmm.INI_Write("LORRARIO", "3DSym Path", Folder("3DSYM"), ini)
