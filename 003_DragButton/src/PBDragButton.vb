@@ -462,7 +462,10 @@ Public Class PBDragButton
         ' The caption is centered in the tile. With Width 151 and a text width of 51, x = (151 -
         ' 51) / 2 = 50. CInt rounds halves to even, so 50.5 becomes 50. Text wider than the tile
         ' gets a negative x and is clipped on both sides.
-        TextRenderer.DrawText(e.Graphics, Caption, Font, New Rectangle(CInt((Width - textWidth) / 2), CInt((Height - textHeight) / 2), textWidth, textHeight), ForeColor, flags)
+        ' An unset ForeColor (Color.Empty) is drawn black, as Windows draws it; Mono would draw it
+        ' transparent.
+        Dim textColor As Color = If(ForeColor.IsEmpty, Color.Black, ForeColor)
+        TextRenderer.DrawText(e.Graphics, Caption, Font, New Rectangle(CInt((Width - textWidth) / 2), CInt((Height - textHeight) / 2), textWidth, textHeight), textColor, flags)
     End Sub
 
     ''' <summary>

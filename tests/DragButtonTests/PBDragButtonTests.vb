@@ -28,4 +28,17 @@ Public Class PBDragButtonTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub TheCaptionIsDrawnWhenNoColourIsSet()
+        Using tile As New PBDragButton, picture As New Bitmap(120, 40)
+            tile.Size = picture.Size
+            tile.BackColor = Color.White
+            tile.Caption = "NJF-32xx"
+            tile.DrawToBitmap(picture, New Rectangle(Point.Empty, picture.Size))
+            Dim dark = From x In Enumerable.Range(20, 80), y In Enumerable.Range(8, 24)
+                       Where picture.GetPixel(x, y).GetBrightness() < 0.5
+            Assert.NotEmpty(dark)
+        End Using
+    End Sub
+
 End Class
