@@ -455,6 +455,10 @@ Partial Public Class frmBuilder
         TopMost = True
     End Sub
     Private Sub frmBuilder_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        ' Under Mono the window's Load runs again when it shows itself after a print preview (its
+        ' ShowDialog ended when it hid, and a new handle is made); the timer, started at the end
+        ' of the first Load, tells so, and the design and options stay as they are.
+        If Timer.Enabled Then Exit Sub
         PanelBuilderClosed = False
         lstTypeHeight = lstTypesList.Height
 

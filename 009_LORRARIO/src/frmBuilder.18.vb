@@ -306,6 +306,10 @@ Partial Public Class frmBuilder
 
     Private Sub frmPanelBuilder_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) _
     Handles MyBase.Load
+        ' Under Mono the window's Load runs again when it shows itself after a print preview (its
+        ' ShowDialog ended when it hid, and a new handle is made); the timer, started at the end
+        ' of the first Load, tells so, and the design and options stay as they are.
+        If Timer.Enabled Then Exit Sub
         Try
             PanelBuilderClosed = False
             CurrentSelectedType = cmm.INI_Read(iniFileName, "Current Selected Type", strPathINI, "")

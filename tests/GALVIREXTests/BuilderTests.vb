@@ -381,4 +381,56 @@ Public Class BuilderTests
         Assert.True(File.Exists(Path.Combine(Folder("proj"), "C1.pty")))
     End Sub
 
+    ''' <summary>
+    ''' Print Preview of two saved types from the type list, in demo mode: the builder hides (which
+    ''' ends its ShowDialog), the preview has a page a type, and once it closes the builder's timer
+    ''' shows the window again with its design and options as they were.
+    ''' </summary>
+    <Fact>
+    Public Sub PreviewOfTwoSavedTypesShowsBothAndTheBuilderComesBackAsItWas()
+        Dim failure As Exception = Nothing
+        Dim builder As frmBuilder = Nothing
+        Using starter As New Timer With {.Interval = 50}
+            AddHandler starter.Tick,
+                Sub()
+                    builder = Application.OpenForms.OfType(Of frmBuilder)().FirstOrDefault()
+                    If builder Is Nothing OrElse New PBComm.cComm().INI_Read("Print", "MeVisible", [Global]("strPathINI"), "") <> "True" Then Return
+                    starter.Stop()
+                    [Global]("ShowOptionWindow") = False
+                    Try
+                        Assert.True(SaveFabricType(builder, "A"))
+                        Find(builder, "cboTypes").Text = "B"
+                        [Global]("strPanelTypeName") = "B"
+                        Assert.True([Call](builder, "SaveFiles"))
+                        Types(builder).SetSelected(0, True)
+                        Types(builder).SetSelected(1, True)
+                        Dim bar = DirectCast(Find(builder, "PanelTypeTooBar"), ToolStrip)
+                        [Call](builder, "PanelTypeToolBar_ItemClicked", bar, New ToolStripItemClickedEventArgs(bar.Items("btnPreviewPanelType")))
+                    Catch ex As Exception
+                        failure = ex
+                        [Global]("typeChanged") = False
+                        builder.Close()
+                    End Try
+                End Sub
+            starter.Start()
+            Call New cPBHC().LaunchPanelBuilder(False)
+        End Using
+        If failure IsNot Nothing Then Throw New Exception(failure.ToString())
+        Dim preview As Form = Application.OpenForms.Cast(Of Form)().Single(Function(x) x.Text = "Panel Type Print Preview")
+        Assert.Contains("2 page(s)", All(preview).OfType(Of ToolStrip)().Single().Items.Cast(Of ToolStripItem)().Select(Function(i) i.Text))
+        preview.Close()
+        Dim deadline As Date = Date.Now.AddSeconds(10)
+        Do Until builder.Visible OrElse Date.Now > deadline
+            Application.DoEvents()
+        Loop
+        Try
+            Assert.True(builder.Visible)
+            Assert.Equal(1, Tiles().Count(Function(t) t.Placed))
+            Assert.Equal("True", New PBComm.cComm().INI_Read("Options", "TAG 5 Is Color", [Global]("strPathINI")))
+        Finally
+            [Global]("typeChanged") = False
+            builder.Close()
+        End Try
+    End Sub
+
 End Class
