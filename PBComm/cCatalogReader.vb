@@ -20,7 +20,11 @@ Public Class cCatalogReader
         Return Path.Combine(Path.GetDirectoryName(New Uri(GetType(cCatalogReader).Assembly.CodeBase).LocalPath), "CatalogReader.exe")
     End Function
 
-    ''' <summary>Runs the reader for the part and waits until it has closed.</summary>
+    ''' <summary>
+    ''' Runs the reader for the part and waits until it has closed. The caller's windows go on
+    ''' taking their messages meanwhile: under Mono a menu item's Click runs before its menu closes,
+    ''' and a menu left open keeps the mouse from the reader's window.
+    ''' </summary>
     Public Shared Sub GetCatalogReader(ByVal catalogCode As String, ByVal partNumber As String, ByVal xFile As String, ByVal yFile As String, ByVal insideProjectSpec As Boolean)
         Dim reader As String = ReaderPath(catalogCode)
         If Not File.Exists(reader) Then
@@ -29,7 +33,9 @@ Public Class cCatalogReader
         End If
         Dim args As String = """" & String.Join(""" """, {catalogCode, partNumber, xFile, yFile}) & """"
         Using p As Process = Process.Start(New ProcessStartInfo(reader, args) With {.UseShellExecute = False})
-            p.WaitForExit()
+            Do Until p.WaitForExit(50)
+                Application.DoEvents()
+            Loop
         End Using
     End Sub
 
