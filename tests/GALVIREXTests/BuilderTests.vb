@@ -260,7 +260,9 @@ Public Class BuilderTests
         Assert.Contains("Name=ProjectPanel for  Zalvovex Compose", File.ReadAllLines(Path.Combine(Folder("proj"), "T1.pty")))
         For w As Integer = 18 To 60 Step 6
             Dim sif = File.ReadAllLines(Path.Combine(Folder("sif"), w & "T1.sif"))
-            Assert.Equal({"PN=VZFF-34" & w & "-NNNNNR", "PD=", "PL=", "MC=HHN", "QT=1"}, sif.Skip(1).Take(5))
+            ' Of these frames only the 36 wide one is in the catalog data, which prices it.
+            Dim priced As Boolean = w = 36
+            Assert.Equal({"PN=VZFF-34" & w & "-NNNNNR", If(priced, "PD=Full frame, raceway base, 36W x 34H", "PD="), If(priced, "PL=489.00", "PL="), "MC=HHN", "QT=1"}, sif.Skip(1).Take(5))
             Assert.Contains("PN=VZTI-16" & w & "-FNN", sif)
         Next
         Dim msb = File.ReadAllLines(Path.Combine(Folder("sym"), "T1.msb"))
