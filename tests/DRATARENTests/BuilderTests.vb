@@ -1,6 +1,3 @@
-Imports System.Reflection
-Imports DRATAREN
-
 ''' <summary>
 ''' The storage builder as 004 opens it: LaunchPanelBuilder on the product INI, then the form's own
 ''' handlers and methods, run inside its modal loop. Dialogs it opens are answered OK or Yes.
@@ -8,18 +5,11 @@ Imports DRATAREN
 Public Class BuilderTests
 
     Private Shared ReadOnly Root As String = Path.Combine(Path.GetTempPath(), "DRATARENTests")
-    Private Shared ReadOnly Flags As BindingFlags = BindingFlags.Instance Or BindingFlags.Static Or BindingFlags.Public Or BindingFlags.NonPublic
     Private ReadOnly ini As String
 
     Public Sub New()
-        If Directory.Exists(Root) Then Directory.Delete(Root, True)
-        Environment.SetEnvironmentVariable("XDG_CONFIG_HOME", Path.Combine(Root, "config"))
-        ini = New PBComm.cComm().iniPath("DRATAREN")
-        For Each folder As String In {"proj", "sym", "sif", Path.GetDirectoryName(ini)}
-            Directory.CreateDirectory(Path.Combine(Root, folder))
-        Next
-        File.WriteAllLines(ini, {"[DRATAREN]", "Project Path=" & Folder("proj"), "Project Name=Tests", "3DSym Path=" & Folder("sym"),
-                                 "SIF Path=" & Folder("sif"), "Catalog Code=RSS", "[Options]", "Catalog View=False"})
+        ini = FreshSettings(Root, "DRATAREN")
+        WriteProductIni(ini, "DRATAREN", Root, "RSS")
     End Sub
 
     Private Shared Function Folder(name As String) As String
@@ -29,44 +19,8 @@ Public Class BuilderTests
     ''' <summary>Launches the builder and runs work once its window is up, then closes it.</summary>
     Private Shared Function Launch(work As Action(Of frmBuilder)) As cBesideStorage
         Dim launcher As New cBesideStorage
-        Dim failure As Exception = Nothing
-        Using starter As New Timer With {.Interval = 50}, answerer As New Timer With {.Interval = 100}
-            AddHandler answerer.Tick, Sub() AnswerDialogs()
-            AddHandler starter.Tick,
-                Sub()
-                    Dim f As frmBuilder = Application.OpenForms.OfType(Of frmBuilder)().FirstOrDefault()
-                    If f Is Nothing OrElse Not f.Visible Then Return
-                    starter.Stop()
-                    Try
-                        work(f)
-                    Catch ex As Exception
-                        failure = ex
-                    End Try
-                    [Global]("typeChanged") = False
-                    f.Close()
-                End Sub
-            starter.Start()
-            answerer.Start()
-            launcher.LaunchPanelBuilder(False)
-        End Using
-        If failure IsNot Nothing Then Throw New Exception(failure.ToString())
+        RunBuilder(Of frmBuilder)(Sub() launcher.LaunchPanelBuilder(False), Function(f) f.Visible, work, Sub() [Global]("typeChanged") = False)
         Return launcher
-    End Function
-
-    Private Shared Sub AnswerDialogs()
-        For Each dialog As Form In Application.OpenForms.Cast(Of Form)().ToList()
-            If TypeOf dialog Is frmBuilder OrElse Not dialog.Visible Then Continue For
-            Dim ok = All(dialog).OfType(Of Button)().FirstOrDefault(Function(b) {"OK", "Yes"}.Contains(b.Text.Replace("&", "")))
-            If ok IsNot Nothing Then ok.PerformClick()
-        Next
-    End Sub
-
-    Private Shared Function All(parent As Control) As IEnumerable(Of Control)
-        Return parent.Controls.Cast(Of Control)().SelectMany(Function(c) {c}.Concat(All(c)))
-    End Function
-
-    Private Shared Function [Call](target As Object, name As String, ParamArray args() As Object) As Object
-        Return target.GetType().GetMethod(name, Flags).Invoke(target, args)
     End Function
 
     Private Shared Property [Global](name As String) As Object

@@ -1,7 +1,3 @@
-Imports System.Reflection
-Imports GALVIREX
-Imports DragButton.PBDragButton
-
 ''' <summary>
 ''' The GALVIREX builder as 004 opens it: LaunchPanelBuilder on the product INI, then the form's own
 ''' handlers and methods, run inside its modal loop. Dialogs it opens are answered OK or Yes.
@@ -9,18 +5,10 @@ Imports DragButton.PBDragButton
 Public Class BuilderTests
 
     Private Shared ReadOnly Root As String = Path.Combine(Path.GetTempPath(), "GALVIREXTests")
-    Private Shared ReadOnly Flags As BindingFlags = BindingFlags.Instance Or BindingFlags.Static Or BindingFlags.Public Or BindingFlags.NonPublic
     Private Shared ReadOnly LeftClick As New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0)
 
     Public Sub New()
-        If Directory.Exists(Root) Then Directory.Delete(Root, True)
-        Environment.SetEnvironmentVariable("XDG_CONFIG_HOME", Path.Combine(Root, "config"))
-        Dim ini As String = New PBComm.cComm().iniPath("GALVIREX")
-        For Each name As String In {"proj", "sym", "sif", Path.GetDirectoryName(ini)}
-            Directory.CreateDirectory(Path.Combine(Root, name))
-        Next
-        File.WriteAllLines(ini, {"[GALVIREX]", "Project Path=" & Folder("proj"), "Project Name=Tests", "3DSym Path=" & Folder("sym"),
-                                 "SIF Path=" & Folder("sif"), "Catalog Code=HHN", "[Options]", "Catalog View=False"})
+        WriteProductIni(FreshSettings(Root, "GALVIREX"), "GALVIREX", Root, "HHN")
     End Sub
 
     Private Shared Function Folder(name As String) As String
@@ -30,47 +18,22 @@ Public Class BuilderTests
     ''' <summary>Launches the builder as 004 does, runs work once its window is up and closes it.</summary>
     Private Shared Function Launch(work As Action(Of frmBuilder), Optional registered As Boolean = True) As cPBHC
         Dim launcher As New cPBHC
-        Dim failure As Exception = Nothing
-        Using starter As New Timer With {.Interval = 50}, answerer As New Timer With {.Interval = 100}
-            AddHandler answerer.Tick, Sub() AnswerDialogs()
-            AddHandler starter.Tick,
-                Sub()
-                    Dim f As frmBuilder = Application.OpenForms.OfType(Of frmBuilder)().FirstOrDefault()
-                    ' Shown ends by marking the window visible in the INI; its DoEvents runs this timer too.
-                    If f Is Nothing OrElse New PBComm.cComm().INI_Read("Print", "MeVisible", [Global]("strPathINI"), "") <> "True" Then Return
-                    starter.Stop()
-                    Try
-                        [Global]("ShowOptionWindow") = True
-                        work(f)
-                    Catch ex As Exception
-                        failure = ex
-                    End Try
-                    [Global]("typeChanged") = False
-                    f.Close()
-                End Sub
-            starter.Start()
-            answerer.Start()
-            launcher.LaunchPanelBuilder(registered)
-        End Using
-        If failure IsNot Nothing Then Throw New Exception(failure.ToString())
+        RunBuilder(Of frmBuilder)(Sub() launcher.LaunchPanelBuilder(registered), AddressOf Ready,
+            Sub(f)
+                [Global]("ShowOptionWindow") = True
+                work(f)
+            End Sub, AddressOf ClearChanged)
         Return launcher
     End Function
 
-    Private Shared Sub AnswerDialogs()
-        For Each dialog As Form In Application.OpenForms.Cast(Of Form)().ToList()
-            If TypeOf dialog Is frmBuilder OrElse Not dialog.Visible Then Continue For
-            Dim ok = All(dialog).OfType(Of Button)().FirstOrDefault(Function(b) {"OK", "Yes"}.Contains(b.Text.Replace("&", "")))
-            If ok IsNot Nothing Then ok.PerformClick()
-        Next
+    ''' <summary>Shown ends by marking the window visible in the INI; its DoEvents runs the launch's timer too.</summary>
+    Private Shared Function Ready(f As frmBuilder) As Boolean
+        Return ShownInIni([Global]("strPathINI"))
+    End Function
+
+    Private Shared Sub ClearChanged()
+        [Global]("typeChanged") = False
     End Sub
-
-    Private Shared Function All(parent As Control) As IEnumerable(Of Control)
-        Return parent.Controls.Cast(Of Control)().SelectMany(Function(c) {c}.Concat(All(c)))
-    End Function
-
-    Private Shared Function [Call](target As Object, name As String, ParamArray args() As Object) As Object
-        Return target.GetType().GetMethod(name, Flags).Invoke(target, args)
-    End Function
 
     ''' <summary>A field of the module mDeclare or mTileInfo.</summary>
     Private Shared Property [Global](name As String) As Object
@@ -390,41 +353,21 @@ Public Class BuilderTests
     ''' </summary>
     <Fact>
     Public Sub PreviewOfTwoSavedTypesShowsBothAndTheBuilderComesBackAsItWas()
-        Dim failure As Exception = Nothing
         Dim builder As frmBuilder = Nothing
-        Using starter As New Timer With {.Interval = 50}
-            AddHandler starter.Tick,
-                Sub()
-                    builder = Application.OpenForms.OfType(Of frmBuilder)().FirstOrDefault()
-                    If builder Is Nothing OrElse New PBComm.cComm().INI_Read("Print", "MeVisible", [Global]("strPathINI"), "") <> "True" Then Return
-                    starter.Stop()
-                    [Global]("ShowOptionWindow") = False
-                    Try
-                        Assert.True(SaveFabricType(builder, "A"))
-                        Find(builder, "cboTypes").Text = "B"
-                        [Global]("strPanelTypeName") = "B"
-                        Assert.True([Call](builder, "SaveFiles"))
-                        Types(builder).SetSelected(0, True)
-                        Types(builder).SetSelected(1, True)
-                        Dim bar = DirectCast(Find(builder, "PanelTypeTooBar"), ToolStrip)
-                        [Call](builder, "PanelTypeToolBar_ItemClicked", bar, New ToolStripItemClickedEventArgs(bar.Items("btnPreviewPanelType")))
-                    Catch ex As Exception
-                        failure = ex
-                        [Global]("typeChanged") = False
-                        builder.Close()
-                    End Try
-                End Sub
-            starter.Start()
-            Call New cPBHC().LaunchPanelBuilder(False)
-        End Using
-        If failure IsNot Nothing Then Throw New Exception(failure.ToString())
-        Dim preview As Form = Application.OpenForms.Cast(Of Form)().Single(Function(x) x.Text = "Panel Type Print Preview")
-        Assert.Contains("2 page(s)", All(preview).OfType(Of ToolStrip)().Single().Items.Cast(Of ToolStripItem)().Select(Function(i) i.Text))
-        preview.Close()
-        Dim deadline As Date = Date.Now.AddSeconds(10)
-        Do Until builder.Visible OrElse Date.Now > deadline
-            Application.DoEvents()
-        Loop
+        RunBuilder(Of frmBuilder)(Sub() Call New cPBHC().LaunchPanelBuilder(False), AddressOf Ready,
+            Sub(f)
+                builder = f
+                [Global]("ShowOptionWindow") = False
+                Assert.True(SaveFabricType(builder, "A"))
+                Find(builder, "cboTypes").Text = "B"
+                [Global]("strPanelTypeName") = "B"
+                Assert.True([Call](builder, "SaveFiles"))
+                Types(builder).SetSelected(0, True)
+                Types(builder).SetSelected(1, True)
+                Dim bar = DirectCast(Find(builder, "PanelTypeTooBar"), ToolStrip)
+                [Call](builder, "PanelTypeToolBar_ItemClicked", bar, New ToolStripItemClickedEventArgs(bar.Items("btnPreviewPanelType")))
+            End Sub, AddressOf ClearChanged, keepOpen:=True)
+        ClosePreview(builder, 2)
         Try
             Assert.True(builder.Visible)
             Assert.Equal(1, Tiles().Count(Function(t) t.Placed))

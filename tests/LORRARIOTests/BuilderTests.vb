@@ -1,6 +1,3 @@
-Imports System.Reflection
-Imports LORRARIO
-
 ''' <summary>
 ''' The builder as 004 starts it: the product INI is written where cPBHW reads it, then
 ''' LaunchPanelBuilder opens frmBuilder, and each test drives the form's own handlers once it is up.
@@ -8,7 +5,6 @@ Imports LORRARIO
 ''' </summary>
 Public Class BuilderTests
     Implements IDisposable
-    Private Const Flags As BindingFlags = BindingFlags.Instance Or BindingFlags.Static Or BindingFlags.Public Or BindingFlags.NonPublic
     Private ReadOnly root As String = Path.Combine(Path.GetTempPath(), "lorrario-" & Guid.NewGuid().ToString("N"))
     Private ReadOnly cmm As New PBComm.cComm
 
@@ -21,64 +17,20 @@ Public Class BuilderTests
     End Function
 
     Private Sub Run(steps As Action(Of Form), Optional projectSpec As Boolean = False)
-        For Each d In {"Proj", "3DSYM", "SIF"}
-            Directory.CreateDirectory(Folder(d))
-        Next
         Dim ini As String = cmm.iniPath("LORRARIO")
-        cmm.INI_Write("LORRARIO", "Current Selected Type", "", ini)
-        cmm.INI_Write("Print", "MeVisible", "False", ini)
-        cmm.INI_Write("Options", "Catalog View", "False", ini)
-        cmm.INI_Write("LORRARIO", "Project Path", Folder("Proj"), ini)
-        cmm.INI_Write("LORRARIO", "Project Name", "Tests", ini)
-        cmm.INI_Write("LORRARIO", "3DSym Path", Folder("3DSYM"), ini)
-        cmm.INI_Write("LORRARIO", "SIF Path", Folder("SIF"), ini)
-        cmm.INI_Write("LORRARIO", "Catalog Code", "HAN", ini)
-        Dim failure As Exception = Nothing
-        Dim start As New Timer With {.Interval = 200}
-        Dim answer As New Timer With {.Interval = 100}
-        AddHandler answer.Tick, AddressOf AnswerDialogs
-        AddHandler start.Tick, Sub()
-                                   ' Shown ends by marking the window visible in the INI; Load's DoEvents runs this timer too.
-                                   Dim builder As Form = Application.OpenForms.OfType(Of frmBuilder)().FirstOrDefault()
-                                   If builder Is Nothing OrElse cmm.INI_Read("Print", "MeVisible", ini, "") <> "True" Then Return
-                                   start.Stop()
-                                   Try
-                                       steps(builder)
-                                   Catch ex As Exception
-                                       failure = If(TypeOf ex Is TargetInvocationException, ex.InnerException, ex)
-                                   End Try
-                                   SetModule("typeChanged", False)
-                                   builder.Close()
-                               End Sub
-        start.Start()
-        answer.Start()
+        WriteProductIni(ini, "LORRARIO", root, "HAN")
         Dim launcher As New cPBHW
-        launcher.LaunchPanelBuilder(True, projectSpec)
-        answer.Dispose()
-        start.Dispose()
-        If failure IsNot Nothing Then Throw New Exception(failure.ToString(), failure)
+        ' Shown ends by marking the window visible in the INI; Load's DoEvents runs the launch's timer too.
+        RunBuilder(Of frmBuilder)(Sub() launcher.LaunchPanelBuilder(True, projectSpec), Function(b) ShownInIni(ini), steps, Sub() SetModule("typeChanged", False))
         Assert.True(launcher.PanelClosed)
     End Sub
-
-    ''' <summary>Presses OK or Yes on whatever dialog or message box the builder opened.</summary>
-    Private Shared Sub AnswerDialogs(sender As Object, e As EventArgs)
-        For Each dialog As Form In Application.OpenForms.Cast(Of Form)().ToList()
-            If TypeOf dialog Is frmBuilder OrElse Not dialog.Visible Then Continue For
-            Dim buttons = AllControls(dialog).OfType(Of Button)().Where(Function(b) {"OK", "Yes"}.Contains(b.Text.Replace("&", "")))
-            If buttons.Any() Then buttons.First().PerformClick()
-        Next
-    End Sub
-
-    Private Shared Function AllControls(parent As Control) As IEnumerable(Of Control)
-        Return parent.Controls.Cast(Of Control)().SelectMany(Function(c) {c}.Concat(AllControls(c)))
-    End Function
 
     ''' <summary>Calls a member of the form, or of a module when target is its name.</summary>
     Private Shared Function Invoke(target As Object, name As String, ParamArray args() As Object) As Object
         If TypeOf target Is String Then
             Return GetType(cPBHW).Assembly.GetType("LORRARIO." & CStr(target)).GetMethod(name, Flags).Invoke(Nothing, args)
         End If
-        Return target.GetType().GetMethod(name, Flags).Invoke(target, args)
+        Return [Call](target, name, args)
     End Function
 
     Private Shared Function Member(target As Object, name As String) As Object
@@ -129,8 +81,8 @@ Public Class BuilderTests
 
     <Fact>
     Public Sub LaunchOpensTheBuilderWithItsPicturesToolBarAndTypeList()
-        Directory.CreateDirectory(Folder("Proj"))
-        File.WriteAllText(Path.Combine(Folder("Proj"), "Kept.pty"), "")
+        Directory.CreateDirectory(Folder("proj"))
+        File.WriteAllText(Path.Combine(Folder("proj"), "Kept.pty"), "")
         Run(Sub(builder)
                 Assert.Equal({"Kept.pty"}, CType(Member(builder, "lstTypesList"), ListBox).Items.Cast(Of String)())
                 Assert.NotNull(CType(Member(builder, "picSuperBase32"), PictureBox).Image)
@@ -207,16 +159,16 @@ Public Class BuilderTests
     Public Sub SavingAFinishedTypeWritesItsPtySifPerAllowedWidthMsbAndPicture()
         Run(Sub(builder)
                 Assert.True(SaveFinishedType(builder))
-                Assert.True(File.Exists(Path.Combine(Folder("Proj"), "T1.pty")))
-                Assert.True(File.Exists(Path.Combine(Folder("SIF"), "T1.Jpeg")))
+                Assert.True(File.Exists(Path.Combine(Folder("proj"), "T1.pty")))
+                Assert.True(File.Exists(Path.Combine(Folder("sif"), "T1.Jpeg")))
                 For Each width In {18, 24, 30, 36, 42, 48, 60}
-                    Dim lines = File.ReadAllLines(Path.Combine(Folder("SIF"), width & "T1.sif"))
+                    Dim lines = File.ReadAllLines(Path.Combine(Folder("sif"), width & "T1.sif"))
                     Assert.StartsWith("ST=", lines(0))
                     Assert.Equal("PN=NJFF-32" & width & "-SN", lines(1))
                     Assert.StartsWith("TL=", lines.Last())
                 Next
-                Assert.False(File.Exists(Path.Combine(Folder("SIF"), "54T1.sif")))
-                Dim msb = File.ReadAllLines(Path.Combine(Folder("3DSYM"), "T1.msb"))
+                Assert.False(File.Exists(Path.Combine(Folder("sif"), "54T1.sif")))
+                Dim msb = File.ReadAllLines(Path.Combine(Folder("sym"), "T1.msb"))
                 Assert.Equal("[Global]", msb(0))
                 Assert.Contains("NumSym=14", msb)
                 Assert.Equal(7, msb.Count(Function(line) line = "ST=2D"))
@@ -231,7 +183,7 @@ Public Class BuilderTests
                 Dim before = Enumerable.Range(0, 15).Where(Function(i) Tile(i).Placed).Select(Function(i) (Tile(i).Type, Tile(i).PanelLocation, Tile(i).Level, Tile(i).PartNumber)).ToList()
                 Invoke(builder, "Menu_Click", "NEW")
                 Assert.False(Tile(0).Placed)
-                Assert.True(CBool(Invoke(builder, "Load_PTY", Path.Combine(Folder("Proj"), "T1.pty"))))
+                Assert.True(CBool(Invoke(builder, "Load_PTY", Path.Combine(Folder("proj"), "T1.pty"))))
                 Assert.Equal(cHWPanel.PanelTypes.PT_Super, Panel(0).Type)
                 Assert.Equal("NJFF-32xx-SN", Panel(0).PartNumber)
                 Dim after = Enumerable.Range(0, 15).Where(Function(i) Tile(i).Placed).Select(Function(i) (Tile(i).Type, Tile(i).PanelLocation, Tile(i).Level, Tile(i).PartNumber)).ToList()
@@ -259,7 +211,7 @@ Public Class BuilderTests
                 Assert.True(SaveFinishedType(builder))
                 Invoke(builder, "DoPrintPreview")
                 Assert.False(builder.Visible)
-                Assert.Equal({Folder("Proj") & "\T1.pty"}, CType(ModuleField("PreviewPanelType"), String()))
+                Assert.Equal({Folder("proj") & "\T1.pty"}, CType(ModuleField("PreviewPanelType"), String()))
                 Assert.NotNull(CType(ModuleField("PanelTypeBitmap"), Bitmap())(0))
                 Assert.Equal("False", cmm.INI_Read("Print", "PrintClosed", cmm.iniPath("LORRARIO"), ""))
             End Sub, projectSpec:=True)
@@ -272,7 +224,7 @@ Public Class BuilderTests
                 ChooseBase(builder, "picSuperBase32")
                 CType(Member(builder, "cboTypes"), ComboBox).Text = ""
                 Assert.False(CBool(Invoke(builder, "SaveFiles")))
-                Assert.Empty(Directory.GetFiles(Folder("Proj")))
+                Assert.Empty(Directory.GetFiles(Folder("proj")))
                 Assert.Equal("32", CType(Member(builder, "cboTypes"), ComboBox).Text)
             End Sub)
     End Sub

@@ -1,7 +1,3 @@
-Imports System.Reflection
-Imports PPU2
-Imports DragButton.PBDragButton
-
 ''' <summary>
 ''' The PPU2 builder as 004 opens it: LaunchPanelBuilder on the product INI, then the form's own
 ''' handlers and methods, run inside its modal loop. Dialogs it opens are answered OK or Yes.
@@ -9,19 +5,11 @@ Imports DragButton.PBDragButton
 Public Class BuilderTests
 
     Private Shared ReadOnly Root As String = Path.Combine(Path.GetTempPath(), "PPU2Tests")
-    Private Shared ReadOnly Flags As BindingFlags = BindingFlags.Instance Or BindingFlags.Static Or BindingFlags.Public Or BindingFlags.NonPublic
     Private Shared ReadOnly Widths() As Integer = {24, 30, 36, 42, 48, 60}
 
     Public Sub New()
         [Global]("bmpPanelType") = Nothing
-        If Directory.Exists(Root) Then Directory.Delete(Root, True)
-        Environment.SetEnvironmentVariable("XDG_CONFIG_HOME", Path.Combine(Root, "config"))
-        Dim ini As String = New PBComm.cComm().iniPath("PPU2")
-        For Each name As String In {"proj", "sym", "sif", Path.GetDirectoryName(ini)}
-            Directory.CreateDirectory(Path.Combine(Root, name))
-        Next
-        File.WriteAllLines(ini, {"[PPU2]", "Project Path=" & Folder("proj"), "Project Name=Tests", "3DSym Path=" & Folder("sym"),
-                                 "SIF Path=" & Folder("sif"), "Catalog Code=HAW", "[Options]", "Catalog View=False"})
+        WriteProductIni(FreshSettings(Root, "PPU2"), "PPU2", Root, "HAW")
     End Sub
 
     Private Shared Function Folder(name As String) As String
@@ -29,51 +17,26 @@ Public Class BuilderTests
     End Function
 
     ''' <summary>
-    ''' Launches the builder registered, as 004 does, runs work once the window has taken its type
-    ''' picture on Shown, and closes it.
+    ''' Launches the builder registered, as 004 does, runs work once the window is ready, and closes it.
     ''' </summary>
     Private Shared Function Launch(work As Action(Of frmPanelBuilder)) As cPBU2
         Dim launcher As New cPBU2
-        Dim failure As Exception = Nothing
-        Using starter As New Timer With {.Interval = 50}, answerer As New Timer With {.Interval = 100}
-            AddHandler answerer.Tick, Sub() AnswerDialogs()
-            AddHandler starter.Tick,
-                Sub()
-                    Dim f As frmPanelBuilder = Application.OpenForms.OfType(Of frmPanelBuilder)().FirstOrDefault()
-                    If f Is Nothing OrElse [Global]("bmpPanelType") Is Nothing Then Return
-                    starter.Stop()
-                    Try
-                        [Global]("ShowOptionWindow") = False
-                        work(f)
-                    Catch ex As Exception
-                        failure = ex
-                    End Try
-                    [Global]("typeChanged") = False
-                    f.Close()
-                End Sub
-            starter.Start()
-            answerer.Start()
-            launcher.LaunchPanelBuilder(True)
-        End Using
-        If failure IsNot Nothing Then Throw New Exception(failure.ToString())
+        RunBuilder(Of frmPanelBuilder)(Sub() launcher.LaunchPanelBuilder(True), AddressOf Ready,
+            Sub(f)
+                [Global]("ShowOptionWindow") = False
+                work(f)
+            End Sub, AddressOf ClearChanged)
         Return launcher
     End Function
 
-    Private Shared Sub AnswerDialogs()
-        For Each dialog As Form In Application.OpenForms.Cast(Of Form)().ToList()
-            If TypeOf dialog Is frmPanelBuilder OrElse Not dialog.Visible Then Continue For
-            Dim ok = All(dialog).OfType(Of Button)().FirstOrDefault(Function(b) {"OK", "Yes"}.Contains(b.Text.Replace("&", "")))
-            If ok IsNot Nothing Then ok.PerformClick()
-        Next
+    ''' <summary>The window is up once it has taken its type picture on Shown.</summary>
+    Private Shared Function Ready(f As frmPanelBuilder) As Boolean
+        Return [Global]("bmpPanelType") IsNot Nothing
+    End Function
+
+    Private Shared Sub ClearChanged()
+        [Global]("typeChanged") = False
     End Sub
-
-    Private Shared Function All(parent As Control) As IEnumerable(Of Control)
-        Return parent.Controls.Cast(Of Control)().SelectMany(Function(c) {c}.Concat(All(c)))
-    End Function
-
-    Private Shared Function [Call](target As Object, name As String, ParamArray args() As Object) As Object
-        Return target.GetType().GetMethod(name, Flags).Invoke(target, args)
-    End Function
 
     Private Shared Function Field(f As frmPanelBuilder, name As String) As Object
         Return f.GetType().GetField(name, Flags).GetValue(f)
@@ -306,40 +269,20 @@ Public Class BuilderTests
     ''' </summary>
     <Fact>
     Public Sub PreviewOfTwoSavedTypesShowsBothAndTheBuilderComesBackAsItWas()
-        Dim failure As Exception = Nothing
         Dim builder As frmPanelBuilder = Nothing
-        Using starter As New Timer With {.Interval = 50}
-            AddHandler starter.Tick,
-                Sub()
-                    builder = Application.OpenForms.OfType(Of frmPanelBuilder)().FirstOrDefault()
-                    If builder Is Nothing OrElse [Global]("bmpPanelType") Is Nothing Then Return
-                    starter.Stop()
-                    [Global]("ShowOptionWindow") = False
-                    Try
-                        SaveCompleteCore(builder)
-                        Find(builder, "cboTypes").Text = "t2"
-                        Assert.True([Call](builder, "SaveFiles"))
-                        Types(builder).SetSelected(0, True)
-                        Types(builder).SetSelected(1, True)
-                        Dim bar = DirectCast(Find(builder, "PanelTypeTooBar"), ToolStrip)
-                        [Call](builder, "PanelTypeToolBar_ItemClicked", bar, New ToolStripItemClickedEventArgs(bar.Items("btnPreviewPanelType")))
-                    Catch ex As Exception
-                        failure = ex
-                        [Global]("typeChanged") = False
-                        builder.Close()
-                    End Try
-                End Sub
-            starter.Start()
-            Call New cPBU2().LaunchPanelBuilder(False)
-        End Using
-        If failure IsNot Nothing Then Throw New Exception(failure.ToString())
-        Dim preview As Form = Application.OpenForms.Cast(Of Form)().Single(Function(x) x.Text = "Panel Type Print Preview")
-        Assert.Contains("2 page(s)", All(preview).OfType(Of ToolStrip)().Single().Items.Cast(Of ToolStripItem)().Select(Function(i) i.Text))
-        preview.Close()
-        Dim deadline As Date = Date.Now.AddSeconds(10)
-        Do Until builder.Visible OrElse Date.Now > deadline
-            Application.DoEvents()
-        Loop
+        RunBuilder(Of frmPanelBuilder)(Sub() Call New cPBU2().LaunchPanelBuilder(False), AddressOf Ready,
+            Sub(f)
+                builder = f
+                [Global]("ShowOptionWindow") = False
+                SaveCompleteCore(builder)
+                Find(builder, "cboTypes").Text = "t2"
+                Assert.True([Call](builder, "SaveFiles"))
+                Types(builder).SetSelected(0, True)
+                Types(builder).SetSelected(1, True)
+                Dim bar = DirectCast(Find(builder, "PanelTypeTooBar"), ToolStrip)
+                [Call](builder, "PanelTypeToolBar_ItemClicked", bar, New ToolStripItemClickedEventArgs(bar.Items("btnPreviewPanelType")))
+            End Sub, AddressOf ClearChanged, keepOpen:=True)
+        ClosePreview(builder, 2)
         Try
             Assert.True(builder.Visible)
             Assert.Equal(2, Tiles().Count(Function(t) t.Placed))

@@ -1,6 +1,3 @@
-Imports System.Reflection
-Imports SYRALIN
-
 ''' <summary>
 ''' The run builder as 004 opens it (PatternsBuilder is cPBHPT): LaunchPanelBuilder(True) on the
 ''' product INI, then the form's own handlers and methods inside its modal loop. The dialogs it
@@ -9,19 +6,11 @@ Imports SYRALIN
 Public Class BuilderTests
 
     Private Shared ReadOnly Root As String = Path.Combine(Path.GetTempPath(), "SYRALINTests")
-    Private Shared ReadOnly Flags As BindingFlags = BindingFlags.Instance Or BindingFlags.Static Or BindingFlags.Public Or BindingFlags.NonPublic
-    Private Shared Answer As Action(Of Form)
     Private ReadOnly ini As String
 
     Public Sub New()
-        If Directory.Exists(Root) Then Directory.Delete(Root, True)
-        Environment.SetEnvironmentVariable("XDG_CONFIG_HOME", Folder("config"))
-        ini = New PBComm.cComm().iniPath("SYRALIN")
-        For Each name As String In {"proj", "sym", "sif", Path.GetDirectoryName(ini)}
-            Directory.CreateDirectory(Folder(name))
-        Next
-        File.WriteAllLines(ini, {"[SYRALIN]", "Project Path=" & Folder("proj"), "Project Name=Tests", "3DSym Path=" & Folder("sym"),
-                                 "SIF Path=" & Folder("sif"), "Catalog Code=HPT"})
+        ini = FreshSettings(Root, "SYRALIN")
+        WriteProductIni(ini, "SYRALIN", Root, "HPT")
     End Sub
 
     Private Shared Function Folder(name As String) As String
@@ -30,49 +19,11 @@ Public Class BuilderTests
 
     ''' <summary>Launches the builder, runs work once its window is up, then closes it unsaved.</summary>
     Private Shared Sub Launch(work As Action(Of frmBuilder))
-        Dim failure As Exception = Nothing
-        Using starter As New Timer With {.Interval = 50}, answerer As New Timer With {.Interval = 100}
-            AddHandler answerer.Tick, Sub() AnswerDialogs()
-            AddHandler starter.Tick,
-                Sub()
-                    Dim f As frmBuilder = Application.OpenForms.OfType(Of frmBuilder)().FirstOrDefault()
-                    If f Is Nothing OrElse Not f.Visible Then Return
-                    starter.Stop()
-                    Try
-                        work(f)
-                    Catch ex As Exception
-                        failure = ex
-                    End Try
-                    [Global]("Changed") = False
-                    f.Close()
-                End Sub
-            starter.Start()
-            answerer.Start()
-            Call New cPBHPT().LaunchPanelBuilder(True)
-        End Using
-        If failure IsNot Nothing Then Throw New Exception(failure.ToString())
+        RunBuilder(Of frmBuilder)(Sub() Call New cPBHPT().LaunchPanelBuilder(True), Function(f) f.Visible, work, Sub() [Global]("Changed") = False)
     End Sub
-
-    Private Shared Sub AnswerDialogs()
-        For Each dialog As Form In Application.OpenForms.Cast(Of Form)().ToList()
-            If TypeOf dialog Is frmBuilder OrElse Not dialog.Visible Then Continue For
-            If Answer IsNot Nothing Then Answer(dialog)
-            Answer = Nothing
-            Dim ok = All(dialog).OfType(Of Button)().FirstOrDefault(Function(b) {"OK", "YES"}.Contains(b.Text.Replace("&", "").ToUpper()))
-            If ok IsNot Nothing Then ok.PerformClick()
-        Next
-    End Sub
-
-    Private Shared Function All(parent As Control) As IEnumerable(Of Control)
-        Return parent.Controls.Cast(Of Control)().SelectMany(Function(c) {c}.Concat(All(c)))
-    End Function
 
     Private Shared Function Find(parent As Control, name As String) As Control
         Return All(parent).First(Function(c) c.Name = name)
-    End Function
-
-    Private Shared Function [Call](target As Object, name As String, ParamArray args() As Object) As Object
-        Return target.GetType().GetMethod(name, Flags).Invoke(target, args)
     End Function
 
     Private Shared Property [Global](name As String) As Object
