@@ -66,6 +66,7 @@ Public Class frmProjectBuilt
     Private Sub UpdateButtons()
 
         If PbPrj.ProjectName <> "" Then
+            If cmdDesign.Enabled = False Then cmdDesign.Enabled = True
             If CatalogCode = "TFF" Or CatalogCode = "TAL" Or CatalogCode = "TOX" Or CatalogCode = "RSS" Or CatalogCode = "HPT" Then
                 If cmdAssign.Enabled = True Then cmdAssign.Enabled = False
                 If cmdPlan.Enabled = True Then cmdPlan.Enabled = False

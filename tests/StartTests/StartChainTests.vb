@@ -158,8 +158,14 @@ Public Class StartChainTests
     <Fact>
     Public Sub DesignSavesTheSelectedTypeAndOpensTheBuilderOfTheProduct()
         If Not Alone() Then Return
-        NewProject("PPU2", "P1.msb", "P2.msb")
+        ' No project in the INI at the start: the project opened in the window makes Design usable.
         Dim window As frmProjectBuilt = Start("PPU2")
+        Assert.False(window.Controls("cmdDesign").Enabled)
+        Project(window).OpenProject(NewProject("PPU2", "P1.msb", "P2.msb"))
+        For tick As Integer = 1 To 5
+            Threading.Thread.Sleep(100)
+            Application.DoEvents()
+        Next
         Project(window).lstTypesBuilt.SetSelected(1, True)
         Run(Sub() Click(window, "cmdDesign"))
         Assert.Contains("PPU2.frmPanelBuilder", Shown)
