@@ -97,6 +97,9 @@ Partial Public Class frmBuilder
             CurrentSelectedType = ""
         End If
         optOne.Checked = True
+        ' The kit box was first filled while the kit panels were not yet in their group, so the
+        ' kit it names is brought forward now.
+        SetStanchionKitFunctionOption(cboKits.Text, cboAccessoryFun.Text)
         Timer1.Enabled = True
 
     End Sub

@@ -191,7 +191,9 @@ Partial Public Class frmBuilder
                     End Select
             End Select
             'Set default value for cbo: change base type
-            mnuBaseCboChangeBaseType.Text = mBaseUnit.BaseUnitText((cBase(currentBaseIndex).BaseUnitConfigurationType), True, sBase.DoorHeight)
+            ' Set on the box itself: under Mono the menu item's own Text raises TextChanged once
+            ' more while the box still shows the old type, which would clear the shelves.
+            mnuBaseCboChangeBaseType.ComboBox.Text = mBaseUnit.BaseUnitText((cBase(currentBaseIndex).BaseUnitConfigurationType), True, sBase.DoorHeight)
 
 
             ' Deletion is offered only for the last unit of a run, and only when that unit carries

@@ -61,6 +61,7 @@ Public Class BuilderTests
                 [Call](f, "Timer1_Tick", Nothing, EventArgs.Empty)
                 Assert.EndsWith("[ Tests ] - DEMO MODE", f.Text)
                 Assert.NotNull(DirectCast(Find(f, "Single_Open1"), PictureBox).Image)
+                Assert.Equal(Find(f, "cboKits").Text, Find(f, "grpFuncationOption").Controls(0).Tag)
                 Find(f, "cboTypes").Text = "Kept"
             End Sub)
         Assert.True(launcher.PanelClosed)
@@ -102,6 +103,11 @@ Public Class BuilderTests
                    [Call](f, "OpenPanelTypeSelected")
                    Assert.Equal(1, [Global]("baseCount"))
                    Assert.Equal("QBSO-1724-ZNNNNFN", BasePartNumber(f))
+                   ' The base popup and its Lower Storage Options, answered OK, keep the base's shelf.
+                   [Global]("currentBaseIndex") = 0
+                   [Call](f, "mnuPopupBase_Opened", Nothing, EventArgs.Empty)
+                   [Call](f, "mnuBaseUnitOption_Click", Nothing, EventArgs.Empty)
+                   Assert.Equal(1, DirectCast([Global]("cBase"), BaseUnit())(0).AccessoryShelf1)
                    Assert.False([Call](f, "Load_PTY", Folder("proj") & "\T1.pty"))
                End Sub)
     End Sub
