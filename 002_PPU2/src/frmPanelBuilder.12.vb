@@ -250,7 +250,7 @@ Partial Public Class frmPanelBuilder
         ' InStrRev is 1-based, so Substring at that value starts just after the last slash. The
         ' last four characters are then dropped, which assumes a four-character extension, so
         ' "...\A12.pty" becomes "A12".
-        lastslash = InStrRev(OpenPath, "\")
+        lastslash = Math.Max(InStrRev(OpenPath, "\"), InStrRev(OpenPath, IO.Path.DirectorySeparatorChar))
         If lastslash > 0 Then
             Slash = OpenPath.Substring(lastslash)
             Slash = New String((Slash.ToCharArray(0, CInt(Len(Slash) - 4))))

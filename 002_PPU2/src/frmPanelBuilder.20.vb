@@ -258,9 +258,9 @@ Partial Public Class frmPanelBuilder
 
     Private Sub cboTypes_Click(ByVal sender As Object, ByVal e As EventArgs) Handles cboTypes.Click
         cboTypes.Text = UCase(cboTypes.Text)
-        ' Rewriting Text can move the caret, so END puts it back at the end of the name for
+        ' Rewriting Text can move the caret, so it is put back at the end of the name for
         ' further typing.
-        SendKeys.Send("{END}")
+        cboTypes.SelectionStart = cboTypes.Text.Length
     End Sub
 
     ''' <summary>
@@ -294,6 +294,7 @@ Partial Public Class frmPanelBuilder
     ''' </summary>
     Private Sub cboTypes_TextChanged(ByVal s As Object, ByVal e As EventArgs) Handles cboTypes.TextChanged
         cboTypes.Text = UCase(cboTypes.Text)
+        cboTypes.SelectionStart = cboTypes.Text.Length
         strPanelTypeName = cboTypes.Text
     End Sub
 

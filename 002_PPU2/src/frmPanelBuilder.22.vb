@@ -179,11 +179,11 @@ Partial Public Class frmPanelBuilder
     End Sub
 
     ''' <summary>
-    ''' Stacks a fabric (Tag 0) or glazed (Tag 1) add-on on the top frame; frames 1 to 4 take
+    ''' Stacks a fabric (Tag 0) or glazed (Tag 1) add-on on the top frame; frames 1 and 2 take
     ''' add-ons. A glazed add-on asks for its glass first, and a cancel there adds nothing.
     ''' </summary>
     Private Sub StackOn_MouseDown(ByVal sender As Object, ByVal e As MouseEventArgs) Handles StackOn_0.MouseDown, StackOn_1.MouseDown
-        If e.Button = Windows.Forms.MouseButtons.Right Or Not Outsidepanel(0).Visible Or cPanel(0).StackOnCount >= 4 Then Exit Sub
+        If e.Button = Windows.Forms.MouseButtons.Right Or Not Outsidepanel(0).Visible Or cPanel(0).StackOnCount >= 2 Then Exit Sub
         Dim kind As Integer = cmm.ConvertStrToInt(sender.Tag.ToString)
         cPanel(0).StackOnCount = cPanel(0).StackOnCount + 1
         Dim n As Short = cPanel(0).StackOnCount
@@ -344,9 +344,8 @@ Partial Public Class frmPanelBuilder
     End Sub
 
     Private Sub frmPanelBuilder_KeyUp(ByVal sender As Object, ByVal e As KeyEventArgs) Handles Me.KeyUp
+        If Not CtrL_Down Then Exit Sub
         CtrL_Down = False
-        StatusBar.Items(2).Text = ""
-        StatusBar.Items(1).Text = ""
         Status_Text_Icon(StatusBar, "", Nothing)
     End Sub
 

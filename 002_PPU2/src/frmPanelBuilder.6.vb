@@ -572,7 +572,7 @@ Passit:
                 If .ShowDialog() = DialogResult.OK Then
                     ' Example: "...\Wall A.pty" gives "Wall A". The last four characters are
                     ' always dropped as the extension.
-                    i = InStrRev(.FileName, "\")
+                    i = InStrRev(.FileName, IO.Path.DirectorySeparatorChar)
                     strPanelTypeName = .FileName.Substring(i)
                     strPanelTypeName = strPanelTypeName.Substring(0, strPanelTypeName.Length - 4)
                     cboTypes.Text = strPanelTypeName

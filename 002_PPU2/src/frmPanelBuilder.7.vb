@@ -434,13 +434,13 @@ Partial Public Class frmPanelBuilder
                         mstream = .OpenFile()
                         If (mstream IsNot Nothing) Then
                             If OpenPTYFile(.FileName) = True Then
-                                pos = InStrRev(.FileName, "\")
+                                pos = InStrRev(.FileName, IO.Path.DirectorySeparatorChar)
                                 If pos > 0 Then
                                     ' InStrRev is 1-based and Substring is 0-based, so this keeps
-                                    ' the text after the last backslash. For example, "C:\p\a.pty"
-                                    ' gives pos 5 and "a.pty".
-                                    strPanelTypeName = .FileName.Substring(pos)
-                                    HighlightPanelTypeName(strPanelTypeName)
+                                    ' the text after the last path separator less the extension. For
+                                    ' example, "C:\p\a.pty" gives pos 5 and "a".
+                                    strPanelTypeName = .FileName.Substring(pos, .FileName.Length - pos - 4)
+                                    HighlightPanelTypeName(strPanelTypeName & ".pty")
                                 End If
                                 PicturePanelType()
                             Else

@@ -85,16 +85,25 @@ Public Class BuilderTests
     End Function
 
     ''' <summary>
-    ''' A 32 core frame with a 32 fabric base tile on each face, saved as T1 once the timer has
-    ''' shown its total height: until then a new type takes that height as its name.
+    ''' A 32 core frame with a 32 fabric base tile on each face, saved through Save As as t1.pty
+    ''' (the type T1) once the timer has shown its total height: until then a new type takes that
+    ''' height as its name.
     ''' </summary>
     Private Shared Sub SaveCompleteCore(f As frmPanelBuilder)
         PickFrame(f, "lblFram32_MouseDown", "lblFram32_0")
         DropTile(f, "Ex_Fabric_4", "outsidePanelLeft")
         DropTile(f, "Ex_Fabric_4", "insidePanelLeft")
         [Call](f, "Timer_Tick", Nothing, EventArgs.Empty)
-        Find(f, "cboTypes").Text = "t1"
-        Assert.True([Call](f, "SaveFiles"))
+        AnswerFileDialog("t1.pty")
+        Assert.True([Call](f, "SaveAs"))
+    End Sub
+
+    ''' <summary>The next file dialog gets name typed in its File name box and its Save or Open pressed.</summary>
+    Private Shared Sub AnswerFileDialog(name As String)
+        Answer = Sub(d)
+                     All(d).OfType(Of ComboBox)().Single(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = name
+                     All(d).OfType(Of Button)().First(Function(b) b.Text = "Save" OrElse b.Text = "Open").PerformClick()
+                 End Sub
     End Sub
 
     Private Shared Function Types(f As frmPanelBuilder) As ListBox
@@ -186,6 +195,13 @@ Public Class BuilderTests
                    Assert.Equal({PanelLocations.Outside, PanelLocations.Inside}, placed.Select(Function(t) t.PanelLocation).ToArray())
                    Assert.All(placed, Sub(t) Assert.Equal("E2JF-330", t.PartNumber))
                    Assert.Equal("T1", Find(f, "cboTypes").Text)
+                   [Global]("typeChanged") = False
+                   [Call](f, "mnuNew_Click", Nothing, EventArgs.Empty)
+                   AnswerFileDialog("T1.pty")
+                   [Call](f, "mnuOpen_Click", Nothing, EventArgs.Empty)
+                   [Call](f, "Timer_Tick", Nothing, EventArgs.Empty)
+                   Assert.Equal("T1", Find(f, "cboTypes").Text)
+                   Assert.EndsWith("[Tests - T1.pty]", f.Text)
                    [Call](f, "lstTypesList_KeyDown", Types(f), New KeyEventArgs(Keys.Delete))
                    Assert.Empty(Types(f).Items)
                End Sub)
@@ -239,6 +255,12 @@ Public Class BuilderTests
                    [Call](f, "mnuRemoveTop_Click", Nothing, EventArgs.Empty)
                    Assert.False(DirectCast(Field(f, "Outsidepanel"), Panel())(1).Visible)
                    Assert.Equal(0, Panels()(0).StackOnCount)
+                   For i As Integer = 1 To 3
+                       [Call](f, "StackOn_MouseDown", Find(f, "StackOn_0"), LeftClick)
+                   Next
+                   [Call](f, "mnuRemoveAll_Click", Nothing, EventArgs.Empty)
+                   Assert.Equal(0, Panels()(0).StackOnCount)
+                   Assert.Equal("64", Find(f, "lblTotalHeight").Text)
                End Sub)
     End Sub
 
@@ -252,11 +274,24 @@ Public Class BuilderTests
         Assert.Equal("False", New PBComm.cComm().INI_Read("Options", "Part Number", New PBComm.cComm().iniPath("PPU2")))
     End Sub
 
+    ''' <summary>
+    ''' Letters typed into the name box read as typed, upper case; past 20 the warning stays up once
+    ''' the key is released (the form sees the key first); an empty name saves nothing.
+    ''' </summary>
     <Fact>
-    Public Sub SaveWithoutATypeNameWritesNothing()
+    Public Sub TypedNamesReadAsTypedWarnPastTwentyAndAnEmptyOneSavesNothing()
         Launch(Sub(f)
                    PickFrame(f, "lblFram32_MouseDown", "lblFram32_0")
-                   Find(f, "cboTypes").Text = ""
+                   Dim box = DirectCast(Find(f, "cboTypes"), ComboBox)
+                   box.Text = ""
+                   For Each c As Char In "abcdefghijklmnopqrst"
+                       box.SelectedText = c
+                   Next
+                   Assert.Equal("ABCDEFGHIJKLMNOPQRST", box.Text)
+                   [Call](f, "cboTypes_KeyDown", box, New KeyEventArgs(Keys.U))
+                   [Call](f, "frmPanelBuilder_KeyUp", f, New KeyEventArgs(Keys.U))
+                   Assert.Equal("Panel type name cannot be longer than 20 characters.", DirectCast(Find(f, "StatusBar"), StatusStrip).Items(0).Text)
+                   box.Text = ""
                    Assert.False([Call](f, "SaveFiles"))
                End Sub)
         Assert.Empty(Directory.GetFiles(Folder("proj")))
