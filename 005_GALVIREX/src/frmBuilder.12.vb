@@ -218,10 +218,10 @@ Partial Public Class frmBuilder
                             If Load_PTY(.FileName) = True Then
                                 Dim LastBackslash As Integer
 
-                                LastBackslash = InStrRev(.FileName, "\", -1)
+                                LastBackslash = InStrRev(.FileName, IO.Path.DirectorySeparatorChar)
                                 If LastBackslash > 0 Then
                                     ' InStrRev gives a 1-based position, which as a 0-based start
-                                    ' index lands on the first character after the backslash, and
+                                    ' index lands on the first character after the separator, and
                                     ' the length drops the last four characters. For example
                                     ' "C:\P\Box.pty" (length 12, backslash at 5) gives start 5,
                                     ' length 12 - 5 - 4 = 3, so "Box". Any four-character tail is

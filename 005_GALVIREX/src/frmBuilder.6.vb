@@ -295,7 +295,7 @@ Partial Public Class frmBuilder
             If .ShowDialog = Windows.Forms.DialogResult.OK Then
                 ' InStrRev is 1-based, so x is also the 0-based start of the name. For example,
                 ' "C:\P\Desk.pty" gives x=4, and Substring(4) is "Desk.pty".
-                x = InStrRev(.FileName, "\")
+                x = InStrRev(.FileName, IO.Path.DirectorySeparatorChar)
                 strPanelTypeName = .FileName.Substring(x)
                 ' This drops the last four characters, which assumes a ".pty" extension.
                 strPanelTypeName = strPanelTypeName.Substring(0, strPanelTypeName.Length - 4)

@@ -379,7 +379,7 @@ Partial Public Class frmBuilder
         End If
     End Sub
     Private Sub cboTypes_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboTypes.Click
-        SendKeys.Send("{END}")
+        Me.cboTypes.SelectionStart = Me.cboTypes.Text.Length
     End Sub
     ''' <summary>
     ''' Rebuilds the list as the total-height label plus A to Z, giving 26 entries such as "64A" to
@@ -416,6 +416,7 @@ Partial Public Class frmBuilder
     ''' </summary>
     Private Sub cboTypes_TextChanged(sender As Object, e As EventArgs) Handles cboTypes.TextChanged
         Me.cboTypes.Text = UCase(Me.cboTypes.Text)
+        Me.cboTypes.SelectionStart = Me.cboTypes.Text.Length
         strPanelTypeName = Me.cboTypes.Text
     End Sub
     ''' <summary>

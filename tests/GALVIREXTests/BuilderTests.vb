@@ -98,6 +98,14 @@ Public Class BuilderTests
         Return DirectCast(Find(f, "lstTypesList"), ListBox)
     End Function
 
+    ''' <summary>Has the next file dialog take the file name given and press its Save or Open button.</summary>
+    Private Shared Sub AnswerFileDialog(name As String)
+        Answer = Sub(d)
+                     All(d).OfType(Of ComboBox)().Single(Function(c) c.GetType() Is GetType(ComboBox) AndAlso c.DropDownStyle = ComboBoxStyle.DropDown).Text = name
+                     All(d).OfType(Of Button)().Single(Function(b) {"Save", "Open"}.Contains(b.Text)).PerformClick()
+                 End Sub
+    End Sub
+
     <Fact>
     Public Sub LaunchOpensTheProjectOfTheIniWithItsPicturesAndRemembersTheType()
         File.WriteAllLines(Path.Combine(Folder("proj"), "OLD.pty"), {"[PanelBuilder Info]"})
@@ -262,6 +270,11 @@ Public Class BuilderTests
                    Dim placed = Tiles().Single(Function(t) t.Placed)
                    Assert.Equal(PanelLocations.Outside, placed.PanelLocation)
                    Assert.Equal("VZTI-16XX-FNN", placed.PartNumber)
+                   File.Copy(Path.Combine(Folder("proj"), "T1.pty"), Path.Combine(Folder("proj"), "T2.pty"))
+                   AnswerFileDialog("T2.pty")
+                   [Call](f, "mnuOpen_Click", Nothing, EventArgs.Empty)
+                   Assert.Equal("T2", [Global]("strPanelTypeName"))
+                   File.Delete(Path.Combine(Folder("proj"), "T2.pty"))
                    [Call](f, "lstTypesList_KeyDown", Types(f), New KeyEventArgs(Keys.Delete))
                    Assert.Empty(Types(f).Items)
                End Sub)
@@ -276,6 +289,12 @@ Public Class BuilderTests
                    Assert.False(SaveFabricType(f, ""))
                    Assert.Empty(Directory.GetFiles(Folder("proj")))
                    Assert.True(SaveFabricType(f, "T/1:"))
+                   Dim box = DirectCast(Find(f, "cboTypes"), ComboBox)
+                   box.Text = ""
+                   For Each typed As String In {"a", "b", "c"}
+                       box.SelectedText = typed
+                   Next
+                   Assert.Equal("ABC", box.Text)
                End Sub)
         Assert.Equal({"T1.pty"}, Directory.GetFiles(Folder("proj")).Select(Function(p) Path.GetFileName(p)))
     End Sub
@@ -342,8 +361,13 @@ Public Class BuilderTests
                    [Global]("strPanelTypeName") = "C1"
                    [Global]("typeChanged") = True
                    Assert.False(CBool([Call](f, "PromptForSaving")))
+                   [Global]("strPanelTypeName") = ""
+                   AnswerFileDialog("N1.pty")
+                   Assert.True(CBool([Call](f, "SaveAs")))
+                   Assert.Equal("N1", Find(f, "cboTypes").Text)
                End Sub)
         Assert.True(File.Exists(Path.Combine(Folder("proj"), "C1.pty")))
+        Assert.True(File.Exists(Path.Combine(Folder("sym"), "N1.msb")))
     End Sub
 
     ''' <summary>
