@@ -153,9 +153,8 @@ Partial Public Class frmBuilder
                 FileCase4.MouseLeave, FileCase5.MouseLeave, FileCase6.MouseLeave, FileCase7.MouseLeave, FileCase8.MouseLeave, _
                 FileCase9.MouseLeave
 
-        ' CurrentCaseIndex is the case the mouse last moved over, so this resets that case's
-        ' cursor.
-        _FileCase(CurrentCaseIndex).Cursor = Cursors.Default
+        ' The case the mouse left gets its cursor back.
+        CType(sender, ctlFileCase).Cursor = Cursors.Default
         Me.Cursor = Cursors.Default
 
     End Sub

@@ -582,7 +582,7 @@ Partial Public Class frmBuilder
     End Sub
 
     Private Sub Drawer_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles Drawer10.MouseLeave, Drawer11.MouseLeave, Drawer12.MouseLeave, Drawer13.MouseLeave, Drawer14.MouseLeave, Drawer15.MouseLeave, Drawer16.MouseLeave, Drawer17.MouseLeave, Drawer18.MouseLeave, Drawer19.MouseLeave, Drawer2.MouseLeave, Drawer3.MouseLeave, Drawer4.MouseLeave, Drawer5.MouseLeave, Drawer6.MouseLeave, Drawer7.MouseLeave, Drawer8.MouseLeave, Drawer9.MouseLeave, Drawer0.MouseLeave, Drawer1.MouseLeave
-        _Drawer(CurrentDrawerIndex).Cursor = Cursors.Default
+        CType(sender, ctlDrawer).Cursor = Cursors.Default
         StatusHelptext.Text = ""
     End Sub
 

@@ -121,6 +121,15 @@ Public Class BuilderTests
                    Dim thirteen As Control = Find(f, "Drawer13")
                    GetType(Control).GetMethod("OnMouseDown", Flags).Invoke(thirteen, {New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0)})
                    Assert.Equal(13, CInt([Global]("CurrentDrawerIndex")))
+
+                   ' A case or drawer the mouse leaves before any MouseMove: the indexes are still -1.
+                   [Global]("CurrentCaseIndex") = -1
+                   [Global]("CurrentDrawerIndex") = -1
+                   For Each left As Control In {Cases()(0), thirteen}
+                       left.Cursor = Cursors.Hand
+                       GetType(Control).GetMethod("OnMouseLeave", Flags).Invoke(left, {EventArgs.Empty})
+                       Assert.Equal(Cursors.Default, left.Cursor)
+                   Next
                End Sub)
     End Sub
 
