@@ -28,7 +28,7 @@ Partial Public Class frmBuilder
         Dim TempStr As String
 
         Try
-            pos = InStrRev(filename, "\")
+            pos = Math.Max(InStrRev(filename, "\"), InStrRev(filename, IO.Path.DirectorySeparatorChar))
             If pos > 0 Then
                 szFileName = Microsoft.VisualBasic.Right(filename, filename.Length - pos)
             End If
@@ -38,7 +38,7 @@ Partial Public Class frmBuilder
 
             If szFileName = TypeName & ".pty" And CaseCount > 0 Then
                 ' A project whose file name matches the current TypeName plus ".pty" is not
-                ' reloaded while cases are on the panel. A path with no backslash leaves
+                ' reloaded while cases are on the panel. A path with no separator leaves
                 ' szFileName empty, so that check cannot match and the file is always read.
                 Exit Sub
             End If
