@@ -238,7 +238,7 @@ Partial Class frmBaseUnitOptions
         Me.optWoodGreenCore.Name = "optWoodGreenCore"
         Me.optWoodGreenCore.Size = New System.Drawing.Size(220, 17)
         Me.optWoodGreenCore.TabIndex = 2
-        Me.optWoodGreenCore.Text = "Veneer, Wood Edgeband, Standard Core"
+        Me.optWoodGreenCore.Text = "Veneer, Wood Edgeband, Green Core"
         Me.optWoodGreenCore.UseVisualStyleBackColor = True
         '
         'optWoodStandardCore
@@ -248,7 +248,7 @@ Partial Class frmBaseUnitOptions
         Me.optWoodStandardCore.Name = "optWoodStandardCore"
         Me.optWoodStandardCore.Size = New System.Drawing.Size(206, 17)
         Me.optWoodStandardCore.TabIndex = 1
-        Me.optWoodStandardCore.Text = "Veneer, Wood Edgeband, Green Core"
+        Me.optWoodStandardCore.Text = "Veneer, Wood Edgeband, Standard Core"
         Me.optWoodStandardCore.UseVisualStyleBackColor = True
         '
         'optLaminateStandardCore

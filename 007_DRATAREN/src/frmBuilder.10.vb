@@ -40,14 +40,14 @@ Partial Public Class frmBuilder
         k = InStrRev(fileName, "\")
         If k > 0 Then
             ' InStrRev gives the 1-based position of the last backslash, and Substring takes a
-            ' 0-based start, so k lands just past the backslash. For "C:\Types\Desk.pty", k is 9 and
-            ' file becomes "Desk.pty". With no backslash, file stays empty and matches no open type.
+            ' 0-based start, so k lands just past the backslash. For "C:\Types\Desk", k is 9 and
+            ' file becomes "Desk". With no backslash, file stays empty and only ".pty" is checked.
             file = fileName.Substring(k)
         End If
 
         ' This check runs before ClearAll, so refusing a file that is already open keeps the
         ' current design on screen.
-        If FileAlreadOpen(file) = True Then
+        If FileAlreadOpen(file & ".pty") = True Then
             Load_PTY = False
             Exit Function
         End If

@@ -480,7 +480,7 @@ Partial Public Class frmBuilder
                         If Not (fStream Is Nothing) Then
 
                             If Load_PTY(dlg.FileName) Then
-                                lngLastBackSlash = InStrRev(dlg.FileName, "\")
+                                lngLastBackSlash = InStrRev(dlg.FileName, IO.Path.DirectorySeparatorChar)
                                 If lngLastBackSlash > 0 Then
                                     ' Keeps the file name without folder and 4-character
                                     ' extension. For example, in "C:\Plans\Room1.pty" (length 18)

@@ -361,11 +361,11 @@ Partial Public Class frmBuilder
                     Else
                         cHutchShelf(cStanchionKit(currentStanchionIndex).HutchShelfIndex).Material = HutchShelf.HutchshelfMaterial.Laminate
                     End If
-                    ' The part number is stored on the stanchion kit, while the label array is
+                    ' The part number is stored on the hutch shelf, and the label array is
                     ' indexed by the hutch shelf index.
-                    .Partnumber = HutchShelfPartnumber(.HutchShelfIndex)
+                    cHutchShelf(.HutchShelfIndex).Partnumber = HutchShelfPartnumber(.HutchShelfIndex)
                     HutchshelfOptionsIncomplete(.HutchShelfIndex)
-                    lblHutchShelfPartNumber(.HutchShelfIndex).Text = .Partnumber
+                    lblHutchShelfPartNumber(.HutchShelfIndex).Text = cHutchShelf(.HutchShelfIndex).Partnumber
                     PropertyGrid.Refresh()
                 End If
             End With

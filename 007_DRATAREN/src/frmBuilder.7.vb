@@ -35,11 +35,11 @@ Partial Public Class frmBuilder
             .FileName = StorageTypeName + ".pty"
 
             If .ShowDialog = DialogResult.OK Then
-                ' InStrRev gives the 1-based position of the last backslash, and as a 0-based
+                ' InStrRev gives the 1-based position of the last path separator, and as a 0-based
                 ' Substring start that lands just after it. For "C:\Jobs\Desk.pty" it returns 8,
-                ' and Substring(8) yields "Desk.pty". With no backslash it returns 0 and the whole
+                ' and Substring(8) yields "Desk.pty". With no separator it returns 0 and the whole
                 ' name is kept.
-                Dim pos As Integer = InStrRev(.FileName, "\")
+                Dim pos As Integer = InStrRev(.FileName, IO.Path.DirectorySeparatorChar)
                 StorageTypeName = .FileName.Substring(pos)
 
                 ' The cut is always four characters, so it only matches a four-character extension

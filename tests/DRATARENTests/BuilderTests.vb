@@ -54,6 +54,21 @@ Public Class BuilderTests
         Return DirectCast(Find(f, "lstTypesList"), ListBox)
     End Function
 
+    ''' <summary>Opens the type named from the type list, as a double click on it does.</summary>
+    Private Shared Sub OpenFromList(f As frmBuilder, name As String)
+        Types(f).ClearSelected()
+        Types(f).SelectedItem = name
+        [Call](f, "OpenPanelTypeSelected")
+    End Sub
+
+    ''' <summary>Types name into the next file dialog's name box and presses its Save or Open.</summary>
+    Private Shared Sub AnswerFileDialog(name As String)
+        Answer = Sub(d)
+                     All(d).OfType(Of ComboBox)().Single(Function(c) c.GetType() Is GetType(ComboBox) AndAlso c.DropDownStyle = ComboBoxStyle.DropDown).Text = name
+                     All(d).OfType(Of Button)().Single(Function(b) {"Save", "Open"}.Contains(b.Text)).PerformClick()
+                 End Sub
+    End Sub
+
     <Fact>
     Public Sub LaunchOpensTheBuilderInDemoModeWithItsPicturesAndRemembersTheTypeOnClose()
         Dim launcher = Launch(
@@ -78,10 +93,12 @@ Public Class BuilderTests
     End Sub
 
     <Fact>
-    Public Sub SaveWritesTheTypeItsSymbolAndItsSpecification()
+    Public Sub SaveAsWritesTheTypeItsSymbolAndItsSpecificationUnderTheNameTyped()
         Launch(Sub(f)
                    PlaceOpenBase(f)
-                   SaveAs(f, "T1")
+                   AnswerFileDialog("T1.pty")
+                   [Call](f, "Menu_Click", "SaveAs")
+                   Assert.Equal("T1", Find(f, "cboTypes").Text)
                    Assert.Contains("T1.pty", Types(f).Items.Cast(Of String)())
                End Sub)
         Assert.True(File.Exists(Path.Combine(Folder("proj"), "T1.pty")))
@@ -97,10 +114,11 @@ Public Class BuilderTests
         Launch(Sub(f)
                    PlaceOpenBase(f)
                    SaveAs(f, "T1")
+                   PlaceOpenBase(f)
+                   SaveAs(f, "T2")
                    [Call](f, "Menu_Click", "New")
                    Assert.Equal(0, [Global]("baseCount"))
-                   Types(f).SelectedIndex = 0
-                   [Call](f, "OpenPanelTypeSelected")
+                   OpenFromList(f, "T1.pty")
                    Assert.Equal(1, [Global]("baseCount"))
                    Assert.Equal("QBSO-1724-ZNNNNFN", BasePartNumber(f))
                    ' The base popup and its Lower Storage Options, answered OK, keep the base's shelf.
@@ -108,7 +126,16 @@ Public Class BuilderTests
                    [Call](f, "mnuPopupBase_Opened", Nothing, EventArgs.Empty)
                    [Call](f, "mnuBaseUnitOption_Click", Nothing, EventArgs.Empty)
                    Assert.Equal(1, DirectCast([Global]("cBase"), BaseUnit())(0).AccessoryShelf1)
-                   Assert.False([Call](f, "Load_PTY", Folder("proj") & "\T1.pty"))
+                   OpenFromList(f, "T2.pty")
+                   Assert.Equal(2, [Global]("baseCount"))
+                   PlaceOpenBase(f)
+                   OpenFromList(f, "T2.pty")
+                   Assert.Equal(3, [Global]("baseCount"))
+                   File.Copy(Path.Combine(Folder("proj"), "T1.pty"), Path.Combine(Folder("proj"), "T3.pty"))
+                   AnswerFileDialog("T3.pty")
+                   [Call](f, "Menu_Click", "Open")
+                   Assert.Equal(1, [Global]("baseCount"))
+                   Assert.Equal("T3", f.GetType().GetField("StorageTypeName", Flags).GetValue(f))
                End Sub)
     End Sub
 
@@ -160,7 +187,7 @@ Public Class BuilderTests
     End Sub
 
     <Fact>
-    Public Sub OverheadOptionsRebuildTheOverheadPartNumber()
+    Public Sub OverheadAndHutchShelfOptionsRebuildTheirOwnPartNumbers()
         Launch(Sub(f)
                    Dim overhead = DirectCast([Global]("cOverhead"), Overhead())(0)
                    [Global]("currentOverheadIndex") = 0
@@ -172,6 +199,13 @@ Public Class BuilderTests
                    overhead.Sliding = cStorage.SlidingDoorProud.Right
                    [Call](f, "mnuOverheadOption_Click", Nothing, EventArgs.Empty)
                    Assert.Equal("QUS2-1624-DWSVL", overhead.Partnumber)
+                   Dim kit = DirectCast([Global]("cStanchionKit"), StanchionKit())(0)
+                   Dim kitNumber = kit.Partnumber
+                   [Global]("currentStanchionIndex") = 0
+                   kit.HutchShelfIndex = 0
+                   DirectCast(f.GetType().GetProperty("mnuCmbHutchShelf", Flags).GetValue(f), ToolStripComboBox).Text = "Wood"
+                   Assert.Equal("QUHT-1624-W", DirectCast([Global]("cHutchShelf"), HutchShelf())(0).Partnumber)
+                   Assert.Equal(kitNumber, kit.Partnumber)
                End Sub)
     End Sub
 
