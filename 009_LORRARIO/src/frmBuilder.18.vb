@@ -279,10 +279,10 @@ Partial Public Class frmBuilder
             .FileName = strPanelTypeName & ".pty"
             Dim a As Integer
             If .ShowDialog() = DialogResult.OK Then
-                ' InStrRev gives the 1-based position of the last backslash, and the 0-based
+                ' InStrRev gives the 1-based position of the last path separator, and the 0-based
                 ' Substring starts right after it. For "C:\Proj\Wall A.pty", a = 8 and
                 ' Substring(8) gives "Wall A.pty".
-                a = InStrRev(.FileName, "\")
+                a = InStrRev(.FileName, IO.Path.DirectorySeparatorChar)
                 strPanelTypeName = .FileName.Substring(a)
                 ' Drops the last four characters, assuming the name ends in ".pty". DefaultExt
                 ' adds that extension when none is typed. "Wall A.pty" becomes "Wall A".

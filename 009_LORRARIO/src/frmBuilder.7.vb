@@ -35,12 +35,12 @@ Partial Public Class frmBuilder
 
                         If newFile IsNot Nothing Then
                             If Load_PTY(.FileName) Then
-                                ' InStrRev gives the 1-based position of the last backslash. As a
+                                ' InStrRev gives the 1-based position of the last path separator. As a
                                 ' 0-based start, that same number points at the first character
                                 ' after it. Subtracting 4 drops the ".pty" extension, so
                                 ' "C:\p\ab.pty" (length 11, slash at 5) yields 11-5-4=2
                                 ' characters, "ab".
-                                Index = InStrRev(.FileName, "\")
+                                Index = InStrRev(.FileName, IO.Path.DirectorySeparatorChar)
                                 If Index > 0 Then strPanelTypeName = New String(.FileName.ToCharArray(Index, .FileName.Length - Index - 4))
                                 PicturePanelType()
                             Else

@@ -256,9 +256,9 @@ Partial Public Class frmBuilder
     Private Function FindFileName(ByVal FileName As String) As String
 
         Dim FileNamelenFullPath As Integer
-        FileNamelenFullPath = InStrRev(FileName, "\")
-        ' If there is no backslash the function returns Nothing. For example, "dir\b.pty" gives
-        ' "b.pty".
+        FileNamelenFullPath = Math.Max(InStrRev(FileName, "\"), InStrRev(FileName, IO.Path.DirectorySeparatorChar))
+        ' If there is no "\" or path separator the function returns Nothing. For example,
+        ' "dir\b.pty" gives "b.pty".
         If FileNamelenFullPath > 0 Then
             FindFileName = Mid(FileName, FileNamelenFullPath + 1)
         End If

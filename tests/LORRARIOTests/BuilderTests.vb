@@ -146,14 +146,22 @@ Public Class BuilderTests
             End Sub)
     End Sub
 
-    ''' <summary>A finished super base with fabric on both faces, saved as "T1".</summary>
+    ''' <summary>A finished super base with fabric on both faces, saved through Save As as "T1.pty".</summary>
     Private Function SaveFinishedType(builder As Form) As Boolean
         ChooseBase(builder, "picSuperBase32")
         DropPad(builder, HWPAD.TileTypes.Fabric, HWPAD.TileHeights.height_32in, False)
         DropPad(builder, HWPAD.TileTypes.Fabric, HWPAD.TileHeights.height_32in, True)
-        CType(Member(builder, "cboTypes"), ComboBox).Text = "T1"
-        Return CBool(Invoke(builder, "SaveFiles"))
+        AnswerFileDialog("T1.pty")
+        Return CBool(Invoke(builder, "SaveAs"))
     End Function
+
+    ''' <summary>The next file dialog gets name typed in its File name box and its Save or Open pressed.</summary>
+    Private Shared Sub AnswerFileDialog(name As String)
+        Answer = Sub(d)
+                     All(d).OfType(Of ComboBox)().Single(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = name
+                     All(d).OfType(Of Button)().First(Function(b) b.Text = "Save" OrElse b.Text = "Open").PerformClick()
+                 End Sub
+    End Sub
 
     <Fact>
     Public Sub SavingAFinishedTypeWritesItsPtySifPerAllowedWidthMsbAndPicture()
@@ -183,7 +191,12 @@ Public Class BuilderTests
                 Dim before = Enumerable.Range(0, 15).Where(Function(i) Tile(i).Placed).Select(Function(i) (Tile(i).Type, Tile(i).PanelLocation, Tile(i).Level, Tile(i).PartNumber)).ToList()
                 Invoke(builder, "Menu_Click", "NEW")
                 Assert.False(Tile(0).Placed)
-                Assert.True(CBool(Invoke(builder, "Load_PTY", Path.Combine(Folder("proj"), "T1.pty"))))
+                ' A copy under another name opens through the dialog under the file's own name.
+                File.Copy(Path.Combine(Folder("proj"), "T1.pty"), Path.Combine(Folder("proj"), "T2.pty"))
+                AnswerFileDialog("T2.pty")
+                Invoke(builder, "Menu_Click", "Open")
+                Invoke(builder, "Timer_Tick", Nothing, EventArgs.Empty)
+                Assert.EndsWith("[Tests - T2.pty]", builder.Text)
                 Assert.Equal(cHWPanel.PanelTypes.PT_Super, Panel(0).Type)
                 Assert.Equal("NJFF-32xx-SN", Panel(0).PartNumber)
                 Dim after = Enumerable.Range(0, 15).Where(Function(i) Tile(i).Placed).Select(Function(i) (Tile(i).Type, Tile(i).PanelLocation, Tile(i).Level, Tile(i).PartNumber)).ToList()
