@@ -9,8 +9,8 @@ Public Class cPanelInfo
     Public PartNumber As String = ""
     Public TypeDescription As String = ""
     Public Complete As Boolean
-    ''' <summary>A panel shows until its type hides it.</summary>
-    Public Visible As Boolean = True
+    ''' <summary>A panel is hidden until the builder places it.</summary>
+    Public Visible As Boolean
 
     Public PanelColor As Color
     Public PanelACADColor As String = ""

@@ -16,9 +16,10 @@ Public Class BuilderTests
         Return Path.Combine(root, name)
     End Function
 
-    Private Sub Run(steps As Action(Of Form), Optional projectSpec As Boolean = False)
+    Private Sub Run(steps As Action(Of Form), Optional projectSpec As Boolean = False, Optional remembered As String = "")
         Dim ini As String = cmm.iniPath("LORRARIO")
         WriteProductIni(ini, "LORRARIO", root, "HAN")
+        If remembered <> "" Then cmm.INI_Write("LORRARIO", "Current Selected Type", remembered, ini)
         Dim launcher As New cPBHW
         ' Shown ends by marking the window visible in the INI; Load's DoEvents runs the launch's timer too.
         RunBuilder(Of frmBuilder)(Sub() launcher.LaunchPanelBuilder(True, projectSpec), Function(b) ShownInIni(ini), steps, Sub() SetModule("typeChanged", False))
@@ -182,6 +183,11 @@ Public Class BuilderTests
                 Assert.Equal(7, msb.Count(Function(line) line = "ST=2D"))
                 Assert.Contains("AV=36T1.SIF", msb)
             End Sub)
+        ' The type the builder reopens on start (kit part numbers not yet read, as in a new run)
+        ' saves again with one record a part.
+        GetType(cPBHW).Assembly.GetType("LORRARIO.mPanelInfo").GetField("bool_ShowKitPartNumbers", Flags).SetValue(Nothing, False)
+        Run(Sub(builder) Assert.True(CBool(Invoke(builder, "SaveFiles"))), remembered:="T1")
+        Assert.DoesNotContain("PN=", File.ReadAllLines(Path.Combine(Folder("sif"), "36T1.sif")))
     End Sub
 
     <Fact>
