@@ -191,8 +191,9 @@ Partial Public Class frmBuilder
                     End Select
             End Select
             'Set default value for cbo: change base type
-            ' Set on the box itself: under Mono the menu item's own Text raises TextChanged once
-            ' more while the box still shows the old type, which would clear the shelves.
+            ' Set on the box itself, as are the back, top and height boxes below: under Mono the
+            ' menu item's own Text raises TextChanged once more while the box still shows the old
+            ' text, which would clear the shelves or remove the top.
             mnuBaseCboChangeBaseType.ComboBox.Text = mBaseUnit.BaseUnitText((cBase(currentBaseIndex).BaseUnitConfigurationType), True, sBase.DoorHeight)
 
 
@@ -275,9 +276,9 @@ Partial Public Class frmBuilder
             End If
             'Set values for Change back 
             If sBase.HasFinishedBack Then
-                mnuCboChangeBack.Text = sBase.FinishedBack.ToString
+                mnuCboChangeBack.ComboBox.Text = sBase.FinishedBack.ToString
             Else
-                mnuCboChangeBack.Text = "No Back"
+                mnuCboChangeBack.ComboBox.Text = "No Back"
             End If
             'Set value for Change storage top
             If sBase.hasStorageTop Then
@@ -286,15 +287,15 @@ Partial Public Class frmBuilder
                 Select Case cStorageTop(sBase.StorageTopIndex).Material
                     Case BaseUnitTop.StorageTopMaterial.Laminate
                         If cStorageTop(sBase.StorageTopIndex).Core = BaseUnitTop.CoreOptions.Standard Then
-                            mnuCboChangeStorageTop.Text = "Laminate, Edgeband, Standard Core"
+                            mnuCboChangeStorageTop.ComboBox.Text = "Laminate, Edgeband, Standard Core"
                         Else
-                            mnuCboChangeStorageTop.Text = "Laminate, Edgeband, Green Core"
+                            mnuCboChangeStorageTop.ComboBox.Text = "Laminate, Edgeband, Green Core"
                         End If
                     Case BaseUnitTop.StorageTopMaterial.Wood
                         If cStorageTop(sBase.StorageTopIndex).Core = BaseUnitTop.CoreOptions.Standard Then
-                            mnuCboChangeStorageTop.Text = "Veneer, Wood Edgeband, Standard Core"
+                            mnuCboChangeStorageTop.ComboBox.Text = "Veneer, Wood Edgeband, Standard Core"
                         Else
-                            mnuCboChangeStorageTop.Text = "Veneer, Wood Edgeband, Green Core"
+                            mnuCboChangeStorageTop.ComboBox.Text = "Veneer, Wood Edgeband, Green Core"
                         End If
 
                 End Select
@@ -311,7 +312,7 @@ Partial Public Class frmBuilder
                     mnuChangeBaseHigh.Enabled = False
                 End If
             Else
-                mnuCboChangeStorageTop.Text = "No Top"
+                mnuCboChangeStorageTop.ComboBox.Text = "No Top"
                 ' Without a top, the height item is enabled even if the base has a stanchion kit.
                 mnuChangeBaseHigh.Enabled = True
             End If
@@ -353,7 +354,7 @@ Partial Public Class frmBuilder
             If mnuChangeBaseHigh.Enabled Then
                 ' This must stay after mnuChangeBaseHigh.Enabled is settled above, since the
                 ' height combo follows that state.
-                mnuCboChangeHeight.Text = mBaseUnit.ConvertBaseunitHeight_BH_str(sBase.BUHeight)
+                mnuCboChangeHeight.ComboBox.Text = mBaseUnit.ConvertBaseunitHeight_BH_str(sBase.BUHeight)
                 mnuCboChangeHeight.Enabled = True
             Else
                 mnuCboChangeHeight.Enabled = False

@@ -121,9 +121,11 @@ Public Class BuilderTests
                    OpenFromList(f, "T1.pty")
                    Assert.Equal(1, [Global]("baseCount"))
                    Assert.Equal("QBSO-1724-ZNNNNFN", BasePartNumber(f))
-                   ' The base popup and its Lower Storage Options, answered OK, keep the base's shelf.
+                   ' The base popup keeps the base's top (the height label stays), and the popup's
+                   ' Lower Storage Options, answered OK, keep the base's shelf.
                    [Global]("currentBaseIndex") = 0
                    [Call](f, "mnuPopupBase_Opened", Nothing, EventArgs.Empty)
+                   Assert.Equal("18'' H", DirectCast(f.GetType().GetField("lblTotalStorageHeight", Flags).GetValue(f), Label())(0).Text)
                    [Call](f, "mnuBaseUnitOption_Click", Nothing, EventArgs.Empty)
                    Assert.Equal(1, DirectCast([Global]("cBase"), BaseUnit())(0).AccessoryShelf1)
                    OpenFromList(f, "T2.pty")
