@@ -11,6 +11,14 @@ Public Module BuilderHarness
     ''' <summary>Sets values on the next dialog before its OK is pressed; a test sets it, the answer clears it.</summary>
     Public Answer As Action(Of Form)
 
+    ''' <summary>Has the next file dialog take the file name given and press its Save or Open button.</summary>
+    Public Sub AnswerFileDialog(name As String)
+        Answer = Sub(d)
+                     All(d).OfType(Of ComboBox)().Single(Function(c) c.GetType() Is GetType(ComboBox) AndAlso c.DropDownStyle = ComboBoxStyle.DropDown).Text = name
+                     All(d).OfType(Of Button)().Single(Function(b) {"Save", "Open"}.Contains(b.Text)).PerformClick()
+                 End Sub
+    End Sub
+
     ''' <summary>Empties root and points the user's settings folder at root\config; gives the product INI's path there.</summary>
     Public Function FreshSettings(root As String, product As String) As String
         If Directory.Exists(root) Then Directory.Delete(root, True)

@@ -61,14 +61,6 @@ Public Class BuilderTests
         [Call](f, "OpenPanelTypeSelected")
     End Sub
 
-    ''' <summary>Types name into the next file dialog's name box and presses its Save or Open.</summary>
-    Private Shared Sub AnswerFileDialog(name As String)
-        Answer = Sub(d)
-                     All(d).OfType(Of ComboBox)().Single(Function(c) c.GetType() Is GetType(ComboBox) AndAlso c.DropDownStyle = ComboBoxStyle.DropDown).Text = name
-                     All(d).OfType(Of Button)().Single(Function(b) {"Save", "Open"}.Contains(b.Text)).PerformClick()
-                 End Sub
-    End Sub
-
     <Fact>
     Public Sub LaunchOpensTheBuilderInDemoModeWithItsPicturesAndRemembersTheTypeOnClose()
         Dim launcher = Launch(

@@ -98,14 +98,6 @@ Public Class BuilderTests
         Return DirectCast(Find(f, "lstTypesList"), ListBox)
     End Function
 
-    ''' <summary>Has the next file dialog take the file name given and press its Save or Open button.</summary>
-    Private Shared Sub AnswerFileDialog(name As String)
-        Answer = Sub(d)
-                     All(d).OfType(Of ComboBox)().Single(Function(c) c.GetType() Is GetType(ComboBox) AndAlso c.DropDownStyle = ComboBoxStyle.DropDown).Text = name
-                     All(d).OfType(Of Button)().Single(Function(b) {"Save", "Open"}.Contains(b.Text)).PerformClick()
-                 End Sub
-    End Sub
-
     <Fact>
     Public Sub LaunchOpensTheProjectOfTheIniWithItsPicturesAndRemembersTheType()
         File.WriteAllLines(Path.Combine(Folder("proj"), "OLD.pty"), {"[PanelBuilder Info]"})

@@ -156,14 +156,6 @@ Public Class BuilderTests
         Return CBool(Invoke(builder, "SaveAs"))
     End Function
 
-    ''' <summary>The next file dialog gets name typed in its File name box and its Save or Open pressed.</summary>
-    Private Shared Sub AnswerFileDialog(name As String)
-        Answer = Sub(d)
-                     All(d).OfType(Of ComboBox)().Single(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = name
-                     All(d).OfType(Of Button)().First(Function(b) b.Text = "Save" OrElse b.Text = "Open").PerformClick()
-                 End Sub
-    End Sub
-
     <Fact>
     Public Sub SavingAFinishedTypeWritesItsPtySifPerAllowedWidthMsbAndPicture()
         Run(Sub(builder)

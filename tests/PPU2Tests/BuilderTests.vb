@@ -98,14 +98,6 @@ Public Class BuilderTests
         Assert.True([Call](f, "SaveAs"))
     End Sub
 
-    ''' <summary>The next file dialog gets name typed in its File name box and its Save or Open pressed.</summary>
-    Private Shared Sub AnswerFileDialog(name As String)
-        Answer = Sub(d)
-                     All(d).OfType(Of ComboBox)().Single(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = name
-                     All(d).OfType(Of Button)().First(Function(b) b.Text = "Save" OrElse b.Text = "Open").PerformClick()
-                 End Sub
-    End Sub
-
     Private Shared Function Types(f As frmPanelBuilder) As ListBox
         Return DirectCast(Find(f, "lstTypeslist"), ListBox)
     End Function
