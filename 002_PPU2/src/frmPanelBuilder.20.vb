@@ -660,7 +660,7 @@ Partial Public Class frmPanelBuilder
         PanelPropertyGrid.SelectedObject = Nothing
         newProperty = True
         With cPanel(I)
-            If .Visible Then
+            If Outsidepanel(I).Visible Then
                 PanelPropertyGrid.SelectedObject = New cPanelFrameProperty(strSIFtag3, I)
                 PanelPropertyGrid.Refresh()
             End If

@@ -118,7 +118,7 @@ Public Class BuilderTests
     End Sub
 
     <Fact>
-    Public Sub PickingAFrameAsksForItsOptionsAndShowsItsPartNumber()
+    Public Sub PickingAFrameAsksForItsOptionsAndShowsItsPartNumberAndProperties()
         Launch(Sub(f)
                    [Global]("ShowOptionWindow") = True
                    PickFrame(f, "lblFram32_MouseDown", "lblFram32_0")
@@ -128,6 +128,12 @@ Public Class BuilderTests
                    Assert.Equal(cU2Panel.PowerOption.Non_power_with_raceway, Panels()(0).pPowerOption)
                    Assert.Equal("E2BN-330-B", DirectCast(Field(f, "OutsideLabel"), Label())(0).Text)
                    Assert.Equal("32", Find(f, "lblBaseHeight").Text)
+                   Dim grid = DirectCast(Find(f, "PanelPropertyGrid"), PropertyGrid)
+                   [Call](f, "mnuCProperties_Click", Nothing, EventArgs.Empty)
+                   Assert.IsType(Of cPanelFrameProperty)(grid.SelectedObject)
+                   f.GetType().GetField("selectedPanelIndex", Flags).SetValue(f, 1)
+                   [Call](f, "mnuCProperties_Click", Nothing, EventArgs.Empty)
+                   Assert.Null(grid.SelectedObject)
                    [Global]("typeChanged") = False
                    PickFrame(f, "BaseFrame_MouseDown", "lblFram80_2")
                    Assert.Equal(cU2Panel.FrameTypes.Segmented, Panels()(0).pType)
