@@ -226,7 +226,10 @@ Partial Public Class frmBuilder
             End If
 
             lblTotalStorageHeight(currentBaseIndex).Top -= _deltaHeight
+            c.TotalHeight += _deltaHeight / 5
+            lblTotalStorageHeight(currentBaseIndex).Text = c.TotalHeight & "'' H"
             lblBasePartNumber(currentBaseIndex).Text = c.Partnumber
+            SetBackPartnumberLbl(currentBaseIndex)
             CheckBaseUnitAttachment(False)
             PropertyGrid.Refresh()
             c = Nothing

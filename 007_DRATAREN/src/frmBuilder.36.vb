@@ -201,6 +201,8 @@ Partial Public Class frmBuilder
                             End If
                         End If
                 End Select
+                cStorageTop(currentBaseTopIndex).Partnumber = StorageTopPartnumber(currentBaseTopIndex)
+                lblTopPartnumber(currentBaseTopIndex).Text = cStorageTop(currentBaseTopIndex).Partnumber
             Else
                 ' AvailableBaseTop returns a negative index when no free top slot exists.
                 currentBaseTopIndex = AvailableBaseTop()

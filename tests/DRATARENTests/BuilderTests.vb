@@ -114,12 +114,19 @@ Public Class BuilderTests
                    Assert.Equal(1, [Global]("baseCount"))
                    Assert.Equal("QBSO-1724-ZNNNNFN", BasePartNumber(f))
                    ' The base popup keeps the base's top (the height label stays), and the popup's
-                   ' Lower Storage Options, answered OK, keep the base's shelf.
+                   ' Lower Storage Options, answered OK, keep the base's shelf; its top and height
+                   ' boxes rebuild the top's, the back's and the height label's text.
+                   Dim text = Function(name As String) DirectCast(f.GetType().GetField(name, Flags).GetValue(f), Label())(0).Text
+                   Dim box = Function(name As String) DirectCast(f.GetType().GetProperty(name, Flags).GetValue(f), ToolStripComboBox)
                    [Global]("currentBaseIndex") = 0
                    [Call](f, "mnuPopupBase_Opened", Nothing, EventArgs.Empty)
-                   Assert.Equal("18'' H", DirectCast(f.GetType().GetField("lblTotalStorageHeight", Flags).GetValue(f), Label())(0).Text)
+                   Assert.Equal("18'' H", text("lblTotalStorageHeight"))
                    [Call](f, "mnuBaseUnitOption_Click", Nothing, EventArgs.Empty)
                    Assert.Equal(1, DirectCast([Global]("cBase"), BaseUnit())(0).AccessoryShelf1)
+                   box("mnuCboChangeStorageTop").Text = "Laminate, Edgeband, Green Core"
+                   Assert.Equal("QBRA-1824-LJG", text("lblTopPartnumber"))
+                   box("mnuCboChangeHeight").Text = "23"
+                   Assert.Equal({"QBBK-2324-S", "24'' H"}, {text("lblBackPartnumber"), text("lblTotalStorageHeight")})
                    OpenFromList(f, "T2.pty")
                    Assert.Equal(2, [Global]("baseCount"))
                    PlaceOpenBase(f)
