@@ -87,6 +87,8 @@ Partial Public Class frmBuilder
 
             ' Colour is stored as an OLE integer. An empty value throws and rejects the file.
             cPanel(0).PanelColor = ColorTranslator.FromOle(CInt(cmm.INI_Read("Panels", "Inside Base Panel Color", LoadPath, "")))
+            cPanel(0).OutsidePanel_Color = cPanel(0).PanelColor
+            cPanel(0).InsidePanel_Color = cPanel(0).PanelColor
             cPanel(0).pHeight = ConvertPanelHeight_STR_PH(cmm.INI_Read("Panels", "Base Panel Height", LoadPath, ""))
             SetPanelFrameHeights(0, cPanel(0).pHeight, False)
 
@@ -303,6 +305,7 @@ Partial Public Class frmBuilder
                 End If
                 .Base_RacewayCover = CInt(cmm.INI_Read("Panel Info", "Raceway Covers", LoadPath, ""))
             End With
+            Call AssignAllPartNumbers()
 
 
             'Get the item on the pad button

@@ -199,6 +199,13 @@ Public Class BuilderTests
                 Assert.Equal("NJFF-32xx-SN", Panel(0).PartNumber)
                 Dim after = Enumerable.Range(0, 15).Where(Function(i) Tile(i).Placed).Select(Function(i) (Tile(i).Type, Tile(i).PanelLocation, Tile(i).Level, Tile(i).PartNumber)).ToList()
                 Assert.Equal(before, after)
+                ' An old-format file opened over it, a 48 inch monolithic base, shows its own part number and colour.
+                File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..", "..", "..", "..", "..", "shared", "samples", "LORRARIO-old-format.pty"), Path.Combine(Folder("proj"), "Old.pty"))
+                AnswerFileDialog("Old.pty")
+                Invoke(builder, "Menu_Click", "Open")
+                Assert.Equal("NMFF-48xx-GN", Panel(0).PartNumber)
+                Assert.Equal(Panel(0).PartNumber, CType(Member(builder, "lblFrame0PN"), Label).Text)
+                Assert.Equal(ColorTranslator.FromOle(6723942), CType(Member(builder, "Outsidepanel"), Control())(0).BackColor)
             End Sub)
     End Sub
 
