@@ -15,7 +15,8 @@ Public Class cPriceLine
 
     ''' <summary>
     ''' Looks the part up in the catalog: its description and list price, and each option's
-    ''' description, group and price. A part the catalog lacks gives an empty line.
+    ''' description, group and price. An option not chosen ("??" or "?") keeps its place with a
+    ''' blank code, which the .sif writers skip. A part the catalog lacks gives an empty line.
     ''' </summary>
     Public Shared Sub PriceLineInfo(ByVal partNumber As String, ByVal catalogCode As String, ByVal options As String, ByVal insideProjectSpec As Boolean)
         lastLine = New cPriceLineInfoStructure.PriceLine With {.PD = "", .PL = ""}
@@ -30,7 +31,7 @@ Public Class cPriceLine
             .ON_Count = codes.Length
             ReDim .ONs(codes.Length - 1), .ODs(codes.Length - 1), .OGs(codes.Length - 1), .OLs(codes.Length - 1)
             For k As Integer = 0 To codes.Length - 1
-                .ONs(k) = codes(k)
+                .ONs(k) = If(codes(k) = "??" Or codes(k) = "?", "", codes(k))
                 If found(k) IsNot Nothing Then
                     .ODs(k) = found(k).Description
                     .OGs(k) = found(k).Group

@@ -81,10 +81,11 @@ Public Class cCatalogTests
         Assert.Equal({"Trim finish", "Leveler"}, line.OGs)
         Assert.Equal({"15.00", "24.00"}, line.OLs)
 
-        ' An unchosen group ("??") keeps its place, so the next code is priced in the next group.
+        ' An unchosen group ("??") keeps its place with a blank code, so the next code is priced in
+        ' the next group.
         cPriceLine.PriceLineInfo("E2BN-346-B", "HAW", "?? SM", False)
         line = cPriceLine.getPL()
-        Assert.Equal({"??", "SM"}, line.ONs)
+        Assert.Equal({"", "SM"}, line.ONs)
         Assert.Equal({Nothing, "Leveler"}, line.OGs)
 
         ' A part the catalog lacks gives an empty line.

@@ -253,6 +253,8 @@ Public Class BuilderTests
     Public Sub ASavedTypeOpensAgainAsTheSameDesignAndDeletes()
         Launch(Sub(f)
                    SaveFabricType(f, "T1")
+                   Dim sif As String = Path.Combine(Folder("sif"), "36T1.sif")
+                   Dim first = File.ReadAllLines(sif)
                    [Call](f, "mnuNew_Click", Nothing, EventArgs.Empty)
                    Assert.DoesNotContain(Tiles(), Function(t) t.Placed)
                    Types(f).SelectedIndex = 0
@@ -262,6 +264,9 @@ Public Class BuilderTests
                    Dim placed = Tiles().Single(Function(t) t.Placed)
                    Assert.Equal(PanelLocations.Outside, placed.PanelLocation)
                    Assert.Equal("VZTI-16XX-FNN", placed.PartNumber)
+                   ' Saved again, the reopened type's options, none chosen, give the same records.
+                   [Call](f, "SaveFiles")
+                   Assert.Equal(first, File.ReadAllLines(sif))
                    File.Copy(Path.Combine(Folder("proj"), "T1.pty"), Path.Combine(Folder("proj"), "T2.pty"))
                    AnswerFileDialog("T2.pty")
                    [Call](f, "mnuOpen_Click", Nothing, EventArgs.Empty)
