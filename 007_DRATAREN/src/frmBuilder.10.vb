@@ -619,6 +619,11 @@ Partial Public Class frmBuilder
 
                 .Partnumber = cmm.INI_Read("Storage Top Info", "Partnumber_" & k.ToString, fileName)
 
+                ' The file keeps no edgeband or core. They are the part number's last two letters
+                ' (J or K, S or G), as StorageTopPartnumber writes them.
+                If Strings.Right(.Partnumber, 2).StartsWith("K") Then .Edgeband = BaseUnitTop.EdgebandOptions.Wood Else .Edgeband = BaseUnitTop.EdgebandOptions.Steel
+                If Strings.Right(.Partnumber, 1) = "G" Then .Core = BaseUnitTop.CoreOptions.Green Else .Core = BaseUnitTop.CoreOptions.Standard
+
                 ' Tops copy these fields from the base at FirstBaseIndex instead of reading them
                 ' from the file. The base section must run first, and FirstBaseIndex must name a
                 ' base that was loaded.

@@ -241,6 +241,7 @@ Partial Public Class frmBuilder
                     If .hasStorageTop Then
                         .StorageTopIndex = currentBaseTopIndex
                         PlaceStorageTopOnBase(currentBaseTopIndex)
+                        setTotalHeightLabel(currentBaseIndex)
                     End If
                     ' The part number and its label are refreshed even when no material matched.
                     cStorageTop(currentBaseTopIndex).Partnumber = StorageTopPartnumber(currentBaseTopIndex)

@@ -127,6 +127,17 @@ Public Class BuilderTests
                    Assert.Equal("QBRA-1824-LJG", text("lblTopPartnumber"))
                    box("mnuCboChangeHeight").Text = "23"
                    Assert.Equal({"QBBK-2324-S", "24'' H"}, {text("lblBackPartnumber"), text("lblTotalStorageHeight")})
+                   ' A top taken off and put back from the popup moves the height label; reopened,
+                   ' the green-core top keeps its core through the popup and Lower Storage Options.
+                   box("mnuCboChangeStorageTop").Text = "No Top"
+                   box("mnuCboChangeStorageTop").Text = "Veneer, Wood Edgeband, Green Core"
+                   Assert.Equal({"QBRA-1824-WKG", "24'' H"}, {text("lblTopPartnumber"), text("lblTotalStorageHeight")})
+                   SaveAs(f, "T1")
+                   [Call](f, "Menu_Click", "New")
+                   OpenFromList(f, "T1.pty")
+                   [Call](f, "mnuPopupBase_Opened", Nothing, EventArgs.Empty)
+                   [Call](f, "mnuBaseUnitOption_Click", Nothing, EventArgs.Empty)
+                   Assert.Equal("QBRA-1824-WKG", text("lblTopPartnumber"))
                    OpenFromList(f, "T2.pty")
                    Assert.Equal(2, [Global]("baseCount"))
                    PlaceOpenBase(f)
