@@ -306,6 +306,7 @@ Partial Public Class frmBuilder
                 .Base_RacewayCover = CInt(cmm.INI_Read("Panel Info", "Raceway Covers", LoadPath, ""))
             End With
             Call AssignAllPartNumbers()
+            SetOptionLable()
 
 
             'Get the item on the pad button

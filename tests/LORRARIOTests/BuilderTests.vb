@@ -185,6 +185,8 @@ Public Class BuilderTests
     <Fact>
     Public Sub ASavedTypeOpensAgainIntoTheSameDesign()
         Run(Sub(builder)
+                ' The base's options dialog takes Hardwire power, whose letter "C" the base rail shows.
+                Answer = Sub(d) All(d).OfType(Of ComboBox)().Single(Function(c) c.Name = "cboBaseRacewayPower").Text = "Hardwire"
                 Assert.True(SaveFinishedType(builder))
                 Dim before = Enumerable.Range(0, 15).Where(Function(i) Tile(i).Placed).Select(Function(i) (Tile(i).Type, Tile(i).PanelLocation, Tile(i).Level, Tile(i).PartNumber)).ToList()
                 Invoke(builder, "Menu_Click", "NEW")
@@ -196,7 +198,8 @@ Public Class BuilderTests
                 Invoke(builder, "Timer_Tick", Nothing, EventArgs.Empty)
                 Assert.EndsWith("[Tests - T2.pty]", builder.Text)
                 Assert.Equal(cHWPanel.PanelTypes.PT_Super, Panel(0).Type)
-                Assert.Equal("NJFF-32xx-SN", Panel(0).PartNumber)
+                Assert.Equal("NJFF-32xx-SC", Panel(0).PartNumber)
+                Assert.Equal("C", CType(Member(builder, "lblPowerIndicator_Inside"), Label).Text)
                 Dim after = Enumerable.Range(0, 15).Where(Function(i) Tile(i).Placed).Select(Function(i) (Tile(i).Type, Tile(i).PanelLocation, Tile(i).Level, Tile(i).PartNumber)).ToList()
                 Assert.Equal(before, after)
                 ' An old-format file opened over it, a 48 inch monolithic base, shows its own part number and colour.
@@ -206,6 +209,8 @@ Public Class BuilderTests
                 Assert.Equal("NMFF-48xx-GN", Panel(0).PartNumber)
                 Assert.Equal(Panel(0).PartNumber, CType(Member(builder, "lblFrame0PN"), Label).Text)
                 Assert.Equal(ColorTranslator.FromOle(6723942), CType(Member(builder, "Outsidepanel"), Control())(0).BackColor)
+                ' Both rail labels show the file's power letter (Base Power N), not the Hardwire "C" shown before.
+                Assert.Equal({"N", "N"}, {"lblPowerIndicator_Inside", "lblPowerIndicator_Outside"}.Select(Function(n) CType(Member(builder, n), Label).Text))
             End Sub)
     End Sub
 
