@@ -225,6 +225,7 @@ Partial Public Class frmPanelBuilder
             ' Location 2 marks the inside face. Location 0 disables the panel colour item when the
             ' menu opens.
             currentPanelIndex = cmm.ConvertStrToInt(DirectCast(sender, Label).Name.Substring(10, 1))
+            selectedPanelIndex = currentPanelIndex
             PopUpLocation = CType(2, DragButton.PBDragButton.PanelLocations)
         End If
     End Sub
@@ -235,6 +236,7 @@ Partial Public Class frmPanelBuilder
             ' "lblOutside_" is one character longer than "lblInside_", so the digit is at position
             ' 11. For example, "lblOutside_4" gives 4.
             currentPanelIndex = cmm.ConvertStrToInt(DirectCast(sender, Label).Name.Substring(11, 1))
+            selectedPanelIndex = currentPanelIndex
             ' Location 1 marks the outside face.
             PopUpLocation = CType(1, DragButton.PBDragButton.PanelLocations)
         End If

@@ -134,6 +134,11 @@ Public Class BuilderTests
                    f.GetType().GetField("selectedPanelIndex", Flags).SetValue(f, 1)
                    [Call](f, "mnuCProperties_Click", Nothing, EventArgs.Empty)
                    Assert.Null(grid.SelectedObject)
+                   [Call](f, "StackOn_MouseDown", Find(f, "StackOn_0"), LeftClick)
+                   [Call](f, "outsidePic_MouseMove", Find(f, "outsidePic_0"), LeftClick) ' the pointer last crossed the base frame's square
+                   [Call](f, "lblOutside_MouseDown", Find(f, "lblOutside_1"), New MouseEventArgs(MouseButtons.Right, 1, 0, 0, 0))
+                   [Call](f, "mnuCProperties_Click", Nothing, EventArgs.Empty)
+                   Assert.Equal("E2AM-316", DirectCast(grid.SelectedObject, cPanelFrameProperty).PartNumber)
                    [Global]("typeChanged") = False
                    PickFrame(f, "BaseFrame_MouseDown", "lblFram80_2")
                    Assert.Equal(cU2Panel.FrameTypes.Segmented, Panels()(0).pType)
