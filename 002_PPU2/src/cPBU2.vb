@@ -23,6 +23,8 @@ Public Class cPBU2
 
         Dim pi As New frmPanelBuilder
         pi.ShowDialog()
+        ' A window that hid for a print preview shows itself again; a closed one is released.
+        If PanelBuilderClosed Then pi.Dispose()
 
     End Sub
 
