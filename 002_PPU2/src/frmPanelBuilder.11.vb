@@ -154,7 +154,7 @@ Partial Public Class frmPanelBuilder
 
 		' The caption is centred within the tile: for example width 100 and text width 40 give a
 		' left offset of 30.
-		TextRenderer.DrawText(e.Graphics, cTile(index).Caption, Font, New Rectangle(CInt((cTile(index).Width - stringwidth) / 2), CInt((cTile(index).Height - stringHeight) / 2), stringwidth, stringHeight), SystemColors.ControlText, flags)
+		TextRenderer.DrawText(e.Graphics, cTile(index).Caption, cTile(index).Font, New Rectangle(CInt((cTile(index).Width - stringwidth) / 2), CInt((cTile(index).Height - stringHeight) / 2), stringwidth, stringHeight), SystemColors.ControlText, flags)
 	End Sub
 
 	Private Sub ctile_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs)
