@@ -330,16 +330,15 @@ Partial Public Class frmPanelBuilder
                 Case cU2Panel.FrameTypes.Core, cU2Panel.FrameTypes.Monolithic, cU2Panel.FrameTypes.Segmented, cU2Panel.FrameTypes.FullHeight, cU2Panel.FrameTypes.Glazed, cU2Panel.FrameTypes.Laminate : Return "-U2" & iTemp & bWidth & "F_3"
                 Case cU2Panel.FrameTypes.Door
                     If (mDeclare.cPanel(0).DoorSwingRight = False) And (mDeclare.cPanel(0).DoorKnob = False) Then
-                        ' Str puts a leading space before a non-negative number, so door names
-                        ' come out as "-U2 " then the height. Every other branch here joins the
-                        ' height with no space.
-                        Return "-U2" & Str(iTemp) & bWidth & "DLL3"
+                        ' Door names join the height with no space, like every other branch
+                        ' here.
+                        Return "-U2" & iTemp & bWidth & "DLL3"
                     ElseIf (mDeclare.cPanel(0).DoorSwingRight = False) And (mDeclare.cPanel(0).DoorKnob = True) Then
-                        Return "-U2" & Str(iTemp) & bWidth & "DLK3"
+                        Return "-U2" & iTemp & bWidth & "DLK3"
                     ElseIf (mDeclare.cPanel(0).DoorSwingRight = True) And (mDeclare.cPanel(0).DoorKnob = False) Then
-                        Return "-U2" & Str(iTemp) & bWidth & "DRL3"
+                        Return "-U2" & iTemp & bWidth & "DRL3"
                     ElseIf (mDeclare.cPanel(0).DoorSwingRight = True) And (mDeclare.cPanel(0).DoorKnob = True) Then
-                        Return "-U2" & Str(iTemp) & bWidth & "DRK3"
+                        Return "-U2" & iTemp & bWidth & "DRK3"
                     End If
                     Return ""
 
