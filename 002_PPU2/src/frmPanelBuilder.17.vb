@@ -25,9 +25,9 @@ Partial Public Class frmPanelBuilder
         '           to disk drive SavePath
         'Arguments:     SavePath = The location to save the file.
         '               oldFile = if we're importing or converting an old file
+        Dim intFileNumber As Integer
         Try
 
-            Dim intFileNumber As Integer
 
             Dim i As Integer
             Dim j As Integer
@@ -237,6 +237,7 @@ Partial Public Class frmPanelBuilder
                 & vbCr & "  Error Description = " & Err.Description _
                 & vbCr & vbCr & "Click OK to abort the save routine and continue.", MsgBoxStyle.Critical, "  Save Error")
 
+            If intFileNumber > 0 Then FileClose(intFileNumber)
             Err.Clear()
             Return False
         End Try
