@@ -26,6 +26,7 @@ Partial Public Class frmPanelBuilder
 			
 			strST = ""
 			ONsIntoPLInfo = ""
+			ListPriceTotal = 0
 			
 			' Widths run from 24 to 60 in steps of 6, so 24, 30, 36, 42, 48, 54 and 60; 54 is
 			' skipped and every other width that passes WidthOK gets its own file.
@@ -46,7 +47,7 @@ Partial Public Class frmPanelBuilder
 						
 						Str_Renamed = SavePath & "\" & i & PanelTypeName & ".sif"
 						
-						If Str_Renamed = "" Then
+						If SavePath = "" Then
 							MsgBox("No file path specified to save to.", MsgBoxStyle.OkOnly Or MsgBoxStyle.Exclamation, "  No Save Path Specified")
 							SaveSIFFile_PriceLine = False
 							Exit Function
@@ -296,6 +297,7 @@ Partial Public Class frmPanelBuilder
 				   "  Error Description = " & Err.Description & ControlChars.Cr & ControlChars.Cr & _
 				   "Click OK to continue.", MsgBoxStyle.Critical, "  SIF Creation Error")
 			Err.Clear()
+			FileClose(1)
 			' Files written for earlier widths stay on disk when an error stops the loop.
 			SaveSIFFile_PriceLine = False
 		End Try
