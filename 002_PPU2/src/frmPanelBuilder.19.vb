@@ -266,6 +266,7 @@ Partial Public Class frmPanelBuilder
                    "  Error Number = " & Err.Number & vbCr & _
                    "  Error Description = " & Err.Description & vbCr & vbCr & _
                    "Click OK to continue.", MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, "  SIF Creation Error")
+            FileClose(1)
             Err.Clear()
             Return False
         End Try
