@@ -550,9 +550,9 @@ Passit:
                 Return False
             End If
             If strPanelTypeName = "" Then
-                SaveAs()
+                If SaveAs() = False Then Return True
             Else
-                SaveFiles()
+                If SaveFiles() = False Then Return True
             End If
         End If
         Return False
