@@ -426,17 +426,17 @@ Public Class cHCPanel
                 End If
             End If
 
-            ' The colour is set on this instance, not on cPanel(StackOnIndex).
-            PanelColor = cColor.tileColorGlazed
-            Panel_ColorACAD = "131"
+            ' The colour is set on cPanel(StackOnIndex), not on this instance.
+            cPanel(StackOnIndex).PanelColor = cColor.tileColorGlazed
+            cPanel(StackOnIndex).Panel_ColorACAD = "131"
         ElseIf PanelType = PanelTypes.PT_Stack Then
             If cPanel(0).TopCap <> "N" Then
                 If cPanel(0).TopCap = "HG" Then
                     cPanel(0).TopCap = "HS"
                 End If
             End If
-            PanelColor = cColor.panelColordefault
-            Panel_ColorACAD = "008"
+            cPanel(StackOnIndex).PanelColor = cColor.panelColordefault
+            cPanel(StackOnIndex).Panel_ColorACAD = "008"
         End If
 
         ' Recomputed on every call, even when the cap code did not change.
@@ -448,9 +448,8 @@ Public Class cHCPanel
 
     Public Function Find_TotalHeight_StackOns() As PanelHeights
         Dim totalstackonHeight As Short
-        ' Always adds both slots 1 and 2, whatever StackOnCount is. An unused slot still needs a
-        ' pHeightSTR that CShort can convert.
-        totalstackonHeight = CShort(cPanel(1).pHeightSTR) + CShort(cPanel(2).pHeightSTR)
+        ' Adds only the slots up to cPanel(0).StackOnCount, so an unused slot is not counted.
+        totalstackonHeight = CShort(cPanel(0).Find_TotalHeight_StackOnsSTR())
         Return mPanelInfo.ConvertPanelHeight_STR_PH(totalstackonHeight)
     End Function
 
