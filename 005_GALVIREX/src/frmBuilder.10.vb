@@ -217,10 +217,11 @@ Partial Public Class frmBuilder
                                       "Additional parts may be needed (i.e. electrical components), to properly install the tile at this location." & vbCr & vbCr & _
                                       "Do you want to place it here anyway?", MsgBoxStyle.YesNo + MsgBoxStyle.Question + MsgBoxStyle.DefaultButton2)
                     ' Declining clears the tile and returns before mirroring, so no partner is
-                    ' created. The cursor and status reset at the end of this method is also
-                    ' skipped.
+                    ' created. The cursor and status are reset before returning.
                     If response = MsgBoxResult.No Then
                         ClearTile(Index)
+                        Me.Cursor = cCursors.customCursors(1)
+                        Status_Text_Icon("", My.Resources.Button_Default)
                         Exit Sub
                     End If
                 End If
