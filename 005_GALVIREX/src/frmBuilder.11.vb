@@ -19,7 +19,7 @@ Partial Public Class frmBuilder
         ' 100 is the value FindAvailableTileIndex returns when no tile slot is free; this check
         ' must stay in step with it.
         If IntcurrentTile = 100 Then
-            MsgBox("Error - Ran out of Tiles to place.", MsgBoxStyle.Information + MsgBoxStyle.Question, "  ProjectPanel - Error")
+            MsgBox("Error - Ran out of Tiles to place.", MsgBoxStyle.Information, "  ProjectPanel - Error")
         Else
             Select Case index
                 Case "0" : TileMouseDown(IntcurrentTile, TileType, TileHeights.TH_8, e, False)
@@ -59,7 +59,7 @@ Partial Public Class frmBuilder
         ' The offset uses floating division, then CInt rounds half to even. Example: width 115
         ' with text 40 wide gives 37.5, which becomes 38; width 114 gives 37. A caption wider than
         ' the tile gives a negative offset and overhangs both sides equally.
-        TextRenderer.DrawText(e.Graphics, cTile(index).Caption, Font, New Rectangle(CInt((cTile(index).Width - tw) / 2), CInt((cTile(index).Height - th) / 2), tw, th), SystemColors.ControlText, tStyle)
+        TextRenderer.DrawText(e.Graphics, cTile(index).Caption, cTile(index).Font, New Rectangle(CInt((cTile(index).Width - tw) / 2), CInt((cTile(index).Height - th) / 2), tw, th), SystemColors.ControlText, tStyle)
     End Sub
 
     Public Sub DrawRectangleRectangle(ByVal e As System.Windows.Forms.PaintEventArgs, ByVal fillcolor As Color, ByVal width As Single, ByVal height As Single, ByVal dy As Single)
@@ -81,6 +81,7 @@ Partial Public Class frmBuilder
         Dim myPen2 As New Pen(myPenColor, 1)
         myPen2.DashStyle = Dash_Style
         e.Graphics.DrawLine(myPen2, myPoint1, myPoint2)
+        myPen2.Dispose()
     End Sub
 
     Private Sub cTile_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs)
@@ -192,7 +193,8 @@ Partial Public Class frmBuilder
         If Dragging Then TileMouseUp(IntcurrentTile, False)
     End Sub
 
-    Private Sub Ex_Wood_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles Ex_Wood_3.MouseLeave, Ex_Wood_2.MouseLeave, Ex_Wood_1.MouseLeave, Ex_Wood_0.MouseLeave
+    Private Sub Ex_Wood_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles Ex_Wood_3.MouseLeave, Ex_Wood_2.MouseLeave, Ex_Wood_1.MouseLeave, Ex_Wood_0.MouseLeave, _
+        Ex_Wood_4.MouseLeave, Ex_Wood_5.MouseLeave, Ex_Wood_6.MouseLeave, Ex_Wood_7.MouseLeave, Ex_Wood_8.MouseLeave
         Cursor = Cursors.Default
     End Sub
 
@@ -329,7 +331,7 @@ Partial Public Class frmBuilder
          Ex_Technology_1.MouseLeave, Ex_Technology_2.MouseLeave, Ex_Technology_3.MouseLeave, Ex_Technology_4.MouseLeave, Ex_Technology_5.MouseLeave, Ex_Technology_6.MouseLeave, _
          Ex_Steel0.MouseLeave, Ex_Steel1.MouseLeave, Ex_Steel2.MouseLeave, Ex_Steel3.MouseLeave, _
          Ex_Fab_Green0.MouseLeave, Ex_Fab_Green1.MouseLeave, Ex_Fab_Green2.MouseLeave, Ex_Fab_Green3.MouseLeave, Ex_Fab_Green4.MouseLeave, Ex_Fab_Green5.MouseLeave, Ex_Fab_Green6.MouseLeave, Ex_Fab_Green7.MouseLeave, Ex_Fab_Green8.MouseLeave, Ex_Fab_Green_Tech1.MouseLeave, Ex_Fab_Green_Tech2.MouseLeave, Ex_Fab_Green_Tech3.MouseLeave, Ex_Fab_Green_Tech4.MouseLeave, Ex_Fab_Green_Tech5.MouseLeave, Ex_Fab_Green_Tech6.MouseLeave, _
-         Ex_Laminate0.MouseLeave, Ex_Laminate1.MouseLeave, Ex_Laminate2.MouseLeave, Ex_Laminate3.MouseLeave, Ex_Laminate4.MouseLeave, Ex_Laminate5.MouseLeave, Ex_Laminate6.MouseLeave, Ex_Laminate7.MouseLeave, _
+         Ex_Laminate0.MouseLeave, Ex_Laminate1.MouseLeave, Ex_Laminate2.MouseLeave, Ex_Laminate3.MouseLeave, Ex_Laminate4.MouseLeave, Ex_Laminate5.MouseLeave, Ex_Laminate6.MouseLeave, Ex_Laminate7.MouseLeave, Ex_Laminate8.MouseLeave, _
          Wood_Tech1.MouseLeave, Wood_Tech2.MouseLeave, Wood_Tech3.MouseLeave, Wood_Tech4.MouseLeave, Wood_Tech5.MouseLeave, Wood_Tech6.MouseLeave, _
         Ex_Slat_0.MouseLeave, Ex_Slat_1.MouseLeave, _
         Ex_Slat_Tech1.MouseLeave, Ex_Slat_Tech2.MouseLeave, Ex_Slat_Tech3.MouseLeave, _
