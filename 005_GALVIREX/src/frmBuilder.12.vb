@@ -30,10 +30,11 @@ Partial Public Class frmBuilder
                 'LEFT
                 If X1 <= RightOfTile And X1 >= (LeftOfTile - 10) Then
                     ' The incoming object spans Y1 to Y2. It is refused when it starts at or above
-                    ' the tile's top and reaches more than 10 past it. For example, a tile with
+                    ' the tile's top and reaches more than 10 past it, or when its top lies inside
+                    ' the tile's vertical span. For example, a tile with
                     ' Left 100, Width 50 and Top 200 blocks X1 from 90 to 150 when Y1 <= 200 and
                     ' Y2 > 210.
-                    If Y1 <= TopOfTile And Y2 > (TopOfTile + 10) Then
+                    If (Y1 <= TopOfTile And Y2 > (TopOfTile + 10)) Or (Y1 > TopOfTile And Y1 < BottomOfTile) Then
                         ' The result stays False unless an overlap is found, and the first
                         ' blocking tile is enough to stop.
                         BadInsertionPoint = True
@@ -270,8 +271,8 @@ Partial Public Class frmBuilder
     End Sub
     Private Sub mnuPath_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnuPath.Click
         Me.cmm.ShowProjectPath(strTheProjectPath)
-        ' Topmost is cleared after the path dialog, whatever the saved preference is.
-        Me.TopMost = False
+        ' Topmost is restored from the saved preference after the path dialog.
+        Me.TopMost = boolAlwaysOnTop
     End Sub
     Private Sub mnuOnTop_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnuOnTop.Click
         Menu_Click("OnTop")
