@@ -69,6 +69,8 @@ Partial Public Class frmBuilder
                     Case 24, 30, 36, 42, 48, 54, 60
                         WidthOK = True
                         Exit Select
+                    Case Else
+                        WidthOK = False
                 End Select
             End If
             '
