@@ -171,7 +171,7 @@ Partial Public Class frmBuilder
         Select Case TileLevel
             Case 1
                 Select Case strTileHeight
-                    Case "8"
+                    Case "08"
                         newBaseInc = TileHeight
                     Case Else
                         newBaseInc = UPFLOOR
