@@ -106,6 +106,9 @@ Partial Public Class frmBuilder
                     NumberOfComponents = Component3D()
                     CountAtt = 0
                 End If
+                Do While WidthOK(lngBaseWidth) = False And lngBaseWidth < 60
+                    lngBaseWidth = lngBaseWidth + 6
+                Loop
                 If WidthOK(lngBaseWidth) = False Then
                     ' A skipped section writes no header, components or attributes, but its number
                     ' is still used up, so Sym_ numbers always equal count1.
