@@ -291,7 +291,7 @@ Partial Public Class frmBuilder
                                 ElseIf cPanel(0).pBelowWorksurface = False And cPanel(0).pBeltlineHeight = True And cPanel(0).pStandingHeight = True Then
                                     If cPanel(0).pHeight >= 144 Then
                                         Call NonBeltlineRetrofitKit(CStr(taskpos), hd, StarHoldr, "1")
-                                        Call BelowWorksurfaceVerticalPowerHarness(hd, StarHoldr)
+                                        Call BeltlineVerticalPowerHarness(hd, StarHoldr)
                                         Call StandingHeightVerticalPowerHarness(hd, StarHoldr)
                                     End If
                                 ElseIf cPanel(0).pBelowWorksurface = False And cPanel(0).pBeltlineHeight = False And cPanel(0).pStandingHeight = True Then
