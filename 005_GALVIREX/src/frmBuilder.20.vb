@@ -35,7 +35,7 @@ Partial Public Class frmBuilder
             Call ClearFrame()
 
             ' The option window is kept from opening while panels are restored. It is turned back
-            ' on only when the base panel (index 0) is read.
+            ' on when the base panel (index 0) is read, and in any case when the load ends.
             If ShowOptionWindow = True Then
                 optionvisible = ShowOptionWindow
                 ShowOptionWindow = False
@@ -488,6 +488,10 @@ Partial Public Class frmBuilder
             MsgBox(ex.Message, MsgBoxStyle.Information, "Open File - Error")
 
             Return False
+        Finally
+            If optionvisible = True Then
+                ShowOptionWindow = True
+            End If
         End Try
 
     End Function
