@@ -342,6 +342,7 @@ Partial Public Class frmBuilder
                 Else
                     ' A failed load ends the routine at once. The preview is not shown, and the
                     ' arrays keep only the panels loaded so far.
+                    PrintPreview = False
                     Exit Sub
                 End If
             End If
@@ -493,7 +494,7 @@ Partial Public Class frmBuilder
                         .Complete = False
                         lblFrameOPT(index).Image = My.Resources.Incomplete
                     End If
-                    If Cancel = True Then Cancel = False : IncompleteOptions(True, 0)
+                    If Cancel = True Then Cancel = False : IncompleteOptions(True, index)
                 End With
             End If
         Else
@@ -527,7 +528,9 @@ Partial Public Class frmBuilder
             myPen.DashCap = Drawing2D.DashCap.Round
             myPen.DashStyle = Drawing2D.DashStyle.Dash
             e.Graphics.DrawLine(myPen, 0, 93, 362, 93)
-            e.Graphics.DrawString("Max Height", New Font("Arial", 7), Brushes.Fuchsia, 1, 80)
+            Using maxFont As New Font("Arial", 7)
+                e.Graphics.DrawString("Max Height", maxFont, Brushes.Fuchsia, 1, 80)
+            End Using
             myPen.Dispose()
         End If
     End Sub
@@ -552,6 +555,7 @@ Partial Public Class frmBuilder
             End If
             e.Graphics.DrawLine(myPen, 5, Outsidepanel(0).Height - 48, 114, Outsidepanel(0).Height - 48)
             myPen.Dispose()
+            myPen2.Dispose()
         End If
     End Sub
 
