@@ -204,7 +204,7 @@ Partial Public Class frmBuilder
 
     Private Sub frmBuilder_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         ' Returning True from PromptForSaving sets e.Cancel, which keeps the form open. That
-        ' happens only when the user picks Cancel.
+        ' happens when the user picks Cancel or the changes are not saved.
         If PromptForSaving() Then e.Cancel = True
     End Sub
 
@@ -255,9 +255,13 @@ Partial Public Class frmBuilder
                 ' yes - answer yes or ok to saving changes
                 If strPanelTypeName = "" Then
                     ' bring up dialog and get name
-                    Call SaveAs()
-                Else
-                    SaveFiles()
+                    If Not SaveAs() Then
+                        PromptForSaving = True
+                        Exit Function
+                    End If
+                ElseIf Not SaveFiles() Then
+                    PromptForSaving = True
+                    Exit Function
                 End If
             End If
         End If
@@ -311,6 +315,7 @@ Partial Public Class frmBuilder
                 End If
             End If
         End With
+        SaveFileDlg.Dispose()
     End Function
 
     Private Sub Timer_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer.Tick
@@ -452,7 +457,7 @@ Partial Public Class frmBuilder
     End Sub
 
     Private Sub frmBuilder_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
-        TopMost = True
+        TopMost = boolAlwaysOnTop
     End Sub
     Private Sub frmBuilder_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Under Mono the window's Load runs again when it shows itself after a print preview (its
