@@ -467,9 +467,15 @@ Partial Public Class frmBuilder
         Cnt = cmm.ConvertStrToInt(DirectCast(sender, PictureBox).Tag)
         tempPanelType = cPanel(0).Type
         tempPanelHeight = cPanel(0).pHeight
+        Dim tempRacewayPower As String = cPanel(0).pRacewayPower
+        Dim tempRacewayPowerType As cHCPanel.BaseRacewayPowerType = cPanel(0).pRacewayPowerType
+        Dim tempCoverInside As String = cPanel(0).pRacewayCover_Inside
+        Dim tempCoverOutside As String = cPanel(0).pRacewayCover_Outside
+        Dim tempBeltlinePowerType As cHCPanel.BeltlinePowerType = cPanel(0).pBeltlinePowerType
+        Dim tempBeltlinePower As String = cPanel(0).pBeltlinePower
         cPanel(0).Type = PanelTypes.PT_Open
-        ' These raceway values are set before the option window opens. On Cancel only the type and
-        ' height are put back.
+        ' These raceway values are set, and the power type cleared, before the option window opens.
+        ' On Cancel they are put back along with the type, height and beltline power.
         cPanel(0).pRacewayPower = "N"
         cPanel(0).pRacewayCover_Inside = "O"
         cPanel(0).pRacewayCover_Outside = "O"
@@ -500,6 +506,12 @@ Partial Public Class frmBuilder
             Cancel = False
             cPanel(0).Type = tempPanelType
             cPanel(0).pHeight = tempPanelHeight
+            cPanel(0).pRacewayPower = tempRacewayPower
+            cPanel(0).pRacewayPowerType = tempRacewayPowerType
+            cPanel(0).pRacewayCover_Inside = tempCoverInside
+            cPanel(0).pRacewayCover_Outside = tempCoverOutside
+            cPanel(0).pBeltlinePowerType = tempBeltlinePowerType
+            cPanel(0).pBeltlinePower = tempBeltlinePower
         Else
             ClearFrame()
 
