@@ -176,8 +176,8 @@ Partial Public Class frmBuilder
             If cPanel(0).pRacewayCover_Outside = "N" Then
                 PanelBottom = PanelBottom + 24
                 TileHeight = cTile(Index).Height - 24
-                ' At a pHeight of 192 or more, match is cleared, so the Select below returns False
-                ' for any matched wood set on this face.
+                ' At a pHeight of 192 or more, match is cleared, so the Select below accepts any
+                ' matched wood set on this face.
                 If cPanel(0).pHeight >= 192 Then '+ Match height placement restriction is exempt by height of 16 feet.
                     match = False
                 End If
@@ -207,7 +207,7 @@ Partial Public Class frmBuilder
                         Return False
                     End If
                 Else
-                    Return False
+                    Return True
                 End If
             Case Else
                 Return True
@@ -461,7 +461,7 @@ Partial Public Class frmBuilder
         '+ Bring "Tab" forward.
         Me.Tab_Page(indx).BringToFront()
     End Sub
-    Private Sub TabG_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles TabG_11.MouseLeave, TabG_2.MouseLeave, TabG_9.MouseLeave, TabG_1.MouseLeave, TabG_6.MouseLeave, TabG_7.MouseLeave, TabG_5.MouseLeave, TabG_4.MouseLeave, TabG_0.MouseLeave, TabG_10.MouseLeave, Tab_Page13.MouseLeave, TabG_12.MouseLeave, TabG_8.MouseLeave, TabG_3.MouseLeave
+    Private Sub TabG_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles TabG_11.MouseLeave, TabG_2.MouseLeave, TabG_9.MouseLeave, TabG_1.MouseLeave, TabG_6.MouseLeave, TabG_7.MouseLeave, TabG_5.MouseLeave, TabG_4.MouseLeave, TabG_0.MouseLeave, TabG_10.MouseLeave, TabG_13.MouseLeave, TabG_12.MouseLeave, TabG_8.MouseLeave, TabG_3.MouseLeave
         CType(sender, System.Windows.Forms.Control).Cursor = Cursors.Default
     End Sub
     Private Sub TabG_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles TabG_13.MouseMove, TabG_11.MouseMove, TabG_2.MouseMove, TabG_9.MouseMove, TabG_1.MouseMove, TabG_6.MouseMove, TabG_7.MouseMove, TabG_5.MouseMove, TabG_4.MouseMove, TabG_0.MouseMove, TabG_10.MouseMove, TabG_12.MouseMove, TabG_8.MouseMove, TabG_3.MouseMove
@@ -477,6 +477,7 @@ Partial Public Class frmBuilder
         With tmpForm
             .SetupFormLayout(TopcapOpt)
             .ShowDialog()
+            .Dispose()
         End With
         If Cancel Then
             Exit Sub
