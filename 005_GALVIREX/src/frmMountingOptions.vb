@@ -4,12 +4,6 @@ Public Class frmMountingOptions
 
     Private Sub frmMountingOptions_FormClosed(sender As Object, e As FormClosedEventArgs) Handles Me.FormClosed
 
-        If cPanel(panelIndex).Type = cHCPanel.PanelTypes.PT_GlassTopper Then
-            optInsert2.Enabled = False
-        Else
-            optInsert2.Enabled = True
-        End If
-
 
 
         If optD.Checked = True Then
@@ -39,6 +33,12 @@ Public Class frmMountingOptions
     End Sub
 
     Private Sub frmMountingOptions_Load(sender As Object, e As EventArgs) Handles Me.Load
+
+        If cPanel(panelIndex).Type = cHCPanel.PanelTypes.PT_GlassTopper Then
+            optInsert2.Enabled = False
+        Else
+            optInsert2.Enabled = True
+        End If
 
         ' Only glass topper and frameless glass panels load their stored values; other panel types
         ' open with the designer defaults (V, steel trim, insert 4).
