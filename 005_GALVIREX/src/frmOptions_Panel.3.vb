@@ -292,6 +292,8 @@ Partial Public Class frmOptions_Panel
 				opt4Circuit2plus2PowerBaseRacewayOptions.Checked = True
 			Case cHCPanel.BaseRacewayPowerType.Circuit_4_3_1
 				opt4Circuit3plus1PowerBaseRacewayOptions.Checked = True
+			Case cHCPanel.BaseRacewayPowerType.Hardwire
+				optHardwire.Checked = True
 			Case Else
 				optNonPoweredBaseRaceway.Checked = True
 		End Select
