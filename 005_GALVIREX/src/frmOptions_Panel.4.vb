@@ -447,7 +447,7 @@ Handles optBeltlinePower_3CNYC.EnabledChanged, optBeltlinePower_3C.EnabledChange
                 chkStandingHeight.Enabled = False
             Else
                 If optNonPoweredBaseRaceway.Checked _
-            And optHardwire.Checked Then
+            Or optHardwire.Checked Then
                     If chkBelowWorksurface.Checked = False _
                 And chkBeltlineHeight.Checked = False Then
                         chkStandingHeight.Enabled = False
