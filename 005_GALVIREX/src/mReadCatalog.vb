@@ -54,7 +54,7 @@ Module mReadCatalog
                     ' Top trim results are stored on cPanel(0) by ReadCatalogTempFile.
                     If isTopTrim = True Then
 
-                        If cPanel(Index).TopTrimON_Counter > 0 And cPanel(Index).TopTrimOptions <> "" Then
+                        If cPanel(0).TopTrimON_Counter > 0 And cPanel(0).TopTrimOptions <> "" Then
                             optionString = cPanel(0).TopTrimOptions
                         End If
 
@@ -351,9 +351,9 @@ Module mReadCatalog
 
                     .TopTrimOptions = ""
                     .TopTrimOptiondescriptions = ""
+                    .TopTrimOptionComplete = True
 
-                    ' Each option overwrites the completion flag, so it ends up reflecting the
-                    ' last option visited; "?" or "??" marks an option not chosen.
+                    ' An option still "?" or "??" (not chosen) leaves the top trim incomplete.
                     For x = 1 To .TopTrim_Gtable_Counter
                         .TopTrimON_Level(x) = onCount(x)
 
@@ -363,7 +363,7 @@ Module mReadCatalog
 
                             .TopTrimOption.ONs(x, y) = OptionNames(x, y)
 
-                            If .TopTrimOption.ONs(x, y) = "??" Or _
+                            If .TopTrimOptionComplete = False Or .TopTrimOption.ONs(x, y) = "??" Or _
                                .TopTrimOption.ONs(x, y) = "?" Then
 
                                 .TopTrimOptionComplete = False
@@ -411,6 +411,7 @@ Module mReadCatalog
 
                     .FrameOptions = ""
                     .FrameOptionDescriptions = ""
+                    .Complete = True
 
 
                     For x = 1 To .GTable_Counter
@@ -422,7 +423,7 @@ Module mReadCatalog
 
                             .sifData.ONs(x, y) = OptionNames(x, y)
 
-                            If .sifData.ONs(x, y) = "??" Or _
+                            If .Complete = False Or .sifData.ONs(x, y) = "??" Or _
                                .sifData.ONs(x, y) = "?" Then
 
                                 .Complete = False
@@ -465,6 +466,7 @@ Module mReadCatalog
                 .GTable_Counter = GTableTotal
                 .TileOptions = ""
                 .TileOptionDescriptions = ""
+                .Complete = True
                 ReDim .TileON_Level(GTableTotal)
                 ReDim .sifData.ONs(GTableTotal, OptionTotal)
                 ReDim .sifData.ODs(GTableTotal, OptionTotal)
@@ -481,7 +483,7 @@ Module mReadCatalog
                         .sifData.OGs(x, y) = OptionGroups(x, y)
                         .sifData.ONs(x, y) = OptionNames(x, y)
 
-                        If .sifData.ONs(x, y) = "??" Or _
+                        If .Complete = False Or .sifData.ONs(x, y) = "??" Or _
                             .sifData.ONs(x, y) = "?" Then
 
                             .Complete = False
