@@ -197,7 +197,7 @@ Public Class AssignSymbol
     ''' First appends a reference to br for each non-constant definition of btr, then writes
     ''' values into the references by tag. values must hold at least 18 entries in the layout of
     ''' getAllAttributeValues, since indexes up to 17 are read. The Enterprise Code tag takes
-    ''' psEnterpriseCode rather than an entry of values, and the Mfg tag takes values(4).
+    ''' psEnterpriseCode rather than an entry of values, and the Mfg tag takes values(0).
     ''' </summary>
     Public Sub AssignAttiributeValue(ByVal psEnterpriseCode As String, ByVal values() As String, ByVal btr As BlockTableRecord, ByVal br As BlockReference)
         ' Get the current document and database, and start a transaction
@@ -229,7 +229,7 @@ Public Class AssignSymbol
         psQty = values(12)
         psBlockCode = values(2)
         psEnterpriseCodeItem = values(3)
-        psTrim = values(4)
+        psTrim = values(0)
         psOptions = values(5)
         psIText = values(6)
         psIText2 = values(7)
@@ -675,6 +675,7 @@ Public Class AssignSymbol
         ' The document is locked before any write, as required when this runs outside a
         ' command context.
         acDocLock = acDoc.LockDocument()
+        Try
         Using trx As Transaction = acCurDb.TransactionManager.StartTransaction()
             ' Requests all block reference objects in existing model
             Dim selResPr As PromptSelectionResult = acDoc.Editor.GetSelection()
@@ -688,7 +689,7 @@ Public Class AssignSymbol
                 Dim oEnt As SelectedObject
                 For Each oEnt In selSet
                     ilFCode = ""
-                    If Not IsDBNull(oEnt) Then
+                    If Not IsDBNull(oEnt) AndAlso TypeOf trx.GetObject(oEnt.ObjectId, OpenMode.ForRead) Is BlockReference Then
 
                         Dim acBlkRef As BlockReference = TryCast(trx.GetObject(oEnt.ObjectId, OpenMode.ForRead), BlockReference)
                         Dim position As Point3d = acBlkRef.Position
@@ -704,9 +705,9 @@ Public Class AssignSymbol
                                 acAttRef = TryCast(trx.GetObject(acAttId, OpenMode.ForRead), AttributeReference)
                                 If acAttRef.Tag.ToUpper = attDefsIText.ToUpper Then
                                     psItextAtt = acAttRef.TextString
-                                    ' IText must have at least two characters for Substring(0,
-                                    ' 2).
-                                    ilFCode = UCase(psItextAtt.ToString.Substring(0, 2))
+                                    ' An IText shorter than two characters gives no code, so
+                                    ' its block is left as it is.
+                                    If psItextAtt.Length >= 2 Then ilFCode = UCase(psItextAtt.ToString.Substring(0, 2))
                                     Exit For
                                 End If
 
@@ -760,8 +761,10 @@ Public Class AssignSymbol
                 ' Committing is cheaper than rolling back
                 trx.Commit()
             End If
-            acDocLock.Dispose()
         End Using
+        Finally
+            acDocLock.Dispose()
+        End Try
     End Sub
 
     ''' <summary>
@@ -784,6 +787,7 @@ Public Class AssignSymbol
             Dim selResPr As PromptSelectionResult = acDoc.Editor.GetSelection()
 
             acDocLock = acDoc.LockDocument()
+            Try
             acBlkTbl = DirectCast(trx.GetObject(acCurDb.BlockTableId, OpenMode.ForWrite), BlockTable)
 
             If selResPr.Status = PromptStatus.OK Then
@@ -794,7 +798,7 @@ Public Class AssignSymbol
                 Dim oEnt As SelectedObject
                 For Each oEnt In selSet
                     ilFCode = ""
-                    If Not IsDBNull(oEnt) Then
+                    If Not IsDBNull(oEnt) AndAlso TypeOf trx.GetObject(oEnt.ObjectId, OpenMode.ForRead) Is BlockReference Then
                         Dim acCurEnp As SelectedObject = oEnt
                         Dim psIText As String = String.Empty
                         Dim acBlId As ObjectId = oEnt.ObjectId
@@ -815,7 +819,7 @@ Public Class AssignSymbol
                                 ' Place2D3DSymbol.
                                 If acAttRef.Tag.ToUpper = "ITEXT" Then
                                     psIText = acAttRef.TextString
-                                    ilFCode = UCase(psIText.ToString.Substring(0, 2))
+                                    If psIText.Length >= 2 Then ilFCode = UCase(psIText.ToString.Substring(0, 2))
                                     Exit For
                                 End If
 
@@ -855,7 +859,9 @@ Public Class AssignSymbol
                 ' Committing is cheaper than rolling back
                 trx.Commit()
             End If
-            acDocLock.Dispose()
+            Finally
+                acDocLock.Dispose()
+            End Try
         End Using
     End Sub
 
