@@ -17,7 +17,7 @@ Public Class CommonValid
         ' Nothing is returned unchanged. Example: "C:\dir" becomes "C:\dir\", and "C:\dir/" is
         ' left as is.
         If v IsNot Nothing Then
-            lastCharacter = v.Substring(v.Length - 1)
+            lastCharacter = If(v.Length > 0, v.Substring(v.Length - 1), "")
             If lastCharacter <> "\" AndAlso lastCharacter <> "/" Then
                 v = String.Format("{0}\", v)
             End If
