@@ -184,9 +184,9 @@ Public Class Insert
                 Using sourceDb As New Database(False, True)
 
                     sourceDb.ReadDwgFile(dwgName, FileOpenMode.OpenForReadAndAllShare, True, String.Empty)
-                    ' Creates a block definition from the file under the name passed in and
+                    ' Creates a block definition from the file under the file's base name and
                     ' returns its id.
-                    dwgID = curDwg.Insert(dwgName, sourceDb, True)
+                    dwgID = curDwg.Insert(System.IO.Path.GetFileNameWithoutExtension(dwgName), sourceDb, True)
 
                 End Using
 
