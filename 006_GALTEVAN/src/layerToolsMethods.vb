@@ -139,6 +139,8 @@ Public Class layerToolsMethods
                 aTrans.Commit()
             Catch
                 aTrans.Abort()
+                If layerTr IsNot Nothing AndAlso layerTr.ObjectId = ObjectId.Null Then layerTr.Dispose()
+                layerTr = Nothing
             End Try
         End Using
 

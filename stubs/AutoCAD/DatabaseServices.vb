@@ -70,6 +70,10 @@ Namespace Autodesk.AutoCAD.DatabaseServices
         Public Sub UpgradeOpen()
         End Sub
 
+        ''' <summary>Nothing to release: the object is only memory.</summary>
+        Public Sub Dispose()
+        End Sub
+
         ''' <summary>Takes the object out of its block; its id still reaches it.</summary>
         Public Sub [Erase]()
             _IsErased = True
