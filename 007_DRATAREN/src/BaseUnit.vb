@@ -99,6 +99,7 @@ Public Class BaseUnit
                 g.DrawLine(pn_dash, Dashxm, DashY1, Dashxm, dashYU)
                 g.DrawLine(pn_dash, DashxP, DashY1, DashxP, dashYU)
             End If
+            pn_dash.Dispose()
             ' The part number goes 1 px under the lower horizontal dash, at y 25 for a height of
             ' 45.
             g.DrawString(Me.Partnumber, Me.Font, Brushes.White, 0, DashyP + 1)
@@ -1180,8 +1181,8 @@ Public Class BaseUnit
             Else
                 Dim rect As Rectangle = New Rectangle(2, 3, (.Width / 2) - 2, bottomLine - 2 - 1)
                 Me.myLinearBrush = New LinearGradientBrush(rect, Color.FromArgb(64, 64, 0), Color.FromArgb(224, 224, 224), LinearGradientMode.Horizontal)
-                g.DrawLine(Pens.Black, New PointF(2, 5), New PointF(.Width / 2, 5))
                 DrawRectangleShadow(g, rect, Me.myLinearBrush)
+                g.DrawLine(Pens.Black, New PointF(2, 5), New PointF(.Width / 2, 5))
                 g.DrawString("12'' Lateral Drawer", Me.Font, txtBrush, New Point(7, lblY_Pos))
                 g.DrawString("Open", Me.Font, txtBrush, New Point(CInt(.Width / 2) + 5, 7))
                 DrawLocker(g, (.Width / 4) - 2, bottomLine - 2, LockOption)
@@ -1377,7 +1378,7 @@ Public Class BaseUnit
             g.DrawLine(pn2, med, .bottomLine - H, med, .bottomLine)
             g.DrawString("Open", Me.Font, txtBrush, New Point(7, lblY_Pos))
             g.DrawString(DHString(H) & "Hinged Door", Me.Font, txtBrush, New Point(7, .bottomLine - H + 5))
-            DrawLocker(g, (med + 2), CInt(.DoorHeight), LockOption)
+            DrawLocker(g, (med + 2), H, LockOption)
         End With
     End Sub
     ''' <summary>
@@ -1659,6 +1660,7 @@ Public Class BaseUnit
         With Me
             Dim med As Integer = .Width / 2
             Dim db As Integer = .Width - 4
+            Dim arrowFont As New Font("Arial", 10, FontStyle.Bold)
             If .Sliding = cStorage.SlidingDoorProud.Right Then
                 Dim rect As Rectangle
                 rect = New Rectangle(2, 3, db - 1, bottomLine - 2 - 1)
@@ -1666,8 +1668,8 @@ Public Class BaseUnit
                 DrawRectangleShadow(g, rect, Me.myLinearBrush)
                 g.DrawLine(pn2, med, 2, med, bottomLine)
                 g.DrawLine(Pens.White, med - 2, 2, med - 2, bottomLine)
-                g.DrawString("=>", New Font("Arial", 10, FontStyle.Bold), Brushes.Blue, New Point(med - 40, bottomLine - 40))
-                g.DrawString("<=", New Font("Arial", 10, FontStyle.Bold), Brushes.Blue, New Point(med + 15, bottomLine - 40))
+                g.DrawString("=>", arrowFont, Brushes.Blue, New Point(med - 40, bottomLine - 40))
+                g.DrawString("<=", arrowFont, Brushes.Blue, New Point(med + 15, bottomLine - 40))
                 DrawLocker(g, med - 10, bottomLine - 2, LockOption)
                 g.DrawString(mBaseUnit.BaseUnitText(Me.BaseUnitConfigurationType, True, Me.DoorHeight) & ", Proud Right", Me.Font, txtBrush, New Point(7, lblY_Pos))
             ElseIf .Sliding = cStorage.SlidingDoorProud.Left Then
@@ -1677,8 +1679,8 @@ Public Class BaseUnit
                 DrawRectangleShadow(g, rect, Me.myLinearBrush)
                 g.DrawLine(pn2, med, 2, med, bottomLine)
                 g.DrawLine(Pens.White, med + 1, 2, med + 1, bottomLine)
-                g.DrawString("=>", New Font("Arial", 10, FontStyle.Bold), Brushes.Blue, New Point(med - 40, bottomLine - 40))
-                g.DrawString("<=", New Font("Arial", 10, FontStyle.Bold), Brushes.Blue, New Point(med + 15, bottomLine - 40))
+                g.DrawString("=>", arrowFont, Brushes.Blue, New Point(med - 40, bottomLine - 40))
+                g.DrawString("<=", arrowFont, Brushes.Blue, New Point(med + 15, bottomLine - 40))
                 DrawLocker(g, med + 7, bottomLine - 2, LockOption)
                 g.DrawString(mBaseUnit.BaseUnitText(Me.BaseUnitConfigurationType, True, Me.DoorHeight) & ", Proud Left", Me.Font, txtBrush, New Point(7, lblY_Pos))
             ElseIf .Sliding = cStorage.SlidingDoorProud.Center Then
@@ -1695,13 +1697,14 @@ Public Class BaseUnit
                 DrawRectangleShadow(g, rect, Me.myLinearBrush)
                 g.DrawLine(pn2, Quarter * 2, 2, Quarter * 2, bottomLine)
 
-                g.DrawString("<=", New Font("Arial", 10, FontStyle.Bold), Brushes.Blue, New Point(med + 25, bottomLine - 40))
-                g.DrawString("=>", New Font("Arial", 10, FontStyle.Bold), Brushes.Blue, New Point(Quarter * 2 + 25, bottomLine - 40))
+                g.DrawString("<=", arrowFont, Brushes.Blue, New Point(med + 25, bottomLine - 40))
+                g.DrawString("=>", arrowFont, Brushes.Blue, New Point(Quarter * 2 + 25, bottomLine - 40))
                 g.DrawString("Open", Me.Font, txtBrush, New Point(7, lblY_Pos))
                 g.DrawString("Hinged Door", Me.Font, txtBrush, New Point(med + 10, lblY_Pos))
                 g.DrawString("Open", Me.Font, txtBrush, New Point(Quarter * 3 + 10, lblY_Pos))
                 DrawLocker(g, Quarter * 2 + 5, bottomLine - 2, LockOption)
             End If
+            arrowFont.Dispose()
         End With
     End Sub
     ''' <summary>
@@ -1714,6 +1717,7 @@ Public Class BaseUnit
             Dim med As Integer
             Dim W As Integer
             Dim W1 As Integer
+            Dim arrowFont As New Font("Arial", 10, FontStyle.Bold)
             DrawDoubleOpen(g)
 
             med = .Width / 2
@@ -1724,7 +1728,7 @@ Public Class BaseUnit
                 rect = New Rectangle(med + 1, 3, W1 - 1, bottomLine - 2 - 1)
                 Me.myLinearBrush = New LinearGradientBrush(rect, Color.FromArgb(224, 224, 224), Color.FromArgb(74, 37, 0), LinearGradientMode.Horizontal)
                 DrawRectangleShadow(g, rect, Me.myLinearBrush)
-                g.DrawString("<=", New Font("Arial", 10, FontStyle.Bold), Brushes.Blue, New Point(med + 5, bottomLine - 40))
+                g.DrawString("<=", arrowFont, Brushes.Blue, New Point(med + 5, bottomLine - 40))
                 g.DrawString("Sliding Door", Me.Font, txtBrush, New Point(med + 5, lblY_Pos))
                 DrawLocker(g, med + 5, bottomLine - 2, LockOption)
             Else
@@ -1732,10 +1736,11 @@ Public Class BaseUnit
                 rect = New Rectangle(3, 3, W1 - 1, bottomLine - 2 - 1)
                 Me.myLinearBrush = New LinearGradientBrush(rect, Color.FromArgb(74, 37, 0), Color.FromArgb(224, 224, 224), LinearGradientMode.Horizontal)
                 DrawRectangleShadow(g, rect, Me.myLinearBrush)
-                g.DrawString("=>", New Font("Arial", 10, FontStyle.Bold), Brushes.Blue, New Point(med - 30, bottomLine - 40))
+                g.DrawString("=>", arrowFont, Brushes.Blue, New Point(med - 30, bottomLine - 40))
                 g.DrawString("Sliding Door", Me.Font, txtBrush, New Point(7, lblY_Pos))
                 DrawLocker(g, med - 10, bottomLine - 2, LockOption)
             End If
+            arrowFont.Dispose()
 
         End With
     End Sub
@@ -1750,6 +1755,7 @@ Public Class BaseUnit
         Me.FillPolygonShadow(g, New PointF(med, 2), New PointF(med - 20 - 1, 2), New PointF(med - 20 - 1, Me.bottomLine - 20 - 1), New PointF(med, Me.bottomLine), StoragePaintComponents.Open)
         Dim pn As New Pen(Brushes.Black, 1)
         g.DrawLine(pn, med + 1, 2, med + 1, bottomLine)
+        pn.Dispose()
         DrawDot(g, med - 7, med - 20 + 2)
     End Sub
     ''' <summary>
@@ -1781,6 +1787,7 @@ Public Class BaseUnit
         Else
             g.DrawString("F", font1, Brushes.Gold, point1)
         End If
+        font1.Dispose()
     End Sub
     ''' <summary>
     ''' Marks each shelf slot with a pair of 2 px dots. One sits in column x just below the slot,
@@ -1854,6 +1861,7 @@ Public Class BaseUnit
                         pen.DashStyle = Drawing2D.DashStyle.Dash
                         pen.DashCap = DashCap.Flat
                         g.DrawLine(pen, x, i + 4, x1, i + 4)
+                        pen.Dispose()
                         array_counter += 1
                     End If
                 End If
