@@ -157,6 +157,7 @@ Public Class BaseUnitTop
                     pen1 = New Pen(Brushes.Black)
                     pen1.DashStyle = Drawing2D.DashStyle.Dash
                     G.DrawRectangle(pen1, 0, 0, .Width - 1, .Height - 1)
+                    pen1.Dispose()
                 Else
                     mStorage = StoragePaintComponents.ForestGreen
                     If SelectCase Then
