@@ -308,7 +308,7 @@ Partial Public Class frmBuilder
 				AddHandler .MouseMove, AddressOf lblAccessoryShelf2partnumber_MouseMove
 				AddHandler .MouseHover, AddressOf lblAccessoryShelf2partnumber_MouseHover
 
-				AddHandler .MouseLeave, AddressOf lblAccessoryshelf1Partnumber_MouseLeave
+				AddHandler .MouseLeave, AddressOf lblAccessoryshelf2Partnumber_MouseLeave
 				AddHandler .MouseDown, AddressOf picOption_MouseDown
 				.BringToFront()
 			End With
