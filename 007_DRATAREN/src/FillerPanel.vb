@@ -21,8 +21,8 @@ Public Class FillerPanel
 
         ' Add any initialization after the InitializeComponent() call.
         With Me
-            ' Gap builds the part number from BUHeight as it is at that moment, and BUHeight is
-            ' assigned only after it here.
+            ' Gap builds the part number from BUHeight as it is at that moment, and BUHeight,
+            ' assigned after it here, builds it again.
             .Placed = False
             .Gap = FillerPanelDepth.Gap15
             .BUWidth = StorageWidth.BW_0
@@ -80,7 +80,7 @@ Public Class FillerPanel
         End Set
     End Property
     ''' <summary>
-    ''' This setter only resizes to the gap. The part number is rebuilt only when Gap is assigned.
+    ''' This setter resizes to the gap and rebuilds the part number for the new height.
     ''' </summary>
     Property BUHeight() As cStorage.BaseUnitHeight
         Get
@@ -88,6 +88,7 @@ Public Class FillerPanel
         End Get
         Set(ByVal value As cStorage.BaseUnitHeight)
             _buHeight = value
+            Partnumber = SetPartnumber(_gap)
             Me.Height = Gap
             Refresh()
         End Set
