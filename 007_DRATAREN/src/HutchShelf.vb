@@ -99,6 +99,7 @@ Public Class HutchShelf
                     pen1 = New Pen(Brushes.Black)
                     pen1.DashStyle = Drawing2D.DashStyle.Dash
                     G.DrawRectangle(pen1, 0, 0, .Width - 1, .Height - 1)
+                    pen1.Dispose()
                 Else
                     mStorage = StoragePaintComponents.Gold
                     If SelectCase Then
