@@ -12,6 +12,7 @@ Public Class Overhead
     ''' </summary>
     Dim BottomThickness As Integer = 4
     Dim BlueBrush As Brush = Brushes.Blue
+    Shared ReadOnly ArrowFont As New Font("Arial", 10, FontStyle.Bold)
     Dim bottomLine As Integer
     ''' <summary>
     ''' Values are not in declaration order (the double sliding door is 3, the full hinged door 4);
@@ -165,7 +166,7 @@ Public Class Overhead
             ' odd width of 125 gives 62.5 and xx = 62, while 127 gives 63.5 and xx = 64.
             Dim xx As Integer = Me.Width / 2
             FillPolygonShadow(g, New Point(xx, 2), New Point(xx - 20 - 1, 2), New Point(xx - 20 - 1, bottomLine - 20 - 1), New Point(xx, bottomLine), Storage.StoragePaintComponents.Open)
-            Dim p As New Pen(Brushes.Black, 1)
+            Dim p As Pen = Pens.Black
             g.DrawLine(p, xx + 1, 2, xx + 1, bottomLine)
         End With
     End Sub
@@ -185,6 +186,7 @@ Public Class Overhead
             ' value puts the door on the left half.
             If .OpenLocation = cStorage.OpenBoxLocation.Left Then
                 Dim r As New Rectangle(xx + 1, 3, tWidth - 1, bottomLine - 2 - 1)
+                If myLinearBrush IsNot Nothing Then myLinearBrush.Dispose()
                 myLinearBrush = New Drawing.Drawing2D.LinearGradientBrush(r, Color.FromArgb(224, 224, 224), Color.FromArgb(74, 37, 0), Drawing.Drawing2D.LinearGradientMode.Horizontal)
                 DrawRectangleShadow(g, r, myLinearBrush)
 
@@ -199,6 +201,7 @@ Public Class Overhead
 
             Else
                 Dim r As New Rectangle(3, 3, tWidth - 1, bottomLine - 2 - 1)
+                If myLinearBrush IsNot Nothing Then myLinearBrush.Dispose()
                 myLinearBrush = New Drawing.Drawing2D.LinearGradientBrush(r, Color.FromArgb(74, 37, 0), Color.FromArgb(224, 224, 224), Drawing.Drawing2D.LinearGradientMode.Horizontal)
                 DrawRectangleShadow(g, r, myLinearBrush)
 
@@ -221,6 +224,7 @@ Public Class Overhead
                 Dim xx As Integer = (.Width / 2)
                 Dim tWidth As Integer = (.Width - 4)
                 Dim r As New Rectangle(2, 3, tWidth - 1, bottomLine - 2 - 1)
+                If myLinearBrush IsNot Nothing Then myLinearBrush.Dispose()
                 myLinearBrush = New Drawing.Drawing2D.LinearGradientBrush(r, Color.FromArgb(74, 37, 0), Color.FromArgb(224, 224, 224), Drawing.Drawing2D.LinearGradientMode.Horizontal)
                 DrawRectangleShadow(g, r, myLinearBrush)
 
@@ -231,6 +235,7 @@ Public Class Overhead
                 Dim xx As Integer = (.Width / 2)
                 Dim tWidth As Integer = (.Width - 4)
                 Dim r As New Rectangle(2, 3, tWidth - 1, bottomLine - 2 - 1)
+                If myLinearBrush IsNot Nothing Then myLinearBrush.Dispose()
                 myLinearBrush = New Drawing.Drawing2D.LinearGradientBrush(r, Color.FromArgb(74, 37, 0), Color.FromArgb(224, 224, 224), Drawing.Drawing2D.LinearGradientMode.Horizontal)
                 DrawRectangleShadow(g, r, myLinearBrush)
 
@@ -254,18 +259,20 @@ Public Class Overhead
             ' included, draws the left door with a rightward arrow.
             If .Sliding = cStorage.SlidingDoorProud.Right Then
                 Dim r As New Rectangle(xx + 1, 3, lWidth - 1, bottomLine - 2 - 1)
+                If myLinearBrush IsNot Nothing Then myLinearBrush.Dispose()
                 myLinearBrush = New Drawing.Drawing2D.LinearGradientBrush(r, Color.FromArgb(224, 224, 224), Color.FromArgb(74, 37, 0), Drawing.Drawing2D.LinearGradientMode.Horizontal)
                 DrawRectangleShadow(g, r, myLinearBrush)
 
                 DrawLocker(g, xx + 5, 8, Me.DoorLock)
-                g.DrawString("<=", New Font("Arial", 10, FontStyle.Bold), BlueBrush, New Point(xx + 20, bottomLine - 20))
+                g.DrawString("<=", ArrowFont, BlueBrush, New Point(xx + 20, bottomLine - 20))
             Else
                 Dim r As New Rectangle(3, 3, lWidth - 1, bottomLine - 2 - 1)
+                If myLinearBrush IsNot Nothing Then myLinearBrush.Dispose()
                 myLinearBrush = New Drawing.Drawing2D.LinearGradientBrush(r, Color.FromArgb(74, 37, 0), Color.FromArgb(224, 224, 224), Drawing.Drawing2D.LinearGradientMode.Horizontal)
                 DrawRectangleShadow(g, r, myLinearBrush)
 
                 DrawLocker(g, xx - 10, 8, Me.DoorLock)
-                g.DrawString("=>", New Font("Arial", 10, FontStyle.Bold), BlueBrush, New Point(xx - 30, bottomLine - 20))
+                g.DrawString("=>", ArrowFont, BlueBrush, New Point(xx - 30, bottomLine - 20))
             End If
 
         End With
@@ -279,24 +286,26 @@ Public Class Overhead
             ' where the lock sits.
             If .Sliding = cStorage.SlidingDoorProud.Right Then
                 Dim r As New Rectangle(2, 3, tWidth - 1, bottomLine - 2 - 1)
+                If myLinearBrush IsNot Nothing Then myLinearBrush.Dispose()
                 myLinearBrush = New Drawing.Drawing2D.LinearGradientBrush(r, Color.FromArgb(74, 37, 0), Color.FromArgb(224, 224, 224), Drawing.Drawing2D.LinearGradientMode.Horizontal)
                 DrawRectangleShadow(g, r, myLinearBrush)
 
                 g.DrawLine(pn2, xx, 2, xx, bottomLine)
                 g.DrawLine(Pens.Gainsboro, xx + 1, 2, xx + 1, bottomLine)
                 DrawLocker(g, xx + 5, 8, Me.DoorLock)
-                g.DrawString("=>", New Font("Arial", 10, FontStyle.Bold), BlueBrush, New Point(xx - 40, bottomLine - 20))
-                g.DrawString("<=", New Font("Arial", 10, FontStyle.Bold), BlueBrush, New Point(xx + 15, bottomLine - 20))
+                g.DrawString("=>", ArrowFont, BlueBrush, New Point(xx - 40, bottomLine - 20))
+                g.DrawString("<=", ArrowFont, BlueBrush, New Point(xx + 15, bottomLine - 20))
             ElseIf .Sliding = cStorage.SlidingDoorProud.Left Then
                 Dim r As New Rectangle(2, 3, tWidth - 1, bottomLine - 2 - 1)
+                If myLinearBrush IsNot Nothing Then myLinearBrush.Dispose()
                 myLinearBrush = New Drawing.Drawing2D.LinearGradientBrush(r, Color.FromArgb(74, 37, 0), Color.FromArgb(224, 224, 224), Drawing.Drawing2D.LinearGradientMode.Horizontal)
                 DrawRectangleShadow(g, r, myLinearBrush)
 
                 g.DrawLine(pn2, xx + 1, 2, xx + 1, bottomLine)
                 g.DrawLine(Pens.Gainsboro, xx, 2, xx, bottomLine)
                 DrawLocker(g, xx - 10, 8, Me.DoorLock)
-                g.DrawString("=>", New Font("Arial", 10, FontStyle.Bold), BlueBrush, New Point(xx - 40, bottomLine - 20))
-                g.DrawString("<=", New Font("Arial", 10, FontStyle.Bold), BlueBrush, New Point(xx + 15, bottomLine - 20))
+                g.DrawString("=>", ArrowFont, BlueBrush, New Point(xx - 40, bottomLine - 20))
+                g.DrawString("<=", ArrowFont, BlueBrush, New Point(xx + 15, bottomLine - 20))
             End If
 
         End With
@@ -327,6 +336,7 @@ Public Class Overhead
                 g.DrawLine(pn, New Point(.Width - 20, bottomLine - 20), New Point(.Width - 20, 2))
             End If
 
+            pn.Dispose()
             ' The 2 px divider is drawn last so it covers the seam between the two halves.
             FillPolygonShadow(g, New Point(xx - 1, 2), New Point(xx - 1, bottomLine), New Point(xx + 1, bottomLine), New Point(xx + 1, 2), Storage.StoragePaintComponents.DarkGray)
         End With
@@ -344,6 +354,7 @@ Public Class Overhead
             Dim lWidth As Integer = tWidth
             If .Sliding = cStorage.SlidingDoorProud.Right Then
                 Dim r As New Rectangle(xx + 1, 3, lWidth - 1, bottomLine - 2 - 1)
+                If myLinearBrush IsNot Nothing Then myLinearBrush.Dispose()
                 myLinearBrush = New Drawing.Drawing2D.LinearGradientBrush(r, Color.FromArgb(224, 224, 224), Color.FromArgb(74, 37, 0), Drawing.Drawing2D.LinearGradientMode.Horizontal)
                 DrawRectangleShadow(g, r, myLinearBrush)
 
@@ -352,9 +363,10 @@ Public Class Overhead
                 g.DrawLine(pn, New Point(xx - 20, bottomLine - 20), New Point(xx - 20, 2))
                 g.DrawLine(pn, New Point(xx - 2 - 20, bottomLine - 20), New Point(xx - 2 - 20, 2))
                 DrawLocker(g, xx + 5, 8, Me.DoorLock)
-                g.DrawString("<=", New Font("Arial", 10, FontStyle.Bold), BlueBrush, New Point(xx + 20, bottomLine - 20))
+                g.DrawString("<=", ArrowFont, BlueBrush, New Point(xx + 20, bottomLine - 20))
             Else
                 Dim r As New Rectangle(3, 3, lWidth - 1, bottomLine - 2 - 1)
+                If myLinearBrush IsNot Nothing Then myLinearBrush.Dispose()
                 myLinearBrush = New Drawing.Drawing2D.LinearGradientBrush(r, Color.FromArgb(74, 37, 0), Color.FromArgb(224, 224, 224), Drawing.Drawing2D.LinearGradientMode.Horizontal)
                 DrawRectangleShadow(g, r, myLinearBrush)
 
@@ -363,9 +375,10 @@ Public Class Overhead
                 g.DrawLine(pn, New Point(.Width - 20, bottomLine - 20), New Point(.Width - 2, bottomLine))
                 g.DrawLine(pn, New Point(.Width - 20, bottomLine - 20), New Point(.Width - 20, 2))
                 g.DrawLine(pn, New Point(xx + 2 + 1, bottomLine - 20), New Point(xx + 2 + 1, 2))
-                g.DrawString("=>", New Font("Arial", 10, FontStyle.Bold), BlueBrush, New Point(xx - 30, bottomLine - 20))
+                g.DrawString("=>", ArrowFont, BlueBrush, New Point(xx - 30, bottomLine - 20))
             End If
         End With
+        pn.Dispose()
     End Sub
     Protected Overrides Sub OnPaint(ByVal e As System.Windows.Forms.PaintEventArgs)
         Dim g As Graphics = e.Graphics
@@ -392,6 +405,7 @@ Public Class Overhead
                     Dim p As New Pen(Brushes.Black)
                     p.DashStyle = Drawing2D.DashStyle.Dash
                     g.DrawRectangle(p, 0, 0, .Width - 1, .Height - 1)
+                    p.Dispose()
                 Else
 
                     Dim r As New Rectangle(0, 0, .Width, .Height)
