@@ -247,6 +247,7 @@ Public Class Storage
     Public Sub OnSelected(ByVal g As Graphics) 'After State
         Dim pn1 As New Pen(Brushes.Lime, 6)
         g.DrawRectangle(pn1, 0, 0, Me.Width - 1, Me.Height - 1)
+        pn1.Dispose()
 
     End Sub
     ''' <summary>
@@ -255,6 +256,7 @@ Public Class Storage
     Public Sub OnCase(ByVal g As Graphics) 'After State
         Dim pn1 As New Pen(Brushes.Cyan, 6)
         g.DrawRectangle(pn1, 0, 0, Me.Width - 1, Me.Height - 1)
+        pn1.Dispose()
 
     End Sub
     Public pn2 As New Pen(Brushes.Black, 2)
