@@ -24,6 +24,7 @@ Public Class TopView
             .DrawLine(linePen, Me.Width - 5, 2, Me.Width - 5, Me.Height - 5)
             .DrawLine(linePen, 3, CInt(Me.Height / 2 - 2), Me.Width - 5, CInt(Me.Height / 2 - 2))
             .DrawLine(linePen, 3, CInt(Me.Height / 2 + 2), Me.Width - 5, CInt(Me.Height / 2 + 2))
+            linePen.Dispose()
         End With
 
     End Sub
