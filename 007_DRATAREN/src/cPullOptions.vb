@@ -71,10 +71,9 @@ Public Class cPullOptions
         End Get
         Set(ByVal value As cStorage.PullOtions)
             If Me.Front = cStorage.MaterialOption.Steel Then
-                ' The layout is read through currentBaseIndex but the value is written to
-                ' cBase(x), so both must refer to the same unit. A layout missing from these cases
-                ' leaves the pull unchanged and shows no message.
-                Select Case cBase(currentBaseIndex).BaseUnitConfigurationType
+                ' The layout is read from cBase(x), the same unit the value is written to. A
+                ' layout missing from these cases leaves the pull unchanged and shows no message.
+                Select Case cBase(x).BaseUnitConfigurationType
                     Case BaseUnitConfiguration.Single_OpenStoragewithdrawer_BoxOpen, BaseUnitConfiguration.Single_OpenStorageWithdrawer_OpenLateral, BaseUnitConfiguration.Single_OpenStoragewithdrawer_OpenBoxLateral
                         If checkPull(False, True, value) = True Then
                             cBase(x).PullOption = value
@@ -121,7 +120,7 @@ Public Class cPullOptions
                         End If
                 End Select
             Else
-                Select Case cBase(currentBaseIndex).BaseUnitConfigurationType
+                Select Case cBase(x).BaseUnitConfigurationType
                     Case BaseUnitConfiguration.Single_OpenStoragewithdrawer_BoxOpen, BaseUnitConfiguration.Single_OpenStorageWithdrawer_OpenLateral, BaseUnitConfiguration.Single_OpenStoragewithdrawer_OpenBoxLateral
                         If checkPull(False, False, value) = True Then
                             cBase(x).PullOption = value
