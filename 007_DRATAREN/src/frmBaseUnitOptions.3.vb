@@ -301,8 +301,8 @@ Partial Public Class frmBaseUnitOptions
 					cboTriple_Funct_Center_1.Text = "1"
 				Else
 					cboTriple_OpenHindgedDoorWings_2.Text = .AccessoryShelf2
-					' Both combos read AccessoryShelf2 for existing units.
-					cboTriple_Funct_Center_1.Text = .AccessoryShelf2
+					' The center combo reads AccessoryShelf1 for existing units.
+					cboTriple_Funct_Center_1.Text = .AccessoryShelf1
 				End If
 			ElseIf .BaseUnitConfigurationType = cStorage.BaseUnitConfiguration.Single_HingedDoorOpenStorage_OpenHingedDoor Then
 				grpSingleOpenAndFunctional.BringToFront()
@@ -423,8 +423,8 @@ Partial Public Class frmBaseUnitOptions
 					cboTriple_Funct_Center_1.Text = "1"
 				Else
 					cboTriple_OpenHindgedDoorWings_2.Text = .AccessoryShelf2
-					' Both combos read AccessoryShelf2 for existing units.
-					cboTriple_Funct_Center_1.Text = .AccessoryShelf2
+					' The center combo reads AccessoryShelf1 for existing units.
+					cboTriple_Funct_Center_1.Text = .AccessoryShelf1
 				End If
 				
 			ElseIf .BaseUnitConfigurationType = cStorage.BaseUnitConfiguration.Single_SlidingDoor Then
@@ -535,10 +535,10 @@ Partial Public Class frmBaseUnitOptions
 				
 				If NewBaseUnit = True Then
 					cboSingleSlidingDoor_OpenSide_2.Text = "1"
-					' The starting value goes to the 48_72 combo only when the width is 240 or
-					' more, and otherwise to the 24_42 combo. For example, width 300 gives 48_72
+					' The starting value goes to the 48_72 combo only when the width is more than
+					' 210, and otherwise to the 24_42 combo. For example, width 300 gives 48_72
 					' and width 180 gives 24_42.
-					If .BUWidth >= 240 Then
+					If .BUWidth > 210 Then
 						cboSingleSlidingDoor_DoorSide48_72_1.Text = "1"
 					Else
 						cboSingleSlidingDoor_DoorSide24_42_1.Text = "1"
@@ -550,7 +550,7 @@ Partial Public Class frmBaseUnitOptions
 					' is used maps to AccessoryShelf1.
 					cboSingleSlidingDoor_OpenSide_2.Text = .AccessoryShelf2
 					
-					If .BUWidth >= 240 Then
+					If .BUWidth > 210 Then
 						cboSingleSlidingDoor_DoorSide48_72_1.Text = .AccessoryShelf1
 					Else
 						cboSingleSlidingDoor_DoorSide24_42_1.Text = .AccessoryShelf1
