@@ -145,10 +145,9 @@ Partial Public Class frmBaseUnitOptions
             ' choice altogether.
             If AppPlanningModel = PlanningModel.BackToBack Then
                 chkFacing.Checked = True
-                ' This writes to the unit at PreviousBaseIndex, which for a new unit can be the
-                ' last existing unit rather than the one being edited. That unit's finished back
-                ' is cleared.
-                .HasFinishedBack = False
+                ' This clears the finished back of the unit being edited, not the unit at
+                ' PreviousBaseIndex.
+                cBase(currentBaseIndex).HasFinishedBack = False
                 chkAddFinishedBack.Checked = False
                 chkAddFinishedBack.Visible = False
                 grpBackOption.Visible = False
@@ -329,10 +328,9 @@ Partial Public Class frmBaseUnitOptions
                 cStorageTop(currentBaseTopIndex).Edgeband = edgebandOption
                 cStorageTop(currentBaseTopIndex).FirstBaseIndex = currentBaseIndex
                 cStorageTop(currentBaseTopIndex).TopWidth = .BUWidth
-                ' The part number is refreshed only when the unit already holds a top index. A
-                ' slot that was just allocated for a unit with a negative index keeps whatever
-                ' part number it had.
-                If .StorageTopIndex >= 0 Then
+                ' The part number is refreshed for the slot in use, whether reused or just
+                ' allocated.
+                If currentBaseTopIndex >= 0 Then
                     cStorageTop(currentBaseTopIndex).Partnumber = mBaseUnit.StorageTopPartnumber(currentBaseTopIndex)
                 End If
             End If
