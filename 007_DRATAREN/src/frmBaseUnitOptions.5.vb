@@ -110,10 +110,11 @@ Partial Public Class frmBaseUnitOptions
             ' finished back is requested.
             optNoneBack.Checked = False
             optNoneBack.Enabled = False
-            ' The new back starts with the previous unit's material when there is one. Otherwise
-            ' it defaults to Steel.
+            ' The new back starts with the previous unit's material when that unit has one.
+            ' Otherwise it defaults to Steel.
             If PreviousBaseIndex >= 0 Then
                 SetBackOptionbutton(PreviousBaseIndex)
+                If optNoneBack.Checked = True Then optSteelBack.Checked = True
             Else
                 optSteelBack.Checked = True
             End If
