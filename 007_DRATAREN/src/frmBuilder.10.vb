@@ -331,14 +331,16 @@ Partial Public Class frmBuilder
                                 ReDim .StorageBack_sifData.ODs(.StorageBack_GTable_Counter, .StorageBack_ON_Counter)
                                 ReDim .StorageBack_sifData.OGs(.StorageBack_GTable_Counter, .StorageBack_ON_Counter)
                                 ReDim .StorageBack_sifData.OLs(.StorageBack_GTable_Counter, .StorageBack_ON_Counter)
+                                .StorageBack_Options = ""
+                                .StorageBack_OptionDescriptions = ""
 
                                 For v = 1 To .StorageBack_GTable_Counter
                                     For w = 1 To .StorageBack_ON_Level(v)
                                         .StorageBack_sifData.ONs(v, w) = cmm.INI_Read("Base Unit Info", j & "_" & v & "_" & w & "_" & "FinishedBack_ON", fileName)
                                         .StorageBack_sifData.ODs(v, w) = cmm.INI_Read("Base Unit Info", j & "_" & v & "_" & w & "_" & "FinishedBack_OD", fileName)
                                         ' StorageBack_Options and its descriptions were already
-                                        ' read from the file above. The rebuilt list is appended
-                                        ' after that saved text rather than replacing it.
+                                        ' read from the file above. They are cleared before this
+                                        ' loop, so the rebuilt list replaces that saved text.
                                         .StorageBack_Options = .StorageBack_Options & .StorageBack_sifData.ONs(v, w) & " "
                                         .StorageBack_OptionDescriptions = .StorageBack_OptionDescriptions & .StorageBack_sifData.ODs(v, w) & " "
 
@@ -396,13 +398,15 @@ Partial Public Class frmBuilder
                                 ReDim .AccessoryShelf1_sifData.ODs(.AccessoryShelf1_GTable_Counter, .AccessoryShelf1_ON_Counter)
                                 ReDim .AccessoryShelf1_sifData.OGs(.AccessoryShelf1_GTable_Counter, .AccessoryShelf1_ON_Counter)
                                 ReDim .AccessoryShelf1_sifData.OLs(.AccessoryShelf1_GTable_Counter, .AccessoryShelf1_ON_Counter)
+                                .AccessoryShelf1_Options = ""
+                                .AccessoryShelf1_OptionDescriptions = ""
 
                                 For t = 1 To .AccessoryShelf1_GTable_Counter
                                     For tt = 1 To .AccessoryShelf1_ON_Level(t)
                                         .AccessoryShelf1_sifData.ONs(t, tt) = cmm.INI_Read("Base Unit Info", j & "_" & t & "_" & tt & "_" & "AccessoryShelf1_ON", fileName)
                                         .AccessoryShelf1_sifData.ODs(t, tt) = cmm.INI_Read("Base Unit Info", j & "_" & t & "_" & tt & "_" & "AccessoryShelf1_OD", fileName)
-                                        ' AccessoryShelf1_Options was read from the file first, so
-                                        ' these appends come after the saved text.
+                                        ' AccessoryShelf1_Options was cleared before this loop, so
+                                        ' these appends replace the saved text.
                                         .AccessoryShelf1_Options = .AccessoryShelf1_Options & .AccessoryShelf1_sifData.ONs(t, tt) & " "
                                         .AccessoryShelf1_OptionDescriptions = .AccessoryShelf1_OptionDescriptions & .AccessoryShelf1_sifData.ODs(t, tt) & " "
 
@@ -451,13 +455,15 @@ Partial Public Class frmBuilder
                                 ReDim .AccessoryShelf2_sifData.ODs(.AccessoryShelf2_GTable_Counter, .AccessoryShelf2_ON_Counter)
                                 ReDim .AccessoryShelf2_sifData.OGs(.AccessoryShelf2_GTable_Counter, .AccessoryShelf2_ON_Counter)
                                 ReDim .AccessoryShelf2_sifData.OLs(.AccessoryShelf2_GTable_Counter, .AccessoryShelf2_ON_Counter)
+                                .AccessoryShelf2_Options = ""
+                                .AccessoryShelf2_OptionDescriptions = ""
 
                                 For q = 1 To .AccessoryShelf2_GTable_Counter
                                     For qq = 1 To .AccessoryShelf2_ON_Level(q)
                                         .AccessoryShelf2_sifData.ONs(q, qq) = cmm.INI_Read("Base Unit Info", j & "_" & q & "_" & qq & "_" & "AccessoryShelf2_ON", fileName)
                                         .AccessoryShelf2_sifData.ODs(q, qq) = cmm.INI_Read("Base Unit Info", j & "_" & q & "_" & qq & "_" & "AccessoryShelf2_OD", fileName)
-                                        ' AccessoryShelf2_Options was read from the file first, so
-                                        ' these appends come after the saved text.
+                                        ' AccessoryShelf2_Options was cleared before this loop, so
+                                        ' these appends replace the saved text.
                                         .AccessoryShelf2_Options = .AccessoryShelf2_Options & .AccessoryShelf2_sifData.ONs(q, qq) & " "
                                         .AccessoryShelf2_OptionDescriptions = .AccessoryShelf2_OptionDescriptions & .AccessoryShelf2_sifData.ODs(q, qq) & " "
                                         .AccessoryShelf2_sifData.OGs(q, qq) = cmm.INI_Read("Base Unit Info", j & "_" & q & "_" & qq & "_" & "AccessoryShelf2_OG", fileName)
