@@ -322,9 +322,9 @@ Partial Public Class frmBuilder
                     ' The overhead's inches come off its case's total. The link to its stanchion
                     ' kit is cleared separately below.
                     cBase(.FirstBaseIndex).TotalHeight = cBase(.FirstBaseIndex).TotalHeight - (.Height / 5)
+                    lblTotalStorageHeight(.FirstBaseIndex).Text = cBase(.FirstBaseIndex).TotalHeight & "'' H"
+                    lblTotalStorageHeight(.FirstBaseIndex).Top += .Height
                 End If
-                lblTotalStorageHeight(.FirstBaseIndex).Text = cBase(.FirstBaseIndex).TotalHeight & "'' H"
-                lblTotalStorageHeight(.FirstBaseIndex).Top += .Height
 
                 If .StanchionKitIndex >= 0 Then
                     cStanchionKit(.StanchionKitIndex).hasOverhead = False
