@@ -16,7 +16,7 @@ Partial Public Class frmBuilder
     ''' <remarks></remarks>
     Private Function CannotChangeStanchionWidth() As Boolean
         ' Returns True to block the width change. If any check below throws, the message is shown
-        ' and control falls through to Return False, so an error counts as "can change".
+        ' and True is returned, so an error counts as "cannot change".
         Try
             Dim firstBaseIndex As Integer
             If cBase(1).Placed = False And cBase(1).Visible = False Then Return True
@@ -29,6 +29,7 @@ Partial Public Class frmBuilder
                 If firstBaseIndex < 0 Then Return True
                 If workingOnSide = StorageSide.Front Then
                     If firstBaseIndex + 1 > 9 Then Return True
+                    If firstBaseIndex + 2 > 9 Then Return True
                     ' The kit covers exactly this base and the next, and no third base is placed
                     ' after them. Configurations H, N and Q stay locked in that case; every other
                     ' configuration skips the remaining checks and may change.
@@ -114,6 +115,7 @@ line2:
             End With
         Catch ex As Exception
             MsgBox("Changing Stanchion Kit Width.", MsgBoxStyle.Information, "Error")
+            Return True
         End Try
 
         Return False
