@@ -154,6 +154,7 @@ Partial Public Class frmBuilder
     End Sub
 
     Private Sub Single_LateralLateral_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Single_LateralLateral3.MouseDown
+        If e.Button <> Windows.Forms.MouseButtons.Left Then Exit Sub
         Call PlaceNewBaseUnit(BaseUnitConfiguration.Single_DrawerCombinations_LateralLateral, StorageWidthType.SW_Single, DirectCast(sender, Control).Tag.ToString.Trim, e, OpenBoxLocation.NA, HingedDoorHeight.NA, SlidingDoorProud.NA)
     End Sub
 
@@ -162,22 +163,27 @@ Partial Public Class frmBuilder
 #Region "Single Open Storage withdrawer"
 
     Private Sub Single_BoxOpen2_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Single_BoxOpen2.MouseDown
+        If e.Button <> Windows.Forms.MouseButtons.Left Then Exit Sub
         Call PlaceNewBaseUnit(BaseUnitConfiguration.Single_OpenStoragewithdrawer_BoxOpen, StorageWidthType.SW_Single, DirectCast(sender, Control).Tag.ToString.Trim, e, OpenBoxLocation.NA, HingedDoorHeight.NA, SlidingDoorProud.NA)
     End Sub
 
     Private Sub Single_OpenStoragewithdrawer_OpenLateral2_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Single_OpenLateral3.MouseDown
+        If e.Button <> Windows.Forms.MouseButtons.Left Then Exit Sub
         Call PlaceNewBaseUnit(BaseUnitConfiguration.Single_OpenStorageWithdrawer_OpenLateral, StorageWidthType.SW_Single, DirectCast(sender, Control).Tag.ToString.Trim, e, OpenBoxLocation.NA, HingedDoorHeight.NA, SlidingDoorProud.NA)
     End Sub
 
     Private Sub Single_OpenBoxLateral2_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Single_OpenBoxLateral3.MouseDown
+        If e.Button <> Windows.Forms.MouseButtons.Left Then Exit Sub
         Call PlaceNewBaseUnit(BaseUnitConfiguration.Single_OpenStoragewithdrawer_OpenBoxLateral, StorageWidthType.SW_Single, DirectCast(sender, Control).Tag.ToString.Trim, e, OpenBoxLocation.NA, HingedDoorHeight.NA, SlidingDoorProud.NA)
     End Sub
 
     Private Sub BS_OpenLateral_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Single_OpenLateral2.MouseDown
+        If e.Button <> Windows.Forms.MouseButtons.Left Then Exit Sub
         Call PlaceNewBaseUnit(BaseUnitConfiguration.Single_OpenStorageWithdrawer_OpenLateral, StorageWidthType.SW_Single, DirectCast(sender, Control).Tag.ToString.Trim, e, OpenBoxLocation.NA, HingedDoorHeight.NA, SlidingDoorProud.NA)
     End Sub
 
     Private Sub Single_OpenStoragewithdrawer_BoxOpen3_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Single_BoxOpen3.MouseDown
+        If e.Button <> Windows.Forms.MouseButtons.Left Then Exit Sub
         Call PlaceNewBaseUnit(BaseUnitConfiguration.Single_OpenStoragewithdrawer_BoxOpen, StorageWidthType.SW_Single, DirectCast(sender, Control).Tag.ToString.Trim, e, OpenBoxLocation.NA, HingedDoorHeight.NA, SlidingDoorProud.NA)
     End Sub
 
@@ -474,9 +480,9 @@ Partial Public Class frmBuilder
     End Sub
 
     Private Sub frmStorageBuilder_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
-        ' This is set on every activation, separately from the Always On Top option read in
+        ' This is set on every activation from the Always On Top option read in
         ' GetPanelSettings.
-        Me.TopMost = True
+        Me.TopMost = boolAlwaysOnTop
     End Sub
 
     Private Sub frmBuilder_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
