@@ -145,6 +145,7 @@ Partial Public Class frmBuilder
         LinearGradientMode.ForwardDiagonal)
 
         g.FillRectangle(brush1, rectangle1)
+        brush1.Dispose()
 
         ' The lower ruler band sits directly above the floor, with its gradient reversed.
         rectangle1 = New Rectangle(0, (lblFloor.Top - RulerHeight), pnlRoom.Width, RulerHeight)
@@ -154,6 +155,7 @@ Partial Public Class frmBuilder
         LinearGradientMode.ForwardDiagonal)
 
         g.FillRectangle(brush1, rectangle1)
+        brush1.Dispose()
 
 
         ' Each step draws a full-height grid line plus ticks 3, 8 and 3 pixels long at the
@@ -211,6 +213,7 @@ Partial Public Class frmBuilder
             If boolShowTopView Then
                 Dim Pen1 As New System.Drawing.Pen(Brushes.Silver, 3.0F)
                 g.DrawLine(Pen1, 0, 172, pnlRoom.Width, 172)
+                Pen1.Dispose()
             End If
         End If
     End Sub
@@ -298,9 +301,8 @@ Partial Public Class frmBuilder
                     .Placeable = cStorage.PlaceMent.Ok_Place
                 End If
 
-                KeepControlInsideForm(cHutchShelf(currentHutchShelfIndex))
-
                 .Location = MPosition
+                KeepControlInsideForm(cHutchShelf(currentHutchShelfIndex))
             End With
             ' Skips the hover hints while dragging.
             Exit Sub
@@ -670,10 +672,9 @@ Partial Public Class frmBuilder
                     .Placeable = cStorage.PlaceMent.Ok_Place
                 End If
 
-                KeepControlInsideForm(cStanchionKit(currentStanchionIndex))
-
                 'Finally update the location of the stanchion kit
                 .Location = MPosition
+                KeepControlInsideForm(cStanchionKit(currentStanchionIndex))
             End With
         Else
             If baseCount > 0 And storageTopCount > 0 Then
@@ -752,6 +753,10 @@ Partial Public Class frmBuilder
                                             Return StanchionKitOverLaped(index, i + 1)
                                         End If
                                     End If
+                                Else
+                                    If cBase(i + 1).hasStanchionKit Then
+                                        Return StanchionKitOverLaped(index, i + 1)
+                                    End If
                                 End If
                             End If
                         End If
@@ -770,6 +775,10 @@ Partial Public Class frmBuilder
 
                                                 Return StanchionKitOverLaped(index, i - 1)
                                             End If
+                                        End If
+                                    Else
+                                        If cBase(i - 1).hasStanchionKit Then
+                                            Return StanchionKitOverLaped(index, i - 1)
                                         End If
                                     End If
                                 End If
