@@ -15,7 +15,7 @@ Partial Public Class frmBuilder
         Dim SKLevelIndex As Integer
         Dim baseNextIndex As Integer
         Dim KitBaseNextIndex As Integer
-        Dim baseNext2Index As Integer
+        Dim baseNext2Index As Integer = -1
         Dim SKWidth As Integer
         Dim boolOK As Boolean
 
@@ -307,6 +307,7 @@ Partial Public Class frmBuilder
                                     boolOK = True
                                 ElseIf .Width = cBase(.FirstBaseIndex).Width + cBase(.FirstBaseIndex - 1).Width Then '2018 May
                                     SKWidth = cBase(.FirstBaseIndex).Width + cBase(.FirstBaseIndex - 1).Width  '2018 May
+                                    .Span = 1
                                     boolOK = True
                                 Else
                                     Status_Text_Icon("Width of this stanchion kit does not match base unit.", My.Resources.Button_Red)
@@ -492,9 +493,8 @@ Partial Public Class frmBuilder
                     StatusHelptext.Image = My.Resources.Button_Green
                     .Placeable = cStorage.PlaceMent.Ok_Place
                 End If
-                KeepControlInsideForm(cStorageTop(currentBaseTopIndex))
-
                 .Location = MPosition
+                KeepControlInsideForm(cStorageTop(currentBaseTopIndex))
             End With
             ' Any text set during the check is cleared, so during a drag only the red/green icon
             ' shows the result.
