@@ -85,6 +85,7 @@ Partial Public Class frmBuilder
                         cBase(thisStanchionKit.FirstBaseIndex - j).StanchionKitsIndex(i) = thisStanchionKit.Index
                         thisStanchionKit.spanBaseIndex(thisStanchionKit.Span - j) = thisStanchionKit.FirstBaseIndex - j
                     Next j
+                    thisStanchionKit.spanBaseIndex(thisStanchionKit.Span) = thisStanchionKit.FirstBaseIndex
                 End If
             Else
                 ' In other planning models the span follows the NextIndex chain of bases, and only
