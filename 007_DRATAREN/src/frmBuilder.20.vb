@@ -400,11 +400,13 @@ Partial Public Class frmBuilder
                                     End If
                                 End If
                             End With
+                            lblBar_Visible(True, cBase(currentBaseIndex))
                         End If
                     ElseIf .Tag.ToString = "Top" Then
                         If currentBaseTopIndex >= 0 Then
                             AllowDragResize = True
                             CurrentSelectedBaseTopWidth = cStorageTop(currentBaseTopIndex).Width
+                            lblBar_Visible(True, cStorageTop(currentBaseTopIndex))
                         End If
 
 
@@ -412,10 +414,9 @@ Partial Public Class frmBuilder
                         If currentStanchionIndex >= 0 Then
                             AllowDragResize = True
                             CurrentSelectedStanchionKitWidth = cStanchionKit(currentStanchionIndex).Width
+                            lblBar_Visible(True, cStanchionKit(currentStanchionIndex))
                         End If
                     End If
-
-                    lblBar_Visible(True, cBase(currentBaseIndex))
                 End If
 
             End If
