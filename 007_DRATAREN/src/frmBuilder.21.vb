@@ -107,7 +107,7 @@ Partial Public Class frmBuilder
                 If tFront.OppositeIndex >= 0 Then
                     cBase(tFront.OppositeIndex).Width = tFront.Width
                     If cBase(tFront.OppositeIndex).hasStorageTop = True Then
-                        AlignStorageTopWithBaseUnit(cBase(tFront.OppositeIndex).StorageTopIndex, currentBaseIndex, False)
+                        AlignStorageTopWithBaseUnit(cBase(tFront.OppositeIndex).StorageTopIndex, tFront.OppositeIndex, False)
                         AlignUpperStoragesWithBaseUnit(tFront.OppositeIndex, False)
                     End If
                     cBase(tFront.OppositeIndex).Refresh()
@@ -252,7 +252,7 @@ Partial Public Class frmBuilder
                                 Next
                             End If 'end location
                             '##################end of the can grow to check##################
-                            If tIndex > 0 Then
+                            If tIndex >= 0 Then
                                 ableMove = False
                             Else
                                 If tfTop.Width >= (TotalBaseWidth * 5) Then
@@ -345,7 +345,7 @@ Partial Public Class frmBuilder
                             'back as in back
                             For i = baseCount - 1 To 0 Step -1
                                 If cBase(i).Left <= tfStanchionKit.Right Then
-                                    If i > tfStanchionKit.FirstBaseIndex Then
+                                    If i < tfStanchionKit.FirstBaseIndex Then
                                         If cBase(i).Height <> cBase(tfStanchionKit.FirstBaseIndex).Height Then
                                             tIndex = i
                                             Exit For 'must stop at the height change
@@ -365,7 +365,7 @@ Partial Public Class frmBuilder
                                     End If
                                 End If
                             Next i
-                            If tIndex > 0 Then
+                            If tIndex >= 0 Then
                                 ableMove = False
                             Else
                                 If tfStanchionKit.Width >= (TotalBaseWidth * 5) Then
