@@ -270,6 +270,8 @@ Partial Public Class frmBuilder
                                     ' sides never differ.
                                     .Width = currentSelectedBaseWidth
                                     .BUWidth = currentSelectedBaseWidth
+                                    LastCaseRight -= TempRight
+                                    TempRight = 0
                                     cBase(.OppositeIndex).Width = .BUWidth
                                     If .StorageTopIndex >= 0 Then
                                         AlignStorageTopWithBaseUnit(.StorageTopIndex, currentBaseIndex)
@@ -277,10 +279,9 @@ Partial Public Class frmBuilder
                                     End If
                                 End If
                                 If cBase(.OppositeIndex).StorageTopIndex >= 0 Then
-                                    ' The opposite top is tested against this base's Left and
-                                    ' widths, not the opposite base's. It only follows if it
-                                    ' starts at the same Left.
-                                    AlignStorageTopWithBaseUnit(cBase(.OppositeIndex).StorageTopIndex, currentBaseIndex)
+                                    ' The opposite top only follows if it starts at the opposite
+                                    ' base's Left.
+                                    AlignStorageTopWithBaseUnit(cBase(.OppositeIndex).StorageTopIndex, .OppositeIndex)
                                     AlignUpperStoragesWithBaseUnit(.OppositeIndex, True)
                                 End If
 
@@ -305,7 +306,7 @@ Partial Public Class frmBuilder
                         SetAlllblPartNumberLocation()
                         If .OppositeIndex >= 0 Then setPartNumberLbl(.OppositeIndex) 'B2B
                         HideResizeHandle()
-                        ' TempRight still holds the change measured before any rollback.
+                        ' TempRight holds the settled change, which is zero after a rollback.
                         AddUpTrueLength(TempRight)
                         If boolShowTopView Then
                             ShowTopView()
