@@ -33,9 +33,9 @@ Partial Public Class frmBuilder
         Dim c, i, j, k As Integer
         ' Create Identical Shelf To Other Bases
 
-        cStanchionKit(currentStanchionIndex).BeforeShort = cBase(b + theSpan).BeforeShort
-        cStanchionKit(currentStanchionIndex).BeforeTall = cBase(b + theSpan).BeforeTall
-        cStanchionKit(currentStanchionIndex).IsLastCase = cBase(b + theSpan).IsLastCase
+        cStanchionKit(currentStanchionIndex).BeforeShort = cBase(If(workingOnSide = StorageSide.Front, b + theSpan, b - theSpan)).BeforeShort
+        cStanchionKit(currentStanchionIndex).BeforeTall = cBase(If(workingOnSide = StorageSide.Front, b + theSpan, b - theSpan)).BeforeTall
+        cStanchionKit(currentStanchionIndex).IsLastCase = cBase(If(workingOnSide = StorageSide.Front, b + theSpan, b - theSpan)).IsLastCase
 
         cStanchionKit(currentStanchionIndex).Span = theSpan
 
@@ -64,7 +64,8 @@ Partial Public Class frmBuilder
                 Next
             End With
         Else
-            cStanchionKit(currentStanchionIndex).spanBaseIndex(theSpan) = b - theSpan
+            cStanchionKit(currentStanchionIndex).spanBaseIndex(0) = b - theSpan
+            cStanchionKit(currentStanchionIndex).spanBaseIndex(theSpan) = b
 
             With cBase(b - theSpan)
                 .TotalHeight = cBase(b).TotalHeight
@@ -77,6 +78,7 @@ Partial Public Class frmBuilder
                     .StanchionKitsIndex(j) = cBase(b).StanchionKitsIndex(j)
                     If .StanchionKitsIndex(j) >= 0 Then
                         cStanchionKit(.StanchionKitsIndex(j)).Span = theSpan
+                        cStanchionKit(.StanchionKitsIndex(j)).spanBaseIndex(0) = b - theSpan
                         cStanchionKit(.StanchionKitsIndex(j)).spanBaseIndex(theSpan) = cStanchionKit(currentStanchionIndex).spanBaseIndex(theSpan)
                     End If
                 Next
@@ -151,9 +153,9 @@ Partial Public Class frmBuilder
     ''' </summary>
     Private Sub StanchionKitSpan2BaseUnits(ByVal b As Integer, ByVal theSpan As Integer)
         Dim c, i, j, k, z As Integer
-        cStanchionKit(currentStanchionIndex).BeforeShort = cBase(b + theSpan).BeforeShort
-        cStanchionKit(currentStanchionIndex).BeforeTall = cBase(b + theSpan).BeforeTall
-        cStanchionKit(currentStanchionIndex).IsLastCase = cBase(b + theSpan).IsLastCase
+        cStanchionKit(currentStanchionIndex).BeforeShort = cBase(If(workingOnSide = StorageSide.Front, b + theSpan, b - theSpan)).BeforeShort
+        cStanchionKit(currentStanchionIndex).BeforeTall = cBase(If(workingOnSide = StorageSide.Front, b + theSpan, b - theSpan)).BeforeTall
+        cStanchionKit(currentStanchionIndex).IsLastCase = cBase(If(workingOnSide = StorageSide.Front, b + theSpan, b - theSpan)).IsLastCase
         cStanchionKit(currentStanchionIndex).Span = theSpan
 
         If workingOnSide = StorageSide.Front Then
@@ -221,14 +223,13 @@ Partial Public Class frmBuilder
         Dim thres As Integer = 360
 
         If workingOnSide = StorageSide.Front Then
-            ' Both exits leave the whole routine, so the width, part numbers and labels below are
+            ' This exit leaves the whole routine, so the width, part numbers and labels below are
             ' not refreshed either.
             If b + 1 > 9 Then Exit Sub
             ' With fewer than two adjacent placed bases, no snapping happens and the kit keeps its
             ' dragged width, but the refresh below still runs.
             If cBase(b).Placed = True And cBase(b + 1).Placed = True Then
-                If b + 2 > 9 Then Exit Sub
-                If cBase(b + 2).Placed = True Then
+                If b + 2 <= 9 AndAlso cBase(b + 2).Placed = True Then
                     'If three bases selected
                     If cStanchionKit(currentStanchionIndex).Width <= cBase(b).Width Then
                         cStanchionKit(currentStanchionIndex).Width = cBase(b).Width
@@ -432,9 +433,9 @@ Partial Public Class frmBuilder
         Dim c, i, k As Integer
         Try
             '' Create Identical Storage To Other Bases
-            cStorageTop(currentBaseTopIndex).BeforeShort = cBase(b + theSpan).BeforeShort
-            cStorageTop(currentBaseTopIndex).BeforeTall = cBase(b + theSpan).BeforeTall
-            cStorageTop(currentBaseTopIndex).IsLastCase = cBase(b + theSpan).IsLastCase
+            cStorageTop(currentBaseTopIndex).BeforeShort = cBase(If(workingOnSide = StorageSide.Front, b + theSpan, b - theSpan)).BeforeShort
+            cStorageTop(currentBaseTopIndex).BeforeTall = cBase(If(workingOnSide = StorageSide.Front, b + theSpan, b - theSpan)).BeforeTall
+            cStorageTop(currentBaseTopIndex).IsLastCase = cBase(If(workingOnSide = StorageSide.Front, b + theSpan, b - theSpan)).IsLastCase
 
 
             For c = 1 To theSpan
