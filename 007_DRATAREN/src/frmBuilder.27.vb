@@ -31,16 +31,10 @@ Partial Public Class frmBuilder
             ' If either of the first two units is unplaced, no branch below runs. Width keeps the
             ' dragged value, and only the block after this If is applied.
             If cBase(index).Placed = True And cBase(index + 1).Placed = True Then
-                ' This return also skips the part-number update.
-                If index + 2 > 9 Then
-                    Exit Sub
-                End If
-                If cBase(index + 2).Placed = True Then
-                    ' This return also skips the part-number update.
-                    If index + 3 > 9 Then
-                        Exit Sub
-                    End If
-                    If cBase(index + 3).Placed = True Then
+                ' Past slot 9 there is no third unit, so the two-unit rule below applies.
+                If index + 2 <= 9 AndAlso cBase(index + 2).Placed = True Then
+                    ' Past slot 9 there is no fourth unit, so the three-unit rule below applies.
+                    If index + 3 <= 9 AndAlso cBase(index + 3).Placed = True Then
                         ' A top never ends up narrower than its first unit: any width up to it
                         ' becomes exactly one unit.
                         If cStorageTop(currentBaseTopIndex).Width <= cBase(index).Width Then
@@ -161,10 +155,8 @@ Partial Public Class frmBuilder
             ' the dragged value.
             If cBase(index).Placed = True And cBase(index - 1).Placed = True Then
                 If index - 2 >= 0 Then
-                    If index - 3 >= 0 Then
-                        ' When slot index - 3 exists but is not placed, none of the branches under
-                        ' this If run.
-                        If cBase(index - 3).Placed = True Then
+                    ' Four units are used only when slot index - 3 exists and is placed.
+                    If index - 3 >= 0 AndAlso cBase(index - 3).Placed = True Then
                             If cStorageTop(currentBaseTopIndex).Width <= cBase(index).Width Then
                                 cStorageTop(currentBaseTopIndex).Width = cBase(index).Width
                                 Call StorageTopSpan0BaseUnit(index, 0)
@@ -209,10 +201,9 @@ Partial Public Class frmBuilder
                                     Call StorageTopSpan3BaseUnits(index, 3)
                                 End If
                             End If
-                        End If
                     Else ' third module not present
-                        ' Reached when index - 3 is negative, that is when index is 2. Spans are
-                        ' then limited to slots 2, 1 and 0.
+                        ' Reached when index is 2, or when slot index - 3 is not placed. Spans are
+                        ' then limited to slots index, index - 1 and index - 2.
                         If cStorageTop(currentBaseTopIndex).Width <= cBase(index).Width Then
                             cStorageTop(currentBaseTopIndex).Width = cBase(index).Width
                             Call StorageTopSpan0BaseUnit(index, 0)
