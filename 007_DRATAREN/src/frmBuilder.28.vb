@@ -148,6 +148,7 @@ Partial Public Class frmBuilder
             .Location = New Point(Me.Right - frmOptBase.Width, Me.Top + BaseUnitType3.Top + C1CommandDock1.Top + 100)
         End With
         frmOptBase.ShowDialog()
+        frmOptBase.Dispose()
         If Cancel Then
             Cancel = False
             ' A cancelled dialog must not leave the form in new-unit mode.
@@ -166,6 +167,7 @@ Partial Public Class frmBuilder
         NewBaseUnit = False
         Dim TopOP As New frmBaseUnitOptions()
         TopOP.ShowDialog()
+        TopOP.Dispose()
         ' The dialog is modal, so the chosen part number is copied back into the top and its label
         ' only after the dialog closes.
         With cStorageTop(currentBaseTopIndex)
