@@ -2,12 +2,12 @@ Partial Public Class frmBuilder
     Inherits System.Windows.Forms.Form
 
     Private Sub mnuCboStanchionwidth_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuCboStanchionwidth.TextChanged
-        ' A Static is set only on the first call, and nothing here updates it. An emptied box
-        ' therefore gets back the text from that first call.
+        ' A Static is set only on the first call, and is then updated with each non-empty width.
+        ' An emptied box therefore gets back the previous width.
         Static Pervious As String = mnuCboStanchionwidth.Text
 
         'check if current text is set to empty, put back the previous value
-        If (mnuCboStanchionwidth.Text = "") Then mnuCboStanchionwidth.Text = Pervious
+        If (mnuCboStanchionwidth.Text = "") Then mnuCboStanchionwidth.Text = Pervious Else Pervious = mnuCboStanchionwidth.Text
         ' From here on, any error skips to the next statement instead of leaving the handler.
         On Error Resume Next
 
@@ -223,6 +223,7 @@ Partial Public Class frmBuilder
     End Sub
     Private Sub cboStanchionWidth_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboStanchionWidth.TextChanged
         Static Pervious As String = cboStanchionWidth.Text
+        Static SavedDialogWidthText As String = SavedStanchionWidthText
 
         'check if current text is set to empty, put back the previous value
         If (cboStanchionWidth.Text = "") Then cboStanchionWidth.Text = Pervious
@@ -236,14 +237,14 @@ Partial Public Class frmBuilder
                         Select Case cboStanchionWidth.Text
                             Case "48", "54", "60", "66", "72"
                                 ' This is the same boundary check as the menu width handler, using
-                                ' the same saved width field.
-                                If CInt(SavedStanchionWidthText) <= 42 Then
+                                ' this box's own saved width.
+                                If CInt(SavedDialogWidthText) <= 42 Then
                                     .Items.Clear()
                                     .Items.AddRange(New Object() {"Kit - H", "Kit - N", "Kit - P", "Kit - Q"})
                                     .SelectedItem = "Kit - P"
                                 End If
                             Case "24", "30", "36", "42"
-                                If CInt(SavedStanchionWidthText) >= 48 Then
+                                If CInt(SavedDialogWidthText) >= 48 Then
                                     .Items.Clear()
                                     .Items.AddRange(New Object() {"Kit - G", "Kit - M", "Kit - P"})
                                     .SelectedItem = "Kit - P"
@@ -281,7 +282,7 @@ Partial Public Class frmBuilder
         End With
 
         'save prev size
-        SavedStanchionWidthText = cboStanchionWidth.Text
+        SavedDialogWidthText = cboStanchionWidth.Text
 
         ' This box does not touch the selected unit. The width is kept in newStanchionkitWidth
         ' instead.
