@@ -90,7 +90,7 @@ Partial Public Class frmBuilder
 
     Private Sub cboOverheadUnit_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboOverheadUnit.TextChanged
         Static an As String = cboOverheadUnit.Text
-        If cboOverheadWidth.Text = "" Then cboOverheadWidth.Text = an
+        If cboOverheadUnit.Text = "" Then cboOverheadUnit.Text = an
         ' Bringing the unit's group to the front shows only that unit's variants for dragging.
         Select Case cboOverheadUnit.Text
             Case "Single Sided Open"
@@ -177,6 +177,10 @@ Partial Public Class frmBuilder
                 If cBase(.FirstBaseIndex).hasStanchionKit Then
                     If cBase(.FirstBaseIndex).hasOverhead Then
                         Status_Text_Icon("Already has an Overhead. ", My.Resources.Button_Red)
+                        Return False
+                    End If
+                    If .StanchionKitIndex < 0 Then
+                        Status_Text_Icon("Place Overhead on the top of Stanchion Kit", My.Resources.Button_Red)
                         Return False
                     End If
                     If cStanchionKit(.StanchionKitIndex).hasHutchShelf Then
@@ -270,8 +274,8 @@ Partial Public Class frmBuilder
                     Status_Text_Icon("", My.Resources.Button_Green)
                     .Placeable = cStorage.PlaceMent.Ok_Place
                 End If
-                KeepControlInsideForm(cOverhead(currentOverheadIndex))
                 .Location = MPosition
+                KeepControlInsideForm(cOverhead(currentOverheadIndex))
             End With
         Else
             If stanchionKitCount > 0 Then
