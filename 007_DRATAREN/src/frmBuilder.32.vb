@@ -335,7 +335,7 @@ Partial Public Class frmBuilder
                     ' Only the top stanchion kit's hutch shelf counts here. A hutch shelf on a
                     ' lower kit does not enable this item.
                     iTopStanchionIndex = TopStanchion(currentBaseIndex)
-                    If iTopStanchionIndex >= 0 And cStanchionKit(iTopStanchionIndex).hasHutchShelf Then
+                    If iTopStanchionIndex >= 0 AndAlso cStanchionKit(iTopStanchionIndex).hasHutchShelf Then
                         mnuPopupBaseRemoveHutchshelf.Enabled = True
                     Else
                         mnuPopupBaseRemoveHutchshelf.Enabled = False
