@@ -23,14 +23,14 @@ Partial Public Class frmBuilder
 
         If baseIndex >= 0 Then
 
-            Select Case cBase(currentBaseIndex).BaseUnitConfigurationType
+            Select Case cBase(baseIndex).BaseUnitConfigurationType
                 Case cStorage.BaseUnitConfiguration.Single_Open, cStorage.BaseUnitConfiguration.Double_Open
 
                     ' Open base units with neither a storage top nor a finished back get a new
                     ' cBaseStorageProperty. Every other base, including all non-open
                     ' configurations, goes through cBaseStorageProperty.Create.
-                    If Not cBase(currentBaseIndex).hasStorageTop And Not cBase(currentBaseIndex).HasFinishedBack Then
-                        PropertyGrid.SelectedObject = New cBaseStorageProperty(currentBaseIndex)
+                    If Not cBase(baseIndex).hasStorageTop And Not cBase(baseIndex).HasFinishedBack Then
+                        PropertyGrid.SelectedObject = New cBaseStorageProperty(baseIndex)
                     Else
                         PropertyGrid.SelectedObject = cBaseStorageProperty.Create(baseIndex)
                     End If
@@ -715,7 +715,7 @@ Partial Public Class frmBuilder
 
                             If .Span > 0 Then
                                 For s = 0 To .Span
-                                    cBaseTopView(s).SendToBack()
+                                    If cStanchionKit(a).spanBaseIndex(s) >= 0 Then cBaseTopView(cStanchionKit(a).spanBaseIndex(s)).SendToBack()
                                 Next
                             End If
 
