@@ -125,7 +125,7 @@ Partial Public Class frmBuilder
                     If .StanchionKitsIndex(j) >= 0 Then
                         cStanchionKit(.StanchionKitsIndex(j)).FacingFront = .FacingFront
                     End If
-                    If sentBack Then cStanchionKit(.StanchionKitsIndex(j)).SendToBack()
+                    If sentBack AndAlso .StanchionKitsIndex(j) >= 0 Then cStanchionKit(.StanchionKitsIndex(j)).SendToBack()
                 Next
             End If
         End With
@@ -306,6 +306,7 @@ Partial Public Class frmBuilder
                         End If
                     End If
                 End If
+                If .StanchionKitsIndex(j) < 0 Then Continue For
                 ' The kit copies Left from its anchor base, so that base must already be at its
                 ' new position. For this reason FlipSideOne or FlipSideTwo runs before
                 ' FlipUpUnits_2 for every base.
@@ -420,9 +421,10 @@ Partial Public Class frmBuilder
             If .hasStanchionKit Then
                 If .baseStanchionKitsCount > 0 Then
                     For J = 1 To .baseStanchionKitsCount
+                        If .StanchionKitsIndex(J) < 0 Then Continue For
                         lblStanchionKitPartnumber(.StanchionKitsIndex(J)).Visible = V
                         If V Then lblStanchionKitPartnumber(.StanchionKitsIndex(J)).BringToFront()
-                        If cStanchionKit(.StanchionKitsIndex(J)).hasHutchShelf Then
+                        If cStanchionKit(.StanchionKitsIndex(J)).hasHutchShelf AndAlso cStanchionKit(.StanchionKitsIndex(J)).HutchShelfIndex >= 0 Then
                             lblHutchShelfPartNumber(cStanchionKit(.StanchionKitsIndex(J)).HutchShelfIndex).Visible = V
                         End If
                     Next J
@@ -555,7 +557,7 @@ Partial Public Class frmBuilder
                                 If .StorageLocation = StorageLocations.SideOne Then
                                     FlipSideOne(B)
                                     .BringToFront()
-                                    If .OppositeIndex > 0 Then cBase(.OppositeIndex).SendToBack()
+                                    If .OppositeIndex >= 0 Then cBase(.OppositeIndex).SendToBack()
                                     FlipUpUnits_2(B, False)
                                     FlipPartnumberLbl(B, True)
                                 End If
@@ -583,15 +585,19 @@ Partial Public Class frmBuilder
             ' With a single base there is no row to re-lay, so only its facing changes. Refresh
             ' and Invalidate run while the base is hidden, and showing it again repaints it with
             ' the new facing.
-            With cBase(0)
+            ' The single base may sit in any slot from 0 to 9.
+            For B = 0 To 8
+                If cBase(B).Placed Then Exit For
+            Next B
+            With cBase(B)
                 .Visible = False
                 .FacingFront = Not .FacingFront
                 .Refresh()
                 .Invalidate()
                 .Visible = True
                 LastCaseRightSideTwo = .Left
-                FlipUpUnits_2(0, True)
-                FlipPartnumberLbl(0, False)
+                FlipUpUnits_2(B, True)
+                FlipPartnumberLbl(B, False)
             End With
         End If
 
