@@ -91,14 +91,13 @@ Partial Public Class frmBuilder
                     End If
 
 
-                    ' The overhead follows the kit. Unlike the kit, its facing is toggled every
-                    ' time this line is reached.
+                    ' The overhead follows the kit and takes the kit's facing.
                     If cStanchionKit(theBase.StanchionKitsIndex(k)).hasOverhead Then
                         'the overhead part size change when the kit facing is change.
                         Dim koverheadIndex As Integer = cStanchionKit(theBase.StanchionKitsIndex(k)).overheadIndex
                         cOverhead(koverheadIndex).FirstBaseIndex = cStanchionKit(theBase.StanchionKitsIndex(k)).FirstBaseIndex
                         cOverhead(koverheadIndex).Left = cStanchionKit(theBase.StanchionKitsIndex(k)).Left
-                        cOverhead(koverheadIndex).FacingFront = Not cOverhead(koverheadIndex).FacingFront
+                        cOverhead(koverheadIndex).FacingFront = cStanchionKit(theBase.StanchionKitsIndex(k)).FacingFront
                         cOverhead(koverheadIndex).Refresh()
 
                         SetOverheadPartnumberLocation(koverheadIndex, True)
@@ -344,12 +343,10 @@ Partial Public Class frmBuilder
                     With cHutchShelf(i)
 
                         If .Placed Then
-                            Dim firstBaseIndex As Integer = .FirstBaseIndex
-
-                            If cStanchionKit(firstBaseIndex).FacingFront Then
-                                .XIP = cStanchionKit(firstBaseIndex).XIP
+                            If cStanchionKit(.StanchionKitIndex).FacingFront Then
+                                .XIP = cStanchionKit(.StanchionKitIndex).XIP
                             Else
-                                .XIP = cStanchionKit(firstBaseIndex).XIP - CInt(cStanchionKit(firstBaseIndex).kitWidth / 5)
+                                .XIP = cStanchionKit(.StanchionKitIndex).XIP - CInt(cStanchionKit(.StanchionKitIndex).kitWidth / 5)
                             End If
 
 
@@ -478,8 +475,7 @@ Partial Public Class frmBuilder
                 For i = 0 To 30
                     With cHutchShelf(i)
                         If .Placed Then
-                            Dim firstBaseIndex As Integer = .FirstBaseIndex
-                            .XIP = cStanchionKit(firstBaseIndex).XIP
+                            .XIP = cStanchionKit(.StanchionKitIndex).XIP
                         End If
                     End With
                 Next
@@ -524,7 +520,9 @@ Partial Public Class frmBuilder
         On Error Resume Next
         Select Case e.ClickedItem.Tag.ToString
             Case "Save"
-                If (SaveFiles()) Then
+                Dim saved As Boolean = False
+                saved = SaveFiles()
+                If (saved) Then
                     StatusHelptext.Text = "File is Saved"
                 Else
                     StatusHelptext.Text = "File is not Saved"
@@ -730,7 +728,7 @@ Partial Public Class frmBuilder
         cboTypes.Text = strTypeName
     End Sub
     Private Sub InvalidKeyMsg()
-        MsgBox("A file name cannot contain space  or any of the following characters: " & Chr(13) & "\ / : * ? '< > |", MsgBoxStyle.OkCancel Or MsgBoxStyle.Critical Or MsgBoxStyle.Question, sTITLE)
+        MsgBox("A file name cannot contain space  or any of the following characters: " & Chr(13) & "\ / : * ? '< > |", MsgBoxStyle.Critical, sTITLE)
     End Sub
 
     Private Sub cboTypes_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles cboTypes.KeyDown
@@ -778,6 +776,7 @@ Partial Public Class frmBuilder
                 If cFillerPanel(0).Visible = False Then
                     Dim frmFiller As New frmFillerPanelOption
                     frmFiller.ShowDialog()
+                    frmFiller.Dispose()
                     cFillerPanel(1).Visible = True
                     cFillerPanel(0).Visible = True
 
