@@ -793,7 +793,7 @@ Partial Class frmBuilder
         Me.BT_OpenStorage_Lateral_OpenStorage.TabIndex = 27
         Me.BT_OpenStorage_Lateral_OpenStorage.TabStop = False
         Me.BT_OpenStorage_Lateral_OpenStorage.Tag = "1"
-        Me.ToolTip.SetToolTip(Me.BT_OpenStorage_Lateral_OpenStorage, "Open Storage with a Drawer — Double. Box/Open, Open - Left")
+        Me.ToolTip.SetToolTip(Me.BT_OpenStorage_Lateral_OpenStorage, "Open Storage with a Drawer — Triple. Open/Lateral/Open")
         '
         'Label26
         '
@@ -830,7 +830,7 @@ Partial Class frmBuilder
         Me.BT_OpenStorage_BoxLateral_OpenStorage.TabIndex = 28
         Me.BT_OpenStorage_BoxLateral_OpenStorage.TabStop = False
         Me.BT_OpenStorage_BoxLateral_OpenStorage.Tag = "2"
-        Me.ToolTip.SetToolTip(Me.BT_OpenStorage_BoxLateral_OpenStorage, "Open Storage with a Drawer — Double. Box/Open, Open - Right")
+        Me.ToolTip.SetToolTip(Me.BT_OpenStorage_BoxLateral_OpenStorage, "Open Storage with a Drawer — Triple. Open/Box and Lateral/Open")
         '
         'Label9
         '
