@@ -439,7 +439,7 @@ Partial Public Class frmBuilder
                             .WriteLine("PN=" + cOverhead(ai).Partnumber)
                             .WriteLine("MC=" + CatalogCode)
                             .WriteLine("QT=1")
-                            .WriteLine("TG=Hutchshelf")
+                            .WriteLine("TG=Overhead")
                             .WriteLine("GC=")
 
                             .WriteLine("PD=" + cOverhead(ai).sifData.PD)
