@@ -119,8 +119,10 @@ Partial Public Class frmBuilder
                                 Else
                                     ''Back to Back, by location
                                     If cBase(TR).StorageLocation = mDeclare.workingOnLocation Then
+                                        yipFacingBackText = YIP_facingBack
                                         shelfRTa = "0"
                                     Else
+                                        yipFacingBackText = "0"
                                         shelfRTa = "180"
                                     End If
                                 End If
