@@ -479,10 +479,11 @@ Partial Public Class frmBuilder
                     Return False
                 End If
             Else
-                ' Counts placed side-one units that have an opposite unit. The count is added to
-                ' whatever totalGangingBracket already holds; it is not reset here. The loop reads
+                ' Counts placed side-one units that have an opposite unit. totalGangingBracket is
+                ' reset to zero before counting. The loop reads
                 ' indexes 0 to 9, so cBase must hold at least ten entries.
                 If baseCount >= 2 Then
+                    totalGangingBracket = 0
                     For i As Integer = 0 To 9
                         If cBase(i).Placed _
                             AndAlso cBase(i).StorageLocation = cStorage.StorageLocations.SideOne _
@@ -583,7 +584,7 @@ Partial Public Class frmBuilder
                         If typeChanged Then typeChanged = False
                         FileSaved = True
 
-                        Me.C1DockingTabControl.TabIndex = 1
+                        Me.C1DockingTabControl.SelectedIndex = 1
 
                     Else
                         StatusHelptext.Text = "File is not Saved"
