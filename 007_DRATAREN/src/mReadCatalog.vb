@@ -20,13 +20,15 @@ Module mReadCatalog
                              Optional ByVal isHutchshelf As Boolean = False, Optional ByVal isOverhead As Boolean = False, Optional ByVal EditOption As Boolean = False, _
                              Optional ByVal isAccessoryShelf1 As Boolean = False, Optional ByVal isAccessoryShelf2 As Boolean = False, _
                              Optional ByVal isFillerPanel As Boolean = False)
+        Dim sTempFileNameX As String = Nothing
+        Dim sTempFileNameY As String = Nothing
         Try
-            Dim sTempFileNameX As String = Path.GetTempFileName
+            sTempFileNameX = Path.GetTempFileName
             ' FileMode.Create truncates the file that GetTempFileName just created. Closing it at
             ' once leaves an empty file with no handle held open.
             Dim fsX As FileStream = New FileStream(sTempFileNameX, FileMode.Create)
 
-            Dim sTempFileNameY As String = Path.GetTempFileName
+            sTempFileNameY = Path.GetTempFileName
             Dim fsY As FileStream = New FileStream(sTempFileNameY, FileMode.Create)
             ' Stays Nothing when not editing, so the Y file is passed to the reader empty.
             Dim OptionY As String = Nothing
@@ -89,6 +91,9 @@ Module mReadCatalog
             MsgBox(ex.ToString, MsgBoxStyle.Information, sTITLE)
         Finally
             RunCatalog = False
+            'tempファイルを捨てる
+            If sTempFileNameX IsNot Nothing Then File.Delete(sTempFileNameX)
+            If sTempFileNameY IsNot Nothing Then File.Delete(sTempFileNameY)
         End Try
 
     End Sub
@@ -100,7 +105,7 @@ Module mReadCatalog
         ' too. Every line must be at least three characters long, or Substring throws.
         Dim sTemp As String = Nothing
         Dim iTEMP As Integer
-        Dim streamreader As New StreamReader(sTempfilenameX)
+        Using streamreader As New StreamReader(sTempfilenameX)
 
         While (streamreader.Peek <> -1)
             sTemp = streamreader.ReadLine
@@ -115,6 +120,7 @@ Module mReadCatalog
         End While
 
         streamreader.Close()
+        End Using
 
         OptionCount = iTEMP
     End Function
@@ -126,7 +132,7 @@ Module mReadCatalog
         Dim sTemp As String = Nothing
         Dim iTEMP As Integer
         Dim i As Integer
-        Dim streamreader As New StreamReader(sTempfilenameX)
+        Using streamreader As New StreamReader(sTempfilenameX)
 
         While (streamreader.Peek <> -1)
             sTemp = streamreader.ReadLine
@@ -144,6 +150,7 @@ Module mReadCatalog
         End While
 
         streamreader.Close()
+        End Using
 
         GTableCount = iTEMP
     End Function
@@ -176,9 +183,11 @@ Module mReadCatalog
         If Not editOption Then
             If streamreader.Peek = -1 Then
                 Cancel = True
+                streamreader.Close()
                 Exit Sub
             End If
         ElseIf iOptionCount = 0 Then
+            streamreader.Close()
             Exit Sub
         End If
 
@@ -324,6 +333,7 @@ Module mReadCatalog
                 .Options = ""
                 ' Options and OptionDescriptions are rebuilt from empty.
                 .OptionDescriptions = ""
+                .Complete = True
                 For IG = 1 To .GTable_Counter
                     '４
                     '対象オプションの数
@@ -334,14 +344,11 @@ Module mReadCatalog
                         '６
                         .sifData.ONs(IG, IO) = sONs(IG, IO)
 
-                        ' "?" and "??" mark an option with no choice made. Each pass overwrites
-                        ' Complete, so it reflects only the last option visited. With no options
-                        ' it keeps its old value.
+                        ' "?" and "??" mark an option with no choice made. Complete starts True
+                        ' and any such option clears it. With no options it stays True.
                         If cBase(Index).sifData.ONs(IG, IO) = "??" Or _
                         cBase(Index).sifData.ONs(IG, IO) = "?" Then
                             cBase(Index).Complete = False
-                        Else
-                            cBase(Index).Complete = True
                         End If
 
                         .sifData.ODs(IG, IO) = sODs(IG, IO)
@@ -359,6 +366,7 @@ Module mReadCatalog
             End With
         ElseIf isStorageTop Then
             With cStorageTop(Index)
+                .Complete = True
 
                 .sifData.PD = sPD
                 .sifData.PL = sPL
@@ -394,8 +402,6 @@ Module mReadCatalog
                         If cStorageTop(Index).sifData.ONs(IG, IO) = "??" Or _
                         cStorageTop(Index).sifData.ONs(IG, IO) = "?" Then
                             cStorageTop(Index).Complete = False
-                        Else
-                            cStorageTop(Index).Complete = True
                         End If
 
                         .sifData.ODs(IG, IO) = sODs(IG, IO)
@@ -413,6 +419,7 @@ Module mReadCatalog
             End With
         ElseIf isStanchionkit Then
             With cStanchionKit(Index)
+                .Complete = True
 
                 .sifData.PD = sPD
                 .sifData.PL = sPL
@@ -448,8 +455,6 @@ Module mReadCatalog
                         If cStanchionKit(Index).sifData.ONs(IG, IO) = "??" Or _
                         cStanchionKit(Index).sifData.ONs(IG, IO) = "?" Then
                             cStanchionKit(Index).Complete = False
-                        Else
-                            cStanchionKit(Index).Complete = True
                         End If
 
                         .sifData.ODs(IG, IO) = sODs(IG, IO)
@@ -467,6 +472,7 @@ Module mReadCatalog
             End With
         ElseIf isHutchshelf Then
             With cHutchShelf(Index)
+                .Complete = True
 
                 .sifData.PD = sPD
                 .sifData.PL = sPL
@@ -502,8 +508,6 @@ Module mReadCatalog
                         If cHutchShelf(Index).sifData.ONs(IG, IO) = "??" Or _
                         cHutchShelf(Index).sifData.ONs(IG, IO) = "?" Then
                             cHutchShelf(Index).Complete = False
-                        Else
-                            cHutchShelf(Index).Complete = True
                         End If
 
                         .sifData.ODs(IG, IO) = sODs(IG, IO)
@@ -521,6 +525,7 @@ Module mReadCatalog
             End With
         ElseIf isOverhead Then
             With cOverhead(Index)
+                .Complete = True
 
                 .sifData.PD = sPD
                 .sifData.PL = sPL
@@ -555,8 +560,6 @@ Module mReadCatalog
                         If cOverhead(Index).sifData.ONs(IG, IO) = "??" Or _
                         cOverhead(Index).sifData.ONs(IG, IO) = "?" Then
                             cOverhead(Index).Complete = False
-                        Else
-                            cOverhead(Index).Complete = True
                         End If
 
                         .sifData.ODs(IG, IO) = sODs(IG, IO)
@@ -598,6 +601,7 @@ Module mReadCatalog
                 'オプション表示用
                 .AccessoryShelf1_Options = ""
                 .AccessoryShelf1_OptionDescriptions = ""
+                .AccessoryShelf1_Complete = True
                 For IG = 1 To .AccessoryShelf1_GTable_Counter
                     '４
                     '対象オプションの数
@@ -611,8 +615,6 @@ Module mReadCatalog
                         If cBase(Index).AccessoryShelf1_sifData.ONs(IG, IO) = "??" Or _
                         cBase(Index).AccessoryShelf1_sifData.ONs(IG, IO) = "?" Then
                             cBase(Index).AccessoryShelf1_Complete = False
-                        Else
-                            cBase(Index).AccessoryShelf1_Complete = True
                         End If
 
                         .AccessoryShelf1_sifData.ODs(IG, IO) = sODs(IG, IO)
@@ -654,6 +656,7 @@ Module mReadCatalog
                 'オプション表示用
                 .AccessoryShelf2_Options = ""
                 .AccessoryShelf2_OptionDescriptions = ""
+                .AccessoryShelf2_Complete = True
                 For IG = 1 To .AccessoryShelf2_GTable_Counter
                     '４
                     '対象オプションの数
@@ -667,8 +670,6 @@ Module mReadCatalog
                         If cBase(Index).AccessoryShelf2_sifData.ONs(IG, IO) = "??" Or _
                         cBase(Index).AccessoryShelf2_sifData.ONs(IG, IO) = "?" Then
                             cBase(Index).AccessoryShelf2_Complete = False
-                        Else
-                            cBase(Index).AccessoryShelf2_Complete = True
                         End If
 
                         .AccessoryShelf2_sifData.ODs(IG, IO) = sODs(IG, IO)
@@ -686,6 +687,7 @@ Module mReadCatalog
             End With
         ElseIf isFillerPanel Then
             With cFillerPanel(Index)
+                .Complete = True
 
                 .sifData.PD = sPD
                 .sifData.PL = sPL
@@ -721,8 +723,6 @@ Module mReadCatalog
                         If cFillerPanel(Index).sifData.ONs(IG, IO) = "??" Or _
                         cFillerPanel(Index).sifData.ONs(IG, IO) = "?" Then
                             cFillerPanel(Index).Complete = False
-                        Else
-                            cFillerPanel(Index).Complete = True
                         End If
 
                         .sifData.ODs(IG, IO) = sODs(IG, IO)
@@ -764,6 +764,7 @@ Module mReadCatalog
                 'オプション表示用
                 .StorageBack_Options = ""
                 .StorageBack_OptionDescriptions = ""
+                .StorageBack_Complete = True
                 For IG = 1 To .StorageBack_GTable_Counter
                     '４
                     '対象オプションの数
@@ -777,8 +778,6 @@ Module mReadCatalog
                         If cBase(Index).StorageBack_sifData.ONs(IG, IO) = "??" Or _
                         cBase(Index).StorageBack_sifData.ONs(IG, IO) = "?" Then
                             cBase(Index).StorageBack_Complete = False
-                        Else
-                            cBase(Index).StorageBack_Complete = True
                         End If
 
                         .StorageBack_sifData.ODs(IG, IO) = sODs(IG, IO)
