@@ -16,8 +16,9 @@ Public Class cPBHPT
         CatalogCode = comm.INI_Read(iniFileName, "Catalog Code", iniPath, "")
         boolRegistered = registed
         sVersion = FileVersionNumber()
-        Dim f As New frmBuilder
-        f.ShowDialog()
+        Using f As New frmBuilder
+            f.ShowDialog()
+        End Using
 
     End Sub
     Public Function VersionNumber() As String
