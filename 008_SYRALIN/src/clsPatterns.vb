@@ -99,7 +99,7 @@ Public Class clsPatterns
 
         CH_44 = 44.5 * 2 '89
         CH_60 = 60.5 * 2 '121
-        CH_76 = 165
+        CH_76 = 76.5 * 2 '153
         CH_92 = 92.5 * 2 '185
 
     End Enum
