@@ -147,7 +147,7 @@ Public Class ctlDrawer
     Public ReadOnly Property XWidth As String
         Get
             Dim wd As Integer = Patterns.ConverteCaseWidthToString(_width)
-            If wd > 0 Then
+            If wd > 0 AndAlso _Qty > 0 Then
                 ' The / operator gives a Double, so the split shows in the string as it comes out.
                 ' For example, 126 over 3 drawers gives "42". _Qty stays 0 until DrawerWidth has
                 ' been set.
@@ -245,9 +245,13 @@ Public Class ctlDrawer
                     ElseIf Me.Pull = PullStyles.Linear Then
                         g.DrawLine(pn, X - 10, Y, X + 10, Y)
                     ElseIf Me.Pull = PullStyles.Taper Then
-                        g.DrawLine(New Pen(Color.Black, 2), X - 10, Y, X + 10, Y)
+                        Using tp As New Pen(Color.Black, 2)
+                            g.DrawLine(tp, X - 10, Y, X + 10, Y)
+                        End Using
                     ElseIf Me.Pull = PullStyles.Crescent Then
-                        g.DrawArc(New Pen(Color.Black, 1), X - 10, Y, 20, 6, 0, 180)
+                        Using cp As New Pen(Color.Black, 1)
+                            g.DrawArc(cp, X - 10, Y, 20, 6, 0, 180)
+                        End Using
                     End If
                 Next
             Next
@@ -312,8 +316,9 @@ Public Class ctlDrawer
     End Sub
 
     Private Sub DrawGradient(ByVal g As Graphics, ByVal rect As Rectangle)
-        Dim background As New Drawing2D.LinearGradientBrush(rect, _GradientColor1, _GradientColor2, Drawing2D.LinearGradientMode.BackwardDiagonal)
-        g.FillRectangle(background, rect)
+        Using background As New Drawing2D.LinearGradientBrush(rect, _GradientColor1, _GradientColor2, Drawing2D.LinearGradientMode.BackwardDiagonal)
+            g.FillRectangle(background, rect)
+        End Using
     End Sub
     Protected Overrides Sub OnPaint(ByVal e As System.Windows.Forms.PaintEventArgs)
         Dim g As Graphics = e.Graphics
@@ -394,5 +399,6 @@ Public Class ctlDrawer
                 DrawBacker(g)
             End If
         End If
+        pn.Dispose()
     End Sub
 End Class
