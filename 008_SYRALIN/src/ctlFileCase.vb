@@ -967,7 +967,7 @@ Public Class ctlFileCase
             G.DrawLine(BorderPen, Me.Width - w1 - modPublicVar.CotrolBoard, h2, Me.Width - w1 - modPublicVar.CotrolBoard, Me.Height - h1 - modPublicVar.CotrolBoard)
             G.DrawLine(BorderPen, Me.Width - d1 - modPublicVar.CotrolBoard, h1, Me.Width - d1 - modPublicVar.CotrolBoard, Me.Height - modPublicVar.CotrolBoard)
             G.DrawLine(BorderPen, Me.Width - modPublicVar.CotrolBoard, h1, Me.Width - modPublicVar.CotrolBoard, Me.Height - modPublicVar.CotrolBoard)
-            G.DrawLine(New Pen(Color.Black, 1), Me.Width - w1 - modPublicVar.CotrolBoard, Me.Height - h1 - modPublicVar.CotrolBoard, Me.Width - d1 - modPublicVar.CotrolBoard, Me.Height - modPublicVar.CotrolBoard)
+            G.DrawLine(BorderPen, Me.Width - w1 - modPublicVar.CotrolBoard, Me.Height - h1 - modPublicVar.CotrolBoard, Me.Width - d1 - modPublicVar.CotrolBoard, Me.Height - modPublicVar.CotrolBoard)
             G.DrawLine(BorderPen, Me.Width - w1 - modPublicVar.CotrolBoard, 0, Me.Width - d1 - modPublicVar.CotrolBoard, h1)
             G.DrawLine(BorderPen, Me.Width - d2 - modPublicVar.CotrolBoard, 0, Me.Width - modPublicVar.CotrolBoard, h1)
             If PatternType = clsPatterns.PatternTypes.FileEnclosure Then
@@ -1128,6 +1128,7 @@ Public Class ctlFileCase
                 End Select
             End If	'22
         End If
+        BorderPen.Dispose()
     End Sub
 
     ''' <summary>
@@ -1217,7 +1218,7 @@ Public Class ctlFileCase
     End Sub
 
     Private Sub DrawSegmentLine(ByVal g As Graphics, ByVal x1 As Integer, ByVal y1 As Integer, ByVal x2 As Integer, ByVal y2 As Integer)
-        Dim Spen As New Pen(Color.Gray)
+        Dim Spen As Pen = Pens.Gray
         ' Only CW_126, CW_144 and CW_168 get a seam; every other width draws nothing.
         If Case_Width = clsPatterns.CaseWidths.CW_126 Or Case_Width = clsPatterns.CaseWidths.CW_144 Or Case_Width = clsPatterns.CaseWidths.CW_168 Then g.DrawLine(Spen, x1, y1, x2, y2)
     End Sub
@@ -1230,7 +1231,7 @@ Public Class ctlFileCase
     ''' lip from point1 through point5 to point6.
     ''' </summary>
     Private Sub DrawFTU(ByVal g As Graphics, ByVal point1 As PointF, ByVal point2 As PointF, ByVal point3 As PointF, ByVal point4 As PointF, ByVal point5 As PointF, ByVal point6 As PointF)
-        g.DrawPolygon(New Pen(Color.Black), New PointF() {point1, point2, point3, point4})
-        g.DrawLines(New Pen(Color.Black, 1), New PointF() {point1, point5, point6})
+        g.DrawPolygon(Pens.Black, New PointF() {point1, point2, point3, point4})
+        g.DrawLines(Pens.Black, New PointF() {point1, point5, point6})
     End Sub
 End Class
