@@ -46,6 +46,7 @@ Public Class ctlShelves
     Dim _flip As Boolean
     Dim _oppositeIndex As Integer = -1
     Dim surfacePen As Pen
+    Private Shared ReadOnly BlackPen2 As New Pen(Color.Black, 2)
 
     ''' <summary>
     ''' Unlike the door and finish setters, this does not call Invalidate, so a new value shows only
@@ -83,11 +84,11 @@ Public Class ctlShelves
             ' is.
             If ShelfType = ShelfTypes.suspended_shelf Then
                 If _flip Then
-                    ' With DP_42 the current Height is halved and rounded by CInt to the nearest
-                    ' even number, so 32 becomes 16 and 17 becomes 8. Otherwise the height goes
+                    ' With DP_42 the height is half of ShelfHeight, rounded by CInt to the nearest
+                    ' even number, so 32 becomes 16. Otherwise the height goes
                     ' back to the ShelfHeight value without the 19 px band.
                     If NewDepth = clsPatterns.Depth.DP_42 Then
-                        Me.Height = CInt(Me.Height / 2)
+                        Me.Height = CInt(ShelfHeight / 2)
                     Else
                         Me.Height = ShelfHeight
                     End If
@@ -183,6 +184,7 @@ Public Class ctlShelves
                 _wallBacker = clsWorkwall.WorkwallBackers.None
             End If
 
+            If _wallBackerBrush IsNot Nothing Then _wallBackerBrush.Dispose()
             If _wallBacker = clsWorkwall.WorkwallBackers.Glass Then
                 _wallBackerBrush = New SolidBrush(Color.Azure)
             ElseIf _wallBacker = clsWorkwall.WorkwallBackers.Laminate Then
@@ -394,7 +396,7 @@ Public Class ctlShelves
         Dim g = e.Graphics
         Dim r As Rectangle
         Dim left_brushCabinet As Brush
-        Dim pn As New Pen(Color.Black)
+        Dim pn As Pen = Pens.Black
         Dim i As Integer
         Dim light_brushSurface As SolidBrush
 
@@ -428,7 +430,7 @@ Public Class ctlShelves
                 ' The line at Width - 11 marks the back corner of the perspective side and stops
                 ' 19 px above the bottom.
                 If Depth = 22 Then
-                    g.DrawLine(New Pen(Color.Black, 1), Me.Width - 11, 0, Me.Width - 11, Me.Height - 19)
+                    g.DrawLine(Pens.Black, Me.Width - 11, 0, Me.Width - 11, Me.Height - 19)
                 End If
 
                 If _shelfBacker = ShelfBackers.None Then
@@ -443,7 +445,7 @@ Public Class ctlShelves
             Else
                 If _shelfBacker <> ShelfBackers.None Then
                     If Depth = 22 Then
-                        g.DrawLine(New Pen(Color.Black, 1), Me.Width - 11, 0, Me.Width - 11, Me.Height - 19)
+                        g.DrawLine(Pens.Black, Me.Width - 11, 0, Me.Width - 11, Me.Height - 19)
                     End If
 
                     r = New Rectangle(0, 0, Me.Width - 11, Me.Height)
@@ -452,7 +454,7 @@ Public Class ctlShelves
                     r = New Rectangle(0, 0, Me.Width - 11, Me.Height)
                     If _type = ShelfTypes.Floor_Supported Then
                         If Depth = 22 Then
-                            g.DrawLine(New Pen(Color.Black, 1), Me.Width - 11, 0, Me.Width - 11, Me.Height - 19)
+                            g.DrawLine(Pens.Black, Me.Width - 11, 0, Me.Width - 11, Me.Height - 19)
                         End If
 
                         g.FillRectangle(light_brushSurface, r)
@@ -499,13 +501,13 @@ Public Class ctlShelves
                             ' and 3 columns CInt(47.67) gives 48, and the dividers sit at 48 and
                             ' 96.
                             For i = 1 To _col - 1
-                                g.DrawLine(New Pen(Color.Black, 2), CInt(Me.Width / _col) * i, 19, CInt(Me.Width / _col) * i, Me.Height - 1)
+                                g.DrawLine(BlackPen2, CInt(Me.Width / _col) * i, 19, CInt(Me.Width / _col) * i, Me.Height - 1)
                             Next
 
                         ElseIf _type = ShelfTypes.suspended_shelf Then
 
                             For i = 1 To _col - 1
-                                g.DrawLine(New Pen(Color.Black, 2), CInt(Me.Width / _col) * i, 0, CInt(Me.Width / _col) * i, Me.Height - 1)
+                                g.DrawLine(BlackPen2, CInt(Me.Width / _col) * i, 0, CInt(Me.Width / _col) * i, Me.Height - 1)
                             Next
 
                         End If
@@ -531,11 +533,11 @@ Public Class ctlShelves
                             If Side = PatternSide Then
                                 If _type = ShelfTypes.Floor_Supported Then
                                     For i = 1 To _col - 1
-                                        g.DrawLine(New Pen(Color.Black, 2), CInt(Me.Width / _col) * i, 19, CInt(Me.Width / _col) * i, Me.Height - 1)
+                                        g.DrawLine(BlackPen2, CInt(Me.Width / _col) * i, 19, CInt(Me.Width / _col) * i, Me.Height - 1)
                                     Next
                                 ElseIf _type = ShelfTypes.suspended_shelf Then
                                     For i = 1 To _col - 1
-                                        g.DrawLine(New Pen(Color.Black, 2), CInt(Me.Width / _col) * i, 0, CInt(Me.Width / _col) * i, Me.Height - 1)
+                                        g.DrawLine(BlackPen2, CInt(Me.Width / _col) * i, 0, CInt(Me.Width / _col) * i, Me.Height - 1)
                                     Next
                                 End If
                             End If
@@ -550,7 +552,7 @@ Public Class ctlShelves
                             r = New Rectangle(0, 0, Me.Width, Me.Height)
                             g.FillRectangle(_backerBrush, r)
 
-                            Dim sp_pn As Pen = New Pen(Color.DarkGray, 1)
+                            Dim sp_pn As Pen = Pens.DarkGray
                             ' Every path into this branch has a backer other than None, so one of
                             ' these three pens always replaces the DarkGray default.
                             If ShelfBacker = ShelfBackers.glass Then
@@ -568,7 +570,7 @@ Public Class ctlShelves
                             Next
 
                         ElseIf Side = PatternSide Then
-                            g.DrawLine(New Pen(Color.Black, 1), Me.Width - 11, 0, Me.Width - 11, Me.Height - 19)
+                            g.DrawLine(Pens.Black, Me.Width - 11, 0, Me.Width - 11, Me.Height - 19)
                             r = New Rectangle(0, 0, Me.Width - 11, Me.Height)
                             g.FillRectangle(_backerBrush, r)
 
@@ -585,11 +587,11 @@ Public Class ctlShelves
                             If Side = PatternSide Then
                                 If _type = ShelfTypes.Floor_Supported Then
                                     For i = 1 To _col - 1
-                                        g.DrawLine(New Pen(Color.Black, 2), CInt(Me.Width / _col) * i, 19, CInt(Me.Width / _col) * i, Me.Height - 1)
+                                        g.DrawLine(BlackPen2, CInt(Me.Width / _col) * i, 19, CInt(Me.Width / _col) * i, Me.Height - 1)
                                     Next
                                 ElseIf _type = ShelfTypes.suspended_shelf Then
                                     For i = 1 To _col - 1
-                                        g.DrawLine(New Pen(Color.Black, 2), CInt(Me.Width / _col) * i, 0, CInt(Me.Width / _col) * i, Me.Height - 1)
+                                        g.DrawLine(BlackPen2, CInt(Me.Width / _col) * i, 0, CInt(Me.Width / _col) * i, Me.Height - 1)
                                     Next
                                 End If
                             End If
@@ -600,14 +602,14 @@ Public Class ctlShelves
                             ' the shelf edge.
                             r = New Rectangle(0, 0, Me.Width - 11, Me.Height)
                             g.FillRectangle(_backerBrush, r)
-                            g.DrawLine(New Pen(Color.Black, 2), 0, Me.Height - 1, (Me.Width - 11) + 1, Me.Height - 1)
+                            g.DrawLine(BlackPen2, 0, Me.Height - 1, (Me.Width - 11) + 1, Me.Height - 1)
                             g.DrawLine(surfacePen, Me.Width - 11, Me.Height - 1, Me.Width - 1, Me.Height - 1)
                             g.DrawLine(_shelfPen, Me.Width - 11, (Me.Height - 19) - 6, Me.Width - 11, Me.Height)
 
                             For i = 1 To _col - 1
                                 ' Dividers are spaced over Width - 11 here because the backer does
                                 ' not reach the right strip.
-                                g.DrawLine(New Pen(Color.Black, 2), CInt((Me.Width - 11) / _col) * i, 0, CInt((Me.Width - 11) / _col) * i, Me.Height - 1)
+                                g.DrawLine(BlackPen2, CInt((Me.Width - 11) / _col) * i, 0, CInt((Me.Width - 11) / _col) * i, Me.Height - 1)
                             Next
 
                         End If
@@ -639,30 +641,30 @@ Public Class ctlShelves
                     ' adds edge lines inset 5 px and places the locks.
                     If _doorSets = ShelfDoorSets.Sets_24_widths Then
                         For i = 1 To _col - 1
-                            g.DrawLine(New Pen(Color.Black, 1), CInt(Me.Width / _col) * i, door_margin, CInt(Me.Width / _col) * i, Me.Height - 1) ' left door
+                            g.DrawLine(Pens.Black, CInt(Me.Width / _col) * i, door_margin, CInt(Me.Width / _col) * i, Me.Height - 1) ' left door
                         Next
 
                         If _width = clsPatterns.CaseWidths.CW_72 Then
-                            g.DrawLine(New Pen(Color.Black, 2), Me.Width - 5, door_margin + 5, Me.Width - 5, Me.Height - 5) ' right
-                            g.DrawLine(New Pen(Color.Black, 2), 5, door_margin + 5, 5, Me.Height - 5) ' left
-                            g.DrawLine(New Pen(Color.Black, 2), CInt(Me.Width / _col) + 5, door_margin + 5, CInt(Me.Width / _col) + 5, Me.Height - 5) ' left door
+                            g.DrawLine(BlackPen2, Me.Width - 5, door_margin + 5, Me.Width - 5, Me.Height - 5) ' right
+                            g.DrawLine(BlackPen2, 5, door_margin + 5, 5, Me.Height - 5) ' left
+                            g.DrawLine(BlackPen2, CInt(Me.Width / _col) + 5, door_margin + 5, CInt(Me.Width / _col) + 5, Me.Height - 5) ' left door
                             ' Locks are drawn with their top-left corner 10 px above the bottom
                             ' edge.
                             DrawDoorLock(g, CInt(Me.Width / _col) - 10, Me.Height - 10) ' left door lock
                             DrawDoorLock(g, CInt(Me.Width / _col) * 2 + 1, Me.Height - 10) ' right door lock
                         ElseIf _width = clsPatterns.CaseWidths.CW_96 Then
-                            g.DrawLine(New Pen(Color.Black, 2), Me.Width - 5, door_margin + 5, Me.Width - 5, Me.Height - 5) ' right
-                            g.DrawLine(New Pen(Color.Black, 2), 5, door_margin + 5, 5, Me.Height - 5) ' left
-                            g.DrawLine(New Pen(Color.Black, 2), CInt(Me.Width / 2) - 5, door_margin + 5, CInt(Me.Width / 2) - 5, Me.Height - 5) ' left door
-                            g.DrawLine(New Pen(Color.Black, 2), CInt(Me.Width / 2) + 5, door_margin + 5, CInt(Me.Width / 2) + 5, Me.Height - 5) ' right door
+                            g.DrawLine(BlackPen2, Me.Width - 5, door_margin + 5, Me.Width - 5, Me.Height - 5) ' right
+                            g.DrawLine(BlackPen2, 5, door_margin + 5, 5, Me.Height - 5) ' left
+                            g.DrawLine(BlackPen2, CInt(Me.Width / 2) - 5, door_margin + 5, CInt(Me.Width / 2) - 5, Me.Height - 5) ' left door
+                            g.DrawLine(BlackPen2, CInt(Me.Width / 2) + 5, door_margin + 5, CInt(Me.Width / 2) + 5, Me.Height - 5) ' right door
                             DrawDoorLock(g, CInt(Me.Width / _col) + 1, Me.Height - 10)                  ' left door lock
                             DrawDoorLock(g, CInt(Me.Width / _col) * 3 - 10, Me.Height - 10)
                         ElseIf _width = clsPatterns.CaseWidths.CW_120 Then
-                            g.DrawLine(New Pen(Color.Black, 2), Me.Width - 5, door_margin + 5, Me.Width - 5, Me.Height - 5) ' right
-                            g.DrawLine(New Pen(Color.Black, 2), 5, door_margin + 5, 5, Me.Height - 5) ' left
-                            g.DrawLine(New Pen(Color.Black, 2), CInt(Me.Width / _col) * 2 - 5, door_margin + 5, CInt(Me.Width / _col) * 2 - 5, Me.Height - 5) ' left door
-                            g.DrawLine(New Pen(Color.Black, 2), CInt(Me.Width / _col) * 2 + 5, door_margin + 5, CInt(Me.Width / _col) * 2 + 5, Me.Height - 5) ' right door
-                            g.DrawLine(New Pen(Color.Black, 2), CInt(Me.Width / _col) * 3 + 5, door_margin + 5, CInt(Me.Width / _col) * 3 + 5, Me.Height - 5) ' right door
+                            g.DrawLine(BlackPen2, Me.Width - 5, door_margin + 5, Me.Width - 5, Me.Height - 5) ' right
+                            g.DrawLine(BlackPen2, 5, door_margin + 5, 5, Me.Height - 5) ' left
+                            g.DrawLine(BlackPen2, CInt(Me.Width / _col) * 2 - 5, door_margin + 5, CInt(Me.Width / _col) * 2 - 5, Me.Height - 5) ' left door
+                            g.DrawLine(BlackPen2, CInt(Me.Width / _col) * 2 + 5, door_margin + 5, CInt(Me.Width / _col) * 2 + 5, Me.Height - 5) ' right door
+                            g.DrawLine(BlackPen2, CInt(Me.Width / _col) * 3 + 5, door_margin + 5, CInt(Me.Width / _col) * 3 + 5, Me.Height - 5) ' right door
                             DrawDoorLock(g, CInt(Me.Width / _col) + 1, Me.Height - 10)               ' left door lock
                             DrawDoorLock(g, CInt(Me.Width / _col) * 4 + 1, Me.Height - 10)               ' right door lock
                             DrawDoorLock(g, CInt(Me.Width / _col) * 3 - 10, Me.Height - 10)
@@ -672,8 +674,8 @@ Public Class ctlShelves
                         ' it.
                         g.DrawLine(pn, CInt(Me.Width / 2), door_margin, CInt(Me.Width / 2), Me.Height - 1) '  left door
                         DrawDoorLock(g, CInt(Me.Width / 2) + 1, Me.Height - 10) ' right door lock
-                        g.DrawLine(New Pen(Color.Black, 2), 5, door_margin + 5, 5, Me.Height - 5) ' left
-                        g.DrawLine(New Pen(Color.Black, 2), Me.Width - 5, door_margin + 5, Me.Width - 5, Me.Height - 5) 'right
+                        g.DrawLine(BlackPen2, 5, door_margin + 5, 5, Me.Height - 5) ' left
+                        g.DrawLine(BlackPen2, Me.Width - 5, door_margin + 5, Me.Width - 5, Me.Height - 5) 'right
                     End If
                 End If
             ElseIf NewDepth = clsPatterns.Depth.DP_22 Then
@@ -697,26 +699,26 @@ Public Class ctlShelves
                     If Side = PatternSide Then
                         If _type = ShelfTypes.Floor_Supported Then
                             For i = 1 To _col - 1
-                                g.DrawLine(New Pen(Color.Black, 2), CInt(Me.Width / _col) * i, 19, CInt(Me.Width / _col) * i, Me.Height - 1)
+                                g.DrawLine(BlackPen2, CInt(Me.Width / _col) * i, 19, CInt(Me.Width / _col) * i, Me.Height - 1)
                             Next
                         ElseIf _type = ShelfTypes.suspended_shelf Then
                             For i = 1 To _col - 1
-                                g.DrawLine(New Pen(Color.Black, 2), CInt(Me.Width / _col) * i, 0, CInt(Me.Width / _col) * i, Me.Height - 1)
+                                g.DrawLine(BlackPen2, CInt(Me.Width / _col) * i, 0, CInt(Me.Width / _col) * i, Me.Height - 1)
                             Next
                         End If
                     End If
                 Else
                     r = New Rectangle(0, 0, Me.Width, Me.Height)
                     g.FillRectangle(_backerBrush, r)
-                    g.DrawLine(New Pen(Color.Black), 0, Me.Height - 1, Me.Width, Me.Height - 1)
+                    g.DrawLine(Pens.Black, 0, Me.Height - 1, Me.Width, Me.Height - 1)
 
                     If _type = ShelfTypes.Floor_Supported Then
                         For i = 1 To _col - 1
-                            g.DrawLine(New Pen(Color.Black, 2), CInt(Me.Width / _col) * i, 19, CInt(Me.Width / _col) * i, Me.Height - 1)
+                            g.DrawLine(BlackPen2, CInt(Me.Width / _col) * i, 19, CInt(Me.Width / _col) * i, Me.Height - 1)
                         Next
                     ElseIf _type = ShelfTypes.suspended_shelf Then
                         For i = 1 To _col - 1
-                            g.DrawLine(New Pen(Color.Black, 2), CInt(Me.Width / _col) * i, 0, CInt(Me.Width / _col) * i, Me.Height - 1)
+                            g.DrawLine(BlackPen2, CInt(Me.Width / _col) * i, 0, CInt(Me.Width / _col) * i, Me.Height - 1)
                         Next
                     End If
                 End If
@@ -737,28 +739,28 @@ Public Class ctlShelves
 
                 If _doorSets = ShelfDoorSets.Sets_24_widths Then
                     For i = 1 To _col - 1
-                        g.DrawLine(New Pen(Color.Black, 1), CInt(Me.Width / _col) * i, door_margin, CInt(Me.Width / _col) * i, Me.Height - 1) ' left door
+                        g.DrawLine(Pens.Black, CInt(Me.Width / _col) * i, door_margin, CInt(Me.Width / _col) * i, Me.Height - 1) ' left door
                     Next
 
                     If _width = clsPatterns.CaseWidths.CW_72 Then
-                        g.DrawLine(New Pen(Color.Black, 2), Me.Width - 5, door_margin + 5, Me.Width - 5, Me.Height - 5) ' right
-                        g.DrawLine(New Pen(Color.Black, 2), 5, door_margin + 5, 5, Me.Height - 5) ' left
-                        g.DrawLine(New Pen(Color.Black, 2), CInt(Me.Width / _col) + 5, door_margin + 5, CInt(Me.Width / _col) + 5, Me.Height - 5) ' left door
+                        g.DrawLine(BlackPen2, Me.Width - 5, door_margin + 5, Me.Width - 5, Me.Height - 5) ' right
+                        g.DrawLine(BlackPen2, 5, door_margin + 5, 5, Me.Height - 5) ' left
+                        g.DrawLine(BlackPen2, CInt(Me.Width / _col) + 5, door_margin + 5, CInt(Me.Width / _col) + 5, Me.Height - 5) ' left door
                         DrawDoorLock(g, CInt(Me.Width / _col) - 10, Me.Height - 10) ' left door lock
                         DrawDoorLock(g, CInt(Me.Width / _col) * 2 + 1, Me.Height - 10) ' right door lock
                     ElseIf _width = clsPatterns.CaseWidths.CW_96 Then
-                        g.DrawLine(New Pen(Color.Black, 2), Me.Width - 5, door_margin + 5, Me.Width - 5, Me.Height - 5) ' right
-                        g.DrawLine(New Pen(Color.Black, 2), 5, door_margin + 5, 5, Me.Height - 5) ' left
-                        g.DrawLine(New Pen(Color.Black, 2), CInt(Me.Width / 2) - 5, door_margin + 5, CInt(Me.Width / 2) - 5, Me.Height - 5) ' left door
-                        g.DrawLine(New Pen(Color.Black, 2), CInt(Me.Width / 2) + 5, door_margin + 5, CInt(Me.Width / 2) + 5, Me.Height - 5) ' right door
+                        g.DrawLine(BlackPen2, Me.Width - 5, door_margin + 5, Me.Width - 5, Me.Height - 5) ' right
+                        g.DrawLine(BlackPen2, 5, door_margin + 5, 5, Me.Height - 5) ' left
+                        g.DrawLine(BlackPen2, CInt(Me.Width / 2) - 5, door_margin + 5, CInt(Me.Width / 2) - 5, Me.Height - 5) ' left door
+                        g.DrawLine(BlackPen2, CInt(Me.Width / 2) + 5, door_margin + 5, CInt(Me.Width / 2) + 5, Me.Height - 5) ' right door
                         DrawDoorLock(g, CInt(Me.Width / _col) + 1, Me.Height - 10)                  ' left door lock
                         DrawDoorLock(g, CInt(Me.Width / _col) * 3 - 10, Me.Height - 10)
                     ElseIf _width = clsPatterns.CaseWidths.CW_120 Then
-                        g.DrawLine(New Pen(Color.Black, 2), Me.Width - 5, door_margin + 5, Me.Width - 5, Me.Height - 5) ' right
-                        g.DrawLine(New Pen(Color.Black, 2), 5, door_margin + 5, 5, Me.Height - 5) ' left
-                        g.DrawLine(New Pen(Color.Black, 2), CInt(Me.Width / _col) * 2 - 5, door_margin + 5, CInt(Me.Width / _col) * 2 - 5, Me.Height - 5) ' left door
-                        g.DrawLine(New Pen(Color.Black, 2), CInt(Me.Width / _col) * 2 + 5, door_margin + 5, CInt(Me.Width / _col) * 2 + 5, Me.Height - 5) ' right door
-                        g.DrawLine(New Pen(Color.Black, 2), CInt(Me.Width / _col) * 3 + 5, door_margin + 5, CInt(Me.Width / _col) * 3 + 5, Me.Height - 5) ' right door
+                        g.DrawLine(BlackPen2, Me.Width - 5, door_margin + 5, Me.Width - 5, Me.Height - 5) ' right
+                        g.DrawLine(BlackPen2, 5, door_margin + 5, 5, Me.Height - 5) ' left
+                        g.DrawLine(BlackPen2, CInt(Me.Width / _col) * 2 - 5, door_margin + 5, CInt(Me.Width / _col) * 2 - 5, Me.Height - 5) ' left door
+                        g.DrawLine(BlackPen2, CInt(Me.Width / _col) * 2 + 5, door_margin + 5, CInt(Me.Width / _col) * 2 + 5, Me.Height - 5) ' right door
+                        g.DrawLine(BlackPen2, CInt(Me.Width / _col) * 3 + 5, door_margin + 5, CInt(Me.Width / _col) * 3 + 5, Me.Height - 5) ' right door
                         DrawDoorLock(g, CInt(Me.Width / _col) + 1, Me.Height - 10)               ' left door lock
                         DrawDoorLock(g, CInt(Me.Width / _col) * 4 + 1, Me.Height - 10)               ' right door lock
                         DrawDoorLock(g, CInt(Me.Width / _col) * 3 - 10, Me.Height - 10)
@@ -766,8 +768,8 @@ Public Class ctlShelves
                 ElseIf _doorSets = ShelfDoorSets.Sets_half_widths Then
                     g.DrawLine(pn, CInt(Me.Width / 2), door_margin, CInt(Me.Width / 2), Me.Height - 1) '  left door
                     DrawDoorLock(g, CInt(Me.Width / 2) + 1, Me.Height - 10) ' right door lock
-                    g.DrawLine(New Pen(Color.Black, 2), 5, door_margin + 5, 5, Me.Height - 5) ' left
-                    g.DrawLine(New Pen(Color.Black, 2), Me.Width - 5, door_margin + 5, Me.Width - 5, Me.Height - 5) 'right
+                    g.DrawLine(BlackPen2, 5, door_margin + 5, 5, Me.Height - 5) ' left
+                    g.DrawLine(BlackPen2, Me.Width - 5, door_margin + 5, Me.Width - 5, Me.Height - 5) 'right
                 End If
             End If
         End If
@@ -811,7 +813,7 @@ Public Class ctlShelves
 
                 g.DrawLine(_shelfPen, 0, Me.Height - 19 - 6, Me.Width - 11, Me.Height - 19 - 6)
                 g.DrawLine(_shelfPen, Me.Width - 11, Me.Height - 19 - 6, Me.Width, Me.Height)
-                g.DrawLine(New Pen(Color.Black, 2), 0, Me.Height - 1, Me.Width, Me.Height - 1)
+                g.DrawLine(BlackPen2, 0, Me.Height - 1, Me.Width, Me.Height - 1)
 
             Else
                 g.FillPolygon(_shelfBrush, New PointF() {New Point(0, Me.Height - 19 - 6), _
@@ -823,7 +825,7 @@ Public Class ctlShelves
                 g.DrawLine(_shelfPen, 0, Me.Height - 19 - 6, Me.Width - 22, Me.Height - 19 - 6)
                 g.DrawLine(_shelfPen, Me.Width - 22, Me.Height - 19 - 6, Me.Width - 11, Me.Height)
 
-                g.DrawLine(New Pen(Color.Black, 2), 0, Me.Height - 1, Me.Width - 11, Me.Height - 1)
+                g.DrawLine(BlackPen2, 0, Me.Height - 1, Me.Width - 11, Me.Height - 1)
                 g.DrawLine(surfacePen, Me.Width - 11 - 1, Me.Height - 1, Me.Width - 1, Me.Height - 1)
 
             End If
@@ -836,7 +838,7 @@ Public Class ctlShelves
 
             g.DrawLine(_shelfPen, 0, Me.Height - 19 - 6, Me.Width - 11, Me.Height - 19 - 6)
             g.DrawLine(_shelfPen, Me.Width - 11, Me.Height - 19 - 6, Me.Width, Me.Height)
-            g.DrawLine(New Pen(Color.Black, 2), 0, Me.Height - 1, Me.Width, Me.Height - 1)
+            g.DrawLine(BlackPen2, 0, Me.Height - 1, Me.Width, Me.Height - 1)
 
         End If
 
@@ -851,7 +853,7 @@ Public Class ctlShelves
             g.FillRectangle(_shelfBrush, New Rectangle(0, Me.Height - 4, Me.Width, 2))
         End If
 
-        g.DrawLine(New Pen(Color.Black, 2), 0, Me.Height - 1, Me.Width, Me.Height - 1)
+        g.DrawLine(BlackPen2, 0, Me.Height - 1, Me.Width, Me.Height - 1)
     End Sub
 
     Private Sub DrawFloorSuportedShelves(g As Graphics)
@@ -875,7 +877,7 @@ Public Class ctlShelves
 
         g.DrawLine(_shelfPen, 0, 0, (Me.Width - 11), 0)
         g.DrawLine(_shelfPen, (Me.Width - 11), 0, Me.Width, 19)
-        g.DrawLine(New Pen(Color.Black, 2), 0, 19, Me.Width, 19)
+        g.DrawLine(BlackPen2, 0, 19, Me.Width, 19)
 
     End Sub
 
