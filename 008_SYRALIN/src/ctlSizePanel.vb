@@ -67,8 +67,11 @@ Partial Public Class ctlSizePanel
                 New System.Drawing.Drawing2D.LinearGradientBrush(r, Color.White, Color.DodgerBlue, _
                 System.Drawing.Drawing2D.LinearGradientMode.BackwardDiagonal)
         g.FillRectangle(b, r)
+        b.Dispose()
         ' x = 20 clears the 16-pixel plus/minus icon at x = 0.
-        g.DrawString(Me.Caption, New System.Drawing.Font("Verdana", 8), Brushes.White, 20, 2)
+        Using f As System.Drawing.Font = New System.Drawing.Font("Verdana", 8)
+            g.DrawString(Me.Caption, f, Brushes.White, 20, 2)
+        End Using
         ' Called last so Paint handlers draw over the caption bar.
         MyBase.OnPaint(e)
     End Sub
