@@ -310,7 +310,7 @@ Partial Public Class frmBuilder
     End Sub
 
     Private Sub ShowOpen()
-        Dim dlg As New OpenFileDialog
+        Using dlg As New OpenFileDialog
 
         With dlg
             .Title = "Open File"
@@ -325,6 +325,7 @@ Partial Public Class frmBuilder
                 OpenPty(.FileName)
             End If
         End With
+        End Using
     End Sub
 
 
