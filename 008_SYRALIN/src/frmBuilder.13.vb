@@ -183,7 +183,7 @@ Partial Public Class frmBuilder
             MTSS = 38
             MLTF = 22
         End If
-        caseheight = _FileCase(CurrentCaseIndex).Bottom
+        caseheight = _FileCase(CurrentCaseIndex).Height
         casewidth = _FileCase(CurrentCaseIndex).Width
         ' Hit zones are tested only on side 1 of the pattern. On any other side, the part-number
         ' tooltip is simply cleared.
