@@ -296,6 +296,7 @@ Partial Public Class frmBuilder
             SelectCaseToModify(_FileCase(CurrentCaseIndex))
             form = New frmPowerOptions
             form.ShowDialog()
+            form.Dispose()
 
             ' After the dialog closes, the labels of every visible case are rewritten, not just
             ' the clicked one.
@@ -385,6 +386,7 @@ Partial Public Class frmBuilder
             SelectCaseToModify(_FileCase(CurrentCaseIndex))
             form = New frmPowerLocation
             form.ShowDialog()
+            form.Dispose()
 
             lblBaseAccess.Text = SetPowerAccessLabelText(_FileCase(0).LeftVerticalPower, _FileCase(0).LeftVerticalPowerLocation)
             For n = 0 To 9
