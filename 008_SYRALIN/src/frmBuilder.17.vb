@@ -14,6 +14,7 @@ Partial Public Class frmBuilder
         Dim frm As New frmWorkwallBacker
 
         frm.ShowDialog()
+        frm.Dispose()
         Dim I As Integer
         With _FileCase(CurrentCaseIndex)
             .WWBacker = NewWWBacker
@@ -159,19 +160,19 @@ Partial Public Class frmBuilder
             For I = 0 To 9
                 If _FileCase(I).Placed And _FileCase(I).ShelfPlaced Then
                     For X = 0 To 39
-                        ' Only suspended shelves are cleared. The case's shelf totals and
-                        ' ShelfPlaced are still reset in full.
+                        ' Only suspended shelves are cleared. The case's suspended shelf totals
+                        ' are reset in full, and ShelfPlaced only once no shelf is left.
                         If (_Shelf(X).Placed And _Shelf(X).BaseCaseIndex = I And _Shelf(X).ShelfType = ctlShelves.ShelfTypes.suspended_shelf) Then
                             ClearShelf(X)
                             ShelfCount = ShelfCount - 1
+                            _FileCase(I).ShelfCounts -= 1
                         End If
                     Next
-                    _FileCase(I).ShelfPlaced = False
+                    If _FileCase(I).ShelfCounts = 0 Then _FileCase(I).ShelfPlaced = False
                     _FileCase(I).SuspendedShelfHeightSide1 = 0
                     _FileCase(I).SuspendedShelfHeightSide2 = 0
                     _FileCase(I).SuspendedShelfStyle_side1 = ""
                     _FileCase(I).SuspendedShelfStyle_side2 = ""
-                    _FileCase(I).ShelfCounts = 0
                     _FileCase(I).SuspendedShelfRows_Side1 = 0
                     _FileCase(I).SuspendedShelfRows_Side2 = 0
                 End If
@@ -187,7 +188,10 @@ Partial Public Class frmBuilder
     ''' </summary>
     Private Sub mnuEditClearAllShelves_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuEditClearAllShelves.Click
         For I As Integer = 0 To 39
-            If _Shelf(I).Placed And _Shelf(I).ShelfType <> ctlShelves.ShelfTypes.suspended_shelf Then ClearShelf(I)
+            If _Shelf(I).Placed And _Shelf(I).ShelfType <> ctlShelves.ShelfTypes.suspended_shelf Then
+                _FileCase(_Shelf(I).BaseCaseIndex).ShelfCounts -= 1
+                ClearShelf(I)
+            End If
         Next
         mnuPopupShelvesDeleteAllFromRun_Click(sender, e)
         ShelfCount = 0
@@ -368,6 +372,7 @@ Partial Public Class frmBuilder
         End If
         frm.ShowDialog()
         frm.chkShowDialog.Enabled = True
+        frm.Dispose()
     End Sub
 
     Private Sub mnuPopupShelvesOptions_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuPopupShelvesOptions.Click
@@ -406,6 +411,7 @@ Partial Public Class frmBuilder
         Dim frm As New frmDrawerOptions
 
         frm.ShowDialog()
+        frm.Dispose()
 
         ' The options are applied whenever the drawer is placed. No cancel value is checked here.
         With _Drawer(CurrentDrawerIndex)
