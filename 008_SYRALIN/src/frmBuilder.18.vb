@@ -316,7 +316,7 @@ Masuk:
                                     .CaseError = True
                                 End If
                             Else
-                                If _FileCase(ControlArrayIndex - 1).DrawerPlaced Then
+                                If ControlArrayIndex > 0 AndAlso _FileCase(ControlArrayIndex - 1).DrawerPlaced Then
                                     Select Case .CaseWidth
                                         Case clsPatterns.CaseWidths.CW_48, clsPatterns.CaseWidths.CW_60, clsPatterns.CaseWidths.CW_72
                                             Select Case .CaseHeight
@@ -343,7 +343,7 @@ Masuk:
                         If CaseCount > 1 Then
                             ' For a right reference return, the neighbour to the left must have a
                             ' drawer placed.
-                            If _FileCase(Math.Abs(ControlArrayIndex - 1)).DrawerPlaced Then
+                            If ControlArrayIndex > 0 AndAlso _FileCase(Math.Abs(ControlArrayIndex - 1)).DrawerPlaced Then
                                 Select Case .CaseWidth
                                     Case clsPatterns.CaseWidths.CW_48, clsPatterns.CaseWidths.CW_60, clsPatterns.CaseWidths.CW_72
                                         Select Case .CaseHeight
@@ -365,9 +365,9 @@ Masuk:
                         ' position.
                         verticalLabel(ControlArrayIndex).Enabled = False
                     ElseIf .HorizontalType = clsPatterns.HorizontalTypes.ReferenceTop Then
-                        ' At index 0 there is no left position. Math.Abs(0 - 1) = 1, so both
-                        ' comparisons read position 1.
-                        If (_FileCase(Math.Abs(ControlArrayIndex - 1)).HorizontalType = clsPatterns.HorizontalTypes.Horizontal) And (_FileCase(ControlArrayIndex + 1).HorizontalType = clsPatterns.HorizontalTypes.Horizontal) Then
+                        ' At index 0 there is no left position, so the neighbour test fails
+                        ' there.
+                        If ControlArrayIndex > 0 AndAlso ((_FileCase(Math.Abs(ControlArrayIndex - 1)).HorizontalType = clsPatterns.HorizontalTypes.Horizontal) And (_FileCase(ControlArrayIndex + 1).HorizontalType = clsPatterns.HorizontalTypes.Horizontal)) Then
                             Select Case .CaseWidth
                                 Case clsPatterns.CaseWidths.CW_48, clsPatterns.CaseWidths.CW_60, clsPatterns.CaseWidths.CW_72
                                     Select Case .CaseHeight
@@ -430,7 +430,7 @@ Masuk:
                         If CaseCount > 1 Then
                             ' For the right return the qualifying neighbour is the one to the
                             ' left, with the same shelf or backer rule.
-                            If (_FileCase(Math.Abs(ControlArrayIndex - 1)).ShelfPlaced) Or (_FileCase(Math.Abs(ControlArrayIndex - 1)).WWBacker <> clsWorkwall.WorkwallBackers.None) Then
+                            If ControlArrayIndex > 0 AndAlso ((_FileCase(Math.Abs(ControlArrayIndex - 1)).ShelfPlaced) Or (_FileCase(Math.Abs(ControlArrayIndex - 1)).WWBacker <> clsWorkwall.WorkwallBackers.None)) Then
                                 Select Case .CaseWidth
                                     Case clsPatterns.CaseWidths.CW_48, clsPatterns.CaseWidths.CW_60, clsPatterns.CaseWidths.CW_72
                                         Select Case .CaseHeight
@@ -450,7 +450,7 @@ Masuk:
                         End If
                         verticalLabel(ControlArrayIndex).Enabled = False
                     ElseIf .HorizontalType = clsPatterns.HorizontalTypes.ReferenceTop Then
-                        If (_FileCase(Math.Abs(ControlArrayIndex - 1)).HorizontalType = clsPatterns.HorizontalTypes.Horizontal) And (_FileCase(ControlArrayIndex + 1).HorizontalType = clsPatterns.HorizontalTypes.Horizontal) Then
+                        If ControlArrayIndex > 0 AndAlso ((_FileCase(Math.Abs(ControlArrayIndex - 1)).HorizontalType = clsPatterns.HorizontalTypes.Horizontal) And (_FileCase(ControlArrayIndex + 1).HorizontalType = clsPatterns.HorizontalTypes.Horizontal)) Then
                             Select Case .CaseWidth
                                 Case clsPatterns.CaseWidths.CW_48, clsPatterns.CaseWidths.CW_60, clsPatterns.CaseWidths.CW_72
                                     Select Case .CaseHeight
@@ -469,7 +469,7 @@ Masuk:
                     ElseIf .HorizontalType = clsPatterns.HorizontalTypes.Portals Then
                         ' A portal needs Horizontal neighbours on both sides. The first pass also
                         ' rejects it as the last case, but this pass does not.
-                        If (_FileCase(Math.Abs(ControlArrayIndex - 1)).HorizontalType = clsPatterns.HorizontalTypes.Horizontal) And (_FileCase(ControlArrayIndex + 1).HorizontalType = clsPatterns.HorizontalTypes.Horizontal) Then
+                        If ControlArrayIndex > 0 AndAlso ((_FileCase(Math.Abs(ControlArrayIndex - 1)).HorizontalType = clsPatterns.HorizontalTypes.Horizontal) And (_FileCase(ControlArrayIndex + 1).HorizontalType = clsPatterns.HorizontalTypes.Horizontal)) Then
                             Select Case .CaseWidth
                                 Case clsPatterns.CaseWidths.CW_48, clsPatterns.CaseWidths.CW_60, clsPatterns.CaseWidths.CW_72, clsPatterns.CaseWidths.CW_84, clsPatterns.CaseWidths.CW_96
                                     Select Case .CaseHeight
