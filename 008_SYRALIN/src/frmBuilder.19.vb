@@ -85,11 +85,11 @@ Partial Public Class frmBuilder
                             Case clsPatterns.CaseHeights.CH_44
 
                                 ' Over 2 suspended rows is an error when a credenza or floor shelf
-                                ' also sits on that side. The front-floor test reads side 2 rows.
+                                ' also sits on that side. The front-floor test reads side 1 rows.
                                 If (.SuspendedShelfRows_Side1 > 2 And IsShelfPlacedfront_Credenza(I)) _
                                 Or (.SuspendedShelfRows_Side2 > 2 And IsShelfPlacedBack_Credenza(I)) _
                                 Or (.SuspendedShelfRows_Side2 > 2 And IsShelfPlacedBack_Floor(I)) _
-                                Or (.SuspendedShelfRows_Side2 > 2 And IsShelfPlacedFront_Floor(I)) Then
+                                Or (.SuspendedShelfRows_Side1 > 2 And IsShelfPlacedFront_Floor(I)) Then
                                     .CaseError = True
                                 Else
                                     If .SuspendedShelfHeightSide1 >= 40 Or .SuspendedShelfHeightSide2 >= 40 Then
@@ -207,6 +207,7 @@ Partial Public Class frmBuilder
         DoChangeType = True
         Dim FrmSelections As New frmSelections
         FrmSelections.ShowDialog()
+        FrmSelections.Dispose()
         ' On cancel nothing below runs and the case keeps its type and width.
         If CancelOption = True Then Exit Sub
         With _FileCase(CurrentCaseIndex)
