@@ -259,7 +259,8 @@ Partial Public Class frmBuilder
                 End If
             End If
         Else
-            ' Cases that are neither Horizontal nor Shell are refused without updating Placeable.
+            ' Cases that are neither Horizontal nor Shell are refused.
+            _CurrentShelf.Placeable = PlaceMent.NotOk_Place
             Return False
         End If
         ' Reached only when the shelf type matches none of the three branches. The function then
