@@ -113,6 +113,7 @@ Partial Public Class frmBuilder
 
             frm2 = New frmSelections
             frm2.ShowDialog()
+            frm2.Dispose()
 
             ' The defined wall is the room width less the left margin and one case depth. For
             ' example 300 - (50 + 44) = 206 px, shown as "103 in.". This runs before the cancel
@@ -153,8 +154,10 @@ Partial Public Class frmBuilder
                     ' Moves the vertical power location from the previously placed case onto the
                     ' new one and clears it there. Reading CaseCount - 1 needs at least one case
                     ' already placed.
-                    .VerticalPowerLocation = _FileCase(CaseCount - 1).LeftVerticalPowerLocation
-                    _FileCase(CaseCount - 1).LeftVerticalPowerLocation = clsPatterns.PowerVerticalLocations.NoneAccess
+                    If CaseCount > 0 Then
+                        .VerticalPowerLocation = _FileCase(CaseCount - 1).LeftVerticalPowerLocation
+                        _FileCase(CaseCount - 1).LeftVerticalPowerLocation = clsPatterns.PowerVerticalLocations.NoneAccess
+                    End If
 
                 End If
 
