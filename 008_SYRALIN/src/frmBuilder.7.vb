@@ -431,8 +431,10 @@ Partial Public Class frmBuilder
                 Application.DoEvents()
             End If
         End If
-        ' Resets the cursor on every move, including the No cursor set in MouseHover.
-        lblHandleVertical.Cursor = Cursors.SizeNS
+        ' Resets the cursor on every move, except while the work wall is at its shelf limit.
+        If AllowDragResize OrElse Not ((PatternType = PatternTypes.Workwall) AndAlso (FindShelves3() = 3)) Then
+            lblHandleVertical.Cursor = Cursors.SizeNS
+        End If
     End Sub
 
     Private Sub lblHandleVertical_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) _
