@@ -221,7 +221,7 @@ Partial Public Class frmBuilder
 
                 ElseIf currentWidth > 174 + EdgePad / 2 And currentWidth <= 198 Then
                     Return clsPatterns.CaseWidths.CW_90
-                ElseIf currentWidth > 198 And currentWidth <= 198 + EdgePad * 3 / 2 Then
+                ElseIf currentWidth > 198 And currentWidth <= 186 + EdgePad * 3 / 2 Then
                     Return clsPatterns.CaseWidths.CW_90
 
                 ElseIf currentWidth > 186 + EdgePad * 3 / 2 And currentWidth <= 222 Then
@@ -369,7 +369,7 @@ Partial Public Class frmBuilder
 
                 ElseIf currentWidth > 180 + NewDepth + EdgePad / 2 And currentWidth <= 204 + NewDepth Then
                     Return clsPatterns.CaseWidths.CW_90
-                ElseIf currentWidth > 204 + NewDepth And currentWidth <= 204 + NewDepth + EdgePad * 3 / 2 Then
+                ElseIf currentWidth > 204 + NewDepth And currentWidth <= 192 + NewDepth + EdgePad * 3 / 2 Then
                     Return clsPatterns.CaseWidths.CW_90
 
                 ElseIf currentWidth > 192 + NewDepth + EdgePad * 3 / 2 And currentWidth <= 228 + NewDepth Then
