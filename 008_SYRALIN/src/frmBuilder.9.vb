@@ -567,11 +567,14 @@ Partial Public Class frmBuilder
             Color.White, Color.DodgerBlue, LinearGradientMode.Vertical)
         Dim G As Graphics = e.Graphics
         G.FillRectangle(grad_brush, grad_rect)
+        grad_brush.Dispose()
         ' The origin moves to the bottom and the drawing turns 270 degrees, so the text runs
         ' bottom to top. The x coordinate then runs along the label height.
         e.Graphics.TranslateTransform(0, picTypesLabel.Height)
         e.Graphics.RotateTransform(270)
-        G.DrawString("T y p e s", New Font("Verdana", 12, FontStyle.Italic, GraphicsUnit.Pixel), Brushes.Orange, 0, 2)
+        Using typesFont As New Font("Verdana", 12, FontStyle.Italic, GraphicsUnit.Pixel)
+            G.DrawString("T y p e s", typesFont, Brushes.Orange, 0, 2)
+        End Using
     End Sub
 
     ''' <summary>
