@@ -262,11 +262,14 @@ Public Class frmPowerLocation
           ' Only a powered choice spreads, and only to sides that are already powered. For
           ' example, if this is set to Circuit_4, a case with Hardwire vertical power becomes
           ' Circuit_4, but one with NonePowered stays unpowered. Choosing None changes no other
-          ' case. This branch leaves other cases' LeftVerticalPower as it is.
+          ' case. Other cases' LeftVerticalPower follows as well.
           If CurrCase.LeftVerticalPower <> clsPatterns.PowerOptions.NonePowered Then
             'check for change in vertical power
             If _FileCase(Index).VerticalPower <> CurrCase.LeftVerticalPower And _FileCase(Index).VerticalPower <> clsPatterns.PowerOptions.NonePowered Then
               _FileCase(Index).VerticalPower = CurrCase.LeftVerticalPower
+            End If
+            If _FileCase(Index).LeftVerticalPower <> CurrCase.LeftVerticalPower And _FileCase(Index).LeftVerticalPower <> clsPatterns.PowerOptions.NonePowered Then
+              _FileCase(Index).LeftVerticalPower = CurrCase.LeftVerticalPower
             End If
             If _FileCase(Index).HorizontalPower <> CurrCase.LeftVerticalPower And _FileCase(Index).HorizontalPower <> clsPatterns.PowerOptions.NonePowered Then
               _FileCase(Index).HorizontalPower = CurrCase.LeftVerticalPower
