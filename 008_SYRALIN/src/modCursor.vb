@@ -27,7 +27,9 @@ Module modCursor
             ' Resources are looked up as assembly name, dot, file name; GetManifestResourceStream
             ' returns Nothing when no such resource is embedded.
             iostream = System.Reflection.Assembly.GetExecutingAssembly.GetManifestResourceStream(strAsmName & "." & cursorFileName(iCsrIdx))
-            customCursors(iCsrIdx) = New Cursor(iostream)
+            Using iostream
+                customCursors(iCsrIdx) = New Cursor(iostream)
+            End Using
         Next
 
 
