@@ -14,7 +14,7 @@ Module modRegistry
 
         Dim TempStr As String = Nothing
         Dim RegHive As RegistryKey
-        Dim rKey As RegistryKey
+        Dim rKey As RegistryKey = Nothing
 
         'First make sure you know which hive you're dealing with
         Select Case Hive
@@ -50,6 +50,9 @@ Module modRegistry
         Catch ex As Exception
             ErrInfo = ex.Message
         Finally
+            If Not rKey Is Nothing Then
+                rKey.Close()
+            End If
             'This relates to the early call and bails if not defined
             If ErrInfo = "" And TempStr = "" Then
                 ErrInfo = "No value found for requested registry key"
