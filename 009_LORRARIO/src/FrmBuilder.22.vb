@@ -263,7 +263,7 @@ Partial Public Class frmBuilder
                         ' back. A glazed or open back set aside for it is rebuilt.
                         cTile(Index).Level = cTile(Index).PlacedLevel
                         cTile(Index).PanelLocation = cTile(Index).PlacedLocation
-                        SnapTileIntoPlace(Index, cTile(Index).PanelLocation, False)
+                        SnapTileIntoPlace(Index, cTile(Index).PanelLocation, True)
                         If GlazedBackIndex <> 100 Then
                             ClearPad(GlazedBackIndex)
                             PlaceGlazeOpenBack(Index)
