@@ -70,12 +70,11 @@ Partial Public Class frmBuilder
                     If .Visible Then
                         .Type = cmm.INI_Read("Panels", cntTab & "_pType", LoadPath, "")
                         .pHeight = ConvertPanelHeight_STR_PH(cmm.INI_Read("Panels", cntTab & "_pHeight", LoadPath, ""))
-                        ' The saved string is converted to an Integer implicitly, so an empty or
-                        ' non-numeric color on a visible panel throws and the load returns False
-                        ' from the Catch.
-                        .PanelColor = ColorTranslator.FromOle(cmm.INI_Read("Panels", cntTab & "_pColor", LoadPath, ""))
-                        .OutsidePanel_Color = ColorTranslator.FromOle(cmm.INI_Read("Panels", cntTab & "_pColorOut", LoadPath, ""))
-                        .InsidePanel_Color = ColorTranslator.FromOle(cmm.INI_Read("Panels", cntTab & "_pColorIn", LoadPath, ""))     '082106
+                        ' The saved string is converted with ConvertStrToInt, as for tiles, so an
+                        ' empty color on a visible panel does not end the load.
+                        .PanelColor = ColorTranslator.FromOle(ConvertStrToInt(cmm.INI_Read("Panels", cntTab & "_pColor", LoadPath, "")))
+                        .OutsidePanel_Color = ColorTranslator.FromOle(ConvertStrToInt(cmm.INI_Read("Panels", cntTab & "_pColorOut", LoadPath, "")))
+                        .InsidePanel_Color = ColorTranslator.FromOle(ConvertStrToInt(cmm.INI_Read("Panels", cntTab & "_pColorIn", LoadPath, "")))     '082106
                         .PanelACADColor = cmm.INI_Read("Panels", cntTab & "_pColor_ACAD", LoadPath, "")
                         .PartNumber = cmm.INI_Read("Panels", cntTab & "_pPartNumber", LoadPath, "")
                         .FTCType = cmm.INI_Read("Panels", cntTab & "_pFTCType", LoadPath, "")
