@@ -229,6 +229,7 @@ Partial Public Class frmBuilder
             End If
         Next
         ' ItemCount holds the index of the last row, one less than the row count.
+        ReDim Preserve PanelOptionPreview(m)
         PanelOptionPreview(m).ItemCount = ItemIndex
     End Sub
 
