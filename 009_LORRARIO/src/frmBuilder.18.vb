@@ -194,10 +194,10 @@ Partial Public Class frmBuilder
     End Sub
 
     ''' <summary>
-    ''' TopMost is reapplied every time the window is activated.
+    ''' TopMost is reapplied from the Always On Top option every time the window is activated.
     ''' </summary>
     Private Sub frmBuilder_Activated(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Activated
-        Me.TopMost = True
+        Me.TopMost = boolAlwaysOnTop
     End Sub
 
     Private Sub frmBuilder_FormClosed(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
@@ -222,8 +222,8 @@ Partial Public Class frmBuilder
     End Sub
 
     Private Sub frmBuilder_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
-        ' PromptForSaving returns True only when the user chose Cancel, which keeps the window
-        ' open.
+        ' PromptForSaving returns True when the user chose Cancel or the save did not happen,
+        ' which keeps the window open.
         If PromptForSaving() Then
             e.Cancel = True
         End If
@@ -255,11 +255,10 @@ Partial Public Class frmBuilder
                 Return False
             Else
                 If strPanelTypeName = "" Then
-                    SaveAs()
+                    Return Not SaveAs()
                 Else
-                    SaveFiles()
+                    Return Not SaveFiles()
                 End If
-                Return False
             End If
         End If
     End Function
@@ -479,7 +478,7 @@ Partial Public Class frmBuilder
             ' tiles on opposite sides can change part numbers, so all part numbers are reassigned
             ' whenever those two sides differ.
             If Not NewPanel Then
-                CatalogView_Panel(Idx_All, boolCatalogView, True, "36", False)
+                CatalogView_Panel(Idx_All, boolCatalogView, True, If(cPanel(Idx_All).Type = cHWPanel.PanelTypes.PT_GlassPanel, "24", "36"), False)
 
                 'Check for partnumber change for tqb on-off 5/4/6
                 If cPanel(Idx_All).Type = cHWPanel.PanelTypes.PT_Super Then
