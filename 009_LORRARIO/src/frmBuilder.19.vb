@@ -330,7 +330,7 @@ Partial Public Class frmBuilder
                 End If
                 If Cancel Then
                     Cancel = False
-                    IncompleteOptions(True, 0)
+                    IncompleteOptions(True, index)
                 End If
             End If
         Else
