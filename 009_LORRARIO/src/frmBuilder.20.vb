@@ -30,6 +30,7 @@ Partial Public Class frmBuilder
             Status = "Must select a base for this panel before stacking pads."
             Ok_Stackon = False
         ElseIf cPanel(0).StackOnCount >= 7 Then
+            Status = "Cannot add more than 7 Stack Ons to this panel."
             Ok_Stackon = False
         ElseIf boolFTCAdded = True Then
             Status = "  Can't add pad to top of a 24"" Floor To Ceiling"
@@ -79,17 +80,19 @@ Partial Public Class frmBuilder
                         ' The 10in and 16in pads stop at five stack-ons, which is tighter than the
                         ' limit of 7 above.
                         If cPanel(0).StackOnCount >= 5 Then
+                            Status = "Cannot add a 10"" Stack On to a panel with 5 Stack Ons."
                             Ok_Stackon = False
                         Else
                             Ok_Stackon = True
                         End If
                     End If
                 Case 1  '16
-                    If cPanel(0).pHeightTotal >= 224 Then
+                    If cPanel(0).pHeightTotal >= 212 Then
                         Status = "Cannot add a 16"" Stack On because the max panel height is 120""."
                         Ok_Stackon = False
                     Else
                         If cPanel(0).StackOnCount >= 5 Then
+                            Status = "Cannot add a 16"" Stack On to a panel with 5 Stack Ons."
                             Ok_Stackon = False
                         Else
                             Ok_Stackon = True
@@ -185,7 +188,7 @@ Partial Public Class frmBuilder
     Handles picNRCOption.MouseDown
         If e.Button = MouseButtons.Left Then
 
-            CatalogView_Panel(0, True, True, "36", True)
+            CatalogView_Panel(0, True, True, If(cPanel(0).Type = cHWPanel.PanelTypes.PT_GlassPanel, "24", "36"), True)
         End If
     End Sub
     ''' <summary>
@@ -198,7 +201,7 @@ Partial Public Class frmBuilder
         IntcurrentTile = mTileInfo.FindAvailableTileIndex
         ' 100 means no slot is free. The method stops before any tile is touched.
         If IntcurrentTile = 100 Then
-            MsgBox("Error - Ran out of Tiles to place.", vbQuestion + vbInformation, "  ProjectPanel - Error")
+            MsgBox("Error - Ran out of Tiles to place.", vbCritical, "  ProjectPanel - Error")
             Exit Sub
         End If
         Select Case index
