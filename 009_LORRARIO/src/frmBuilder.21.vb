@@ -254,7 +254,7 @@ Partial Public Class frmBuilder
             If Top >= TileTop And Top <= TileBottom - 3 Then
                 'Top of tile is below the top of existing tile and 3 or more from the bottom
                 ' check to the left
-                If Left >= TileLeft And Left <= TileRight Then
+                If (Left >= TileLeft And Left <= TileRight) Or (Left <= TileLeft And Right >= TileRight) Then
                     'left of tile is to the right of left existing tile and left of right existing tile
                     CheckIfPadOverPad = True
                     GoTo FunctionExit
@@ -267,7 +267,7 @@ Partial Public Class frmBuilder
             ElseIf Bottom >= TileTop + 3 And Bottom <= TileBottom Then
                 'Bottom of tile is 3 or more below the top of existing tile and not below its bottom
                 ' check to the left
-                If Left >= TileLeft And Left <= TileRight Then
+                If (Left >= TileLeft And Left <= TileRight) Or (Left <= TileLeft And Right >= TileRight) Then
                     'left of tile is to the right of left existing tile and left of right existing tile
                     CheckIfPadOverPad = True
                     GoTo FunctionExit
@@ -280,7 +280,7 @@ Partial Public Class frmBuilder
             ElseIf Top <= TileTop And Bottom >= TileBottom Then
                 'Tile on both sides of new tile
                 ' check to the left
-                If Left >= TileLeft And Left <= TileRight Then
+                If (Left >= TileLeft And Left <= TileRight) Or (Left <= TileLeft And Right >= TileRight) Then
                     'left of tile is to the right of left existing tile and left of right existing tile
                     CheckIfPadOverPad = True
                     GoTo FunctionExit
