@@ -453,6 +453,8 @@ Partial Public Class frmBuilder
                 'cannot right click edit panel color if this panel is a topper 
                 If cPanel(selectedPanelIndex).Topper = cHWPanel.AttachTopperType.AT_Fabric Then
                     PopUpLocation = PBDragButton.PanelLocations.Inside
+                Else
+                    PopUpLocation = PBDragButton.PanelLocations.None_TL
                 End If
             Else
                 PopUpLocation = PBDragButton.PanelLocations.None_TL
@@ -472,6 +474,8 @@ Partial Public Class frmBuilder
                 'cannot right click edit panel color if this panel is a topper 
                 If cPanel(selectedPanelIndex).Topper = cHWPanel.AttachTopperType.AT_Fabric Then
                     PopUpLocation = PBDragButton.PanelLocations.Outside
+                Else
+                    PopUpLocation = PBDragButton.PanelLocations.None_TL
                 End If
             Else
                 PopUpLocation = PBDragButton.PanelLocations.None_TL
@@ -503,6 +507,8 @@ Partial Public Class frmBuilder
                 'cannot right click edit panel color if this panel is a topper 
                 If cPanel(selectedPanelIndex).Topper = cHWPanel.AttachTopperType.AT_Fabric Then
                     PopUpLocation = PBDragButton.PanelLocations.Outside
+                Else
+                    PopUpLocation = PBDragButton.PanelLocations.None_TL
                 End If
             Else
                 PopUpLocation = PBDragButton.PanelLocations.None_TL
@@ -574,14 +580,15 @@ Partial Public Class frmBuilder
 
         ' Guide lines: y=85 marks the 120" maximum height and y=165 the 80" load cut-off. Each
         ' label sits 10 pixels above its line.
+        Dim fntLabel As New Font("Arial", 7)
         g.DrawLine(pLine, 0, height, 400, height)
-        g.DrawString("120"" Limit - Max Height", New Font("Arial", 7), Brushes.CornflowerBlue, 245, 75)
+        g.DrawString("120"" Limit - Max Height", fntLabel, Brushes.CornflowerBlue, 245, 75)
 
         g.DrawLine(pLine, 0, 165, 400, 165)
-        g.DrawString("80"" Limit - Load Cut-Off", New Font("Arial", 7), Brushes.CornflowerBlue, 245, 155)
+        g.DrawString("80"" Limit - Load Cut-Off", fntLabel, Brushes.CornflowerBlue, 245, 155)
 
         pLine.Dispose()
-        g.Dispose()
+        fntLabel.Dispose()
     End Sub
 #End Region
     ''' <summary>
@@ -599,6 +606,8 @@ Partial Public Class frmBuilder
             'cannot right click edit panel color if this panel is a topper 
             If cPanel(selectedPanelIndex).Topper = cHWPanel.AttachTopperType.AT_Fabric Then
                 mnuPanelColorOption.Enabled = True
+            Else
+                mnuPanelColorOption.Enabled = False
             End If
         Else
             mnuPanelColorOption.Enabled = False
@@ -677,7 +686,7 @@ Partial Public Class frmBuilder
 
 
         If detailProperty = "Options" Then
-            CatalogView_Panel(selectedPanelIndex, True, True, "36", False)
+            CatalogView_Panel(selectedPanelIndex, True, True, If(cPanel(selectedPanelIndex).Type = cHWPanel.PanelTypes.PT_GlassPanel, "24", "36"), False)
 
         ElseIf detailProperty = "Color" Then
             If cPanel(selectedPanelIndex).Type = cHWPanel.PanelTypes.PT_Monolithic Then
