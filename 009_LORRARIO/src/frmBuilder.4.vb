@@ -82,6 +82,7 @@ Private Sub InitializeComponentPart4()
         Me.InsidePanel_7.BackColor = System.Drawing.Color.White
         Me.InsidePanel_7.BackgroundImageLayout = System.Windows.Forms.ImageLayout.None
         Me.InsidePanel_7.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.InsidePanel_7.ContextMenuStrip = Me.mnuPopupPanel
         Me.InsidePanel_7.Cursor = System.Windows.Forms.Cursors.Default
         Me.InsidePanel_7.Font = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.InsidePanel_7.ForeColor = System.Drawing.SystemColors.WindowText
