@@ -695,20 +695,29 @@ Partial Public Class frmBuilder
 	Private Sub PicturePanelType()
 		' Markers are hidden so they do not appear in the captured image. DoEvents lets the
 		' controls repaint before the capture.
+		Dim i As Integer
+		Dim optVisible(14) As Boolean
+		For i = 0 To 14
+			optVisible(i) = cTile(i).picOption.Visible
+		Next i
 		OptionCheckMarkerOff((False))
 		Call System.Windows.Forms.Application.DoEvents()
 		bmpPanelType = cCopy.GetFormImage(pnlType)
 		' The scale factor is passed as the string "0.85", which shrinks the image to 85 percent.
 		bmpPanelType = cmm.ResizedBitmap("0.85", bmpPanelType)
-		' Restoring shows option markers on every placed tile except kitted Front tiles. This can
-		' differ from the visibility AssignAllPartNumbers set.
+		' Restoring puts each placed tile's option marker back to its visibility before the
+		' capture.
 		OptionCheckMarkerOff((True))
+		For i = 0 To 14
+			If cTile(i).Placed Then
+				cTile(i).picOption.Visible = optVisible(i)
+			End If
+		Next i
 	End Sub
 	
 	Private Sub SavePanelBMP(ByVal filePath As String)
-		' Any failure while capturing or saving is swallowed, and the caller gets no indication
-		' that it failed.
-		On Error Resume Next
+		' Any failure while capturing or saving is shown to the user.
+		On Error GoTo SaveFailed
 		Dim tmpFormat As System.Drawing.Imaging.ImageFormat
 		Dim tmpFilePath As String
 		tmpFormat = System.Drawing.Imaging.ImageFormat.Jpeg
@@ -719,6 +728,9 @@ Partial Public Class frmBuilder
 		Dim jpegBytes As New System.IO.MemoryStream
 		bmpPanelType.Save(jpegBytes, tmpFormat)
 		System.IO.File.WriteAllBytes(tmpFilePath, jpegBytes.ToArray())
+		Exit Sub
+SaveFailed:
+		MsgBox(Err.Description, MsgBoxStyle.Information, "Saving picture File - Error")
 	End Sub
 	
 	''' <summary>
