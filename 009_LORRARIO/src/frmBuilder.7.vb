@@ -135,7 +135,7 @@ Partial Public Class frmBuilder
             Me.strsifTag3 = input
             UpdateFrameProperty(0)
         End If
-        Me.TopMost = True
+        Me.TopMost = boolAlwaysOnTop
     End Sub
 
 #End Region
@@ -334,6 +334,7 @@ Partial Public Class frmBuilder
         Dim result As MsgBoxResult
         Dim Index As Integer
         Dim intindex_AvailableTile As Short
+        result = MsgBox("Are you sure you want to match the inside of this panel to the outside?", MsgBoxStyle.YesNo Or MsgBoxStyle.Question, "  Confirm Match Inside To Outside")
         If result = MsgBoxResult.No Then Exit Sub
         For Index = 0 To 14
             With cTile(Index)
