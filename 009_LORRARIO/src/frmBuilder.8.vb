@@ -124,6 +124,12 @@ Partial Public Class frmBuilder
                         If cTile(Index_Op).Type = TileTypes.Slat Or cTile(Index_Op).Type = TileTypes.Fabric_Hard Then
                             PartNumber = "NTA-" & TileHeight & PartNumberCover & "-NN"
                             cTile(Index).PanelInKit = False
+                        ElseIf TileHeight = "32" Then
+                            PartNumber = "NJA-" & TileHeight & PartNumberCover
+                            cTile(Index).PanelInKit = False
+                        Else
+                            PartNumber = "NTA-" & TileHeight & PartNumberCover & "-NN"
+                            cTile(Index).PanelInKit = False
                         End If
                     ElseIf TileHeight = "32" Then
                         If cTile(Index_Op).Type = TileTypes.Monolithic_Removable Then
@@ -191,7 +197,7 @@ Partial Public Class frmBuilder
                     cTile(Index).PanelInKit = False
                 Else
                     FindOppositeIndexLetter(Index_Op)
-                    If OppositeSide_Power Or PadOppositeIndex_Type = "C" Then
+                    If Index_Op = 100 Or OppositeSide_Power Or PadOppositeIndex_Type = "C" Then
                         ' A 24-inch single has no suffix, giving "NNF-24xx".
                         If TileHeight = "24" Then
                             PartNumber = "NNF-" & TileHeight & PartNumberCover
@@ -203,6 +209,15 @@ Partial Public Class frmBuilder
                         cTile(Index).PanelInKit = False
                     ElseIf StructuralCrossbar(cTile(Index_Op).Level) Then
                         If cTile(Index_Op).Type = TileTypes.Slat Or cTile(Index_Op).Type = TileTypes.Fabric_Hard Then
+                            PartNumber = "NTF-" & TileHeight & PartNumberCover & "-NN"
+                            cTile(Index).PanelInKit = False
+                        ElseIf TileHeight = "24" Then
+                            PartNumber = "NNF-" & TileHeight & PartNumberCover
+                            cTile(Index).PanelInKit = False
+                        ElseIf TileHeight = "32" Then
+                            PartNumber = "NJF-" & TileHeight & PartNumberCover
+                            cTile(Index).PanelInKit = False
+                        Else
                             PartNumber = "NTF-" & TileHeight & PartNumberCover & "-NN"
                             cTile(Index).PanelInKit = False
                         End If
@@ -307,6 +322,9 @@ Partial Public Class frmBuilder
                             ElseIf StructuralCrossbar(cTile(Index_Op).Level) Then
                                 If cTile(Index_Op).Type = TileTypes.Slat Or cTile(Index_Op).Type = TileTypes.Fabric_Hard Then
                                     PartNumber = "NTM-" & TileHeight & PartNumberCover & "-NN"
+                                    cTile(Index).PanelInKit = False
+                                Else
+                                    PartNumber = "NTM-" & TileHeight & PartNumberCover
                                     cTile(Index).PanelInKit = False
                                 End If
                             ElseIf Asc(PadOppositeIndex_Type) < Asc("M") Then
@@ -414,6 +432,12 @@ Partial Public Class frmBuilder
                                 cTile(Index).PanelInKit = False
                             ElseIf StructuralCrossbar(cTile(Index_Op).Level) Then
                                 If cTile(Index_Op).Type = TileTypes.Slat Or cTile(Index_Op).Type = TileTypes.Fabric_Hard Then
+                                    PartNumber = "NTP-" & TileHeight & PartNumberCover & "-NN"
+                                    cTile(Index).PanelInKit = False
+                                ElseIf TileHeight = "32" Then
+                                    PartNumber = "NJP-" & TileHeight & PartNumberCover
+                                    cTile(Index).PanelInKit = False
+                                Else
                                     PartNumber = "NTP-" & TileHeight & PartNumberCover & "-NN"
                                     cTile(Index).PanelInKit = False
                                 End If
@@ -647,6 +671,15 @@ Partial Public Class frmBuilder
                                 If cTile(Index_Op).Type = TileTypes.Slat Or cTile(Index_Op).Type = TileTypes.Fabric_Hard Then
                                     PartNumber = "NTW-" & TileHeight & PartNumberCover & "-NN"
                                     cTile(Index).PanelInKit = False
+                                ElseIf TileHeight = "24" Then
+                                    PartNumber = "NNW-" & TileHeight & PartNumberCover
+                                    cTile(Index).PanelInKit = False
+                                ElseIf TileHeight = "32" Then
+                                    PartNumber = "NJW-" & TileHeight & PartNumberCover
+                                    cTile(Index).PanelInKit = False
+                                Else
+                                    PartNumber = "NTW-" & TileHeight & PartNumberCover & "-NN"
+                                    cTile(Index).PanelInKit = False
                                 End If
                             ElseIf Asc(PadOppositeIndex_Type) < Asc("W") Then
                                 If TileHeight = "24" Then
@@ -686,6 +719,9 @@ Partial Public Class frmBuilder
                             PartNumber = "NTW-" & TileHeight & PartNumberCover & "-NN"
                             cTile(Index).PanelInKit = False
                         End If
+                    Else
+                        PartNumber = "NNW-" & TileHeight & PartNumberCover
+                        cTile(Index).PanelInKit = False
                     End If
                 End If
 
