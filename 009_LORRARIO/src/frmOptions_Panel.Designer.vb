@@ -358,7 +358,7 @@ Partial Class frmOptions_Panel
         Me.optLaminate.RightToLeft = System.Windows.Forms.RightToLeft.No
         Me.optLaminate.Size = New System.Drawing.Size(56, 18)
         Me.optLaminate.TabIndex = 25
-        Me.optLaminate.Text = "Limate"
+        Me.optLaminate.Text = "Laminate"
         Me.optLaminate.UseVisualStyleBackColor = False
         '
         'pnlPower
