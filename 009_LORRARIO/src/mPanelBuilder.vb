@@ -68,6 +68,10 @@ Module mPanelBuilder
         Catch exc As Exception
             ' Any exception ends in this message box and is not passed to the caller.
             MsgBox(exc.ToString, MsgBoxStyle.Critical, "Panel Builder - Error")
+        Finally
+            ' The preview window keeps the bitmap to draw its pages, so it is released here only
+            ' when no preview window is opened.
+            If runInsideProjectSpec Then surfaceColorPens.Dispose()
         End Try
     End Sub
     ''' <summary>
