@@ -40,9 +40,9 @@ Module mReadCatalog
         sP = FindPartNumber_Full(sP, sW)
         Dim option_Data_for_edit As String = Nothing
         If EditOption Then
-            ' isFrame is tested before isNRC, so a call with both flags set takes its edit data
-            ' from FrameOptions.
-            If isFrame Then
+            ' A call with both flags set takes its edit data from NRCOptions, and a call with
+            ' isFrame alone from FrameOptions.
+            If isFrame AndAlso Not isNRC Then
                 ' Saved options are sent only when the slot has a nonzero option count and a
                 ' non-empty option string. Otherwise Y stays empty.
                 If cPanel(Index).FrameON_Counter > 0 And cPanel(Index).FrameOptions <> "" Then
@@ -274,12 +274,12 @@ Module mReadCatalog
                         For I = 1 To CInt(.NRCON_Level(II))
                             .NRCOption.ONs(II, I) = ONS(II, I)
 
-                            ' The flag is rewritten for every option, so it ends up reflecting
-                            ' only the last option copied. "??" and "?" mark an unchosen option.
-                            ' With no options the flag keeps its previous value.
+                            ' The flag is set by the first option and cleared by any unchosen one
+                            ' after it. "??" and "?" mark an unchosen option. With no options the
+                            ' flag keeps its previous value.
                             If .NRCOption.ONs(II, I) = "??" Or .NRCOption.ONs(II, I) = "?" Then
                                 .NRCOptionComplete = False
-                            Else
+                            ElseIf .NRCOptions = "" Then
                                 .NRCOptionComplete = True
                             End If
                             .NRCOption.ODs(II, I) = ODS(II, I)
@@ -317,7 +317,7 @@ Module mReadCatalog
                             .sifData.ONs(II, I) = ONS(II, I)
                             If .sifData.ONs(II, I) = "??" Or .sifData.ONs(II, I) = "?" Then
                                 .Complete = False
-                            Else
+                            ElseIf .FrameOptions = "" Then
                                 .Complete = True
                             End If
                             .sifData.ODs(II, I) = ODS(II, I)
@@ -373,7 +373,7 @@ Module mReadCatalog
 
                         If .sifData.ONs(II, I) = "??" Or .sifData.ONs(II, I) = "?" Then
                             .Complete = False
-                        Else
+                        ElseIf .TileOptions = "" Then
                             .Complete = True
                         End If
                         .sifData.ODs(II, I) = ODS(II, I)
@@ -388,6 +388,9 @@ Module mReadCatalog
 exithere:
         End If
 ExitSub:
+        sr.Close()
+        System.IO.File.Delete(sTempfilenameX)
+        System.IO.File.Delete(sTempFileNameY)
     End Sub
 
 End Module
