@@ -47,8 +47,7 @@ Partial Public Class frmPanelBuilder
                 Kill(FilePath)
             End If
 
-            ' File number 1 is hard-coded throughout. If an earlier save left through the Catch,
-            ' that path never closed it, so it is closed here before reopening.
+            ' File number 1 is hard-coded throughout, so it is closed here before reopening.
             FileClose(1)
 
             ' Every PrintLine in this routine and the helpers it calls writes to file number 1,
@@ -592,8 +591,7 @@ Partial Public Class frmPanelBuilder
                 End If
             Next SymbolNum
 
-            ' Closing the file here flushes the output before success is reported. The Catch path
-            ' returns without closing it.
+            ' Closing the file here flushes the output before success is reported.
             FileClose(1)
             Application.DoEvents()
 
@@ -604,6 +602,7 @@ Partial Public Class frmPanelBuilder
             MsgBox(Err.Source & " encountered the following error:" & vbCr & vbCr & "Error Number = " & Err.Number & vbCr & _
 "Error Description = " & Err.Description & vbCr & "Error Line = " & Erl, MsgBoxStyle.Exclamation, "  Error" & "  -  " & Err.Description)
             Err.Clear()
+            FileClose(1)
             ' The cursor is reset in case a caller set a wait cursor before the save failed.
             System.Windows.Forms.Cursor.Current = System.Windows.Forms.Cursors.Default
             Return (False)
