@@ -499,7 +499,7 @@ Partial Public Class frmBuilder
             ' Rebuilds the frame grid so the new tag value is shown.
             UpdateFrameProperty(0)
         End If
-        Me.TopMost = True
+        Me.TopMost = boolAlwaysOnTop
     End Sub
 
     Private Sub mnuPopupTile_Opening(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles mnuPopupTile.Opening
