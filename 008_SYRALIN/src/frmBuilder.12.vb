@@ -3,6 +3,8 @@ Imports System.Drawing.Drawing2D
 Partial Public Class frmBuilder
     Inherits System.Windows.Forms.Form
 
+    Private Shared ReadOnly LineLabelFont As New Font("Arial", 6.75)
+
     Private Function FindPartNumber_Shelf_FC(ByVal i As Integer) As String
 
         Dim PN As String
@@ -232,6 +234,7 @@ Partial Public Class frmBuilder
         DrawDefinedLengthLine(g, mypen, Drawing2D.LineCap.ArrowAnchor, Drawing2D.LineCap.NoAnchor)
         DrawHeight_DepthLines(g, mypen, Drawing2D.LineCap.ArrowAnchor, Drawing2D.LineCap.NoAnchor)
 
+        mypen.Dispose()
         mypen = New Pen(System.Drawing.Color.Plum, 1)
 
         ' Draw Trulength Lines 
@@ -322,7 +325,7 @@ Partial Public Class frmBuilder
                 mypen.StartCap = diamondCap
                 mypen.EndCap = noneCap
                 g.DrawLine(mypen, WhiteSpace, dLineBegin, WhiteSpace, yBreak - 5)
-                g.DrawString(Patterns.ConverteCaseHeightToString(NewHeight), New Font("Arial", 6.75), Brushes.CornflowerBlue, 23, yBreak - 5)
+                g.DrawString(Patterns.ConverteCaseHeightToString(NewHeight), LineLabelFont, Brushes.CornflowerBlue, 23, yBreak - 5)
                 mypen.StartCap = noneCap
                 mypen.EndCap = diamondCap
                 g.DrawLine(mypen, WhiteSpace, yBreak + 5, WhiteSpace, vLineEnd - 2)
@@ -332,7 +335,7 @@ Partial Public Class frmBuilder
                     mypen.StartCap = diamondCap
                     mypen.EndCap = noneCap
                     g.DrawLine(mypen, WhiteSpace, vLineEnd, dBreak - 3, xBreak - 3)
-                    g.DrawString(Patterns.ConverteDepthToString(NewDepth), New Font("Arial", 6.75), Brushes.CornflowerBlue, dBreak - 5, xBreak - 4)
+                    g.DrawString(Patterns.ConverteDepthToString(NewDepth), LineLabelFont, Brushes.CornflowerBlue, dBreak - 5, xBreak - 4)
                     mypen.StartCap = noneCap
                     mypen.EndCap = diamondCap
                     g.DrawLine(mypen, dBreak, xBreak + 3, dLineEnd - 2, yLineEnd)
@@ -340,7 +343,7 @@ Partial Public Class frmBuilder
                     mypen.StartCap = diamondCap
                     mypen.EndCap = noneCap
                     g.DrawLine(mypen, WhiteSpace, vLineEnd, dBreak - 2, xBreak - 3)
-                    g.DrawString(Patterns.ConverteDepthToString(NewDepth), New Font("Arial", 6.75), Brushes.CornflowerBlue, dBreak - 6, xBreak - 5)
+                    g.DrawString(Patterns.ConverteDepthToString(NewDepth), LineLabelFont, Brushes.CornflowerBlue, dBreak - 6, xBreak - 5)
                     mypen.StartCap = noneCap
                     mypen.EndCap = diamondCap
                     g.DrawLine(mypen, dBreak, xBreak + 2, dLineEnd - 1, yLineEnd)
@@ -376,7 +379,7 @@ Partial Public Class frmBuilder
         mypen.StartCap = noneCap
         g.DrawLine(mypen, CSng(WhiteSpace + (EndTruLength) / 2 + StartTruLength), 470, CSng(TrueLength + WHITE_SPACE + NewDepth), 470)
 
-        g.DrawString(TrueLengthLabel, New Font("Arial", 6.75), Brushes.Plum, BeginSpacer1, 465)
+        g.DrawString(TrueLengthLabel, LineLabelFont, Brushes.Plum, BeginSpacer1, 465)
 
     End Sub
 
@@ -692,6 +695,7 @@ Partial Public Class frmBuilder
         If showForm = True Then
             frmNewPanel = New frmNew
             frmNewPanel.ShowDialog()
+            frmNewPanel.Dispose()
         End If
 
         Dim CurrentLength As String

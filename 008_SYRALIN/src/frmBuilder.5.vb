@@ -490,6 +490,7 @@ Partial Public Class frmBuilder
 
             Dim b As New frmDrawerOptions
             b.ShowDialog()
+            b.Dispose()
 
             .Pull = NewPull
             .Front = NewFront
