@@ -230,6 +230,17 @@ Public Class BuilderTests
     End Sub
 
     <Fact>
+    Public Sub ADoorNamesItsSymbolsWithTheHeightJoinedAsEveryOtherFrame()
+        Launch(Sub(f)
+                   PickFrame(f, "BaseFrame_MouseDown", "DoorFrame")
+                   [Call](f, "Timer_Tick", Nothing, EventArgs.Empty)
+                   Find(f, "cboTypes").Text = "D1"
+                   Assert.True([Call](f, "SaveFiles"))
+               End Sub)
+        Assert.Contains("SN=-U27836DLL3", File.ReadAllLines(Path.Combine(Folder("sym"), "D1.msb")))
+    End Sub
+
+    <Fact>
     Public Sub AnOutletCoverLimitsTheWidthsAndAddsItsCoverPart()
         Launch(Sub(f)
                    PickFrame(f, "lblFram32_MouseDown", "lblFram32_0")

@@ -202,14 +202,17 @@ Public Class StartChainTests
     Public Sub AssignReplacesEachCodedBlockByThePanelBlockOfItsCode()
         If Not Alone() Then Return
         NewProject("PPU2", "P1.msb")
+        ' A code of one letter names no block: that block stays, and the others are replaced.
         Dim db As Database = Drawing("BLOCK CODE", "ATTDEF IText", "END", "BLOCK CHAIR", "ATTDEF PartNum", "END",
-                                     "BLOCK WXP1", "ATTDEF PartNum UNG236", "ATTDEF IText WX", "END",
+                                     "BLOCK WXP1", "ATTDEF PartNum UNG236", "ATTDEF IText WX", "ATTDEF Mfg HAW", "ATTDEF Enterprise E1", "END",
+                                     "INSERT CODE 70,0,0 0", "ATTRIB IText W",
                                      "INSERT CODE 0,0,0 0", "ATTRIB IText WX12", "INSERT CHAIR 9,9,0 0", "ATTRIB PartNum CH1",
                                      "INSERT CODE 50,0,0 2", "ATTRIB IText wx34")
         Dim window As frmProjectBuilt = Start("PPU2")
         Project(window).lstTypesBuilt.SetSelected(0, True)
         Run(Sub() Click(window, "cmdAssign"))
-        Assert.Equal({"CHAIR 9,9,0 0 0 PartNum=CH1", "WXP1 0,0,0 0 0 PartNum=UNG236 IText=WX", "WXP1 50,0,0 2 0 PartNum=UNG236 IText=WX"},
+        Assert.Equal({"CHAIR 9,9,0 0 0 PartNum=CH1", "CODE 70,0,0 0 0 IText=W", "WXP1 0,0,0 0 0 PartNum=UNG236 IText=WX Mfg=HAW Enterprise=E1",
+                      "WXP1 50,0,0 2 0 PartNum=UNG236 IText=WX Mfg=HAW Enterprise=E1"},
                      References(db, db.CurrentSpaceId).OrderBy(Function(r) r))
     End Sub
 
