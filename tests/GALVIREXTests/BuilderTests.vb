@@ -132,6 +132,11 @@ Public Class BuilderTests
                    Pick(f, "Ex_BaseFrame_MouseDown", "Ex_BaseFrame_0")
                    Assert.Equal(cHCPanel.PanelTypes.PT_Full, Panels()(0).Type)
                    Assert.Equal("VZFF-34xx-NNNNNR", Panels()(0).PartNumber)
+                   ' A hardwired raceway stays hardwired when its options are opened and kept.
+                   Panels()(0).pRacewayPowerType = cHCPanel.BaseRacewayPowerType.Hardwire
+                   Panels()(0).pRacewayPower = "C"
+                   [Call](f, "ShowPanelOption", False, False)
+                   Assert.Equal(cHCPanel.BaseRacewayPowerType.Hardwire, Panels()(0).pRacewayPowerType)
                    Pick(f, "Ex_OpenBaseFrame_MouseDown", "Ex_OpenBaseFrame_5")
                    Assert.Equal(cHCPanel.PanelTypes.PT_Open, Panels()(0).Type)
                    Assert.Equal(cHCPanel.PanelHeights.PH_74, Panels()(0).pHeight)
@@ -190,6 +195,11 @@ Public Class BuilderTests
                    [Global]("typeChanged") = False
                    Pick(f, "Ex_GlassFrame_WithRaceway_MouseDown", "Ex_GlassFrame_RC0")
                    Assert.False(DropTile(f, "Ex_Fabric_MouseDown", "Ex_Fabric_1", "OutsidePanel_0").Placed)
+                   ' A tall frame's face without raceway cover takes a matched wood set of any height.
+                   [Global]("typeChanged") = False
+                   Pick(f, "Ex_BaseFrame_MouseDown", "Ex_BaseFrame_5")
+                   Panels()(0).pRacewayCover_Outside = "N"
+                   Assert.True(DropTile(f, "Ex_WoodSet_MouseDown", "Ex_WoodSet_2", "OutsidePanel_0").Placed)
                End Sub)
     End Sub
 
@@ -319,6 +329,10 @@ Public Class BuilderTests
                    [Call](f, "lstTypesList_KeyDown", Types(f), New KeyEventArgs(Keys.Enter))
                    Assert.Equal(cHCPanel.PanelHeights.PH_42, Panels()(0).pHeight)
                    Assert.True(CBool([Global]("ShowOptionWindow")))
+                   ' A type that fails to load for the preview leaves the option window on and no preview.
+                   [Call](f, "SetPrintVariables", 0, New String() {"NONE.pty"})
+                   Assert.True(CBool([Global]("ShowOptionWindow")))
+                   Assert.False(CBool(f.GetType().GetField("PrintPreview", Flags).GetValue(f)))
                End Sub)
         Assert.Contains("Version=5.3.0.0", File.ReadAllLines(file2))
     End Sub
@@ -362,6 +376,14 @@ Public Class BuilderTests
                    AnswerFileDialog("N1.pty")
                    Assert.True(CBool([Call](f, "SaveAs")))
                    Assert.Equal("N1", Find(f, "cboTypes").Text)
+                   ' Cancelling the Save As the prompt opens keeps the window and its changes.
+                   [Global]("strPanelTypeName") = ""
+                   [Global]("typeChanged") = True
+                   Using cancel As New Timer With {.Interval = 100}
+                       AddHandler cancel.Tick, Sub() Application.OpenForms.Cast(Of Form)().Where(Function(d) d.Text = "Save As").SelectMany(AddressOf All).OfType(Of Button)().FirstOrDefault(Function(b) b.Text = "Cancel")?.PerformClick()
+                       cancel.Start()
+                       Assert.True(CBool([Call](f, "PromptForSaving")))
+                   End Using
                End Sub)
         Assert.True(File.Exists(Path.Combine(Folder("proj"), "C1.pty")))
         Assert.True(File.Exists(Path.Combine(Folder("sym"), "N1.msb")))
