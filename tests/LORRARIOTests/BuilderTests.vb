@@ -202,6 +202,12 @@ Public Class BuilderTests
                 Assert.Equal("C", CType(Member(builder, "lblPowerIndicator_Inside"), Label).Text)
                 Dim after = Enumerable.Range(0, 15).Where(Function(i) Tile(i).Placed).Select(Function(i) (Tile(i).Type, Tile(i).PanelLocation, Tile(i).Level, Tile(i).PartNumber)).ToList()
                 Assert.Equal(before, after)
+                ' A file saved before the inside and outside colour keys existed opens too.
+                File.WriteAllLines(Path.Combine(Folder("proj"), "T3.pty"), File.ReadAllLines(Path.Combine(Folder("proj"), "T1.pty")).Where(Function(l) Not l.Contains("_pColorIn=") AndAlso Not l.Contains("_pColorOut=")))
+                AnswerFileDialog("T3.pty")
+                Invoke(builder, "Menu_Click", "Open")
+                Invoke(builder, "Timer_Tick", Nothing, EventArgs.Empty)
+                Assert.EndsWith("[Tests - T3.pty]", builder.Text)
                 ' An old-format file opened over it, a 48 inch monolithic base, shows its own part number and colour.
                 File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..", "..", "..", "..", "..", "shared", "samples", "LORRARIO-old-format.pty"), Path.Combine(Folder("proj"), "Old.pty"))
                 AnswerFileDialog("Old.pty")
@@ -249,6 +255,12 @@ Public Class BuilderTests
                 Assert.False(CBool(Invoke(builder, "SaveFiles")))
                 Assert.Empty(Directory.GetFiles(Folder("proj")))
                 Assert.Equal("32", CType(Member(builder, "cboTypes"), ComboBox).Text)
+                ' Closing asks to save the change; a save that fails keeps the builder open.
+                DropPad(builder, HWPAD.TileTypes.Fabric, HWPAD.TileHeights.height_32in, False)
+                Directory.Delete(Folder("proj"))
+                Dim closing As New FormClosingEventArgs(CloseReason.UserClosing, False)
+                Invoke(builder, "frmBuilder_FormClosing", builder, closing)
+                Assert.True(closing.Cancel)
             End Sub)
     End Sub
 End Class
