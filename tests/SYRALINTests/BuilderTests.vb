@@ -150,4 +150,42 @@ Public Class BuilderTests
         Assert.Equal("True", New PBComm.cComm().INI_Read("Options", "Ruler", ini))
     End Sub
 
+    <Fact>
+    Public Sub TheBackSideTakesAFirstCase()
+        Launch(Sub(f)
+                   Find(f, "lblSide").Text = "BACK"
+                   Place(f, "picCase")
+                   Assert.Equal(1, [Global]("CaseCount"))
+                   Find(f, "lblSide").Text = "FRONT"
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ADraggedCaseSnapsToTheNearestCatalogueWidth()
+        Launch(Sub(f)
+                   Place(f, "picCase")
+                   Dim depth As Integer = CInt([Global]("NewDepth"))
+                   Assert.Equal(clsPatterns.CaseWidths.CW_108, [Call](f, "ResizeCaseToTheValidWidth", 210, ctlFileCase.CaseTypes.ReturnCase))
+                   Assert.Equal(clsPatterns.CaseWidths.CW_108, [Call](f, "ResizeCaseToTheValidWidth", 216 + depth, ctlFileCase.CaseTypes.FullCase))
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ClearingTheHangingShelvesOfTheRunKeepsTheCredenza()
+        Launch(Sub(f)
+                   Place(f, "picShell")
+                   For Each pic As String In {"picShelf2", "picShelf0"}
+                       [Call](f, "picShelf_MouseDown", Find(f, pic), New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0))
+                       CType([Global]("_Shelf"), ctlShelves())(CInt([Global]("CurrentShelfIndex"))).BaseCaseIndex = 0
+                       f.GetType().GetField("Ok_Place", Flags).SetValue(f, True)
+                       [Call](f, "picShelf_MouseUp", Find(f, pic), New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0))
+                   Next
+                   Assert.Equal(2, Cases()(0).ShelfCounts)
+                   [Call](f, "mnuPopupShelvesDeleteAllFromRun_Click", Nothing, EventArgs.Empty)
+                   Assert.True(Cases()(0).ShelfPlaced)
+                   [Call](f, "mnuEditClearAllShelves_Click", Nothing, EventArgs.Empty)
+                   Assert.False(Cases()(0).ShelfPlaced)
+               End Sub)
+    End Sub
+
 End Class
