@@ -463,11 +463,13 @@ Public Class StanchionKit
                 _graphics.DrawLine(pn_dash, L2, T1, L2, B1)
                 _graphics.DrawLine(pn_dash, W1, T1, W1, B1)
                 _graphics.DrawLine(pn_dash, W2, T1, W2, B1)
+                pn_dash.Dispose()
                 ' Hutch shelf and overhead share the same border and text position. When both are
                 ' set, the overhead is drawn second and covers the hutch shelf's.
                 If Me.hasHutchShelf Then
                     Dim p1 As New Pen(System.Drawing.Brushes.Gold, 5)
                     _graphics.DrawRectangle(p1, 0, 0, Me.Width - 1, Me.Height - 1)
+                    p1.Dispose()
                     If Me.HutchShelfIndex >= 0 Then
                         _graphics.DrawString(mDeclare.cHutchShelf(Me.HutchShelfIndex).Partnumber, Me.Font, System.Drawing.Brushes.White, 0, 2)
                     End If
@@ -475,6 +477,7 @@ Public Class StanchionKit
                 If Me.hasOverhead Then
                     Dim p As New Pen(System.Drawing.Brushes.SaddleBrown, 5)
                     _graphics.DrawRectangle(p, 0, 0, Me.Width - 1, Me.Height - 1)
+                    p.Dispose()
                     If Me.overheadIndex >= 0 Then
                         _graphics.DrawString(mDeclare.cOverhead(Me.overheadIndex).Partnumber, Me.Font, System.Drawing.Brushes.White, 0, 2)
                     End If
@@ -1016,7 +1019,9 @@ Public Class StanchionKit
                                              Me.Font, Brushes.Black, rc_left)
                         If Me.SelectCase Then Me.OnSelected(_graphics)
                         If Me.MouseOnCase Then Me.OnCase(_graphics)
+                        pn.Dispose()
                     End If
+                    pn_dash.Dispose()
                 Else
                     ' Unplaced kits show the width as Width / 5. A width that is not a multiple of
                     ' five prints with decimals, so 122 gives 24.4.
