@@ -195,7 +195,13 @@ Public Class BuilderTests
                    PlaceOpenBase(f)
                    PlaceOpenBase(f)
                    Assert.Equal(2, [Global]("baseCount"))
+                   ' Saved twice, the pair still takes one bracket, and every shelf has its Y.
+                   SaveAs(f, "B1")
+                   SaveAs(f, "B1")
                End Sub)
+        Dim sif = File.ReadAllLines(Path.Combine(Folder("sif"), "B1.sif"))
+        Assert.Equal("QT=1", sif(Array.IndexOf(sif, "TG=Ganging Brects") - 1))
+        Assert.DoesNotContain(File.ReadAllLines(Path.Combine(Folder("sym"), "B1.msb")), Function(l) l.StartsWith("IP=") AndAlso l.Contains(",,"))
     End Sub
 
     <Fact>
@@ -218,6 +224,42 @@ Public Class BuilderTests
                    DirectCast(f.GetType().GetProperty("mnuCmbHutchShelf", Flags).GetValue(f), ToolStripComboBox).Text = "Wood"
                    Assert.Equal("QUHT-1624-W", DirectCast([Global]("cHutchShelf"), HutchShelf())(0).Partnumber)
                    Assert.Equal(kitNumber, kit.Partnumber)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub LowerStorageOptionsKeepTheCenterShelvesOfATripleUnit()
+        Launch(Sub(f)
+                   PlaceOpenBase(f)
+                   Dim b = DirectCast([Global]("cBase"), BaseUnit())(0)
+                   b.BaseUnitConfigurationType = cStorage.BaseUnitConfiguration.Triple_HingedDoor_HingedDoor_HingedDoor_HingedDoor
+                   b.AccessoryShelf1 = 2 : b.AccessoryShelf2 = 1
+                   [Global]("currentBaseIndex") = 0
+                   [Call](f, "mnuBaseUnitOption_Click", Nothing, EventArgs.Empty)
+                   Assert.Equal({2, 1}, {b.AccessoryShelf1, b.AccessoryShelf2})
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub AReopenedTypeListsItsShelfOptionsOnce()
+        Launch(Sub(f)
+                   PlaceOpenBase(f)
+                   SaveAs(f, "T1")
+                   Dim pty = Path.Combine(Folder("proj"), "T1.pty")
+                   File.WriteAllText(pty, File.ReadAllText(pty).Replace("AccessoryShelf1_ONCounter_0=0", "AccessoryShelf1_ONCounter_0=1").Replace("AccessoryShelf1_GtableCounter_0=0", "AccessoryShelf1_GtableCounter_0=1").Replace("AccessoryShelf1_Options_0=", String.Join(Environment.NewLine, "0_1_AccessoryShelf1_ONGtableCounter=1", "0_1_1_AccessoryShelf1_ON=A", "AccessoryShelf1_Options_0=A ")))
+                   [Call](f, "Menu_Click", "New")
+                   OpenFromList(f, "T1.pty")
+                   Assert.Equal("A ", DirectCast([Global]("cBase"), BaseUnit())(0).AccessoryShelf1_Options)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub NewClearsAPlacedOverheadThatNoBaseHolds()
+        Launch(Sub(f)
+                   Dim overhead = DirectCast([Global]("cOverhead"), Overhead())(0)
+                   overhead.Placed = True
+                   [Call](f, "Menu_Click", "New")
+                   Assert.False(overhead.Placed)
                End Sub)
     End Sub
 
