@@ -59,7 +59,7 @@ Partial Class frmBuilder
         Me.mnuHelpAbout.Text = "About"
         Me.mnuHelpAbout.ToolTipText = "About"
         Me.mnuToolBar.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.tlbNew, Me.tblOpen, Me.ToolStripSeparator11, Me.tblsave, Me.tblSaveAs, Me.ToolStripSeparator19, Me.tbFlipBackFront, Me.ToolStripSeparator6, Me.tblCatalogView, Me.ToolStripSeparator8, Me.tblOnTop, Me.tblStatusBar, Me.btToolTip, Me.tblShowTopView, Me.ToolStripSeparator13, Me.tblRefresh, Me.tblHelp, Me.tblClose})
-        Me.mnuToolBar.Location = New System.Drawing.Point(0, Me.RulerHeight)
+        Me.mnuToolBar.Location = New System.Drawing.Point(0, 24)
         Me.mnuToolBar.Name = "mnuToolBar"
         Me.mnuToolBar.Size = New System.Drawing.Size(1036, 25)
         Me.mnuToolBar.TabIndex = 57
@@ -429,7 +429,7 @@ Partial Class frmBuilder
         Me.Single_Open2.Location = New System.Drawing.Point(78, 30)
         Me.Single_Open2.Margin = New System.Windows.Forms.Padding(2, 3, 2, 3)
         Me.Single_Open2.Name = "Single_Open2"
-        Me.Single_Open2.Size = New System.Drawing.Size(WHITE_SPACE, 68)
+        Me.Single_Open2.Size = New System.Drawing.Size(60, 68)
         Me.Single_Open2.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
         Me.Single_Open2.TabIndex = 38
         Me.Single_Open2.TabStop = False
@@ -459,7 +459,7 @@ Partial Class frmBuilder
         Me.Single_Open3.Location = New System.Drawing.Point(78, 30)
         Me.Single_Open3.Margin = New System.Windows.Forms.Padding(2, 3, 2, 3)
         Me.Single_Open3.Name = "Single_Open3"
-        Me.Single_Open3.Size = New System.Drawing.Size(WHITE_SPACE, 68)
+        Me.Single_Open3.Size = New System.Drawing.Size(60, 68)
         Me.Single_Open3.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
         Me.Single_Open3.TabIndex = 43
         Me.Single_Open3.TabStop = False
@@ -487,7 +487,7 @@ Partial Class frmBuilder
         Me.Label123.Location = New System.Drawing.Point(78, 5)
         Me.Label123.Margin = New System.Windows.Forms.Padding(2, 0, 2, 0)
         Me.Label123.Name = "Label123"
-        Me.Label123.Size = New System.Drawing.Size(WHITE_SPACE, 13)
+        Me.Label123.Size = New System.Drawing.Size(60, 13)
         Me.Label123.TabIndex = 37
         Me.Label123.Text = "One-High"
         Me.Label50.AutoSize = True
@@ -503,7 +503,7 @@ Partial Class frmBuilder
         Me.Single_Open1.Location = New System.Drawing.Point(78, 30)
         Me.Single_Open1.Margin = New System.Windows.Forms.Padding(2, 3, 2, 3)
         Me.Single_Open1.Name = "Single_Open1"
-        Me.Single_Open1.Size = New System.Drawing.Size(WHITE_SPACE, 68)
+        Me.Single_Open1.Size = New System.Drawing.Size(60, 68)
         Me.Single_Open1.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
         Me.Single_Open1.TabIndex = 0
         Me.Single_Open1.TabStop = False
@@ -618,7 +618,7 @@ Partial Class frmBuilder
         Me.Label135.Location = New System.Drawing.Point(78, 5)
         Me.Label135.Margin = New System.Windows.Forms.Padding(2, 0, 2, 0)
         Me.Label135.Name = "Label135"
-        Me.Label135.Size = New System.Drawing.Size(WHITE_SPACE, 13)
+        Me.Label135.Size = New System.Drawing.Size(60, 13)
         Me.Label135.TabIndex = 37
         Me.Label135.Text = "One-High"
         Me.Label51.AutoSize = True
@@ -709,7 +709,7 @@ Partial Class frmBuilder
         Me.Label80.Margin = New System.Windows.Forms.Padding(2, 0, 2, 0)
         Me.Label80.Name = "Label80"
         Me.Label80.Size = New System.Drawing.Size(94, 50)
-        Me.Label80.TabIndex = RulerHeight
+        Me.Label80.TabIndex = 24
         Me.Label80.Text = "Box Drawer/    12"" Hinged Door Open-Left"
         Me.Label78.AutoSize = True
         Me.Label78.BackColor = System.Drawing.Color.Transparent

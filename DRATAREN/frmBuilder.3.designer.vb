@@ -11,7 +11,7 @@ Partial Class frmBuilder
         Me.Label99.Margin = New System.Windows.Forms.Padding(2, 0, 2, 0)
         Me.Label99.Name = "Label99"
         Me.Label99.Size = New System.Drawing.Size(56, 13)
-        Me.Label99.TabIndex = TopViewTopOne
+        Me.Label99.TabIndex = 49
         Me.Label99.Text = "Proud Left"
         '
         'Label104
@@ -57,7 +57,7 @@ Partial Class frmBuilder
         Me.Label106.Location = New System.Drawing.Point(78, 5)
         Me.Label106.Margin = New System.Windows.Forms.Padding(2, 0, 2, 0)
         Me.Label106.Name = "Label106"
-        Me.Label106.Size = New System.Drawing.Size(WHITE_SPACE, 13)
+        Me.Label106.Size = New System.Drawing.Size(60, 13)
         Me.Label106.TabIndex = 26
         Me.Label106.Text = "One-High"
         '
@@ -95,7 +95,7 @@ Partial Class frmBuilder
         Me.DoubleSlidingDoor_1R.Name = "DoubleSlidingDoor_1R"
         Me.DoubleSlidingDoor_1R.Size = New System.Drawing.Size(90, 68)
         Me.DoubleSlidingDoor_1R.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
-        Me.DoubleSlidingDoor_1R.TabIndex = TopViewTopOne
+        Me.DoubleSlidingDoor_1R.TabIndex = 49
         Me.DoubleSlidingDoor_1R.TabStop = False
         Me.DoubleSlidingDoor_1R.Tag = "1"
         '
@@ -222,7 +222,7 @@ Partial Class frmBuilder
         Me.Label128.Location = New System.Drawing.Point(78, 5)
         Me.Label128.Margin = New System.Windows.Forms.Padding(2, 0, 2, 0)
         Me.Label128.Name = "Label128"
-        Me.Label128.Size = New System.Drawing.Size(WHITE_SPACE, 13)
+        Me.Label128.Size = New System.Drawing.Size(60, 13)
         Me.Label128.TabIndex = 34
         Me.Label128.Text = "One-High"
         '
@@ -244,7 +244,7 @@ Partial Class frmBuilder
         Me.Single_Lateral1.Location = New System.Drawing.Point(78, 30)
         Me.Single_Lateral1.Margin = New System.Windows.Forms.Padding(2, 3, 2, 3)
         Me.Single_Lateral1.Name = "Single_Lateral1"
-        Me.Single_Lateral1.Size = New System.Drawing.Size(WHITE_SPACE, 68)
+        Me.Single_Lateral1.Size = New System.Drawing.Size(60, 68)
         Me.Single_Lateral1.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
         Me.Single_Lateral1.TabIndex = 17
         Me.Single_Lateral1.TabStop = False
@@ -281,7 +281,7 @@ Partial Class frmBuilder
         Me.Single_BoxLateral2.Location = New System.Drawing.Point(78, 30)
         Me.Single_BoxLateral2.Margin = New System.Windows.Forms.Padding(2, 3, 2, 3)
         Me.Single_BoxLateral2.Name = "Single_BoxLateral2"
-        Me.Single_BoxLateral2.Size = New System.Drawing.Size(WHITE_SPACE, 68)
+        Me.Single_BoxLateral2.Size = New System.Drawing.Size(60, 68)
         Me.Single_BoxLateral2.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
         Me.Single_BoxLateral2.TabIndex = 22
         Me.Single_BoxLateral2.TabStop = False
@@ -293,7 +293,7 @@ Partial Class frmBuilder
         Me.Label65.Location = New System.Drawing.Point(77, 101)
         Me.Label65.Margin = New System.Windows.Forms.Padding(2, 0, 2, 0)
         Me.Label65.Name = "Label65"
-        Me.Label65.Size = New System.Drawing.Size(RoomAllowance, 13)
+        Me.Label65.Size = New System.Drawing.Size(62, 13)
         Me.Label65.TabIndex = 23
         Me.Label65.Text = "Box/Lateral"
         '
@@ -328,7 +328,7 @@ Partial Class frmBuilder
         Me.Single_LateralLateral3.Location = New System.Drawing.Point(78, 30)
         Me.Single_LateralLateral3.Margin = New System.Windows.Forms.Padding(2, 3, 2, 3)
         Me.Single_LateralLateral3.Name = "Single_LateralLateral3"
-        Me.Single_LateralLateral3.Size = New System.Drawing.Size(WHITE_SPACE, 68)
+        Me.Single_LateralLateral3.Size = New System.Drawing.Size(60, 68)
         Me.Single_LateralLateral3.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
         Me.Single_LateralLateral3.TabIndex = 23
         Me.Single_LateralLateral3.TabStop = False
@@ -340,7 +340,7 @@ Partial Class frmBuilder
         Me.Label64.Margin = New System.Windows.Forms.Padding(2, 0, 2, 0)
         Me.Label64.Name = "Label64"
         Me.Label64.Size = New System.Drawing.Size(44, 33)
-        Me.Label64.TabIndex = RulerHeight
+        Me.Label64.TabIndex = 24
         Me.Label64.Text = "Lateral/Lateral"
         '
         'BaseUnitType10
@@ -388,7 +388,7 @@ Partial Class frmBuilder
         Me.SingleHingedDoor_OpenHingedDoor2_12.Location = New System.Drawing.Point(78, 30)
         Me.SingleHingedDoor_OpenHingedDoor2_12.Margin = New System.Windows.Forms.Padding(2, 3, 2, 3)
         Me.SingleHingedDoor_OpenHingedDoor2_12.Name = "SingleHingedDoor_OpenHingedDoor2_12"
-        Me.SingleHingedDoor_OpenHingedDoor2_12.Size = New System.Drawing.Size(WHITE_SPACE, 68)
+        Me.SingleHingedDoor_OpenHingedDoor2_12.Size = New System.Drawing.Size(60, 68)
         Me.SingleHingedDoor_OpenHingedDoor2_12.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
         Me.SingleHingedDoor_OpenHingedDoor2_12.TabIndex = 27
         Me.SingleHingedDoor_OpenHingedDoor2_12.TabStop = False
@@ -401,7 +401,7 @@ Partial Class frmBuilder
         Me.Label30.Margin = New System.Windows.Forms.Padding(2, 0, 2, 0)
         Me.Label30.Name = "Label30"
         Me.Label30.Size = New System.Drawing.Size(118, 13)
-        Me.Label30.TabIndex = RulerHeight
+        Me.Label30.TabIndex = 24
         Me.Label30.Text = "Open/12"" Hinged Door"
         '
         'Label39
@@ -437,7 +437,7 @@ Partial Class frmBuilder
         Me.SingleHingedDoor_OpenHingedDoor3_12.Location = New System.Drawing.Point(78, 145)
         Me.SingleHingedDoor_OpenHingedDoor3_12.Margin = New System.Windows.Forms.Padding(2, 3, 2, 3)
         Me.SingleHingedDoor_OpenHingedDoor3_12.Name = "SingleHingedDoor_OpenHingedDoor3_12"
-        Me.SingleHingedDoor_OpenHingedDoor3_12.Size = New System.Drawing.Size(WHITE_SPACE, 68)
+        Me.SingleHingedDoor_OpenHingedDoor3_12.Size = New System.Drawing.Size(60, 68)
         Me.SingleHingedDoor_OpenHingedDoor3_12.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
         Me.SingleHingedDoor_OpenHingedDoor3_12.TabIndex = 34
         Me.SingleHingedDoor_OpenHingedDoor3_12.TabStop = False
@@ -451,7 +451,7 @@ Partial Class frmBuilder
         Me.SingleHingedDoor_OpenHingedDoor3_18.Location = New System.Drawing.Point(78, 30)
         Me.SingleHingedDoor_OpenHingedDoor3_18.Margin = New System.Windows.Forms.Padding(2, 3, 2, 3)
         Me.SingleHingedDoor_OpenHingedDoor3_18.Name = "SingleHingedDoor_OpenHingedDoor3_18"
-        Me.SingleHingedDoor_OpenHingedDoor3_18.Size = New System.Drawing.Size(WHITE_SPACE, 68)
+        Me.SingleHingedDoor_OpenHingedDoor3_18.Size = New System.Drawing.Size(60, 68)
         Me.SingleHingedDoor_OpenHingedDoor3_18.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
         Me.SingleHingedDoor_OpenHingedDoor3_18.TabIndex = 33
         Me.SingleHingedDoor_OpenHingedDoor3_18.TabStop = False
@@ -472,7 +472,7 @@ Partial Class frmBuilder
         'Label32
         '
         Me.Label32.AutoSize = True
-        Me.Label32.Location = New System.Drawing.Point(TopViewTopOne, 216)
+        Me.Label32.Location = New System.Drawing.Point(49, 216)
         Me.Label32.Margin = New System.Windows.Forms.Padding(2, 0, 2, 0)
         Me.Label32.Name = "Label32"
         Me.Label32.Size = New System.Drawing.Size(118, 13)
@@ -482,7 +482,7 @@ Partial Class frmBuilder
         'Label31
         '
         Me.Label31.AutoSize = True
-        Me.Label31.Location = New System.Drawing.Point(TopViewTopOne, 101)
+        Me.Label31.Location = New System.Drawing.Point(49, 101)
         Me.Label31.Margin = New System.Windows.Forms.Padding(2, 0, 2, 0)
         Me.Label31.Name = "Label31"
         Me.Label31.Size = New System.Drawing.Size(118, 13)
@@ -547,7 +547,7 @@ Partial Class frmBuilder
         Me.SingleHingedDoor_2.Location = New System.Drawing.Point(78, 30)
         Me.SingleHingedDoor_2.Margin = New System.Windows.Forms.Padding(2, 3, 2, 3)
         Me.SingleHingedDoor_2.Name = "SingleHingedDoor_2"
-        Me.SingleHingedDoor_2.Size = New System.Drawing.Size(WHITE_SPACE, 68)
+        Me.SingleHingedDoor_2.Size = New System.Drawing.Size(60, 68)
         Me.SingleHingedDoor_2.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
         Me.SingleHingedDoor_2.TabIndex = 30
         Me.SingleHingedDoor_2.TabStop = False
@@ -581,7 +581,7 @@ Partial Class frmBuilder
         Me.Label18.Location = New System.Drawing.Point(78, 5)
         Me.Label18.Margin = New System.Windows.Forms.Padding(2, 0, 2, 0)
         Me.Label18.Name = "Label18"
-        Me.Label18.Size = New System.Drawing.Size(WHITE_SPACE, 13)
+        Me.Label18.Size = New System.Drawing.Size(60, 13)
         Me.Label18.TabIndex = 28
         Me.Label18.Text = "One-High"
         '
@@ -603,7 +603,7 @@ Partial Class frmBuilder
         Me.SingleHingedDoor_1_D12.Location = New System.Drawing.Point(78, 30)
         Me.SingleHingedDoor_1_D12.Margin = New System.Windows.Forms.Padding(2, 3, 2, 3)
         Me.SingleHingedDoor_1_D12.Name = "SingleHingedDoor_1_D12"
-        Me.SingleHingedDoor_1_D12.Size = New System.Drawing.Size(WHITE_SPACE, 68)
+        Me.SingleHingedDoor_1_D12.Size = New System.Drawing.Size(60, 68)
         Me.SingleHingedDoor_1_D12.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
         Me.SingleHingedDoor_1_D12.TabIndex = 22
         Me.SingleHingedDoor_1_D12.TabStop = False
@@ -639,7 +639,7 @@ Partial Class frmBuilder
         Me.SingleHingedDoor_3__D18.Location = New System.Drawing.Point(78, 30)
         Me.SingleHingedDoor_3__D18.Margin = New System.Windows.Forms.Padding(2, 3, 2, 3)
         Me.SingleHingedDoor_3__D18.Name = "SingleHingedDoor_3__D18"
-        Me.SingleHingedDoor_3__D18.Size = New System.Drawing.Size(WHITE_SPACE, 68)
+        Me.SingleHingedDoor_3__D18.Size = New System.Drawing.Size(60, 68)
         Me.SingleHingedDoor_3__D18.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
         Me.SingleHingedDoor_3__D18.TabIndex = 31
         Me.SingleHingedDoor_3__D18.TabStop = False
@@ -697,7 +697,7 @@ Partial Class frmBuilder
         '
         'Label75
         '
-        Me.Label75.Location = New System.Drawing.Point(RoomAllowance, 314)
+        Me.Label75.Location = New System.Drawing.Point(62, 314)
         Me.Label75.Margin = New System.Windows.Forms.Padding(2, 0, 2, 0)
         Me.Label75.Name = "Label75"
         Me.Label75.Size = New System.Drawing.Size(92, 31)
@@ -725,13 +725,13 @@ Partial Class frmBuilder
         Me.Label77.Location = New System.Drawing.Point(78, 5)
         Me.Label77.Margin = New System.Windows.Forms.Padding(2, 0, 2, 0)
         Me.Label77.Name = "Label77"
-        Me.Label77.Size = New System.Drawing.Size(WHITE_SPACE, 13)
+        Me.Label77.Size = New System.Drawing.Size(60, 13)
         Me.Label77.TabIndex = 28
         Me.Label77.Text = "One-High"
         '
         'Label76
         '
-        Me.Label76.Location = New System.Drawing.Point(RoomAllowance, 101)
+        Me.Label76.Location = New System.Drawing.Point(62, 101)
         Me.Label76.Margin = New System.Windows.Forms.Padding(2, 0, 2, 0)
         Me.Label76.Name = "Label76"
         Me.Label76.Size = New System.Drawing.Size(92, 31)

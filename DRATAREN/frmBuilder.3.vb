@@ -12,7 +12,7 @@ Partial Public Class frmBuilder
         '
         Me.Label78.Name = "Label78"
         Me.Label78.Size = New System.Drawing.Size(139, 13)
-        Me.Label78.TabIndex = RulerHeight
+        Me.Label78.TabIndex = 24
         Me.Label78.Text = "One and One-Half High"
         '
         'HingedDoor_DrawerCombination_Dbl_2H
@@ -94,7 +94,7 @@ Partial Public Class frmBuilder
         Me.BaseUnitType13.Location = New System.Drawing.Point(5, 44)
         Me.BaseUnitType13.Margin = New System.Windows.Forms.Padding(2, 3, 2, 3)
         Me.BaseUnitType13.Name = "BaseUnitType13"
-        Me.BaseUnitType13.Padding = New System.Drawing.Point(RulerHeight, 3)
+        Me.BaseUnitType13.Padding = New System.Drawing.Point(24, 3)
         Me.BaseUnitType13.SelectedIndex = 0
         Me.BaseUnitType13.Size = New System.Drawing.Size(231, 392)
         Me.BaseUnitType13.TabIndex = 21
@@ -140,7 +140,7 @@ Partial Public Class frmBuilder
         Me.Label114.Margin = New System.Windows.Forms.Padding(2, 0, 2, 0)
         Me.Label114.Name = "Label114"
         Me.Label114.Size = New System.Drawing.Size(93, 33)
-        Me.Label114.TabIndex = TopViewTopOne
+        Me.Label114.TabIndex = 49
         Me.Label114.Text = "Open/Box/Lateral Open - Right"
         '
         'Label115
@@ -466,7 +466,7 @@ Partial Public Class frmBuilder
         Me.Label133.Location = New System.Drawing.Point(78, 5)
         Me.Label133.Margin = New System.Windows.Forms.Padding(2, 0, 2, 0)
         Me.Label133.Name = "Label133"
-        Me.Label133.Size = New System.Drawing.Size(WHITE_SPACE, 13)
+        Me.Label133.Size = New System.Drawing.Size(60, 13)
         Me.Label133.TabIndex = 46
         Me.Label133.Text = "One-High"
         '
@@ -483,7 +483,7 @@ Partial Public Class frmBuilder
         'Label44
         '
         Me.Label44.AutoSize = True
-        Me.Label44.Location = New System.Drawing.Point(RoomAllowance, 101)
+        Me.Label44.Location = New System.Drawing.Point(62, 101)
         Me.Label44.Margin = New System.Windows.Forms.Padding(2, 0, 2, 0)
         Me.Label44.Name = "Label44"
         Me.Label44.Size = New System.Drawing.Size(92, 13)
@@ -582,7 +582,7 @@ Partial Public Class frmBuilder
         'Label28
         '
         Me.Label28.AutoSize = True
-        Me.Label28.Location = New System.Drawing.Point(RoomAllowance, 101)
+        Me.Label28.Location = New System.Drawing.Point(62, 101)
         Me.Label28.Margin = New System.Windows.Forms.Padding(2, 0, 2, 0)
         Me.Label28.Name = "Label28"
         Me.Label28.Size = New System.Drawing.Size(92, 13)
@@ -609,7 +609,7 @@ Partial Public Class frmBuilder
         Me.TripleHingedDoor_ODO2.Name = "TripleHingedDoor_ODO2"
         Me.TripleHingedDoor_ODO2.Size = New System.Drawing.Size(126, 68)
         Me.TripleHingedDoor_ODO2.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
-        Me.TripleHingedDoor_ODO2.TabIndex = TopViewTopOne
+        Me.TripleHingedDoor_ODO2.TabIndex = 49
         Me.TripleHingedDoor_ODO2.TabStop = False
         Me.TripleHingedDoor_ODO2.Tag = "2"
         '
@@ -687,7 +687,7 @@ Partial Public Class frmBuilder
         Me.Label149.Location = New System.Drawing.Point(78, 5)
         Me.Label149.Margin = New System.Windows.Forms.Padding(2, 0, 2, 0)
         Me.Label149.Name = "Label149"
-        Me.Label149.Size = New System.Drawing.Size(WHITE_SPACE, 13)
+        Me.Label149.Size = New System.Drawing.Size(60, 13)
         Me.Label149.TabIndex = 26
         Me.Label149.Text = "One-High"
         '
@@ -770,7 +770,7 @@ Partial Public Class frmBuilder
         Me.BaseUnitType0.Location = New System.Drawing.Point(5, 44)
         Me.BaseUnitType0.Margin = New System.Windows.Forms.Padding(2, 3, 2, 3)
         Me.BaseUnitType0.Name = "BaseUnitType0"
-        Me.BaseUnitType0.Padding = New System.Drawing.Point(RoomAllowance, 3)
+        Me.BaseUnitType0.Padding = New System.Drawing.Point(62, 3)
         Me.BaseUnitType0.SelectedIndex = 0
         Me.BaseUnitType0.Size = New System.Drawing.Size(231, 392)
         Me.BaseUnitType0.TabIndex = 21

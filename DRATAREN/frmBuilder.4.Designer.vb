@@ -189,7 +189,7 @@ Partial Class frmBuilder
         Me.Label53.Margin = New System.Windows.Forms.Padding(2, 0, 2, 0)
         Me.Label53.Name = "Label53"
         Me.Label53.Size = New System.Drawing.Size(84, 29)
-        Me.Label53.TabIndex = RulerHeight
+        Me.Label53.TabIndex = 24
         Me.Label53.Text = "Open/Lateral Open - Left"
         '
         'DrawerCombinations_dbl_2H
@@ -552,7 +552,7 @@ Partial Class frmBuilder
         Me.SingleSlidingDoor_R2.Location = New System.Drawing.Point(78, 145)
         Me.SingleSlidingDoor_R2.Margin = New System.Windows.Forms.Padding(2, 3, 2, 3)
         Me.SingleSlidingDoor_R2.Name = "SingleSlidingDoor_R2"
-        Me.SingleSlidingDoor_R2.Size = New System.Drawing.Size(WHITE_SPACE, 68)
+        Me.SingleSlidingDoor_R2.Size = New System.Drawing.Size(60, 68)
         Me.SingleSlidingDoor_R2.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
         Me.SingleSlidingDoor_R2.TabIndex = 48
         Me.SingleSlidingDoor_R2.TabStop = False
@@ -578,7 +578,7 @@ Partial Class frmBuilder
         Me.SingleSlidingDoor_L2.Location = New System.Drawing.Point(78, 30)
         Me.SingleSlidingDoor_L2.Margin = New System.Windows.Forms.Padding(2, 3, 2, 3)
         Me.SingleSlidingDoor_L2.Name = "SingleSlidingDoor_L2"
-        Me.SingleSlidingDoor_L2.Size = New System.Drawing.Size(WHITE_SPACE, 68)
+        Me.SingleSlidingDoor_L2.Size = New System.Drawing.Size(60, 68)
         Me.SingleSlidingDoor_L2.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
         Me.SingleSlidingDoor_L2.TabIndex = 46
         Me.SingleSlidingDoor_L2.TabStop = False
@@ -625,7 +625,7 @@ Partial Class frmBuilder
         Me.Label90.Location = New System.Drawing.Point(78, 5)
         Me.Label90.Margin = New System.Windows.Forms.Padding(2, 0, 2, 0)
         Me.Label90.Name = "Label90"
-        Me.Label90.Size = New System.Drawing.Size(WHITE_SPACE, 13)
+        Me.Label90.Size = New System.Drawing.Size(60, 13)
         Me.Label90.TabIndex = 26
         Me.Label90.Text = "One-High"
         '
@@ -637,7 +637,7 @@ Partial Class frmBuilder
         Me.SingleSlidingDoor_R1.Location = New System.Drawing.Point(80, 145)
         Me.SingleSlidingDoor_R1.Margin = New System.Windows.Forms.Padding(2, 3, 2, 3)
         Me.SingleSlidingDoor_R1.Name = "SingleSlidingDoor_R1"
-        Me.SingleSlidingDoor_R1.Size = New System.Drawing.Size(WHITE_SPACE, 68)
+        Me.SingleSlidingDoor_R1.Size = New System.Drawing.Size(60, 68)
         Me.SingleSlidingDoor_R1.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
         Me.SingleSlidingDoor_R1.TabIndex = 39
         Me.SingleSlidingDoor_R1.TabStop = False
@@ -651,7 +651,7 @@ Partial Class frmBuilder
         Me.SingleSlidingDoor_L1.Location = New System.Drawing.Point(76, 30)
         Me.SingleSlidingDoor_L1.Margin = New System.Windows.Forms.Padding(2, 3, 2, 3)
         Me.SingleSlidingDoor_L1.Name = "SingleSlidingDoor_L1"
-        Me.SingleSlidingDoor_L1.Size = New System.Drawing.Size(WHITE_SPACE, 68)
+        Me.SingleSlidingDoor_L1.Size = New System.Drawing.Size(60, 68)
         Me.SingleSlidingDoor_L1.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
         Me.SingleSlidingDoor_L1.TabIndex = 37
         Me.SingleSlidingDoor_L1.TabStop = False
@@ -688,7 +688,7 @@ Partial Class frmBuilder
         Me.SingleSlidingDoor_R3.Location = New System.Drawing.Point(78, 145)
         Me.SingleSlidingDoor_R3.Margin = New System.Windows.Forms.Padding(2, 3, 2, 3)
         Me.SingleSlidingDoor_R3.Name = "SingleSlidingDoor_R3"
-        Me.SingleSlidingDoor_R3.Size = New System.Drawing.Size(WHITE_SPACE, 68)
+        Me.SingleSlidingDoor_R3.Size = New System.Drawing.Size(60, 68)
         Me.SingleSlidingDoor_R3.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
         Me.SingleSlidingDoor_R3.TabIndex = 52
         Me.SingleSlidingDoor_R3.TabStop = False
@@ -714,7 +714,7 @@ Partial Class frmBuilder
         Me.SingleSlidingDoor_L3.Location = New System.Drawing.Point(78, 30)
         Me.SingleSlidingDoor_L3.Margin = New System.Windows.Forms.Padding(2, 3, 2, 3)
         Me.SingleSlidingDoor_L3.Name = "SingleSlidingDoor_L3"
-        Me.SingleSlidingDoor_L3.Size = New System.Drawing.Size(WHITE_SPACE, 68)
+        Me.SingleSlidingDoor_L3.Size = New System.Drawing.Size(60, 68)
         Me.SingleSlidingDoor_L3.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
         Me.SingleSlidingDoor_L3.TabIndex = 50
         Me.SingleSlidingDoor_L3.TabStop = False
@@ -727,7 +727,7 @@ Partial Class frmBuilder
         Me.Label97.Margin = New System.Windows.Forms.Padding(2, 0, 2, 0)
         Me.Label97.Name = "Label97"
         Me.Label97.Size = New System.Drawing.Size(122, 13)
-        Me.Label97.TabIndex = TopViewTopOne
+        Me.Label97.TabIndex = 49
         Me.Label97.Text = "Sliding Door - Proud Left"
         '
         'BaseUnitType3

@@ -10,7 +10,7 @@ Partial Public Class frmBuilder
         Me.PicSingleSidedHingedDoor_OpenRight.Name = "PicSingleSidedHingedDoor_OpenRight"
         Me.PicSingleSidedHingedDoor_OpenRight.Size = New System.Drawing.Size(65, 56)
         Me.PicSingleSidedHingedDoor_OpenRight.SizeMode = System.Windows.Forms.PictureBoxSizeMode.AutoSize
-        Me.PicSingleSidedHingedDoor_OpenRight.TabIndex = Me.RulerHeight
+        Me.PicSingleSidedHingedDoor_OpenRight.TabIndex = 24
         Me.PicSingleSidedHingedDoor_OpenRight.TabStop = False
         Me.PicSingleSidedHingedDoor_OpenRight.Tag = "3"
         '
@@ -301,7 +301,7 @@ Partial Public Class frmBuilder
         Me.lblBackSide.Cursor = System.Windows.Forms.Cursors.Default
         Me.lblBackSide.Font = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.lblBackSide.ForeColor = System.Drawing.Color.Black
-        Me.lblBackSide.Location = New System.Drawing.Point(2, Me.RoomAllowance)
+        Me.lblBackSide.Location = New System.Drawing.Point(2, 62)
         Me.lblBackSide.Margin = New System.Windows.Forms.Padding(2, 0, 2, 0)
         Me.lblBackSide.Name = "lblBackSide"
         Me.lblBackSide.Size = New System.Drawing.Size(58, 14)
@@ -378,7 +378,7 @@ Partial Public Class frmBuilder
         Me.C1CommandDock1.Controls.Add(Me.C1DockingTabControl)
         Me.C1CommandDock1.Dock = System.Windows.Forms.DockStyle.Right
         Me.C1CommandDock1.Id = 1
-        Me.C1CommandDock1.Location = New System.Drawing.Point(776, Me.TopViewTopOne)
+        Me.C1CommandDock1.Location = New System.Drawing.Point(776, 49)
         Me.C1CommandDock1.Margin = New System.Windows.Forms.Padding(2, 3, 2, 3)
         Me.C1CommandDock1.Name = "C1CommandDock1"
         Me.C1CommandDock1.Size = New System.Drawing.Size(260, 729)
@@ -418,7 +418,7 @@ Partial Public Class frmBuilder
         Me.pnlContainer.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.pnlContainer.Controls.Add(Me.pnldesigner)
         Me.pnlContainer.Dock = System.Windows.Forms.DockStyle.Fill
-        Me.pnlContainer.Location = New System.Drawing.Point(0, Me.TopViewTopOne)
+        Me.pnlContainer.Location = New System.Drawing.Point(0, 49)
         Me.pnlContainer.Margin = New System.Windows.Forms.Padding(2, 3, 2, 3)
         Me.pnlContainer.Name = "pnlContainer"
         Me.pnlContainer.Size = New System.Drawing.Size(776, 729)
@@ -658,7 +658,7 @@ Partial Public Class frmBuilder
         Me.lblStorageTop.Margin = New System.Windows.Forms.Padding(2, 0, 2, 0)
         Me.lblStorageTop.Name = "lblStorageTop"
         Me.lblStorageTop.Size = New System.Drawing.Size(27, 14)
-        Me.lblStorageTop.TabIndex = Me.RoomAllowance
+        Me.lblStorageTop.TabIndex = 62
         Me.lblStorageTop.Text = "Top:"
         '
         'lblBaseUnit

@@ -72,7 +72,7 @@ Partial Class frmBuilder
         Me.SingleHingedDoorDrawerCombination_BD_18.Location = New System.Drawing.Point(72, 30)
         Me.SingleHingedDoorDrawerCombination_BD_18.Margin = New System.Windows.Forms.Padding(2, 3, 2, 3)
         Me.SingleHingedDoorDrawerCombination_BD_18.Name = "SingleHingedDoorDrawerCombination_BD_18"
-        Me.SingleHingedDoorDrawerCombination_BD_18.Size = New System.Drawing.Size(WHITE_SPACE, 68)
+        Me.SingleHingedDoorDrawerCombination_BD_18.Size = New System.Drawing.Size(60, 68)
         Me.SingleHingedDoorDrawerCombination_BD_18.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
         Me.SingleHingedDoorDrawerCombination_BD_18.TabIndex = 35
         Me.SingleHingedDoorDrawerCombination_BD_18.TabStop = False
@@ -107,7 +107,7 @@ Partial Class frmBuilder
         Me.SingleHingedDoorDrawerCombination_BD_12.Location = New System.Drawing.Point(78, 30)
         Me.SingleHingedDoorDrawerCombination_BD_12.Margin = New System.Windows.Forms.Padding(2, 3, 2, 3)
         Me.SingleHingedDoorDrawerCombination_BD_12.Name = "SingleHingedDoorDrawerCombination_BD_12"
-        Me.SingleHingedDoorDrawerCombination_BD_12.Size = New System.Drawing.Size(WHITE_SPACE, 68)
+        Me.SingleHingedDoorDrawerCombination_BD_12.Size = New System.Drawing.Size(60, 68)
         Me.SingleHingedDoorDrawerCombination_BD_12.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
         Me.SingleHingedDoorDrawerCombination_BD_12.TabIndex = 27
         Me.SingleHingedDoorDrawerCombination_BD_12.TabStop = False
@@ -116,7 +116,7 @@ Partial Class frmBuilder
         Me.Label35.Margin = New System.Windows.Forms.Padding(2, 0, 2, 0)
         Me.Label35.Name = "Label35"
         Me.Label35.Size = New System.Drawing.Size(83, 31)
-        Me.Label35.TabIndex = RulerHeight
+        Me.Label35.TabIndex = 24
         Me.Label35.Text = "6"" Drawer/   12"" Hinged Door"
         Me.BaseUnitType14.Controls.Add(Me.TabPage2)
         Me.BaseUnitType14.Enabled = False
@@ -176,7 +176,7 @@ Partial Class frmBuilder
         Me.Single_OpenLateral3.Location = New System.Drawing.Point(80, 145)
         Me.Single_OpenLateral3.Margin = New System.Windows.Forms.Padding(2, 3, 2, 3)
         Me.Single_OpenLateral3.Name = "Single_OpenLateral3"
-        Me.Single_OpenLateral3.Size = New System.Drawing.Size(WHITE_SPACE, 68)
+        Me.Single_OpenLateral3.Size = New System.Drawing.Size(60, 68)
         Me.Single_OpenLateral3.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
         Me.Single_OpenLateral3.TabIndex = 18
         Me.Single_OpenLateral3.TabStop = False
@@ -195,7 +195,7 @@ Partial Class frmBuilder
         Me.Single_BoxOpen3.Location = New System.Drawing.Point(80, 30)
         Me.Single_BoxOpen3.Margin = New System.Windows.Forms.Padding(2, 3, 2, 3)
         Me.Single_BoxOpen3.Name = "Single_BoxOpen3"
-        Me.Single_BoxOpen3.Size = New System.Drawing.Size(WHITE_SPACE, 68)
+        Me.Single_BoxOpen3.Size = New System.Drawing.Size(60, 68)
         Me.Single_BoxOpen3.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
         Me.Single_BoxOpen3.TabIndex = 17
         Me.Single_BoxOpen3.TabStop = False
@@ -207,7 +207,7 @@ Partial Class frmBuilder
         Me.Single_OpenBoxLateral3.Location = New System.Drawing.Point(80, 260)
         Me.Single_OpenBoxLateral3.Margin = New System.Windows.Forms.Padding(2, 3, 2, 3)
         Me.Single_OpenBoxLateral3.Name = "Single_OpenBoxLateral3"
-        Me.Single_OpenBoxLateral3.Size = New System.Drawing.Size(WHITE_SPACE, 68)
+        Me.Single_OpenBoxLateral3.Size = New System.Drawing.Size(60, 68)
         Me.Single_OpenBoxLateral3.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
         Me.Single_OpenBoxLateral3.TabIndex = 19
         Me.Single_OpenBoxLateral3.TabStop = False
@@ -252,14 +252,14 @@ Partial Class frmBuilder
         Me.Single_OpenLateral2.Location = New System.Drawing.Point(78, 145)
         Me.Single_OpenLateral2.Margin = New System.Windows.Forms.Padding(2, 3, 2, 3)
         Me.Single_OpenLateral2.Name = "Single_OpenLateral2"
-        Me.Single_OpenLateral2.Size = New System.Drawing.Size(WHITE_SPACE, 68)
+        Me.Single_OpenLateral2.Size = New System.Drawing.Size(60, 68)
         Me.Single_OpenLateral2.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
         Me.Single_OpenLateral2.TabIndex = 3
         Me.Single_OpenLateral2.TabStop = False
         Me.Single_OpenLateral2.Tag = "2"
         Me.ToolTip.SetToolTip(Me.Single_OpenLateral2, "Open Storage with Draw - Single, Open/Leteral File")
         Me.Label5.AutoSize = True
-        Me.Label5.Location = New System.Drawing.Point(RoomAllowance, 216)
+        Me.Label5.Location = New System.Drawing.Point(62, 216)
         Me.Label5.Margin = New System.Windows.Forms.Padding(2, 0, 2, 0)
         Me.Label5.Name = "Label5"
         Me.Label5.Size = New System.Drawing.Size(92, 13)
@@ -278,7 +278,7 @@ Partial Class frmBuilder
         Me.Single_BoxOpen2.Location = New System.Drawing.Point(78, 30)
         Me.Single_BoxOpen2.Margin = New System.Windows.Forms.Padding(2, 3, 2, 3)
         Me.Single_BoxOpen2.Name = "Single_BoxOpen2"
-        Me.Single_BoxOpen2.Size = New System.Drawing.Size(WHITE_SPACE, 68)
+        Me.Single_BoxOpen2.Size = New System.Drawing.Size(60, 68)
         Me.Single_BoxOpen2.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
         Me.Single_BoxOpen2.TabIndex = 2
         Me.Single_BoxOpen2.TabStop = False
@@ -397,8 +397,8 @@ Partial Class frmBuilder
         Me.Label87.Location = New System.Drawing.Point(78, 5)
         Me.Label87.Margin = New System.Windows.Forms.Padding(2, 0, 2, 0)
         Me.Label87.Name = "Label87"
-        Me.Label87.Size = New System.Drawing.Size(WHITE_SPACE, 13)
-        Me.Label87.TabIndex = RulerHeight
+        Me.Label87.Size = New System.Drawing.Size(60, 13)
+        Me.Label87.TabIndex = 24
         Me.Label87.Text = "One-High"
         Me.TripleHingedDoor_DrawerCombination_DLD1.BackColor = System.Drawing.Color.White
         Me.TripleHingedDoor_DrawerCombination_DLD1.Cursor = System.Windows.Forms.Cursors.Hand
@@ -415,7 +415,7 @@ Partial Class frmBuilder
         Me.Label89.Margin = New System.Windows.Forms.Padding(2, 0, 2, 0)
         Me.Label89.Name = "Label89"
         Me.Label89.Size = New System.Drawing.Size(180, 20)
-        Me.Label89.TabIndex = RulerHeight
+        Me.Label89.TabIndex = 24
         Me.Label89.Text = "Hinged Door/Lateral/Hinged Door"
         Me.grpHight.Controls.Add(Me.optTwo)
         Me.grpHight.Controls.Add(Me.optOneOneHalf)
@@ -528,7 +528,7 @@ Partial Class frmBuilder
         Me.StorageTop_WKG.Name = "StorageTop_WKG"
         Me.StorageTop_WKG.Size = New System.Drawing.Size(100, 50)
         Me.StorageTop_WKG.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
-        Me.StorageTop_WKG.TabIndex = RulerHeight
+        Me.StorageTop_WKG.TabIndex = 24
         Me.StorageTop_WKG.TabStop = False
         Me.StorageTop_WKG.Tag = "WKG"
         Me.Label150.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))

@@ -830,7 +830,7 @@ Partial Class frmBuilder
         Me.MenuStrip.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.menuFile, Me.menuView, Me.menuHelp})
         Me.MenuStrip.Location = New System.Drawing.Point(0, 0)
         Me.MenuStrip.Name = "MenuStrip"
-        Me.MenuStrip.Size = New System.Drawing.Size(1036, RulerHeight)
+        Me.MenuStrip.Size = New System.Drawing.Size(1036, 24)
         Me.MenuStrip.TabIndex = 56
         Me.MenuStrip.Text = "MenuStrip"
         '
