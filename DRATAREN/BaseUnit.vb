@@ -1798,7 +1798,7 @@ Public Class BaseUnit
         On Error Resume Next
         Dim H As Integer = Me.Height - 10
         Dim nn As Integer = SpaceBetweenShelves(H)
-        Dim cantidad As Integer = mBaseUnit.ShelvesPerBase(Me.Index)
+        Dim shelfCount As Integer = mBaseUnit.ShelvesPerBase(Me.Index)
         Dim bl As Integer = H - nn
         ' Walks the slots from H - nn upward in steps of nn, the same walk drawShelf makes with no
         ' _location.
@@ -1842,7 +1842,7 @@ Public Class BaseUnit
         Dim x2 As Integer
         Dim H As Integer = Me.Height - 10
         Dim nn As Integer = SpaceBetweenShelves(H)
-        Dim cantidad As Integer = mBaseUnit.ShelvesPerBase(Me.Index)
+        Dim shelfCount As Integer = mBaseUnit.ShelvesPerBase(Me.Index)
         If _location = 0 Then
             x2 = H - nn
         Else

@@ -25,9 +25,9 @@ Public Class cBesideStorage
         
         strVersion = FileVersionNumber()
 
-        Dim FLPStorage As New frmBuilder
+        Dim builder As New frmBuilder
         ' ShowDialog blocks, so this method returns only after the builder window has been closed.
-        FLPStorage.ShowDialog()
+        builder.ShowDialog()
 
     End Sub
     Public ReadOnly Property PanelClosed() As Boolean
@@ -42,16 +42,16 @@ Public Class cBesideStorage
     End Function
     Public Function FileVersionNumber() As String
         Dim VN As System.Reflection.Assembly = System.Reflection.Assembly.GetExecutingAssembly()
-        Dim viWindows As System.Diagnostics.FileVersionInfo = System.Diagnostics.FileVersionInfo.GetVersionInfo([VN].Location)
+        Dim versionInfo As System.Diagnostics.FileVersionInfo = System.Diagnostics.FileVersionInfo.GetVersionInfo([VN].Location)
         ' This is the file's version resource, which can differ from the assembly version read by
         ' VersionNumber.
-        Dim strVersionNumber As String = viWindows.FileVersion
+        Dim strVersionNumber As String = versionInfo.FileVersion
         Return strVersionNumber
     End Function
     Public Sub RefreshPanelBuilder()
-        Dim FLPStorage As New frmBuilder
+        Dim builder As New frmBuilder
         ' Show is modeless and returns at once. Every call opens another builder window.
-        FLPStorage.Show()
+        builder.Show()
     End Sub
     Public ReadOnly Property PanelBuilderIcon() As Icon
         Get

@@ -483,7 +483,7 @@ Partial Public Class frmBuilder
                 End With
             Next j
 
-            Dim tty As Point
+            Dim baseLocation As Point
 
             ' 02/28/2012
             ' Added new code in if 
@@ -500,11 +500,11 @@ Partial Public Class frmBuilder
                             TOPPOINT = BOTTOMPOINT - cBase(Q).Height
 
                             If cBase(Q).PreviousIndex = -1 Then
-                                tty = New Point(LastCaseRight, TOPPOINT)
-                                cBase(Q).Location = tty
+                                baseLocation = New Point(LastCaseRight, TOPPOINT)
+                                cBase(Q).Location = baseLocation
                             Else
-                                tty = New Point(cBase(cBase(Q).PreviousIndex).Right, TOPPOINT)
-                                cBase(Q).Location = tty
+                                baseLocation = New Point(cBase(cBase(Q).PreviousIndex).Right, TOPPOINT)
+                                cBase(Q).Location = baseLocation
                             End If
                             LastCaseRightSideOne = cBase(Q).Right
                         End If
@@ -521,8 +521,8 @@ Partial Public Class frmBuilder
                             If cBase(Q).OppositeIndex >= 0 Then
                                 cBase(Q).Location = cBase(cBase(Q).OppositeIndex).Location
                             Else
-                                tty = New Point(cBase(cBase(Q).PreviousIndex).Right, TOPPOINT)
-                                cBase(Q).Location = tty
+                                baseLocation = New Point(cBase(cBase(Q).PreviousIndex).Right, TOPPOINT)
+                                cBase(Q).Location = baseLocation
                             End If
                             ' For side two the running edge recorded is the unit's Left, not its
                             ' Right.

@@ -753,14 +753,14 @@ Partial Public Class frmBuilder
 
         ' Always writes to the first status strip item. Passing no image restores the default
         ' button image.
-        Dim But1 As ToolStripItem = StatusBar.Items(0)
-        But1.Text = txt
+        Dim statusItem As ToolStripItem = StatusBar.Items(0)
+        statusItem.Text = txt
         If imgName Is Nothing Then
-            But1.Image = My.Resources.Button_Default
+            statusItem.Image = My.Resources.Button_Default
         Else
-            But1.Image = imgName
+            statusItem.Image = imgName
         End If
-        But1 = Nothing
+        statusItem = Nothing
 
     End Sub
 
