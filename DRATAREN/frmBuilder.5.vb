@@ -1,4 +1,0 @@
-Partial Public Class frmBuilder
-	Inherits System.Windows.Forms.Form
-
-End Class
