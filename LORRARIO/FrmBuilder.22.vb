@@ -273,7 +273,7 @@ Partial Public Class frmBuilder
                         ' It then removes the top stack-on panel (cPanel(0).StackOnCount).
                         If cTile(Index).TileHeight = HWPAD.TileHeights.height_24in Then
                             Dim i As Integer
-                            For i = 0 To 14
+                            For i = 0 To Idx_Tile14
                                 If cTile(i).Placed = True Then
                                     If cTile(i).TileHeight = HWPAD.TileHeights.height_24in Then ClearPad(i)
                                 End If
@@ -494,21 +494,21 @@ Partial Public Class frmBuilder
     ''' Clear all structural crossbraces.
     ''' </summary>
     Private Sub ClearStructuralCrossBar()
-        Dim m As Integer
+        Dim level As Integer
 
         UtilityStructural = 0
         UtilityNoneStructural = 0
-        ' Crossbar labels 2 to 7 match levels 2 to 7 and stack-on panels 1 to 6 (cPanel(m - 1)).
+        ' Crossbar labels 2 to 7 match levels 2 to 7 and stack-on panels 1 to 6 (cPanel(level - 1)).
         ' Level 1 has no crossbar. Both utility counters are reset as well.
-        For m = 2 To 7
-            SCrossBar(m).Visible = False
-            StructuralCrossbar(m) = False
-            With cPanel(m - 1)
+        For level = 2 To 7
+            SCrossBar(level).Visible = False
+            StructuralCrossbar(level) = False
+            With cPanel(level - 1)
                 .StructuralCrossBar_PN = False
                 .CrosBarKit_PN = False
-                .PartNumber = FindPartNumber_StackOn(m - 1)
+                .PartNumber = FindPartNumber_StackOn(level - 1)
             End With
-        Next m
+        Next level
 
     End Sub
 
@@ -552,7 +552,7 @@ Partial Public Class frmBuilder
     Private Sub SetCrossBraces(ByVal index As Integer)
         ' index is a stack-on level: 0 takes the base panel part number, and any other value takes
         ' the stack-on part number.
-        Dim crosecount As Integer
+        Dim crossBarCount As Integer
         Dim CrossStartCount As Boolean
         Dim i As Integer
         Dim StartCount As Integer
@@ -563,7 +563,7 @@ Partial Public Class frmBuilder
         If bool_ShowKitPartNumbers = False Then
             CrossStartCount = True
         Else
-            For i = 0 To 14
+            For i = 0 To Idx_Tile14
                 If cTile(i).Placed = True Then
                     If cTile(i).TileHeight = HWPAD.TileHeights.height_32in And cTile(i).Type = HWPAD.TileTypes.Markerboard Then
                         CrossStartCount = True
@@ -578,14 +578,14 @@ Partial Public Class frmBuilder
             ' Both indicator labels must hold numeric text, or CInt throws. The count starts from
             ' their sum and drops by one for each placed kit tile at PanelLocation 1 that is
             ' neither 32in nor 24in.
-            crosecount = CInt(lblStackOn_Indicator(1).Text) + CInt(lblStackOn_Indicator(0).Text)
-            StartCount = crosecount
-            For i = 0 To 14
+            crossBarCount = CInt(lblStackOn_Indicator(1).Text) + CInt(lblStackOn_Indicator(0).Text)
+            StartCount = crossBarCount
+            For i = 0 To Idx_Tile14
                 If cTile(i).Placed = True Then
 
-                    If cTile(i).PanelLocation = 1 Then
+                    If cTile(i).PanelLocation = DragButton.PBDragButton.PanelLocations.Outside Then
                         If cTile(i).PanelInKit And cTile(i).TileHeight <> HWPAD.TileHeights.height_32in And cTile(i).TileHeight <> HWPAD.TileHeights.height_24in Then
-                            crosecount -= 1
+                            crossBarCount -= 1
                         End If
                     End If
                 End If
@@ -593,19 +593,19 @@ Partial Public Class frmBuilder
         Else
             ' Without the count, each placed 10in or 16in wood set or special marks its stack-on
             ' panel for a crossbar kit part.
-            For i = 0 To 14
+            For i = 0 To Idx_Tile14
                 If cTile(i).Placed = True Then
                     If cTile(i).TileHeight = HWPAD.TileHeights.Height_10in Or cTile(i).TileHeight = HWPAD.TileHeights.Height_16in Then
 
                         If cTile(i).Type = HWPAD.TileTypes.Wood_Sets Or cTile(i).Type = HWPAD.TileTypes.Special Then
-                            crosecount += 1
-                            If crosecount > 0 Then cPanel(cTile(i).StackOnLevel).CrosBarKit_PN = True
+                            crossBarCount += 1
+                            If crossBarCount > 0 Then cPanel(cTile(i).StackOnLevel).CrosBarKit_PN = True
                         End If
                     End If
                 End If
             Next
         End If
-        crosecount -= PlacedTechnologySlatPad() + PlacedTechnologyFabricPad() + StrctrlPadCount
+        crossBarCount -= PlacedTechnologySlatPad() + PlacedTechnologyFabricPad() + StrctrlPadCount
         If index = 0 Then
             cPanel(index).PartNumber = FindPartNumber_Panel()
         Else
@@ -634,7 +634,7 @@ Partial Public Class frmBuilder
             .Index = tempindex
             .TileHeight = cTile(Index).TileHeight
             .Level = cTile(Index).Level
-            .PanelLocation = 2
+            .PanelLocation = DragButton.PBDragButton.PanelLocations.Inside
             If cTile(Index).Type = HWPAD.TileTypes.Open_PT Then
                 .Type = HWPAD.TileTypes.Open_PT_Back
             ElseIf cTile(Index).Type = HWPAD.TileTypes.Glazed_DblClear Then

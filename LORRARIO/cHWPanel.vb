@@ -389,28 +389,26 @@ Public Class cHWPanel
             Exit Sub
         End If
         Dim t As Integer
-        Dim SoH As cHWPanel.PanelHeights
-        SoH = StackOnHeight
         ' The count rises before it is used as the index, so with two stack-ons the new one goes
         ' into cPanel(3).
         cPanel(0).StackOnCount += 1
         t = cPanel(0).StackOnCount
         cPanel(t).Type = PanelType
-        cPanel(t).pHeight = SoH
+        cPanel(t).pHeight = StackOnHeight
     End Sub
 
     Public Function Find_TotalHeight_StackOnsSTR() As String
         Dim i As Integer
-        Dim SoH As Short
+        Dim heightSum As Short
 
         ' Uses this instance's StackOnCount. A count of 0 skips the loop and returns "0".
         For i = 1 To StackOnCount
             ' CShort throws if the height text is not numeric, and the Short total throws once it
             ' passes 32767.
-            SoH += CShort(cPanel(i).pHeightSTR)
+            heightSum += CShort(cPanel(i).pHeightSTR)
         Next
 
-        Find_TotalHeight_StackOnsSTR = SoH
+        Find_TotalHeight_StackOnsSTR = heightSum
     End Function
 
 

@@ -15,9 +15,9 @@ Imports PBComm.mPanelBuilder
 
     Private _sifTag3 As String
 
-    Sub New(ByVal st3 As String)
+    Sub New(ByVal sifTag3 As String)
 
-        _sifTag3 = st3
+        _sifTag3 = sifTag3
 
 
     End Sub

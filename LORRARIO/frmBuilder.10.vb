@@ -22,30 +22,29 @@ Partial Public Class frmBuilder
             ' The second letter of the suffix records power: "_" for open or unpowered bases and
             ' "P" for powered ones. Open bases use A or O instead of G or F.
             If mDeclare.cPanel(0).Base_PowerType = cHWPanel.PowerTypes.PW_OpenBase Then
-                If mDeclare.cPanel(0).TopCap = "G" Then '-- HN1803_A_
+                If mDeclare.cPanel(0).TopCap = "G" Then
                     PanelBaseSymbol = sType & "A_" ' - Glazed panel
-                Else '-- HN1803_A_
+                Else
                     PanelBaseSymbol = sType & "O_" ' - All The Rest - FT, FT Cap, Monolithic, PDD Entrance
-                End If  '-- HN1803_A_
+                End If
             ElseIf (mDeclare.cPanel(0).Base_PowerType = cHWPanel.PowerTypes.PW_None Or mDeclare.cPanel(0).Base_PowerType = cHWPanel.PowerTypes.PW_NonePoweredNYPA) Then
-                If mDeclare.cPanel(0).TopCap = "G" Then '-- HN1803_A_
+                If mDeclare.cPanel(0).TopCap = "G" Then
                     PanelBaseSymbol = sType & "G_" ' - Glazed panel
-                Else '-- HN1803_A_
+                Else
                     PanelBaseSymbol = sType & "F_" ' - Fabric (FT, FT Cap, Monolithic, PDD Entrance)
-                End If  '-- HN1803_A_
-            Else '-- HN1803_A_
-                If mDeclare.cPanel(0).TopCap = "G" Then '-- HN1803_A_
+                End If
+            Else
+                If mDeclare.cPanel(0).TopCap = "G" Then
                     PanelBaseSymbol = sType & "GP" ' - Glazed panel
-                Else '-- HN1803_A_
+                Else
                     PanelBaseSymbol = sType & "FP" ' - Fabric (FT, FT Cap, Monolithic, PDD Entrance)
-                End If  '-- HN1803_A_
+                End If
             End If
         End If
         Symbol2DName_Base = PanelBaseSymbol
     End Function
 
 
-    '-- HN1803_A_
     Private Function Symbol2DName_PortedPad(InsidePortedTile As Boolean, OutsidePortedTile As Boolean, PWidth As Integer) As String
         Dim PortedTileSymbol As String
         Dim sType As String
@@ -352,13 +351,13 @@ Partial Public Class frmBuilder
 
     Public Function SymbolName3D_Pads(ByVal PadWidth As Integer, ByVal Padcounter As Integer) As String
         Dim TheSymbol As String
-        Dim thistheight As String
+        Dim heightCode As String
 
         ' An unplaced tile, or a type not listed such as Open_PT_Back, returns Nothing. Many
         ' finishes share "PF3", so the name does not identify the finish.
         If mDeclare.cTile(Padcounter).Placed Then
-            thistheight = ConvertTileHeight_TH_STR(mDeclare.cTile(Padcounter).TileHeight)
-            TheSymbol = "-" & thistheight & PadWidth
+            heightCode = ConvertTileHeight_TH_STR(mDeclare.cTile(Padcounter).TileHeight)
+            TheSymbol = "-" & heightCode & PadWidth
 
             Select Case mDeclare.cTile(Padcounter).Type
                 Case HWPAD.TileTypes.Acoustic
@@ -575,63 +574,63 @@ Partial Public Class frmBuilder
     ''' height, top cap, panel kind, panel height, stack-on count, stack-on size, off-modular flag
     ''' and utility bay flag. Fields are positional, so reordering changes every Enh value.
     ''' </summary>
-    Public Function FindAtrValue(ByVal Widthh As Integer, ByVal OffModular As String, ByVal UtilityBay As String) As String
-        Dim Too As String
+    Public Function FindAtrValue(ByVal panelWidth As Integer, ByVal OffModular As String, ByVal UtilityBay As String) As String
+        Dim panelKind As String
         Dim pHeight As Integer
-        Dim ourcanopy As Integer
-        Dim tht As Integer
-        Dim v9 As String
-        Dim v10 As String
+        Dim overallHeight As Integer
+        Dim stackOnHeight As Integer
+        Dim stackOnSize As String
+        Dim topCap As String
 
         pHeight = cPanel(0).pHeightSTR
-        tht = cPanel(0).Find_TotalHeight_StackOnsSTR
+        stackOnHeight = cPanel(0).Find_TotalHeight_StackOnsSTR
         ' Example: height 40, stack-ons 16, width 36, top cap W, fabric on a powered base, one
         ' stack-on with no 10in or FTC added, and no off-modular or utility bay tiles gives
         ' "36-56-W-K-40-1-16-0-0".
-        ourcanopy = pHeight + tht
+        overallHeight = pHeight + stackOnHeight
 
         If cPanel(0).StackOnCount > 0 Then
             ' The 10in flag is checked before the FTC flag, so "10" wins when both are set. "0" is
             ' used only when there are no stack-ons.
             If bool10InchAdded = True Then
-                v9 = "10"
+                stackOnSize = "10"
             ElseIf boolFTCAdded = True Then
-                v9 = "24"
+                stackOnSize = "24"
             Else
-                v9 = "16"
+                stackOnSize = "16"
             End If
         Else
-            v9 = "0"
+            stackOnSize = "0"
         End If
 
-        v10 = cPanel(0).TopCap
+        topCap = cPanel(0).TopCap
         ' Monolithic and glass panels share the M and MO codes, and a door is M whatever its base.
         ' All other types use K, or KO on an open base.
         If cPanel(0).Type = cHWPanel.PanelTypes.PT_Monolithic Then
             If cPanel(0).Base_PowerType = cHWPanel.PowerTypes.PW_OpenBase Then
-                Too = "MO"
+                panelKind = "MO"
             Else
-                Too = "M"
+                panelKind = "M"
             End If
         ElseIf cPanel(0).Type = cHWPanel.PanelTypes.PT_GlassPanel Then
             If cPanel(0).Base_PowerType = cHWPanel.PowerTypes.PW_OpenBase Then
-                Too = "MO"
+                panelKind = "MO"
             Else
-                Too = "M"
+                panelKind = "M"
             End If
         Else
             If cPanel(0).Type = cHWPanel.PanelTypes.PT_Door Then
-                Too = "M"
+                panelKind = "M"
             Else
                 If cPanel(0).Base_PowerType = cHWPanel.PowerTypes.PW_OpenBase Then
-                    Too = "KO"
+                    panelKind = "KO"
                 Else
-                    Too = "K"
+                    panelKind = "K"
                 End If
             End If
         End If
 
-        FindAtrValue = Widthh & "-" & ourcanopy & "-" & v10 & "-" & Too & "-" & pHeight & "-" & cPanel(0).StackOnCount & "-" & v9 & "-" & OffModular & "-" & UtilityBay
+        FindAtrValue = panelWidth & "-" & overallHeight & "-" & topCap & "-" & panelKind & "-" & pHeight & "-" & cPanel(0).StackOnCount & "-" & stackOnSize & "-" & OffModular & "-" & UtilityBay
 
     End Function
 

@@ -125,7 +125,6 @@ Partial Public Class frmBuilder
 
     Private Function PartNumber_PowerKit(ByVal sWidth As String, ByVal slat As Boolean) As String
 
-        Dim strPartNumberString As String
         'Prefix 
         ' P  Power outlet
         ' PC Power kit for a hardwired Junction Box
@@ -133,7 +132,7 @@ Partial Public Class frmBuilder
         ' S is inserted after the P when the kit goes to off-modular pads
 
         Dim Type As String = "P"
-        Dim Off As Boolean = mPanelBuilder.DetectOffModalarPads()
+        Dim offModular As Boolean = mPanelBuilder.DetectOffModalarPads()
         Dim Category As String = "NEKA"
 
         ' Power types not listed keep "P" and "NEKA".
@@ -157,15 +156,14 @@ Partial Public Class frmBuilder
 
 
         ' Off-modular overrides every category, including "NEKD".
-        If Off Then
+        If offModular Then
             ' "S" goes after the first letter, so "PC" becomes "PSC" and "P4" becomes "PS4".
             Type = Type.Insert(1, "S")
             Category = "NEKS"
         End If
 
         ' For example, width "48" with 4 Circuit 31 off-modular gives "NEKS48PS4".
-        strPartNumberString = Category & sWidth & Type
-        Return strPartNumberString
+        Return Category & sWidth & Type
 
     End Function
 

@@ -274,7 +274,7 @@ Partial Public Class frmBuilder
 
                 End If
                 ' Tiles 0 to 14 are listed only when placed and captioned.
-                For idx = 0 To 14
+                For idx = 0 To Idx_Tile14
 
                     With cTile(idx)
 

@@ -15,7 +15,7 @@ Partial Public Class frmBuilder
     Private Function Load_Old_Pty(ByVal LoadPath As String) As Boolean
         Try
             'Loading up an old file
-            Dim ab As Integer
+            Dim barIndex As Integer
             Dim PanelType As String
             Dim tileName As String
             Dim i As Integer
@@ -24,7 +24,7 @@ Partial Public Class frmBuilder
             Dim Typ As HWPAD.TileTypes
             Dim strNextPartNumber As String
             Dim MHeight As Integer
-            Dim lh As Integer
+            Dim lineHeight As Integer
             Dim tHeight As Integer
             Dim tHeightRemander As Integer
             Dim strLineHeight As String
@@ -32,14 +32,7 @@ Partial Public Class frmBuilder
             Dim Topper As cHWPanel.AttachTopperType
             Dim TopperTypeName As String
             Dim CanopySide As String
-            Dim Va As Integer
-            Dim Vb As Integer
-            Dim Vc As Integer
-            Dim Vd As Integer
-            Dim Ve As Integer
-            Dim Vf As Integer
-            Dim Vg As Integer
-            Dim Vh As Integer
+            Dim level As Integer
 
             PanelName = cmm.INI_Read("PanelBuilder Info", "Name", LoadPath, "")
 
@@ -117,7 +110,7 @@ Partial Public Class frmBuilder
             ' A stack height of "0" means there are no stacked levels. Any other value must be
             ' numeric or CInt throws.
             If strLineHeight <> "0" Then
-                lh = 16                ' this was line height - as of now the old way
+                lineHeight = 16                ' this was line height - as of now the old way
 
                 tHeight = CInt(strLineHeight)
                 tHeightRemander = CInt(strLineHeight) Mod 16
@@ -125,7 +118,7 @@ Partial Public Class frmBuilder
                 End If
                 ' The / operator divides as floating point and CInt rounds halves to even: 48
                 ' gives 3 levels, 40 gives 2.5 and rounds to 2, and 56 gives 3.5 and rounds to 4.
-                MHeight = CInt(tHeight / lh)
+                MHeight = CInt(tHeight / lineHeight)
             Else
                 MHeight = 0
             End If
@@ -158,95 +151,95 @@ Partial Public Class frmBuilder
                 If boolCanopyAdded Then
                     'see if the topper was added
                     If boolTopperAdded = False Then
-                        For Va = 1 To MHeight
-                            If Va = MHeight Then
-                                cPanel(Va).Type = PanelTypes.PT_Canopy
-                                cPanel(Va).CanopySide = CanopyPostion
-                                cPanel(Va).pHeight = PanelHeights.PH_16
+                        For level = 1 To MHeight
+                            If level = MHeight Then
+                                cPanel(level).Type = PanelTypes.PT_Canopy
+                                cPanel(level).CanopySide = CanopyPostion
+                                cPanel(level).pHeight = PanelHeights.PH_16
                             Else
-                                cPanel(Va).Type = PanelTypes.PT_StackOn
-                                cPanel(Va).pHeight = PanelHeights.PH_16
+                                cPanel(level).Type = PanelTypes.PT_StackOn
+                                cPanel(level).pHeight = PanelHeights.PH_16
                             End If
                         Next
                     Else
-                        For Vb = 1 To MHeight
-                            If Vb = MHeight Then
-                                cPanel(Vb).Type = PanelTypes.PT_Canopy
-                                cPanel(Vb).CanopySide = CanopyPostion
-                                cPanel(Vb).pHeight = PanelHeights.PH_16
-                            ElseIf Vb = (MHeight - 1) Then
-                                cPanel(Vb).Type = PanelTypes.PT_Topper
-                                cPanel(Vb).Topper = Topper
-                                cPanel(Vb).pHeight = PanelHeights.PH_16
+                        For level = 1 To MHeight
+                            If level = MHeight Then
+                                cPanel(level).Type = PanelTypes.PT_Canopy
+                                cPanel(level).CanopySide = CanopyPostion
+                                cPanel(level).pHeight = PanelHeights.PH_16
+                            ElseIf level = (MHeight - 1) Then
+                                cPanel(level).Type = PanelTypes.PT_Topper
+                                cPanel(level).Topper = Topper
+                                cPanel(level).pHeight = PanelHeights.PH_16
                             Else
-                                cPanel(Vb).Type = PanelTypes.PT_StackOn
-                                cPanel(Vb).pHeight = PanelHeights.PH_16
+                                cPanel(level).Type = PanelTypes.PT_StackOn
+                                cPanel(level).pHeight = PanelHeights.PH_16
                             End If
                         Next
                     End If
                     'no canopy but did we add a topper?
                 ElseIf boolTopperAdded Then
-                    For Vc = 1 To MHeight
-                        If Vc = MHeight Then
-                            cPanel(Vc).Type = PanelTypes.PT_Topper
-                            cPanel(Vc).Topper = Topper
-                            cPanel(Vc).pHeight = PanelHeights.PH_16
+                    For level = 1 To MHeight
+                        If level = MHeight Then
+                            cPanel(level).Type = PanelTypes.PT_Topper
+                            cPanel(level).Topper = Topper
+                            cPanel(level).pHeight = PanelHeights.PH_16
                         Else
-                            cPanel(Vc).Type = PanelTypes.PT_StackOn
-                            cPanel(Vc).pHeight = PanelHeights.PH_16
+                            cPanel(level).Type = PanelTypes.PT_StackOn
+                            cPanel(level).pHeight = PanelHeights.PH_16
                         End If
                     Next
                     'no canopy or topper but did we add a 10inch?
                 ElseIf bool10InchAdded Then
-                    For Vd = 1 To MHeight
-                        cPanel(Vd).Type = PanelTypes.PT_StackOn
-                        If Vd = MHeight Then
-                            cPanel(Vd).pHeight = PanelHeights.PH_10
+                    For level = 1 To MHeight
+                        cPanel(level).Type = PanelTypes.PT_StackOn
+                        If level = MHeight Then
+                            cPanel(level).pHeight = PanelHeights.PH_10
                         Else
-                            cPanel(Vd).pHeight = PanelHeights.PH_16
+                            cPanel(level).pHeight = PanelHeights.PH_16
                         End If
                     Next
                     'no canopy but but did we add a 24 inch
                 ElseIf boolFTCAdded Then
-                    For Ve = 1 To MHeight
-                        cPanel(Ve).Type = PanelTypes.PT_StackOn
-                        If Ve = MHeight Then
-                            cPanel(Ve).pHeight = PanelHeights.PH_24
+                    For level = 1 To MHeight
+                        cPanel(level).Type = PanelTypes.PT_StackOn
+                        If level = MHeight Then
+                            cPanel(level).pHeight = PanelHeights.PH_24
                         Else
-                            cPanel(Ve).pHeight = PanelHeights.PH_16
+                            cPanel(level).pHeight = PanelHeights.PH_16
                         End If
                     Next
                 Else 'must be just plain old panel stack on
-                    For Vf = 1 To MHeight
-                        cPanel(Vf).Type = PanelTypes.PT_StackOn
-                        cPanel(Vf).pHeight = PanelHeights.PH_16
+                    For level = 1 To MHeight
+                        cPanel(level).Type = PanelTypes.PT_StackOn
+                        cPanel(level).pHeight = PanelHeights.PH_16
                     Next
                 End If
                 'add up the stack ons
-                For Vg = 1 To 7     'This is the number of levels and is a constant for right now.
+                For level = 1 To 7     'This is the number of levels and is a constant for right now.
                     'Again assuming level 0 is not going to have height or be a panel
-                    If cPanel(Vg).Type <> PanelTypes.PT_None Then
+                    If cPanel(level).Type <> PanelTypes.PT_None Then
                         ' The AddStackOn codes are 0 for 10in, 1 for 16in, 2 for any other
                         ' stack-on height, 3 for a fabric topper, 4 for any other topper, 5 for an
                         ' inside canopy and 6 for an outside canopy.
-                        Select Case cPanel(Vg).Type
+                        Select Case cPanel(level).Type
                             Case PanelTypes.PT_Canopy
-                                If cPanel(Vg).CanopySide = CanopyLocation.Inside Then
+                                If cPanel(level).CanopySide = CanopyLocation.Inside Then
                                     AddStackOn(5, False)
                                 Else
                                     AddStackOn(6, False)
                                 End If
                             Case PanelTypes.PT_StackOn
                                 'Check Height
-                                If cPanel(Vg).pHeight = PanelHeights.PH_10 Then
+                                If cPanel(level).pHeight = PanelHeights.PH_10 Then
                                     AddStackOn(0, False)
-                                ElseIf cPanel(Vg).pHeight = PanelHeights.PH_16 Then
+                                ElseIf cPanel(level).pHeight = PanelHeights.PH_16 Then
                                     AddStackOn(1, False)
                                 Else
                                     AddStackOn(2, False)
                                 End If
                             Case PanelTypes.PT_Topper
-                                If cPanel(Vg).Topper = AttachTopperType.AT_Fabric Then
+                                If cPanel(level).Topper = AttachTopperType.AT_Fabric Then
                                     AddStackOn(3, False)
                                 Else
                                     AddStackOn(4, False)
@@ -260,8 +253,8 @@ Partial Public Class frmBuilder
             IncompleteOptions(False, 0)
 
             ' Options are updated for every level only after the stack has been rebuilt above.
-            For Vh = 0 To 7
-                IncompleteOptions(True, Vh)
+            For level = 0 To 7
+                IncompleteOptions(True, level)
             Next
 
 
@@ -310,13 +303,13 @@ Partial Public Class frmBuilder
 
 
             'Get the item on the pad button
-            For i = 0 To 14                         'Change when we have diffrent types of pads
+            For i = 0 To Idx_Tile14                         'Change when we have diffrent types of pads
                 tileName = cmm.INI_Read("Pads", "Pad_" & CStr(i) & "_ButtonPlaced", LoadPath, "")
                 ' Only the exact text "True" counts as placed. Any other value skips the pad.
                 If tileName = "True" Then
                     With cTile(i)
                         .Placed = True
-                        .Index = CInt(i)
+                        .Index = i
                         Typ = CInt(cmm.INI_Read("Pads", "Pad_" & CStr(i) & "_PanelType", LoadPath, ""))                        'PanelType will be replaced with Level
                         ' A matched wood tile is loaded as empty and unplaced, so it is not
                         ' snapped in, and its part number is cleared below. The checks below use
@@ -327,7 +320,7 @@ Partial Public Class frmBuilder
                         ElseIf Typ = HWPAD.TileTypes.Wood_Matched_Top Then               'this was the matched wood top
                             .Type = HWPAD.TileTypes.Wood_Sets
                         Else
-                            .Type = CInt(Typ)
+                            .Type = Typ
                         End If
                         .PartNumber = cmm.INI_Read("Pads", "Pad_" & CStr(i) & "_PartNumber", LoadPath, "")
                         strNextPartNumber = cmm.INI_Read("Pads", "Pad_" & CStr(i) & "_PanelHeight", LoadPath, "")       'Ok this is the panel, but we need the tile height
@@ -359,15 +352,15 @@ Partial Public Class frmBuilder
             ClearStructuralCrossBar()
 
             'Now for the xtra panels
-            For ab = 2 To 7
-                tileName = cmm.INI_Read("Pads", "Pad_StructuralcrossBar_" & CStr(ab) & "_Visible", LoadPath, "")
+            For barIndex = 2 To 7
+                tileName = cmm.INI_Read("Pads", "Pad_StructuralcrossBar_" & CStr(barIndex) & "_Visible", LoadPath, "")
                 ' An empty value means the key is absent, so the bar stays as cleared.
                 If tileName <> "" Then
-                    SCrossBar(ab).Visible = CBool(tileName)
-                    StructuralCrossbar(ab) = True
+                    SCrossBar(barIndex).Visible = CBool(tileName)
+                    StructuralCrossbar(barIndex) = True
                     ' Each crossbar lines up with the outside panel one index below it, so
-                    ' Outsidepanel must hold an entry at ab - 1.
-                    SCrossBar(ab).Top = Outsidepanel(ab - 1).Top
+                    ' Outsidepanel must hold an entry at barIndex - 1.
+                    SCrossBar(barIndex).Top = Outsidepanel(barIndex - 1).Top
                 End If
             Next
 
@@ -398,10 +391,7 @@ Partial Public Class frmBuilder
     ''' 42in.
     ''' </summary>
     Private Function ConverteOldPadHeightToTileHeight(ByVal old As String) As HWPAD.TileHeights
-        Dim strTemp As String
-
-        strTemp = old
-        Select Case strTemp
+        Select Case old
             Case "300"
                 ConverteOldPadHeightToTileHeight = HWPAD.TileHeights.Height_10in
             Case "405"

@@ -249,7 +249,7 @@ Partial Public Class frmBuilder
             ' The panel type name is loaded after the panels, then shown in cboTypes.
             strPanelTypeName = cmm.INI_Read("PanelBuilder Info", "Panel Type", LoadPath, "")
             cboTypes.Text = strPanelTypeName                                            '10/24/07
-            For cntTab = 0 To 14 'Load Tile/Door Data
+            For cntTab = 0 To Idx_Tile14 'Load Tile/Door Data
                 With cTile(cntTab)
                     .Placed = ConvertStrToBool(cmm.INI_Read("Pads", "Pad_" & cntTab & "_ButtonPlaced", LoadPath, ""))  '10/19/06      5/9/07
                     If .Placed Then
@@ -316,7 +316,7 @@ Partial Public Class frmBuilder
             Next 'cntTab
             ' This is a second pass. PlaceGlazeOpenBack is called only after all 15 tiles have
             ' been read and snapped in, and only for open or glazed tile types.
-            For cntTab = 0 To 14
+            For cntTab = 0 To Idx_Tile14
                 If cTile(cntTab).Placed Then
                     With cTile(cntTab)
                         If .Type = HWPAD.TileTypes.Open_PT Or .Type = HWPAD.TileTypes.Glazed_DblClear Or .Type = HWPAD.TileTypes.Glazed_SnglClear Then

@@ -219,7 +219,7 @@ Partial Public Class frmBuilder
             PrintLine(1, "[Pads]")
             ' There are 15 tile slots, 0 to 14. Only placed tiles are written, and the slot index
             ' is kept, so numbering can have gaps.
-            For indx = 0 To 14
+            For indx = 0 To Idx_Tile14
 
                 tileData = cTile(indx)
 

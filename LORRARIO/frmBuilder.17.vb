@@ -18,7 +18,7 @@ Partial Public Class frmBuilder
     Private Function FindPadOnSupperBase(ByVal side As DragButton.PBDragButton.PanelLocations) As Integer
         Dim I As Integer
         Dim tempPadIndex As Integer
-        For I = 0 To 14
+        For I = 0 To Idx_Tile14
             With cTile(I)
                 If (.Placed) Then
                     If (.Level = 1 And .TileHeight = HWPAD.TileHeights.height_24in AndAlso side = .PanelLocation) Then
@@ -38,7 +38,7 @@ Partial Public Class frmBuilder
     Public Sub SetPrintVariables(ByVal pnlIndex As Integer, ByVal pnlTypeName() As String)
         Dim cnt As Integer
         Dim ItemCount As Integer
-        Dim temi As Integer
+        Dim column As Integer
         Dim ret As Boolean = True
         ReDim PreviewPanelType(SelectedListIndex - 1)
         ' The two label arrays are indexed from 1 by ItemCount, so they get one extra slot and
@@ -73,12 +73,12 @@ Partial Public Class frmBuilder
                     TileColorTextLabelTop(ItemCount) = ColorTextLabelTop()
                     PanelTypeBitmap(ItemCount - 1) = cCopy.GetFormImage(Me.pnlDesign)
                     SetupPanelOptionStructure(ItemCount - 1)
-                    For temi = 0 To 1
+                    For column = 0 To 1
                         ' Both legend columns receive the same string.
-                        strFabricLegend(ItemCount - 1, temi) = mPanelBuilder.FabricColorLegend()
+                        strFabricLegend(ItemCount - 1, column) = mPanelBuilder.FabricColorLegend()
                     Next
-                    For temi = 0 To 2
-                        Text_Notes(ItemCount - 1, temi) = Text_Note(temi)
+                    For column = 0 To 2
+                        Text_Notes(ItemCount - 1, column) = Text_Note(column)
                     Next
                     ItemCount = ItemCount + 1
                     System.Windows.Forms.Application.DoEvents()
@@ -143,7 +143,7 @@ Partial Public Class frmBuilder
                 Next
             End With
         End If
-        For P = 0 To 14
+        For P = 0 To Idx_Tile14
             With cTile(P)
                 If (.Placed) Then
                     If (.Caption.Trim <> "" AndAlso .GTable_Counter > 0) Then
@@ -241,31 +241,31 @@ Partial Public Class frmBuilder
     Private Function ColorTextLabelTop() As String
         Dim TextLabel As String
         Dim I As Integer
-        Dim I2 As Integer
-        Dim iii2 As Integer
+        Dim insideCount As Integer
+        Dim outsideCount As Integer
         Dim TempTextlabel As String = ""
         Dim TempTextlabel2 As String = ""
         Dim newTop(7) As Integer
         Dim newTop2(7) As Integer
-        For I = 0 To 14
+        For I = 0 To Idx_Tile14
             With cTile(I)
                 If .Placed Then
                     If .PanelLocation = DragButton.PBDragButton.PanelLocations.Inside Then
-                        newTop2(I2) = .Top - 60
+                        newTop2(insideCount) = .Top - 60
                         If TempTextlabel2 = "" Then
-                            TempTextlabel2 = newTop2(I2)
+                            TempTextlabel2 = newTop2(insideCount)
                         Else
-                            TempTextlabel2 = TempTextlabel2 & "," & newTop2(I2)
+                            TempTextlabel2 = TempTextlabel2 & "," & newTop2(insideCount)
                         End If
-                        I2 += 1
+                        insideCount += 1
                     Else
-                        newTop(iii2) = .Top - 60
+                        newTop(outsideCount) = .Top - 60
                         If TempTextlabel = "" Then
-                            TempTextlabel = newTop(iii2)
+                            TempTextlabel = newTop(outsideCount)
                         Else
-                            TempTextlabel = TempTextlabel & "," & newTop(iii2)
+                            TempTextlabel = TempTextlabel & "," & newTop(outsideCount)
                         End If
-                        iii2 = iii2 + 1
+                        outsideCount = outsideCount + 1
                     End If
                 End If
             End With
@@ -281,32 +281,32 @@ Partial Public Class frmBuilder
     Private Function ColorTextLabel() As String
         Dim TextLabel As String
         Dim I As Integer
-        Dim iii As Integer
-        Dim iii2 As Integer
+        Dim insideCount As Integer
+        Dim outsideCount As Integer
         Dim TempTextlabel As String = ""
         Dim TempTextlabel2 As String = ""
         Dim newLabel(7) As String
         Dim newlabel2(7) As String
-        For I = 0 To 14
+        For I = 0 To Idx_Tile14
             With cTile(I)
                 If .Placed Then
                     If .PanelLocation = DragButton.PBDragButton.PanelLocations.Inside Then
-                        newLabel(iii) = FindColorLabel(.ButtonColor, -1)
+                        newLabel(insideCount) = FindColorLabel(.ButtonColor, -1)
                         If TempTextlabel = "" Then
-                            TempTextlabel = newLabel(iii)
+                            TempTextlabel = newLabel(insideCount)
                         Else
-                            TempTextlabel = TempTextlabel & "," & newLabel(iii)
+                            TempTextlabel = TempTextlabel & "," & newLabel(insideCount)
                         End If
-                        iii += 1
+                        insideCount += 1
                     End If
                     If .PanelLocation = DragButton.PBDragButton.PanelLocations.Outside Then
-                        newlabel2(iii2) = FindColorLabel(.ButtonColor, -1)
+                        newlabel2(outsideCount) = FindColorLabel(.ButtonColor, -1)
                         If TempTextlabel2 = "" Then
-                            TempTextlabel2 = newlabel2(iii2)
+                            TempTextlabel2 = newlabel2(outsideCount)
                         Else
-                            TempTextlabel2 = TempTextlabel2 & "," & newlabel2(iii2)
+                            TempTextlabel2 = TempTextlabel2 & "," & newlabel2(outsideCount)
                         End If
-                        iii2 += 1
+                        outsideCount += 1
                     End If
                 End If
             End With
@@ -337,12 +337,12 @@ Partial Public Class frmBuilder
             MsgBox("To preview, You must save this panel type.", MsgBoxStyle.Information, "Panel Type Preview")
             Exit Sub
         End If
-        Dim iii As Integer
+        Dim listIndex As Integer
         ReDim SelectedTypes(Me.lstTypesList.Items.Count - 1)
         Dim tempString As String = Me.strPanelTypeName & ".pty"
-        For iii = 0 To Me.lstTypesList.Items.Count - 1
-            If tempString = CStr(Me.lstTypesList.Items(iii)) Then
-                SelectedTypes(iii) = tempString
+        For listIndex = 0 To Me.lstTypesList.Items.Count - 1
+            If tempString = CStr(Me.lstTypesList.Items(listIndex)) Then
+                SelectedTypes(listIndex) = tempString
                 Exit For
             End If
         Next
@@ -398,31 +398,31 @@ Partial Public Class frmBuilder
     ''' form, then restored from boolAlwaysOnTop.
     ''' </summary>
     Private Sub EditTileColor(ByVal LoadColor As Color, ByVal EditTile As Boolean, ByVal EditFrame As Boolean)
-        Dim s2, s1 As String
+        Dim paletteLabels, paletteColors As String
         Dim I As Int16
-        s1 = "" : s2 = "" : Me.TopMost = False
+        paletteColors = "" : paletteLabels = "" : Me.TopMost = False
         ' The palette is passed as entries 1 to 10: space-separated OLE colour values and
         ' upper-case labels.
         For I = 1 To 10
-            If s1 = "" Then
-                s1 = ColorTranslator.ToOle(ColorColor(I))
+            If paletteColors = "" Then
+                paletteColors = ColorTranslator.ToOle(ColorColor(I))
             Else
-                s1 = s1 & " " & ColorTranslator.ToOle(ColorColor(I))
+                paletteColors = paletteColors & " " & ColorTranslator.ToOle(ColorColor(I))
             End If
         Next
         For I = 1 To 10
             If I = 1 Then
-                s2 = UCase(ColorText(I))
+                paletteLabels = UCase(ColorText(I))
             Else
-                s2 = s2 & " " & UCase(ColorText(I))
+                paletteLabels = paletteLabels & " " & UCase(ColorText(I))
             End If
         Next
-        Call cColor.LoadColorPicker(LoadColor, s1, s2)
+        Call cColor.LoadColorPicker(LoadColor, paletteColors, paletteLabels)
         If cColor.OkToChangeColor Then
             If EditTile Then
                 ' Every placed tile that had the previous colour is recoloured, not only the
                 ' current one.
-                For I = 0 To 14
+                For I = 0 To Idx_Tile14
                     If cTile(I).Placed Then
                         If cTile(I).ButtonColor = cColor.PreviouseColor Then
                             cTile(I).ButtonColor = cColor.ColorToChangeTo
@@ -528,13 +528,13 @@ Partial Public Class frmBuilder
     ''' item. Unselected slots stay Nothing so the indexes match the list.
     ''' </summary>
     Private Function MultiselectedIndex() As Integer
-        Dim iii As Integer
+        Dim listIndex As Integer
         Dim tempcount As Integer
         ReDim SelectedTypes(lstTypesList.Items.Count - 1)
-        For iii = 0 To lstTypesList.Items.Count - 1
-            If lstTypesList.GetSelected(iii) = True Then
+        For listIndex = 0 To lstTypesList.Items.Count - 1
+            If lstTypesList.GetSelected(listIndex) = True Then
                 tempcount = tempcount + 1
-                SelectedTypes(iii) = lstTypesList.Items(iii)
+                SelectedTypes(listIndex) = lstTypesList.Items(listIndex)
             End If
         Next
         Return tempcount
@@ -551,9 +551,9 @@ Partial Public Class frmBuilder
         lstTypesList.Refresh()
     End Sub
     Private Sub mnuSelectAll_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        Dim iii As Integer
-        For iii = 0 To lstTypesList.Items.Count - 1
-            lstTypesList.SetSelected(iii, True)
+        Dim listIndex As Integer
+        For listIndex = 0 To lstTypesList.Items.Count - 1
+            lstTypesList.SetSelected(listIndex, True)
         Next
     End Sub
 #End Region

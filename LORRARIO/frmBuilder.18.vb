@@ -105,8 +105,8 @@ Partial Public Class frmBuilder
                 .Visible = False
                 Outsidepanel(K).Visible = False
                 Insidepanel(K).Visible = False
-                .pHeight = 0
-                .Type = 0
+                .pHeight = cHWPanel.PanelHeights.PH_0
+                .Type = cHWPanel.PanelTypes.PT_None
                 pnlPartnumber(K).Visible = False
             End With
         Next K
@@ -276,13 +276,13 @@ Partial Public Class frmBuilder
             .DefaultExt = "pty"
             .InitialDirectory = strTheProjectPath
             .FileName = strPanelTypeName & ".pty"
-            Dim a As Integer
+            Dim separatorPos As Integer
             If .ShowDialog() = DialogResult.OK Then
                 ' InStrRev gives the 1-based position of the last path separator, and the 0-based
-                ' Substring starts right after it. For "C:\Proj\Wall A.pty", a = 8 and
+                ' Substring starts right after it. For "C:\Proj\Wall A.pty", separatorPos = 8 and
                 ' Substring(8) gives "Wall A.pty".
-                a = InStrRev(.FileName, IO.Path.DirectorySeparatorChar)
-                strPanelTypeName = .FileName.Substring(a)
+                separatorPos = InStrRev(.FileName, IO.Path.DirectorySeparatorChar)
+                strPanelTypeName = .FileName.Substring(separatorPos)
                 ' Drops the last four characters, assuming the name ends in ".pty". DefaultExt
                 ' adds that extension when none is typed. "Wall A.pty" becomes "Wall A".
                 strPanelTypeName = strPanelTypeName.Substring(0, strPanelTypeName.Length - 4)

@@ -353,17 +353,17 @@ Partial Public Class frmBuilder
     ''' Cancel the previous type and height are restored and nothing else changes.
     ''' </summary>
     Private Sub picSuperBase32_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles picSuperBase32.MouseDown
-        Dim tpHT As cHWPanel.PanelTypes
-        Dim phHT As cHWPanel.PanelHeights
-        tpHT = cPanel(0).Type
-        phHT = cPanel(0).pHeight
+        Dim previousType As cHWPanel.PanelTypes
+        Dim previousHeight As cHWPanel.PanelHeights
+        previousType = cPanel(0).Type
+        previousHeight = cPanel(0).pHeight
         cPanel(0).Type = cHWPanel.PanelTypes.PT_Super
         cPanel(0).pHeight = cHWPanel.PanelHeights.PH_32
         Call ShowPanelOptions(True)
         If Cancel Then
             Cancel = False
-            cPanel(0).Type = tpHT
-            cPanel(0).pHeight = phHT
+            cPanel(0).Type = previousType
+            cPanel(0).pHeight = previousHeight
         Else
             ' The frame is cleared and rebuilt before its catalog options are read.
             Call ClearFrame()
@@ -377,10 +377,10 @@ Partial Public Class frmBuilder
     End Sub
     Private Sub picGlazedPanel64_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles picGlazedPanel64.MouseDown, picGlazedPanel80.MouseDown
         Dim num As Integer = ConvertStrToInt(CStr(CType(sender, PictureBox).Tag))
-        Dim tpHT As cHWPanel.PanelTypes
-        Dim phHT As cHWPanel.PanelHeights
-        tpHT = cPanel(0).Type
-        phHT = cPanel(0).pHeight
+        Dim previousType As cHWPanel.PanelTypes
+        Dim previousHeight As cHWPanel.PanelHeights
+        previousType = cPanel(0).Type
+        previousHeight = cPanel(0).pHeight
         cPanel(0).Type = cHWPanel.PanelTypes.PT_GlassPanel
         Select Case num
             Case 64
@@ -391,8 +391,8 @@ Partial Public Class frmBuilder
         Call ShowPanelOptions(True)
         If Cancel Then
             Cancel = False
-            cPanel(0).Type = tpHT
-            cPanel(0).pHeight = phHT
+            cPanel(0).Type = previousType
+            cPanel(0).pHeight = previousHeight
         Else
             Call ClearFrame()
             Call SetBaseFrameInfo()
@@ -404,17 +404,17 @@ Partial Public Class frmBuilder
         End If
     End Sub
     Private Sub picDoorPanel_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles picDoorPanel.MouseDown
-        Dim tpHT As cHWPanel.PanelTypes
-        Dim phHT As cHWPanel.PanelHeights
-        tpHT = cPanel(0).Type
-        phHT = cPanel(0).pHeight
+        Dim previousType As cHWPanel.PanelTypes
+        Dim previousHeight As cHWPanel.PanelHeights
+        previousType = cPanel(0).Type
+        previousHeight = cPanel(0).pHeight
         cPanel(0).Type = cHWPanel.PanelTypes.PT_Door
         cPanel(0).pHeight = cHWPanel.PanelHeights.PH_80
         Call ShowPanelOptions(True)
         If Cancel Then
             Cancel = False
-            cPanel(0).Type = tpHT
-            cPanel(0).pHeight = phHT
+            cPanel(0).Type = previousType
+            cPanel(0).pHeight = previousHeight
         Else
             Call ClearFrame()
             Call SetBaseFrameInfo()
@@ -426,10 +426,10 @@ Partial Public Class frmBuilder
         ' The Tag holds the frame height. A tag other than the listed heights changes the type but
         ' keeps the previous pHeight.
         Dim num As Integer = ConvertStrToInt(CStr(CType(sender, PictureBox).Tag))
-        Dim tpHT As cHWPanel.PanelTypes
-        Dim phHT As cHWPanel.PanelHeights
-        tpHT = cPanel(0).Type
-        phHT = cPanel(0).pHeight
+        Dim previousType As cHWPanel.PanelTypes
+        Dim previousHeight As cHWPanel.PanelHeights
+        previousType = cPanel(0).Type
+        previousHeight = cPanel(0).pHeight
         cPanel(0).Type = cHWPanel.PanelTypes.PT_Monolithic
         Select Case num
             Case 32
@@ -448,8 +448,8 @@ Partial Public Class frmBuilder
         Call ShowPanelOptions(True)
         If Cancel Then
             Cancel = False
-            cPanel(0).Type = tpHT
-            cPanel(0).pHeight = phHT
+            cPanel(0).Type = previousType
+            cPanel(0).pHeight = previousHeight
         Else
             ' Monolithic frames take the colour currently shown in the status bar for both faces,
             ' before the frame is rebuilt.

@@ -246,7 +246,7 @@ Partial Public Class frmBuilder
     Private Sub SelectFTC()
         Dim pik As frmFTCPick
 
-        For i As Integer = 0 To 14
+        For i As Integer = 0 To Idx_Tile14
             If cTile(i).Placed Then
                 If cTile(i).TileHeight = HWPAD.TileHeights.height_24in Then
                     ClearPad(i)
@@ -380,7 +380,7 @@ Partial Public Class frmBuilder
     ''' </summary>
     Function FindPad_OppositeSide_Idx(Index As Integer) As Integer
         Dim i As Integer
-        For i = 0 To 14
+        For i = 0 To Idx_Tile14
             If Not i = Index Then
                 Dim top As Single
                 Dim Btm As Single

@@ -230,7 +230,7 @@ Partial Public Class frmBuilder
         Dim Top As Integer
         ' This assumes cTile holds at least 15 entries. The tile being moved and tiles not yet
         ' placed are skipped.
-        For i = 0 To 14
+        For i = 0 To Idx_Tile14
             If i = Index Then
                 GoTo jump1
             ElseIf Not cTile(i).Placed Then
@@ -318,7 +318,7 @@ FunctionExit:
                     ' MatchedOppositeTile, and the loop stops there. If none overlaps, the
                     ' function returns False. The other tile's horizontal position is not
                     ' compared.
-                    For i = 0 To 14
+                    For i = 0 To Idx_Tile14
                         If cTile(i).Placed Then
                             If Not Index = i Then
                                 top = cTile(Index).Top
@@ -404,7 +404,7 @@ FunctionExit:
         End If
         ' Every placed tile is compared, whatever face it sits on. Overlap uses the same 3-unit
         ' tolerance as the other checks.
-        For Counter = 0 To 14
+        For Counter = 0 To Idx_Tile14
             If cTile(Counter).Placed Then
                 If Index <> Counter Then
                     top = cTile(Index).Top

@@ -279,7 +279,7 @@ Partial Public Class frmBuilder
         ' copied onto the first tile in cTile(0..14) whose StackOnLevel is 0.
         If (selectedPanelIndex = 0 AndAlso bool_ShowKitPartNumbers = True) Then
             Dim ValidIndex As Integer = -1
-            For i As Integer = 0 To 14
+            For i As Integer = 0 To Idx_Tile14
                 If (cTile(i).StackOnLevel = 0) Then
                     ValidIndex = i
                     Exit For

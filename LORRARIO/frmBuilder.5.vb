@@ -118,7 +118,7 @@ Partial Public Class frmBuilder
         Dim OutsideBasePadIndex As Integer 'Found indicated which where to find Outside Pad in cHWTile()
 
         'Find Inside and Outside panels of Base Panel on this row [0] in cHWTile
-        For k As Integer = 0 To 14
+        For k As Integer = 0 To Idx_Tile14
             ' A base pad is a placed 32in pad on level 1 that is not a markerboard. If more than
             ' one qualifies on a side, the highest index wins.
             If cTile(k).Placed Then
@@ -236,7 +236,7 @@ Partial Public Class frmBuilder
         Dim TotalTechnologyPads As Integer
         Dim PlacedLocation As PanelLocations
         Dim OppositePadIdx As Integer
-        For k As Integer = 0 To 14
+        For k As Integer = 0 To Idx_Tile14
             If cTile(k).Placed Then
                 If cTile(k).Type = HWPAD.TileTypes.Technolegy_Fab Then
                     PlacedLocation = cTile(k).PlacedLocation
@@ -266,7 +266,7 @@ Partial Public Class frmBuilder
         Dim TotalTechnologyPads As Integer
         Dim PlacedLocation As PanelLocations
         Dim OppositePadIdx As Integer
-        For k As Integer = 0 To 14
+        For k As Integer = 0 To Idx_Tile14
             If cTile(k).Placed Then
                 If cTile(k).Type = HWPAD.TileTypes.Technolegy_Slat Then
                     PlacedLocation = cTile(k).PlacedLocation
@@ -297,7 +297,7 @@ Partial Public Class frmBuilder
         Dim TotalStructuralPads As Integer
         Dim OppositePadIdx As Integer
 
-        For k As Integer = 0 To 14
+        For k As Integer = 0 To Idx_Tile14
             If cTile(k).Placed Then
                 ' Pads of 32in and 24in height are never counted.
                 If cTile(k).TileHeight <> HWPAD.TileHeights.height_32in And cTile(k).TileHeight <> HWPAD.TileHeights.height_24in Then

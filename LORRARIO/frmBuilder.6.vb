@@ -267,7 +267,7 @@ Partial Public Class frmBuilder
 		' after.
 		If mPanelInfo.bool_ShowKitPartNumbers = False Then
 			Dim i As Integer
-			For i = 0 To 14
+			For i = 0 To Idx_Tile14
 				If cTile(i).Placed Then
 					If cTile(i).TileHeight <> HWPAD.TileHeights.height_24in Then
 						If cTile(i).PanelInKit Then
@@ -283,7 +283,7 @@ Partial Public Class frmBuilder
 		
 		If mPanelInfo.bool_ShowKitPartNumbers = True Then
 			Dim i As Integer
-			For i = 0 To 14
+			For i = 0 To Idx_Tile14
 				If cTile(i).Placed Then
 					If cTile(i).TileHeight <> HWPAD.TileHeights.height_24in Then
 						If cTile(i).PanelInKit Then
@@ -483,7 +483,7 @@ Partial Public Class frmBuilder
 	
 	Private Sub AssignAllTileImage()
 		Dim i As Integer
-		For i = 0 To 14
+		For i = 0 To Idx_Tile14
 			AssignTileImage(i)
 		Next i
 	End Sub
@@ -496,7 +496,7 @@ Partial Public Class frmBuilder
 		
 		Dim i As Integer
 		'Assign all tile part numbers
-		For i = 0 To 14
+		For i = 0 To Idx_Tile14
 			If cTile(i).Placed Then
 				cTile(i).PartNumber = FindPartNumber_Pad(i)
 			End If
@@ -505,7 +505,7 @@ Partial Public Class frmBuilder
 		'Assign all panel part numbers
 		cPanel(0).PartNumber = FindPartNumber_Panel()
 		
-		For i = 0 To 14
+		For i = 0 To Idx_Tile14
 			If cTile(i).Placed Then
 				
 				If bool_PartNumberVisible Then
@@ -532,7 +532,7 @@ Partial Public Class frmBuilder
 		Next 
 		
 		If bool_PartNumberVisible = True Then
-			For i = 0 To 14
+			For i = 0 To Idx_Tile14
 				If cTile(i).Placed Then
 					' A kitted tile at the Front location gets a blank caption and no option
 					' marker.
@@ -577,7 +577,7 @@ Partial Public Class frmBuilder
 					' openings keep their previous visibility, but their label text is still
 					' updated.
 					If cPanel(i1).Type = cHWPanel.PanelTypes.PT_Super Or cPanel(i1).Type = cHWPanel.PanelTypes.PT_StackOn Then
-						For j = 0 To 14 '  And Cycle through all the tiles..
+						For j = 0 To Idx_Tile14 '  And Cycle through all the tiles..
 							If cTile(j).Placed = True Then ' for every opening that is a K, Super or a Douglay ..
 								' An opening counts as kitted when any placed kitted tile has a
 								' StackOnLevel equal to that opening's index. The first match is
@@ -624,7 +624,7 @@ Partial Public Class frmBuilder
 	Private Function FindPanelInkit() As Boolean
 		Dim i, j As Short
 		For i = 0 To 7
-			For j = 0 To 14
+			For j = 0 To Idx_Tile14
 				If cTile(j).Placed = True Then ' for every opening that is a K, Super or a Douglay ..
 					If cTile(j).StackOnLevel = i And cTile(j).PanelInKit Then ' Assign True lstFrameInKit index = i
 						FindPanelInkit = True
@@ -697,7 +697,7 @@ Partial Public Class frmBuilder
 		' controls repaint before the capture.
 		Dim i As Integer
 		Dim optVisible(14) As Boolean
-		For i = 0 To 14
+		For i = 0 To Idx_Tile14
 			optVisible(i) = cTile(i).picOption.Visible
 		Next i
 		OptionCheckMarkerOff((False))
@@ -708,7 +708,7 @@ Partial Public Class frmBuilder
 		' Restoring puts each placed tile's option marker back to its visibility before the
 		' capture.
 		OptionCheckMarkerOff((True))
-		For i = 0 To 14
+		For i = 0 To Idx_Tile14
 			If cTile(i).Placed Then
 				cTile(i).picOption.Visible = optVisible(i)
 			End If
@@ -739,7 +739,7 @@ SaveFailed:
 	''' </summary>
 	Private Sub OptionCheckMarkerOff(ByVal taking As Boolean)
 		Dim i As Integer
-		For i = 0 To 14
+		For i = 0 To Idx_Tile14
 			If cTile(i).Placed Then
 				If cTile(i).PanelInKit And cTile(i).PanelLocation = HWPAD.PanelLocations.Inside Then
 					cTile(i).picOption.Visible = False

@@ -170,7 +170,7 @@ Partial Public Class frmBuilder
 
             'Remove the tiles on the stack.   by setting the level to this stack level
             'for each tile placed.
-            For LoopCounter = 0 To 14
+            For LoopCounter = 0 To Idx_Tile14
                 If cTile(LoopCounter).Placed Then
                     If cTile(LoopCounter).StackOnLevel = intStackOncount Then
                         ClearPad(LoopCounter)
@@ -253,12 +253,12 @@ Partial Public Class frmBuilder
 #Region " Clear Menu Handlers"
     Private Sub ClearAlltiles()
         Dim LoopCounter As Integer
-        For LoopCounter = 0 To 14
+        For LoopCounter = 0 To Idx_Tile14
             ' A 24 inch tile removes every placed 24 inch tile and also the top stack-on section.
             If cTile(LoopCounter).TileHeight = HWPAD.TileHeights.height_24in Then
 
                 Dim Index As Integer
-                For Index = 0 To 14
+                For Index = 0 To Idx_Tile14
                     If cTile(Index).Placed Then
                         If cTile(Index).TileHeight = HWPAD.TileHeights.height_24in Then
                             ClearPad(Index)
@@ -303,7 +303,7 @@ Partial Public Class frmBuilder
         ' stack-on section.
         If cTile(IntcurrentTile).TileHeight = HWPAD.TileHeights.height_24in Then
             Dim Index As Integer
-            For Index = 0 To 14
+            For Index = 0 To Idx_Tile14
                 If cTile(Index).Placed Then
                     If cTile(Index).TileHeight = HWPAD.TileHeights.height_24in Then
                         ClearPad(Index)
@@ -336,7 +336,7 @@ Partial Public Class frmBuilder
         Dim intindex_AvailableTile As Short
         result = MsgBox("Are you sure you want to match the inside of this panel to the outside?", MsgBoxStyle.YesNo Or MsgBoxStyle.Question, "  Confirm Match Inside To Outside")
         If result = MsgBoxResult.No Then Exit Sub
-        For Index = 0 To 14
+        For Index = 0 To Idx_Tile14
             With cTile(Index)
                 ' Inside tiles are cleared except open and glazed back types, which are kept as
                 ' they are.
@@ -349,7 +349,7 @@ Partial Public Class frmBuilder
                 End If
             End With
         Next
-        For Index = 0 To 14
+        For Index = 0 To Idx_Tile14
             If cTile(Index).Placed And cTile(Index).PanelLocation = DragButton.PBDragButton.PanelLocations.Outside Then
                 ' Open and glazed outside tiles are not copied, so they do not duplicate the
                 ' inside tiles kept above.

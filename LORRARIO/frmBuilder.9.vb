@@ -75,7 +75,7 @@ Partial Public Class frmBuilder
         ' When the expected height is 0 the tiles are not counted, c stays 0, and the panel is
         ' reported complete.
         If ExpectedHeight <> 0 Then
-            For x = 0 To 14
+            For x = 0 To Idx_Tile14
                 With cTile(x)
                     If .Placed Then
                         ' A 32in markerboard counts as 2 units. Monolithic and wood set tiles
@@ -158,19 +158,19 @@ Partial Public Class frmBuilder
                        "Once you have completed this panel, a .SIF file will be created for it and you'll be able to use it in AutoCAD.", _
                        MsgBoxStyle.Critical, "  Panel Invalid - Not Completed")
             End If
-            Dim Ln As String
+            Dim typeFileName As String
             Dim x As Integer
             Dim PTsListBox As ListBox
-            Ln = strPanelTypeName & ".pty"
+            typeFileName = strPanelTypeName & ".pty"
             ' Look for the line in the list.
             PTsListBox = lstTypesList
             With PTsListBox
                 ' FindString matches the start of an item and returns -1 when nothing matches, so
                 ' the file name is added only once.
-                Dim ExistingIndex As Integer = .FindString(Ln)
+                Dim ExistingIndex As Integer = .FindString(typeFileName)
                 Dim ItemNumber As Integer
                 ' If you did not find it, add it.
-                If ExistingIndex < 0 Then .Items.Add(Ln)
+                If ExistingIndex < 0 Then .Items.Add(typeFileName)
                 ' Any current selection is cleared before the saved file is selected.
                 For ItemNumber = 0 To lstTypesList.Items.Count - 1
                     If .SelectedIndex = ItemNumber Then
@@ -178,7 +178,7 @@ Partial Public Class frmBuilder
                     End If
                 Next
                 ' Select the string.
-                .SelectedIndex = .FindString(Ln)
+                .SelectedIndex = .FindString(typeFileName)
             End With
             PTsListBox = Nothing
 
@@ -207,7 +207,7 @@ Partial Public Class frmBuilder
             FoundInside(PadIndex) = False
             FoundOutside(PadIndex) = False
         Next
-        For PadIndex = 0 To 14
+        For PadIndex = 0 To Idx_Tile14
             With cTile(PadIndex)
 
                 If .Placed Then
@@ -331,7 +331,7 @@ Partial Public Class frmBuilder
 
         End With
         ' Any placed tile can veto the width. True is returned only after every tile passes.
-        For padIndex = 0 To 14
+        For padIndex = 0 To Idx_Tile14
             With cTile(padIndex)
                 If .Placed = True Then
                     Select Case .Type
@@ -366,7 +366,7 @@ Partial Public Class frmBuilder
         Dim PadCount As Integer
         ' Clears the flags first so a side ported by an earlier call does not stay set.
         ClearPortedside()
-        For PadCount = 0 To 14
+        For PadCount = 0 To Idx_Tile14
             If cTile(PadCount).Placed Then
                 ' Only Technolegy_Fab marks a side as ported; Technolegy_Slat does not. The Pow
                 ' and Comm flags are cleared but not set here.
@@ -396,7 +396,7 @@ Partial Public Class frmBuilder
 
             End If
         Next x
-        For x = 0 To 14
+        For x = 0 To Idx_Tile14
             With cTile(x)
                 If .Placed Then
                     Select Case .Type
@@ -427,7 +427,7 @@ Partial Public Class frmBuilder
                 Increase1(c)
             End If
         Next x
-        For x = 0 To 14
+        For x = 0 To Idx_Tile14
             With cTile(x)
                 If .Placed Then
                     ' Back-facing and empty tiles are left out of the count.

@@ -161,7 +161,7 @@ Public Class frmOptions_Panel
     ''' any other unlisted types get empty lists. For glass panels, anything but WoodTopCap gives
     ''' the shorter power list with no NRC entries and no cover entries.
     ''' </summary>
-    Private Sub LoadBaseRacewayPower(ByVal pnlType As cHWPanel.PanelTypes, Optional ByVal tpcp As String = "S")
+    Private Sub LoadBaseRacewayPower(ByVal pnlType As cHWPanel.PanelTypes, Optional ByVal topCap As String = "S")
         cboBaseRacewayPower.Items.Clear()
         cboNoBaseRacewayCove.Items.Clear()
         Select Case pnlType
@@ -249,7 +249,7 @@ Public Class frmOptions_Panel
                     .Add(mPanelInfo.strInfoTwo)
                 End With
             Case cHWPanel.PanelTypes.PT_GlassPanel
-                If tpcp = mPanelInfo.WoodTopCap Then
+                If topCap = mPanelInfo.WoodTopCap Then
                     With cboBaseRacewayPower.Items
                         .Add(mPanelInfo.strCircuit3)
                         .Add(mPanelInfo.strCircuit3NYC)

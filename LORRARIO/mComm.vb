@@ -62,14 +62,14 @@ Module mComm
     ''' </summary>
     Public Function OptionsOnToolTip(ByVal ONCounter As Integer, ByVal sON As String, ByVal sOD As String) As String
         If ONCounter > 0 Then
-            Dim nlenght As Integer = 15
-            Dim nspace As Integer
+            Dim columnWidth As Integer = 15
+            Dim spaceCount As Integer
             Dim strSpace As String
             Dim strText As String
             On Error Resume Next
-            nspace = sON.Length
-            nspace = Math.Abs(nlenght - nspace)
-            strSpace = Space(nspace)
+            spaceCount = sON.Length
+            spaceCount = Math.Abs(columnWidth - spaceCount)
+            strSpace = Space(spaceCount)
             strText = sON & strSpace & vbTab & sOD & vbCr
             OptionsOnToolTip = strText
         Else
@@ -84,12 +84,12 @@ Module mComm
     ''' gives "AB-24-C". A one-character width replaces only the first x.
     ''' </summary>
     Public Function FindPartNumber_Full(ByVal PartNumberToChange As String, ByVal TheWidth As String) As String
-        Dim CheckXX As Integer
-        CheckXX = InStr(PartNumberToChange, "xx")
-        If CheckXX > 0 Then
+        Dim xxPosition As Integer
+        xxPosition = InStr(PartNumberToChange, "xx")
+        If xxPosition > 0 Then
 
 
-            Mid$(PartNumberToChange, CheckXX, 2) = TheWidth
+            Mid$(PartNumberToChange, xxPosition, 2) = TheWidth
             FindPartNumber_Full = PartNumberToChange
         Else
             FindPartNumber_Full = PartNumberToChange

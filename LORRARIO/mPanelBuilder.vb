@@ -11,7 +11,7 @@ Module mPanelBuilder
     Public Function DetectOffModalarPads() As Boolean
         Dim i As Integer
         If cPanel(0).TopCap = "G" Or cPanel(0).TopCap = "N" Then   ' GPW Only
-            For i = 0 To 14
+            For i = 0 To Idx_Tile14
                 If cTile(i).Placed = True Then
                     Select Case cTile(i).Type
                         Case HWPAD.TileTypes.Off_Mdl_Fabric, HWPAD.TileTypes.Off_Mdl_Acoustic, _

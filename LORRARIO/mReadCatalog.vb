@@ -269,9 +269,9 @@ Module mReadCatalog
                     .NRCOption.ODs = New String(GTable_Counter, ON_Counter) {}
                     .NRCOption.OGs = New String(GTable_Counter, ON_Counter) {}
                     .NRCOption.OLs = New String(GTable_Counter, ON_Counter) {}
-                    For II = 1 To CInt(.NRCGtable_Counter)
+                    For II = 1 To .NRCGtable_Counter
                         .NRCON_Level(II) = ON_Level(II)
-                        For I = 1 To CInt(.NRCON_Level(II))
+                        For I = 1 To .NRCON_Level(II)
                             .NRCOption.ONs(II, I) = ONS(II, I)
 
                             ' The flag is set by the first option and cleared by any unchosen one
@@ -305,7 +305,7 @@ Module mReadCatalog
                     .FrameOptions = ""
                     .FrameOptionDescriptions = ""
                     .FrameON_Counter = ON_Counter
-                    .GTable_Counter = CInt(GTable_Counter)
+                    .GTable_Counter = GTable_Counter
                     .FrameON_Level = New Integer(GTable_Counter) {}
                     .sifData.ONs = New String(GTable_Counter, ON_Counter) {}
                     .sifData.ODs = New String(GTable_Counter, ON_Counter) {}

@@ -199,9 +199,9 @@ Module mTileInfo
             Return TypeNumber
         End If
     End Function
-    Public Function ConvertTileLocation_Str(ByVal tl As DragButton.PBDragButton.PanelLocations) As String
+    Public Function ConvertTileLocation_Str(ByVal location As DragButton.PBDragButton.PanelLocations) As String
         ' Every location other than InCatalog, None included, reads "Out".
-        If tl = DragButton.PBDragButton.PanelLocations.Inside Then Return "In" Else Return "Out"
+        If location = DragButton.PBDragButton.PanelLocations.Inside Then Return "In" Else Return "Out"
     End Function
     ''' <summary>
     ''' Maps a top position to the nearest level, using the midpoints between neighbouring levels;
@@ -293,7 +293,7 @@ Module mTileInfo
     Public Sub CheckForStrays()
         Dim I As Integer
         Dim J As Integer
-        Dim Temp As Boolean
+        Dim frontFound As Boolean
         For I = 0 To HW_MaxTileCount - 1
             If cTile(I).Type = HWPAD.TileTypes.Open_PT_Back Or cTile(I).Type = HWPAD.TileTypes.Glazed_Back_DblClr Or cTile(I).Type = HWPAD.TileTypes.Glazed_Back_SnglClr Then
                 If cTile(I).Placed Then
@@ -301,17 +301,17 @@ Module mTileInfo
                         If Not J = I And cTile(J).Placed Then
                             If cTile(J).Top > cTile(I).Top - 2 And cTile(J).Top < cTile(I).Top + 2 Then
                                 If cTile(J).Type = HWPAD.TileTypes.Open_PT Or cTile(J).Type = HWPAD.TileTypes.Glazed_DblClear Or cTile(J).Type = HWPAD.TileTypes.Glazed_SnglClear Then
-                                    Temp = True
+                                    frontFound = True
                                     Exit For
                                 End If
                             End If
                         End If
                     Next J
-                    If Not Temp Then
+                    If Not frontFound Then
                         ClearPad(I)
                     Else
-                        ' Temp is reset after a match so the next back tile starts unmatched.
-                        Temp = False
+                        ' frontFound is reset after a match so the next back tile starts unmatched.
+                        frontFound = False
                     End If
                 End If
             End If
