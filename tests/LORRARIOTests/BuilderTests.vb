@@ -1,5 +1,5 @@
 ''' <summary>
-''' The builder as 004 starts it: the product INI is written where cPBHW reads it, then
+''' The builder as ProjectPanel starts it: the product INI is written where cPBHW reads it, then
 ''' LaunchPanelBuilder opens frmBuilder, and each test drives the form's own handlers once it is up.
 ''' Dialogs and message boxes are answered by a timer (OK, Yes).
 ''' </summary>
