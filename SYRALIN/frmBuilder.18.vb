@@ -14,7 +14,7 @@ Partial Public Class frmBuilder
             With _FileCase(ControlArrayIndex)
                 ' An unplaced position is not validated, but the jump target still runs
                 ' DisplayError for it when ViewError is set.
-                If Not .Placed Then GoTo Masuk
+                If Not .Placed Then GoTo NextPosition
                 ' NoneSubType and Unknow are never valid, whatever the width, height or
                 ' neighbours.
                 If (.HorizontalType = clsPatterns.HorizontalTypes.NoneSubType) Or (.HorizontalType = clsPatterns.HorizontalTypes.Unknow) Then
@@ -274,7 +274,7 @@ Partial Public Class frmBuilder
                 End If
             End With
 ' Unplaced positions jump here, so they skip validation but not DisplayError.
-Masuk:
+NextPosition:
             If ViewError Then DisplayError(ControlArrayIndex)
         Next
     End Sub
@@ -291,7 +291,7 @@ Masuk:
                 ' Unlike the first pass, this jump target is past DisplayError and the label
                 ' refresh. An unplaced position's labels and power options are therefore left
                 ' untouched.
-                If Not .Placed Then GoTo Masuk
+                If Not .Placed Then GoTo NextPosition
                 If PatternType = clsPatterns.PatternTypes.FileEnclosure Then
                     If .HorizontalType = clsPatterns.HorizontalTypes.ReferenceReturn_L Then
                         If CaseCount > 1 Then
@@ -530,7 +530,7 @@ Masuk:
                 lblBaseAccess.Text = SetPowerAccessLabelText(_FileCase(0).LeftVerticalPower, _FileCase(0).LeftVerticalPowerLocation)
             End With
 ' Unplaced positions land here directly, past all label updates.
-Masuk:
+NextPosition:
         Next
     End Sub
 End Class
