@@ -90,7 +90,7 @@ End Sub
 
 Private Sub ShowDrawerPropertyWindow()
     pnlDrawerProperty.BringToFront()
-    '2.1.4.0 - MM#0048: When in drawer mode an colapse properties pannel appear before first drawer is SImply placed
+    ' Expands the properties panel, which may still be collapsed when the first drawer is placed.
     With szProperty
         .Collapsed = False
         .Caption = "Properties" & " - " & "Lateral Files"
