@@ -2,15 +2,11 @@ Public Class clsWinPath
     Public Function GetWinPath() As String
 
         ' Environ returns an empty string when Windir is not set.
-        Dim TmpWin As String = Environ("Windir")
-
-        Return TmpWin
+        Return Environ("Windir")
     End Function
     Public Function GetWinSystemPath() As String
 
         ' "\System" is appended as is, so Windir is taken to have no trailing backslash.
-        Dim TmpSys As String = Environ("Windir") & "\System"
-
-        Return TmpSys
+        Return Environ("Windir") & "\System"
     End Function
 End Class

@@ -685,10 +685,10 @@ Public Class ctlFileCase
                 ' pixels wide and a DP_42 one 135. Depth is read here, so CaseDepth must be set
                 ' before Type. A full case with any other depth keeps its current Width.
                 If case_Depth = clsPatterns.Depth.DP_22 Then
-                    Me.Width = CInt(CaseWidth + 11 + 12 + 1)
+                    Me.Width = CInt(CaseWidth + CASE_DEPTH_22 + 12 + 1)
                 Else
                     If case_Depth = clsPatterns.Depth.DP_42 Then
-                        Me.Width = CInt(CaseWidth + 22 + 12 + 1)
+                        Me.Width = CInt(CaseWidth + CASE_DEPTH_42 + 12 + 1)
                     End If
                 End If
             ElseIf case_Type = CaseTypes.ReturnCase Then
@@ -712,12 +712,12 @@ Public Class ctlFileCase
                 ' was set last decides them. 11 and 19 match d2 and h1 in OnPaint for DP_22; 22
                 ' and 38 match them for DP_42. Any other depth leaves the previous values in
                 ' place.
-                modPublicVar.Depth = 11
-                modPublicVar.TopSurfaceDepth = 19
+                modPublicVar.Depth = CASE_DEPTH_22
+                modPublicVar.TopSurfaceDepth = CASE_TOP_22
             Else
                 If case_Depth = clsPatterns.Depth.DP_42 Then
-                    modPublicVar.Depth = 22
-                    modPublicVar.TopSurfaceDepth = 38
+                    modPublicVar.Depth = CASE_DEPTH_42
+                    modPublicVar.TopSurfaceDepth = CASE_TOP_42
                 End If
             End If
         End Set
@@ -733,10 +733,10 @@ Public Class ctlFileCase
             ' 85 pixels high and a DP_42 case 104. Depth must already be set, and any other depth
             ' leaves Height unchanged.
             If case_Depth = clsPatterns.Depth.DP_22 Then
-                Me.Height = CInt(value + 19 + 6)
+                Me.Height = CInt(value + CASE_TOP_22 + 6)
             Else
                 If case_Depth = clsPatterns.Depth.DP_42 Then
-                    Me.Height = CInt(value + 38 + 6)
+                    Me.Height = CInt(value + CASE_TOP_42 + 6)
                 End If
             End If
             Me.Invalidate()
@@ -753,10 +753,10 @@ Public Class ctlFileCase
             ' depend on which one was set last.
             If case_Type = CaseTypes.FullCase Then
                 If case_Depth = clsPatterns.Depth.DP_22 Then
-                    Me.Width = CInt(value + 11 + 12 + 1)
+                    Me.Width = CInt(value + CASE_DEPTH_22 + 12 + 1)
                 Else
                     If case_Depth = clsPatterns.Depth.DP_42 Then
-                        Me.Width = CInt(value + 22 + 12 + 1)
+                        Me.Width = CInt(value + CASE_DEPTH_42 + 12 + 1)
                     End If
                 End If
             ElseIf case_Type = CaseTypes.ReturnCase Then
@@ -798,11 +798,11 @@ Public Class ctlFileCase
         ' Any depth other than DP_22 is drawn with the 42 geometry, although the size setters
         ' ignore such a depth.
         If case_Depth = clsPatterns.Depth.DP_22 Then
-            d2 = 11        'cabinet depth
-            h1 = 19        'cabinet height
+            d2 = CASE_DEPTH_22        'cabinet depth
+            h1 = CASE_TOP_22        'cabinet height
         Else
-            d2 = 22
-            h1 = 38
+            d2 = CASE_DEPTH_42
+            h1 = CASE_TOP_42
         End If
         ' w1 and h2 are 17 and 25 for DP_22, and 28 and 44 otherwise.
         w1 = d1 + d2

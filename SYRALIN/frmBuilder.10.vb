@@ -303,7 +303,7 @@ Partial Public Class frmBuilder
     Private Function DesignerWidth() As Integer
         ' CInt rounds a fractional NewDepth to the nearest integer, with halves going to the even
         ' number.
-        Return CInt(DefinedLength + WHITE_SPACE + CInt(NewDepth) + 9 + 80)
+        Return CInt(DefinedLength + WHITE_SPACE + CInt(NewDepth) + 9 + AccessDoorLabelLength)
     End Function
     Private Sub tblOpen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tblOpen.Click
         ShowOpen()

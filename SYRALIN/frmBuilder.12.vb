@@ -50,13 +50,9 @@ Partial Public Class frmBuilder
 
     Public Function FindParnumber_SuspendedShelves(ByVal BaseI As Short, ByVal ShelfI As Short, ByVal Cnt As String, ByVal Tp As String) As String
 
-        Dim PN As String
-
         ' The width comes from base case BaseI and the finish from shelf ShelfI, which need not
         ' match. Cnt and Tp are inserted as given.
-        PN = "RQS" + Cnt + "-00" + PN_WidthString(BaseI) + "-00" + Workwall.ConverteShelfOptionToLetter(_Shelf(ShelfI).ShelfOption) + Tp
-
-        Return PN
+        Return "RQS" + Cnt + "-00" + PN_WidthString(BaseI) + "-00" + Workwall.ConverteShelfOptionToLetter(_Shelf(ShelfI).ShelfOption) + Tp
 
     End Function
 
@@ -703,17 +699,17 @@ Partial Public Class frmBuilder
         ' A cancelled dialog leaves the length and the change check untouched.
         If CancelMe = True Then Exit Sub
 
-        Dim ShowMe As Double
+        Dim PreviousLength As Double
 
         If GetDistFromACAD = True Then
             Me.Visible = False
-            ShowMe = DefinedLength
+            PreviousLength = DefinedLength
 
             If CurrentLength <> "" Then
                 ' Run lengths are kept in pixels at two pixels per inch, so 120 in. becomes 240.
                 DefinedLength = Trim(CurrentLength) / 0.5
             Else
-                CurrentLength = ShowMe * 0.5
+                CurrentLength = PreviousLength * 0.5
                 CancelMe = True
             End If
 

@@ -162,8 +162,8 @@ Partial Public Class frmBuilder
        Handles FileCase0.MouseMove, FileCase1.MouseMove, FileCase2.MouseMove, FileCase3.MouseMove, FileCase4.MouseMove, _
                 FileCase5.MouseMove, FileCase6.MouseMove, FileCase7.MouseMove, FileCase8.MouseMove, FileCase9.MouseMove
 
-        Dim MLTF As Integer 'minimum left tool finger
-        Dim MTSS As Integer 'minimum total sliding space
+        Dim cabinetDepth As Integer
+        Dim cabinetHeight As Integer
         Dim casewidth As Integer
         Dim caseheight As Integer
         Dim ShelfPaste As Boolean
@@ -177,11 +177,11 @@ Partial Public Class frmBuilder
         ' 22. For example, with DP_22 and a case 100 wide, the looking top is 17 < X <= 83 and 0 <
         ' Y <= 25. The backer band is 25 < Y < caseheight - 51.
         If NewDepth = clsPatterns.Depth.DP_22 Then
-            MTSS = 19
-            MLTF = 11
+            cabinetHeight = CASE_TOP_22
+            cabinetDepth = CASE_DEPTH_22
         Else
-            MTSS = 38
-            MLTF = 22
+            cabinetHeight = CASE_TOP_42
+            cabinetDepth = CASE_DEPTH_42
         End If
         caseheight = _FileCase(CurrentCaseIndex).Height
         casewidth = _FileCase(CurrentCaseIndex).Width
@@ -190,12 +190,12 @@ Partial Public Class frmBuilder
         If PatternSide = 1 Then
             If _FileCase(CurrentCaseIndex).Type = ctlFileCase.CaseTypes.FullCase Then
                 If _FileCase(CurrentCaseIndex).HorizontalType = clsPatterns.HorizontalTypes.Shell Then
-                    If e.X > MLTF + 6 And e.X <= (casewidth - MLTF - 6) Then
+                    If e.X > cabinetDepth + 6 And e.X <= (casewidth - cabinetDepth - 6) Then
                         'mouse pointer located on the looking top
-                        If e.Y > 0 And e.Y <= MTSS + 6 Then
+                        If e.Y > 0 And e.Y <= cabinetHeight + 6 Then
                             Call ViewItemPartNumber(_FileCase(CurrentCaseIndex), True)
                             Me.mouseOnTopSurface = True
-                        ElseIf e.Y > MTSS + 6 And e.Y < (caseheight - MTSS - 32.0) Then
+                        ElseIf e.Y > cabinetHeight + 6 And e.Y < (caseheight - cabinetHeight - 32.0) Then
                             Call ViewItemPartNumber(_FileCase(CurrentCaseIndex), BK:=True)
                             ' A paste target is only offered in the backer band, and only while a
                             ' copy is stored. Escape on a case sets storedIndex to -1, which ends
@@ -204,17 +204,17 @@ Partial Public Class frmBuilder
                         Else
                             Call ViewItemPartNumber(_FileCase(CurrentCaseIndex))
                         End If
-                    ElseIf e.X > 0 And e.X < MLTF + 6 Then
+                    ElseIf e.X > 0 And e.X < cabinetDepth + 6 Then
                         'mouse pointer located on left side leg
-                        If e.Y > 0 And e.Y <= caseheight - MTSS Then
+                        If e.Y > 0 And e.Y <= caseheight - cabinetHeight Then
                             Call ViewItemPartNumber(_FileCase(CurrentCaseIndex), True)
                             Me.mouseOnTopSurface = True
                         Else
                             Call ViewItemPartNumber(_FileCase(CurrentCaseIndex))
                         End If
-                    ElseIf e.X >= casewidth - 6 - MLTF And e.X <= casewidth Then
+                    ElseIf e.X >= casewidth - 6 - cabinetDepth And e.X <= casewidth Then
                         'mouse pointer locate on right side leg
-                        If e.Y > 0 And e.Y <= caseheight - MTSS Then
+                        If e.Y > 0 And e.Y <= caseheight - cabinetHeight Then
                             Call ViewItemPartNumber(_FileCase(CurrentCaseIndex), True)
                             Me.mouseOnTopSurface = True
                         Else
@@ -224,14 +224,14 @@ Partial Public Class frmBuilder
                         Call ViewItemPartNumber(_FileCase(CurrentCaseIndex))
                     End If
                 ElseIf _FileCase(CurrentCaseIndex).HorizontalType = clsPatterns.HorizontalTypes.Horizontal Then
-                    If e.X > MLTF + 6 And e.X <= (casewidth - MLTF - 6) Then
+                    If e.X > cabinetDepth + 6 And e.X <= (casewidth - cabinetDepth - 6) Then
                         'mouse pointer located on the looking top
-                        If e.Y > 0 And e.Y <= MTSS + 6 Then
+                        If e.Y > 0 And e.Y <= cabinetHeight + 6 Then
                             'mouse is hovered on looking top then show partnumber horizontal
                             Call ViewItemPartNumber(_FileCase(CurrentCaseIndex), True)
                             ' and then set the flag as true
                             Me.mouseOnTopSurface = True
-                        ElseIf e.Y > MTSS + 6 And e.Y < (caseheight - MTSS - 32.0) Then
+                        ElseIf e.Y > cabinetHeight + 6 And e.Y < (caseheight - cabinetHeight - 32.0) Then
                             'mouse pointer is located top of the file drawer well then
                             'Show partnumber of the backer
                             Call ViewItemPartNumber(_FileCase(CurrentCaseIndex), BK:=True)
@@ -239,9 +239,9 @@ Partial Public Class frmBuilder
                         Else
                             Call ViewItemPartNumber(_FileCase(CurrentCaseIndex))
                         End If
-                    ElseIf e.X > 0 And e.X < MLTF + 6 Then
+                    ElseIf e.X > 0 And e.X < cabinetDepth + 6 Then
                         'mouse pointer located on left side leg
-                        If e.Y < caseheight - MTSS And e.Y > 0 Then
+                        If e.Y < caseheight - cabinetHeight And e.Y > 0 Then
                             'mouse pointer is located on the left side leg then shows the partnumber
                             Call ViewItemPartNumber(_FileCase(CurrentCaseIndex), False, True, False, True)
                             'and then set the flag as true
@@ -249,9 +249,9 @@ Partial Public Class frmBuilder
                         Else
                             Call ViewItemPartNumber(_FileCase(CurrentCaseIndex))
                         End If
-                    ElseIf e.X >= (casewidth - 6 - MLTF) And e.X <= casewidth Then
+                    ElseIf e.X >= (casewidth - 6 - cabinetDepth) And e.X <= casewidth Then
                         'mouse pointer located on right side leg then shows the partnumber
-                        If e.Y > 0 And e.Y <= caseheight - MTSS Then
+                        If e.Y > 0 And e.Y <= caseheight - cabinetHeight Then
                             Call ViewItemPartNumber(_FileCase(CurrentCaseIndex), False, True)
                             'and then set the flag as true
                             If _FileCase(CurrentCaseIndex).VerticalType = clsPatterns.VerticalTypes.VT_Left Then
@@ -267,22 +267,22 @@ Partial Public Class frmBuilder
                     End If
                 ElseIf _FileCase(CurrentCaseIndex).HorizontalType = clsPatterns.HorizontalTypes.ReferenceReturn_L Then
                     'mouse pointer located on the looking top
-                    If e.X > MLTF + 6 And e.X <= (casewidth - MLTF - 6) Then
-                        If e.Y > 0 And e.Y <= MTSS + 6 Then
+                    If e.X > cabinetDepth + 6 And e.X <= (casewidth - cabinetDepth - 6) Then
+                        If e.Y > 0 And e.Y <= cabinetHeight + 6 Then
                             Call ViewItemPartNumber(_FileCase(CurrentCaseIndex), True)
                             Me.mouseOnTopSurface = True
                         Else
                             Call ViewItemPartNumber(_FileCase(CurrentCaseIndex))
                         End If
                         'mouse pointer located on left side leg
-                    ElseIf e.X > 0 And e.X < MLTF + 6 Then
+                    ElseIf e.X > 0 And e.X < cabinetDepth + 6 Then
                         If e.Y > 0 And e.Y <= caseheight - 6 Then
                             Call ViewItemPartNumber(_FileCase(CurrentCaseIndex), True)
                             Me.mouseOnTopSurface = True
                         End If
                         'mouse pointer located on right side leg
-                    ElseIf e.X >= (casewidth - 6 - MLTF) And e.X <= casewidth Then
-                        If e.Y > 0 And e.Y <= caseheight - MTSS Then
+                    ElseIf e.X >= (casewidth - 6 - cabinetDepth) And e.X <= casewidth Then
+                        If e.Y > 0 And e.Y <= caseheight - cabinetHeight Then
                             Call ViewItemPartNumber(_FileCase(CurrentCaseIndex), False, True)
                             If _FileCase(CurrentCaseIndex).VerticalType = clsPatterns.VerticalTypes.VT_Left Then
                                 Me.mouseOnLeftLeg = True
@@ -298,28 +298,28 @@ Partial Public Class frmBuilder
                 End If
             ElseIf _FileCase(CurrentCaseIndex).HorizontalType = clsPatterns.HorizontalTypes.ReferenceReturn_R Then
                 'mouse pointer located on the looking top
-                If e.X > 0 And e.X <= casewidth - MLTF - 6 Then
-                    If e.Y > 0 And e.Y < MTSS + 6 Then
+                If e.X > 0 And e.X <= casewidth - cabinetDepth - 6 Then
+                    If e.Y > 0 And e.Y < cabinetHeight + 6 Then
                         Call ViewItemPartNumber(_FileCase(CurrentCaseIndex), True)
                         Me.mouseOnTopSurface = True
                     Else
                         Call ViewItemPartNumber(_FileCase(CurrentCaseIndex))
                     End If
                     'mouse pointer located on right side leg
-                ElseIf e.X > casewidth - MLTF - 6 And e.X <= casewidth - 6 Then
-                    If e.Y > 0 And e.Y < caseheight - MTSS Then
+                ElseIf e.X > casewidth - cabinetDepth - 6 And e.X <= casewidth - 6 Then
+                    If e.Y > 0 And e.Y < caseheight - cabinetHeight Then
                         Call ViewItemPartNumber(_FileCase(CurrentCaseIndex), True)
                         Me.mouseOnTopSurface = True
                     Else
                         Call ViewItemPartNumber(_FileCase(CurrentCaseIndex))
                     End If
                 End If
-            ElseIf e.X > 0 And e.X <= casewidth - MLTF - 6 Then
+            ElseIf e.X > 0 And e.X <= casewidth - cabinetDepth - 6 Then
                 'mouse pointer located on the looking top
-                If e.Y > 0 And e.Y <= MTSS + 6 Then
+                If e.Y > 0 And e.Y <= cabinetHeight + 6 Then
                     Call ViewItemPartNumber(_FileCase(CurrentCaseIndex), True)
                     Me.mouseOnTopSurface = True
-                ElseIf e.Y > MTSS + 6 And e.Y < (caseheight - MTSS - 32.0) Then
+                ElseIf e.Y > cabinetHeight + 6 And e.Y < (caseheight - cabinetHeight - 32.0) Then
                     'mouse pointer is located top of the file drawer well then
                     'Show partnumber of the backer
                     Call ViewItemPartNumber(_FileCase(CurrentCaseIndex), BK:=True)
@@ -327,9 +327,9 @@ Partial Public Class frmBuilder
                 Else
                     Call ViewItemPartNumber(_FileCase(CurrentCaseIndex))
                 End If
-            ElseIf e.X >= casewidth - 6 - MLTF And e.X <= casewidth Then
+            ElseIf e.X >= casewidth - 6 - cabinetDepth And e.X <= casewidth Then
                 'mouse pointer is located on the right leg of the file END
-                If e.Y >= 0 And e.Y <= (caseheight - MTSS - 32.0) Then
+                If e.Y >= 0 And e.Y <= (caseheight - cabinetHeight - 32.0) Then
                     Call ViewItemPartNumber(_FileCase(CurrentCaseIndex), False, True)
                     'and then set the flag as true
                     If _FileCase(CurrentCaseIndex).VerticalType = clsPatterns.VerticalTypes.VT_Left Then

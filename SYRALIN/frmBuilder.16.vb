@@ -74,7 +74,7 @@ Partial Public Class frmBuilder
         If PatternType = clsPatterns.PatternTypes.FileEnclosure Then
             ' Drawer slots run 0 to 19. Only drawers based on the deleted case are cleared, and
             ' DrawerCount drops by one for each.
-            If CType(_FileCase(CurrentCaseIndex), ctlFileCase).DrawerPlaced AndAlso DrawerCount > 0 Then
+            If _FileCase(CurrentCaseIndex).DrawerPlaced AndAlso DrawerCount > 0 Then
                 For index = 0 To 19
                     With _Drawer(index)
                         If .Placed Then
@@ -87,7 +87,7 @@ Partial Public Class frmBuilder
                 Next
             End If
         Else
-            If CType(_FileCase(CurrentCaseIndex), ctlFileCase).ShelfPlaced AndAlso ShelfCount > 0 Then
+            If _FileCase(CurrentCaseIndex).ShelfPlaced AndAlso ShelfCount > 0 Then
                 For index = 0 To 39
                     With _Shelf(index)
                         If .Placed Then
@@ -95,8 +95,8 @@ Partial Public Class frmBuilder
                                 ClearShelf(index)
                                 ShelfCount = ShelfCount - 1
                                 ' The case's own shelf count is kept from going below zero.
-                                If CType(_FileCase(CurrentCaseIndex), ctlFileCase).ShelfCounts > 0 Then
-                                    CType(_FileCase(CurrentCaseIndex), ctlFileCase).ShelfCounts -= 1
+                                If _FileCase(CurrentCaseIndex).ShelfCounts > 0 Then
+                                    _FileCase(CurrentCaseIndex).ShelfCounts -= 1
                                 End If
                             End If
                         End If
@@ -549,7 +549,7 @@ Partial Public Class frmBuilder
     ''' "4-circuit".
     ''' </summary>
     Private Sub AddPowerItems(ByVal index As Integer)
-        With CType(_FileCase(index), ctlFileCase)
+        With _FileCase(index)
             cboCasePropertyPower.Items.Clear()
             ' Setting Text can raise cboCasePropertyPower_TextChanged, which writes the option
             ' back into the current case.
@@ -580,7 +580,7 @@ Partial Public Class frmBuilder
         End With
         pnlCaseProperty.BringToFront()
 
-        With CType(_FileCase(CurrentCaseIndex), ctlFileCase)
+        With _FileCase(CurrentCaseIndex)
             cboCasePropertyHeight.Text = Patterns.ConverteCaseHeightToString(.CaseHeight)
             cboCasePropertyWidth.Text = Patterns.ConverteCaseWidthToString(.CaseWidth)
             txtCasePropertyDepth.Text = Patterns.ConverteDepthToString(.CaseDepth)
@@ -591,7 +591,7 @@ Partial Public Class frmBuilder
             cboCasePropertyPower.Text = Patterns.ConvertePowerOptionToString(.HorizontalPower)
             ' A negative DrawerIndex1 means no drawer: the drawer fields are emptied and disabled.
             ' Otherwise they are left as they are.
-            If CType(_FileCase(CurrentCaseIndex), ctlFileCase).DrawerIndex1 >= 0 Then
+            If _FileCase(CurrentCaseIndex).DrawerIndex1 >= 0 Then
             Else
                 cboDrawerPropertyBacker.Text = ""
                 cboDrawerPropertyFronts.Text = ""
@@ -635,7 +635,7 @@ Partial Public Class frmBuilder
         ' Same guard as the group ID. The power label text is rebuilt from the case so it matches
         ' the new option.
         If CaseCount > 0 And CurrentCaseIndex >= 0 Then
-            With CType(_FileCase(CurrentCaseIndex), ctlFileCase)
+            With _FileCase(CurrentCaseIndex)
                 .HorizontalPower = Patterns.ConverteStringToPowerOption(Trim(cboCasePropertyPower.Text))
                 .Refresh()
                 PowerLabel(CurrentCaseIndex).Text = SetPowerLabelText(_FileCase(CurrentCaseIndex))

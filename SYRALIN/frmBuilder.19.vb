@@ -389,7 +389,7 @@ Partial Public Class frmBuilder
                     optAddLateralFile.Visible = True
                     ' The panel height fits the number of options shown: 50 for one, 80 for two,
                     ' 100 for three, 180 for six.
-                    pnlError.Height = WHITE_SPACE
+                    pnlError.Height = 50
                 Case clsPatterns.HorizontalTypes.ReferenceTop, clsPatterns.HorizontalTypes.ReferenceReturn_L, clsPatterns.HorizontalTypes.ReferenceReturn_R
                     ' ErrorMsg is matched as exact text. A change in wording where the message is
                     ' set drops through to the change-type option.
@@ -397,7 +397,7 @@ Partial Public Class frmBuilder
 
                         optHeight30.Visible = True
                         optheight42.Visible = True
-                        pnlError.Height = AccessDoorLabelLength
+                        pnlError.Height = 80
                     ElseIf _FileCase(i).ErrorMsg = "Invalid width." Then
                         optwidth48.Visible = True
                         optWidth60.Visible = True
@@ -415,11 +415,11 @@ Partial Public Class frmBuilder
 
                     Else
                         optChangeType.Visible = True
-                        pnlError.Height = WHITE_SPACE
+                        pnlError.Height = 50
                     End If
                 Case Else
                     optChangeType.Visible = True
-                    pnlError.Height = WHITE_SPACE
+                    pnlError.Height = 50
             End Select
         ElseIf PatternType = clsPatterns.PatternTypes.Workwall Then
             Select Case _FileCase(i).HorizontalType
@@ -443,7 +443,7 @@ Partial Public Class frmBuilder
                                 optRemoveFloorShelf.Visible = True
                             End If
                         End If
-                        pnlError.Height = AccessDoorLabelLength
+                        pnlError.Height = 80
                     End If
 
 
@@ -452,7 +452,7 @@ Partial Public Class frmBuilder
                         ' Workwall reference cases are offered only the 44.5 height. File
                         ' enclosures get 30.5 and 42.5.
                         optHeight44.Visible = True
-                        pnlError.Height = WHITE_SPACE
+                        pnlError.Height = 50
 
                     ElseIf _FileCase(i).ErrorMsg = "Invalid width." Then
                         optwidth48.Visible = True
@@ -467,11 +467,11 @@ Partial Public Class frmBuilder
                         opt44x72.Visible = True
                     Else
                         optChangeType.Visible = True
-                        pnlError.Height = WHITE_SPACE
+                        pnlError.Height = 50
                     End If
                 Case clsPatterns.HorizontalTypes.Portals
                     optChangeType.Visible = True
-                    pnlError.Height = WHITE_SPACE
+                    pnlError.Height = 50
 
                 Case Else
                     optChangeType.Visible = True
@@ -666,9 +666,9 @@ Partial Public Class frmBuilder
     Private Sub optPortal_Click(sender As Object, e As EventArgs) Handles optPortal.Click
         If optPortal.Checked = True Then
             If PatternType = clsPatterns.PatternTypes.Workwall Then
-                ' Workwall only. A case wider than 192 is first set to 96 wide. Either way the
+                ' Workwall only. A case wider than CW_96 is first set to 96 wide. Either way the
                 ' height becomes 92.5. For other patterns only the panel closes.
-                If _FileCase(CurrentCaseIndex).CaseWidth > 192 Then
+                If _FileCase(CurrentCaseIndex).CaseWidth > clsPatterns.CaseWidths.CW_96 Then
                     ChangeCaseWidth("96")
                     ChangeCaseHeight("92.5")
                 Else

@@ -210,7 +210,7 @@ Partial Class frmBuilder
         Me.lblRulerHeader.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.lblRulerHeader.Location = New System.Drawing.Point(19, 0)
         Me.lblRulerHeader.Name = "lblRulerHeader"
-        Me.lblRulerHeader.Size = New System.Drawing.Size(AccessDoorLabelLength, 20)
+        Me.lblRulerHeader.Size = New System.Drawing.Size(80, 20)
         Me.lblRulerHeader.TabIndex = 32
         '
         'lblRoomBottom

@@ -305,7 +305,7 @@ Partial Class frmBuilder
         Me.CtlShelves39.ShelfWidth = clsPatterns.CaseWidths.CW_60
         Me.CtlShelves39.Side = 0
         Me.CtlShelves39.Size = New System.Drawing.Size(119, 32)
-        Me.CtlShelves39.TabIndex = AccessDoorLabelLength
+        Me.CtlShelves39.TabIndex = 80
         Me.CtlShelves39.TopLocation = 0
         Me.CtlShelves39.Visible = False
         Me.CtlShelves39.WorkSurfaceHeight = 0.0R
@@ -1115,7 +1115,7 @@ Partial Class frmBuilder
         Me.CtlShelves3.ShelfWidth = clsPatterns.CaseWidths.CW_60
         Me.CtlShelves3.Side = 0
         Me.CtlShelves3.Size = New System.Drawing.Size(119, 32)
-        Me.CtlShelves3.TabIndex = WHITE_SPACE
+        Me.CtlShelves3.TabIndex = 50
         Me.CtlShelves3.TopLocation = 0
         Me.CtlShelves3.Visible = False
         Me.CtlShelves3.WorkSurfaceHeight = 0.0R

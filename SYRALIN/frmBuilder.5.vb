@@ -384,7 +384,7 @@ Partial Public Class frmBuilder
     ''' failed drop in picDrawer_MouseUp hands the slot back through ClearDrawer.
     ''' </summary>
     Private Sub picDrawer_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles picDrawer.MouseDown
-        If CInt(CaseCount) > 0 Then
+        If CaseCount > 0 Then
             If e.Button = Windows.Forms.MouseButtons.Left Then
                 CurrentDrawerIndex = AvailableDrawer()
                 If CurrentDrawerIndex <> 100 Then
@@ -393,14 +393,14 @@ Partial Public Class frmBuilder
                     CurrentCaseIndex = -1
                     HideResizeHandle()
 
-                    If CInt(CurrentDrawerIndex) <> 100 Then
+                    If CurrentDrawerIndex <> 100 Then
                         ' The grab point is stored negated, so MouseMove can offset the form
                         ' position by it and keep the drawer under the same spot on the pointer.
                         m_mouseX = -e.X
                         m_mouseY = -e.Y
                         m_Drag = True
                     End If
-                    With _Drawer(CInt(CurrentDrawerIndex))
+                    With _Drawer(CurrentDrawerIndex)
                         ' Default size while dragging. MouseMove switches the width to the case
                         ' under the cursor.
                         .DrawerHeight = clsPatterns.CaseHeights.CH_30
@@ -419,7 +419,7 @@ Partial Public Class frmBuilder
         Dim MouseLeft As Integer
         Dim MouseTop As Integer
 
-        If CBool(m_Drag) Then
+        If m_Drag Then
 
             CType(sender, PictureBox).Cursor = cCursors.customCursors(0)
 
@@ -429,18 +429,18 @@ Partial Public Class frmBuilder
             MouseLeft = MPosition.X + 9
             MouseTop = MPosition.Y + 18
 
-            With _Drawer(CInt(CurrentDrawerIndex))
+            With _Drawer(CurrentDrawerIndex)
                 .Location = New Point(MouseLeft, MouseTop)
                 ' Converts the screen cursor into designer-panel coordinates by subtracting the
                 ' form, panel and split-container offsets, so the hit test lines up with _FileCase
                 ' positions.
-                .BaseCaseIndex = Getbasecaseindex(Cursor.Position.X - Me.Left - pnlRoom.Left - pnlDesigner.Left, Cursor.Position.Y - Me.Top - pnlRoom.Top - pnlDesigner.Top - SplitContainer.Top - CInt(40))
+                .BaseCaseIndex = Getbasecaseindex(Cursor.Position.X - Me.Left - pnlRoom.Left - pnlDesigner.Left, Cursor.Position.Y - Me.Top - pnlRoom.Top - pnlDesigner.Top - SplitContainer.Top - 40)
                 ' The width is copied only while over a case. Once the cursor leaves, the last
                 ' width stays in place.
                 If .BaseCaseIndex >= 0 Then .DrawerWidth = _FileCase(.BaseCaseIndex).CaseWidth
             End With
             ' Shows -1 when the cursor is not over a case.
-            StatusLocation.Text = _Drawer(CInt(CurrentDrawerIndex)).BaseCaseIndex.ToString
+            StatusLocation.Text = _Drawer(CurrentDrawerIndex).BaseCaseIndex.ToString
             ' Ok_Place keeps the verdict from the most recent move. picDrawer_MouseUp places or
             ' discards the drawer based on it alone.
             Ok_Place = CheckOkPlace(CurrentDrawerIndex, True)
@@ -452,7 +452,7 @@ Partial Public Class frmBuilder
             End If
             StatusHelptext.Text = ""
         Else
-            If CInt(CaseCount) > 0 Then
+            If CaseCount > 0 Then
                 picDrawer.Cursor = cCursors.customCursors(1)
                 StatusHelptext.Text = "Click and hold the mouse to drag."
             Else
@@ -545,8 +545,8 @@ Partial Public Class frmBuilder
     End Sub
 
     Private Sub picDrawer_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles picDrawer.MouseUp
-        If CBool(m_Drag) Then
-            With _Drawer(CInt(CurrentDrawerIndex))
+        If m_Drag Then
+            With _Drawer(CurrentDrawerIndex)
                 If Ok_Place Then
                     PlaceDrawerIntoPlace(CurrentDrawerIndex)
                     ' storedIndex keeps the last drawer that was placed successfully.
@@ -569,10 +569,10 @@ Partial Public Class frmBuilder
         ' The slot index is parsed from the control name after its six-character prefix, so
         ' "Drawer13" gives 13. Renaming a drawer control breaks this.
         CurrentDrawerIndex = CInt(CType(sender, ctlDrawer).Name.Substring(6))
-        CurrentCaseIndex = _Drawer(CInt(CurrentDrawerIndex)).BaseCaseIndex
+        CurrentCaseIndex = _Drawer(CurrentDrawerIndex).BaseCaseIndex
         If e.Button = Windows.Forms.MouseButtons.Right Then
             ' Attaching the strip on right-click lets Windows Forms show it for that drawer.
-            _Drawer(CInt(CurrentDrawerIndex)).ContextMenuStrip = ContextMenuLateralFiles
+            _Drawer(CurrentDrawerIndex).ContextMenuStrip = ContextMenuLateralFiles
         Else
             SelectCaseToModify(_FileCase(CurrentCaseIndex))
         End If
@@ -611,11 +611,11 @@ Partial Public Class frmBuilder
         If Ctrl_Down = True Then
             StatusHelptext.Text = ""
             StatusHelptext.Image = My.Resources.Button_Red
-            _Drawer(CInt(CurrentDrawerIndex)).Cursor = cCursors.customCursors(5)
+            _Drawer(CurrentDrawerIndex).Cursor = cCursors.customCursors(5)
         Else
             StatusHelptext.Text = "Right Click for Lateral File Options."
             StatusHelptext.Image = My.Resources.Button_Default
-            _Drawer(CInt(CurrentDrawerIndex)).Cursor = Cursors.Default
+            _Drawer(CurrentDrawerIndex).Cursor = Cursors.Default
         End If
 
     End Sub
@@ -626,7 +626,7 @@ Partial Public Class frmBuilder
     ''' </summary>
     Private Function AvailableCase() As Integer
         For i As Integer = 0 To 9
-            If CBool(_FileCase(i).Visible) = False Then
+            If _FileCase(i).Visible = False Then
                 Return i
             End If
         Next i

@@ -56,7 +56,7 @@ Partial Class frmBuilder
         Me.Label11.Location = New System.Drawing.Point(0, 114)
         Me.Label11.Name = "Label11"
         Me.Label11.Size = New System.Drawing.Size(67, 20)
-        Me.Label11.TabIndex = WHITE_SPACE
+        Me.Label11.TabIndex = 50
         Me.Label11.Text = "Power"
         '
         'Label8

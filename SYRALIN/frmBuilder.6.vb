@@ -370,7 +370,7 @@ Partial Public Class frmBuilder
 
         Dim picName As String
 
-        picName = DirectCast(sender, PictureBox).Name.ToString
+        picName = DirectCast(sender, PictureBox).Name
 
 
         If CaseCount > 0 AndAlso e.Button = Windows.Forms.MouseButtons.Left Then
@@ -464,7 +464,7 @@ Partial Public Class frmBuilder
                 StatusLocation.Text = _Shelf(CurrentShelfIndex).BaseCaseIndex.ToString
                 ' Only the red or green marker is set here, and the shelf stays where it is
                 ' dragged either way.
-                Ok_Place = CheckOkPlace(CInt(CurrentShelfIndex), False)
+                Ok_Place = CheckOkPlace(CurrentShelfIndex, False)
 
                 If Ok_Place = False Then
                     StatusHelptext.Image = My.Resources.Button_Red
@@ -755,9 +755,7 @@ Partial Public Class frmBuilder
             ElseIf _FileCase(bsindex).SuspendedShelfHeightSide1 = 32 Then
                 shtop += 64
             ElseIf _FileCase(bsindex).SuspendedShelfHeightSide1 = 40 Then
-                ' AccessDoorLabelLength is 80 here, which matches the same rule: 40 in. times 2
-                ' gives 80.
-                shtop += AccessDoorLabelLength
+                shtop += 80
             ElseIf _FileCase(bsindex).SuspendedShelfHeightSide1 = 48 Then
                 shtop += 96
             ElseIf _FileCase(bsindex).SuspendedShelfHeightSide1 = 56 Then
@@ -779,7 +777,7 @@ Partial Public Class frmBuilder
                 ElseIf _FileCase(bsindex).SuspendedShelfHeightSide1 = 32 Then
                     shtop += 64
                 ElseIf _FileCase(bsindex).SuspendedShelfHeightSide1 = 40 Then
-                    shtop += AccessDoorLabelLength
+                    shtop += 80
                 ElseIf _FileCase(bsindex).SuspendedShelfHeightSide1 = 48 Then
                     shtop += 96
                 ElseIf _FileCase(bsindex).SuspendedShelfHeightSide1 = 56 Then
@@ -802,7 +800,7 @@ Partial Public Class frmBuilder
                 ElseIf _FileCase(bsindex).SuspendedShelfHeightSide2 = 32 Then
                     shtop += 64
                 ElseIf _FileCase(bsindex).SuspendedShelfHeightSide2 = 40 Then
-                    shtop += AccessDoorLabelLength
+                    shtop += 80
                 ElseIf _FileCase(bsindex).SuspendedShelfHeightSide2 = 48 Then
                     shtop += 96
                 ElseIf _FileCase(bsindex).SuspendedShelfHeightSide2 = 56 Then

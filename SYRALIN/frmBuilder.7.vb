@@ -186,13 +186,13 @@ Partial Public Class frmBuilder
     ''' Restacks suspended shelves from the top of each placed case downward. Level 1 sits
     ''' TopSurfaceDepth + 7 px below the case top, and each later level sits one step below the
     ''' shelf handled just before it. Shelves are visited in index order, so a level 1 shelf must
-    ''' come before the higher levels of the same case and side. topShenlf and shelfHeight are never
+    ''' come before the higher levels of the same case and side. lastShelfTop and shelfHeight are never
     ''' reset between cases or sides.
     ''' </summary>
     Private Sub MoveShelvesToTheTop()
         Dim i As Integer
         Dim j As Integer
-        Dim topShenlf As Integer
+        Dim lastShelfTop As Integer
         Dim shelfHeight As Integer
 
         If ShelfCount > 0 Then
@@ -207,11 +207,11 @@ Partial Public Class frmBuilder
                                         If .Level = 1 Then
                                             .Top = _FileCase(j).Top + TopSurfaceDepth + 6 + 1
                                             shelfHeight = .Height
-                                            topShenlf = .Top
+                                            lastShelfTop = .Top
                                         Else
-                                            .Top = topShenlf + shelfHeight
+                                            .Top = lastShelfTop + shelfHeight
                                             shelfHeight = .Height
-                                            topShenlf = .Top
+                                            lastShelfTop = .Top
                                         End If
                                     End If
                                 End With
@@ -227,11 +227,11 @@ Partial Public Class frmBuilder
                                             ' In this branch, side 2 shelves step by twice their
                                             ' Height.
                                             shelfHeight = .Height * 2
-                                            topShenlf = .Top
+                                            lastShelfTop = .Top
                                         Else
-                                            .Top = topShenlf + shelfHeight
+                                            .Top = lastShelfTop + shelfHeight
                                             shelfHeight = .Height * 2
-                                            topShenlf = .Top
+                                            lastShelfTop = .Top
                                         End If
                                     End If
                                 End With
@@ -254,21 +254,21 @@ Partial Public Class frmBuilder
                                             If .Level = 1 Then
                                                 .Top = _FileCase(j).Top + TopSurfaceDepth + 6 + 1
                                                 shelfHeight = .Height
-                                                topShenlf = .Top
+                                                lastShelfTop = .Top
                                             Else
-                                                .Top = topShenlf + shelfHeight
+                                                .Top = lastShelfTop + shelfHeight
                                                 shelfHeight = .Height
-                                                topShenlf = .Top
+                                                lastShelfTop = .Top
                                             End If
                                         Else
                                             If .Level = 1 Then
                                                 .Top = _FileCase(j).Top + TopSurfaceDepth + 6 + 1
                                                 shelfHeight = .Height * 2
-                                                topShenlf = .Top
+                                                lastShelfTop = .Top
                                             Else
-                                                .Top = topShenlf + shelfHeight
+                                                .Top = lastShelfTop + shelfHeight
                                                 shelfHeight = .Height * 2
-                                                topShenlf = .Top
+                                                lastShelfTop = .Top
                                             End If
                                         End If
                                     End If
@@ -284,11 +284,11 @@ Partial Public Class frmBuilder
                                             If .Level = 1 Then
                                                 .Top = _FileCase(j).Top + TopSurfaceDepth + 6 + 1
                                                 shelfHeight = .Height
-                                                topShenlf = .Top
+                                                lastShelfTop = .Top
                                             Else
-                                                .Top = topShenlf + shelfHeight
+                                                .Top = lastShelfTop + shelfHeight
                                                 shelfHeight = .Height
-                                                topShenlf = .Top
+                                                lastShelfTop = .Top
                                             End If
                                         End If
                                     End If
@@ -336,8 +336,8 @@ Partial Public Class frmBuilder
                 ' recomputed from BOTTOMPOINT and the move is dropped.
                 If e.Y > 0 Then ' Case Enlarge.
                     If PatternType = PatternTypes.FileEnclosure Then
-                        If _FileCase(CurrentCaseIndex).Height <= 67 Then
-                            _FileCase(CurrentCaseIndex).Height = 67
+                        If _FileCase(CurrentCaseIndex).Height <= H_CASE_30 Then
+                            _FileCase(CurrentCaseIndex).Height = H_CASE_30
                             ' BOTTOMPOINT is a design-time position, so the container offsets are
                             ' subtracted to reach pnlRoom coordinates. Subtracting the height then
                             ' gives a top that keeps the case bottom on one line. Example: offsets
@@ -351,8 +351,8 @@ Partial Public Class frmBuilder
                         If FindShelves2() = 2 Then
                             ' Other patterns share one lower limit, 95 + TopSurfaceDepth, whatever
                             ' FindShelves2 or FindShelves1 return; PreTop keeps the pinned top.
-                            If _FileCase(CurrentCaseIndex).Height <= 95 + TopSurfaceDepth Then
-                                _FileCase(CurrentCaseIndex).Height = 95 + TopSurfaceDepth
+                            If _FileCase(CurrentCaseIndex).Height <= H_CASE_44 + TopSurfaceDepth Then
+                                _FileCase(CurrentCaseIndex).Height = H_CASE_44 + TopSurfaceDepth
                                 Resize_XY = BOTTOMPOINT - pnlRoom.Top - pnlDesigner.Top - SplitContainer.Top -
                                         _FileCase(CurrentCaseIndex).Height
                                 Call ResizeAllCaseToTheHeight(Resize_XY, _FileCase(CurrentCaseIndex).Height)
@@ -361,16 +361,16 @@ Partial Public Class frmBuilder
                             End If
                         Else
                             If FindShelves1() = 1 Then
-                                If _FileCase(CurrentCaseIndex).Height <= 95 + TopSurfaceDepth Then
-                                    _FileCase(CurrentCaseIndex).Height = 95 + TopSurfaceDepth
+                                If _FileCase(CurrentCaseIndex).Height <= H_CASE_44 + TopSurfaceDepth Then
+                                    _FileCase(CurrentCaseIndex).Height = H_CASE_44 + TopSurfaceDepth
                                     Resize_XY = BOTTOMPOINT - pnlRoom.Top - pnlDesigner.Top - SplitContainer.Top -
                                             _FileCase(CurrentCaseIndex).Height
                                     Call ResizeAllCaseToTheHeight(Resize_XY, _FileCase(CurrentCaseIndex).Height)
                                     PreTop = _FileCase(CurrentCaseIndex).Top
                                     Exit Sub
                                 End If
-                            ElseIf (_FileCase(CurrentCaseIndex).Height <= 95 + TopSurfaceDepth) Then
-                                _FileCase(CurrentCaseIndex).Height = 95 + TopSurfaceDepth
+                            ElseIf (_FileCase(CurrentCaseIndex).Height <= H_CASE_44 + TopSurfaceDepth) Then
+                                _FileCase(CurrentCaseIndex).Height = H_CASE_44 + TopSurfaceDepth
                                 Resize_XY = BOTTOMPOINT - pnlRoom.Top - pnlDesigner.Top - SplitContainer.Top -
                                         _FileCase(CurrentCaseIndex).Height
                                 Call ResizeAllCaseToTheHeight(Resize_XY, _FileCase(CurrentCaseIndex).Height)
@@ -573,24 +573,24 @@ Partial Public Class frmBuilder
         If Not NewDepth = clsPatterns.Depth.DP_0 Then
             Dim sfh As Integer = 24
             If PatternType = PatternTypes.FileEnclosure Then
-                If currentHeight <= 67 Then
+                If currentHeight <= H_CASE_30 Then
                     Beep()
                     Return CaseHeights.CH_30
-                ElseIf (currentHeight > 67) And (currentHeight <= 67 + TopSurfaceDepth + sfh / 2) Then
+                ElseIf (currentHeight > H_CASE_30) And (currentHeight <= H_CASE_30 + TopSurfaceDepth + sfh / 2) Then
                     Return CaseHeights.CH_30
-                ElseIf (currentHeight > 67 + TopSurfaceDepth + sfh / 2) And (currentHeight <= 91 + TopSurfaceDepth) Then
+                ElseIf (currentHeight > H_CASE_30 + TopSurfaceDepth + sfh / 2) And (currentHeight <= H_CASE_42 + TopSurfaceDepth) Then
                     Return CaseHeights.CH_42
-                ElseIf (currentHeight > 91 + TopSurfaceDepth) And (currentHeight <= 91 + TopSurfaceDepth + sfh / 2) Then
+                ElseIf (currentHeight > H_CASE_42 + TopSurfaceDepth) And (currentHeight <= H_CASE_42 + TopSurfaceDepth + sfh / 2) Then
                     Return CaseHeights.CH_42
-                ElseIf (currentHeight > 91 + TopSurfaceDepth + sfh / 2) And (currentHeight <= 115 + TopSurfaceDepth) Then
+                ElseIf (currentHeight > H_CASE_42 + TopSurfaceDepth + sfh / 2) And (currentHeight <= H_CASE_54 + TopSurfaceDepth) Then
                     Return CaseHeights.CH_54
-                ElseIf (currentHeight > 115 + TopSurfaceDepth) And (currentHeight <= 115 + TopSurfaceDepth + sfh / 2) Then
+                ElseIf (currentHeight > H_CASE_54 + TopSurfaceDepth) And (currentHeight <= H_CASE_54 + TopSurfaceDepth + sfh / 2) Then
                     Return CaseHeights.CH_54
-                ElseIf (currentHeight > 115 + TopSurfaceDepth + sfh / 2) And (currentHeight <= 139 + TopSurfaceDepth) Then
+                ElseIf (currentHeight > H_CASE_54 + TopSurfaceDepth + sfh / 2) And (currentHeight <= H_CASE_66 + TopSurfaceDepth) Then
                     Return CaseHeights.CH_66
-                ElseIf (currentHeight > 139 + TopSurfaceDepth) And (currentHeight <= 139 + TopSurfaceDepth + sfh / 2) Then
+                ElseIf (currentHeight > H_CASE_66 + TopSurfaceDepth) And (currentHeight <= H_CASE_66 + TopSurfaceDepth + sfh / 2) Then
                     Return CaseHeights.CH_66 'New case height
-                ElseIf (currentHeight >= 139) Then
+                ElseIf (currentHeight >= H_CASE_66) Then
                     Beep()
                     Return CaseHeights.CH_66
                 Else
@@ -601,21 +601,21 @@ Partial Public Class frmBuilder
                 ' Work wall steps are 32 px apart. With TopSurfaceDepth 12: CH_44 up to 119, CH_60
                 ' to 151, CH_76 to 183, CH_92 above. Heights of 95 or less, or 215 or more, also
                 ' beep.
-                If currentHeight <= 95 Then
+                If currentHeight <= H_CASE_44 Then
                     Beep()
                     Return CaseHeights.CH_44
-                ElseIf (currentHeight > 95) And (currentHeight <= 95 + TopSurfaceDepth + sfh / 2) Then
+                ElseIf (currentHeight > H_CASE_44) And (currentHeight <= H_CASE_44 + TopSurfaceDepth + sfh / 2) Then
                     Return CaseHeights.CH_44
-                ElseIf (currentHeight > 95 + TopSurfaceDepth + sfh / 2) And
-                        (currentHeight <= 127 + TopSurfaceDepth + sfh / 2) Then
+                ElseIf (currentHeight > H_CASE_44 + TopSurfaceDepth + sfh / 2) And
+                        (currentHeight <= H_CASE_60 + TopSurfaceDepth + sfh / 2) Then
                     Return CaseHeights.CH_60
-                ElseIf (currentHeight > 127 + TopSurfaceDepth + sfh / 2) And
-                        (currentHeight <= 159 + TopSurfaceDepth + sfh / 2) Then
+                ElseIf (currentHeight > H_CASE_60 + TopSurfaceDepth + sfh / 2) And
+                        (currentHeight <= H_CASE_76 + TopSurfaceDepth + sfh / 2) Then
                     Return CaseHeights.CH_76
-                ElseIf (currentHeight > 159 + TopSurfaceDepth + sfh / 2) And
-                        (currentHeight < 191 + TopSurfaceDepth + sfh / 2) Then
+                ElseIf (currentHeight > H_CASE_76 + TopSurfaceDepth + sfh / 2) And
+                        (currentHeight < H_CASE_92 + TopSurfaceDepth + sfh / 2) Then
                     Return CaseHeights.CH_92 'New case height
-                ElseIf (currentHeight >= 191) Then
+                ElseIf (currentHeight >= H_CASE_92) Then
                     Beep()
                     Return CaseHeights.CH_92
                 Else

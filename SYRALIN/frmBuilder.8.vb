@@ -37,15 +37,15 @@ Partial Public Class frmBuilder
         Else
             ' File enclosures may grow to 348 px; other patterns stop at 252 px.
             If PatternType = clsPatterns.PatternTypes.FileEnclosure Then
-                If _FileCase(CurrentCaseIndex).Width >= 348 Then
-                    _FileCase(CurrentCaseIndex).Width = 348
+                If _FileCase(CurrentCaseIndex).Width >= FW_CASE_168 Then
+                    _FileCase(CurrentCaseIndex).Width = FW_CASE_168
                     Resize_XY = _FileCase(CurrentCaseIndex).Right
                     MoveNextCaseUpLeft(Resize_XY)
                     Exit Sub
                 End If
             Else
-                If _FileCase(CurrentCaseIndex).Width >= 252 Then
-                    _FileCase(CurrentCaseIndex).Width = 252
+                If _FileCase(CurrentCaseIndex).Width >= FW_CASE_120 Then
+                    _FileCase(CurrentCaseIndex).Width = FW_CASE_120
                     Resize_XY = _FileCase(CurrentCaseIndex).Right
                     MoveNextCaseUpLeft(Resize_XY)
                     Exit Sub
@@ -173,10 +173,10 @@ Partial Public Class frmBuilder
         If currentType = ctlFileCase.CaseTypes.ReturnCase Then
             If PatternType = clsPatterns.PatternTypes.FileEnclosure Then
                 ' At or beyond the largest size, it beeps and caps at CW_168.
-                If currentWidth >= 342 Then
+                If currentWidth >= RW_CASE_168 Then
                     Beep()
                     Return clsPatterns.CaseWidths.CW_168
-                ElseIf currentWidth <= 102 Then
+                ElseIf currentWidth <= RW_CASE_48 Then
                     Beep()
                     If _FileCase(CurrentCaseIndex).DrawerPlaced = True Then
                         Return clsPatterns.CaseWidths.CW_60
@@ -189,7 +189,7 @@ Partial Public Class frmBuilder
                         End Select
                     End If
 
-                ElseIf currentWidth > 102 And currentWidth <= 102 + EdgePad Then
+                ElseIf currentWidth > RW_CASE_48 And currentWidth <= RW_CASE_48 + EdgePad Then
                     If _FileCase(CurrentCaseIndex).DrawerPlaced = True Then
                         Return clsPatterns.CaseWidths.CW_60
                     Else
@@ -200,47 +200,47 @@ Partial Public Class frmBuilder
                                 Return clsPatterns.CaseWidths.CW_48
                         End Select
                     End If
-                ElseIf currentWidth > 102 + EdgePad And currentWidth <= 126 Then
+                ElseIf currentWidth > RW_CASE_48 + EdgePad And currentWidth <= RW_CASE_60 Then
                     Return clsPatterns.CaseWidths.CW_60
-                ElseIf currentWidth > 126 And currentWidth <= 126 + EdgePad Then
+                ElseIf currentWidth > RW_CASE_60 And currentWidth <= RW_CASE_60 + EdgePad Then
                     Return clsPatterns.CaseWidths.CW_60
-                ElseIf currentWidth > 126 + EdgePad And currentWidth <= 150 Then
+                ElseIf currentWidth > RW_CASE_60 + EdgePad And currentWidth <= RW_CASE_72 Then
                     Return clsPatterns.CaseWidths.CW_72
-                ElseIf currentWidth > 150 And currentWidth <= 150 + EdgePad Then
+                ElseIf currentWidth > RW_CASE_72 And currentWidth <= RW_CASE_72 + EdgePad Then
                     Return clsPatterns.CaseWidths.CW_72
-                ElseIf currentWidth > 150 + EdgePad And currentWidth <= 174 Then
+                ElseIf currentWidth > RW_CASE_72 + EdgePad And currentWidth <= RW_CASE_84 Then
                     Return clsPatterns.CaseWidths.CW_84
-                ElseIf currentWidth > 174 And currentWidth <= 174 + EdgePad / 2 Then
+                ElseIf currentWidth > RW_CASE_84 And currentWidth <= RW_CASE_84 + EdgePad / 2 Then
                     Return clsPatterns.CaseWidths.CW_84
 
-                ElseIf currentWidth > 174 + EdgePad / 2 And currentWidth <= 186 Then
+                ElseIf currentWidth > RW_CASE_84 + EdgePad / 2 And currentWidth <= RW_CASE_90 Then
                     Return clsPatterns.CaseWidths.CW_90
-                ElseIf currentWidth > 186 And currentWidth <= 186 + EdgePad * 3 / 2 Then
-                    Return clsPatterns.CaseWidths.CW_90
-
-
-                ElseIf currentWidth > 174 + EdgePad / 2 And currentWidth <= 198 Then
-                    Return clsPatterns.CaseWidths.CW_90
-                ElseIf currentWidth > 198 And currentWidth <= 186 + EdgePad * 3 / 2 Then
+                ElseIf currentWidth > RW_CASE_90 And currentWidth <= RW_CASE_90 + EdgePad * 3 / 2 Then
                     Return clsPatterns.CaseWidths.CW_90
 
-                ElseIf currentWidth > 186 + EdgePad * 3 / 2 And currentWidth <= 222 Then
+
+                ElseIf currentWidth > RW_CASE_84 + EdgePad / 2 And currentWidth <= RW_CASE_96 Then
+                    Return clsPatterns.CaseWidths.CW_90
+                ElseIf currentWidth > RW_CASE_96 And currentWidth <= RW_CASE_90 + EdgePad * 3 / 2 Then
+                    Return clsPatterns.CaseWidths.CW_90
+
+                ElseIf currentWidth > RW_CASE_90 + EdgePad * 3 / 2 And currentWidth <= RW_CASE_108 Then
                     Return clsPatterns.CaseWidths.CW_108
-                ElseIf currentWidth > 222 And currentWidth <= 222 + EdgePad Then
+                ElseIf currentWidth > RW_CASE_108 And currentWidth <= RW_CASE_108 + EdgePad Then
                     Return clsPatterns.CaseWidths.CW_108
-                ElseIf currentWidth > 222 + EdgePad And currentWidth <= 246 Then
+                ElseIf currentWidth > RW_CASE_108 + EdgePad And currentWidth <= RW_CASE_120 Then
                     Return clsPatterns.CaseWidths.CW_120
-                ElseIf currentWidth > 246 And currentWidth <= 246 + EdgePad / 2 Then
+                ElseIf currentWidth > RW_CASE_120 And currentWidth <= RW_CASE_120 + EdgePad / 2 Then
                     Return clsPatterns.CaseWidths.CW_120
-                ElseIf currentWidth > 246 + EdgePad / 2 And currentWidth <= 258 Then
+                ElseIf currentWidth > RW_CASE_120 + EdgePad / 2 And currentWidth <= RW_CASE_126 Then
                     Return clsPatterns.CaseWidths.CW_126
-                ElseIf currentWidth > 258 And currentWidth <= 258 + EdgePad * 3 / 2 Then
+                ElseIf currentWidth > RW_CASE_126 And currentWidth <= RW_CASE_126 + EdgePad * 3 / 2 Then
                     Return clsPatterns.CaseWidths.CW_126
-                ElseIf currentWidth > 258 + EdgePad * 3 / 2 And currentWidth <= 294 Then
+                ElseIf currentWidth > RW_CASE_126 + EdgePad * 3 / 2 And currentWidth <= RW_CASE_144 Then
                     Return clsPatterns.CaseWidths.CW_144
-                ElseIf currentWidth > 294 And currentWidth <= 294 + EdgePad * 4 / 2 Then
+                ElseIf currentWidth > RW_CASE_144 And currentWidth <= RW_CASE_144 + EdgePad * 4 / 2 Then
                     Return clsPatterns.CaseWidths.CW_144
-                ElseIf currentWidth > 294 + EdgePad * 4 / 2 And currentWidth <= 342 Then
+                ElseIf currentWidth > RW_CASE_144 + EdgePad * 4 / 2 And currentWidth <= RW_CASE_168 Then
                     Return clsPatterns.CaseWidths.CW_168
                 Else
                     ' Returns the pixel width itself, converted implicitly to CaseWidths because
@@ -250,10 +250,10 @@ Partial Public Class frmBuilder
                 End If
             ElseIf PatternType = clsPatterns.PatternTypes.Workwall Then
                 ' Workwall return cases are capped at CW_120.
-                If currentWidth >= 246 Then
+                If currentWidth >= RW_CASE_120 Then
                     Beep()
                     Return clsPatterns.CaseWidths.CW_120
-                ElseIf currentWidth <= 102 Then
+                ElseIf currentWidth <= RW_CASE_48 Then
                     Beep()
                     ' Shell and Horizontal types never take CW_48, CW_60 or CW_84. Every band up
                     ' to 186 px gives them CW_72.
@@ -264,7 +264,7 @@ Partial Public Class frmBuilder
                         Return clsPatterns.CaseWidths.CW_48
                     End If
 
-                ElseIf currentWidth > 102 And currentWidth <= 102 + EdgePad Then
+                ElseIf currentWidth > RW_CASE_48 And currentWidth <= RW_CASE_48 + EdgePad Then
 
                     If _FileCase(CurrentCaseIndex).HorizontalType = clsPatterns.HorizontalTypes.Shell Or
                         _FileCase(CurrentCaseIndex).HorizontalType = clsPatterns.HorizontalTypes.Horizontal Then
@@ -272,7 +272,7 @@ Partial Public Class frmBuilder
                     Else
                         Return clsPatterns.CaseWidths.CW_48
                     End If
-                ElseIf currentWidth > 102 + EdgePad And currentWidth <= 126 Then
+                ElseIf currentWidth > RW_CASE_48 + EdgePad And currentWidth <= RW_CASE_60 Then
 
                     If _FileCase(CurrentCaseIndex).HorizontalType = clsPatterns.HorizontalTypes.Shell Or
                           _FileCase(CurrentCaseIndex).HorizontalType = clsPatterns.HorizontalTypes.Horizontal Then
@@ -280,7 +280,7 @@ Partial Public Class frmBuilder
                     Else
                         Return clsPatterns.CaseWidths.CW_60
                     End If
-                ElseIf currentWidth > 126 And currentWidth <= 126 + EdgePad Then
+                ElseIf currentWidth > RW_CASE_60 And currentWidth <= RW_CASE_60 + EdgePad Then
 
                     If _FileCase(CurrentCaseIndex).HorizontalType = clsPatterns.HorizontalTypes.Shell Or
                           _FileCase(CurrentCaseIndex).HorizontalType = clsPatterns.HorizontalTypes.Horizontal Then
@@ -288,11 +288,11 @@ Partial Public Class frmBuilder
                     Else
                         Return clsPatterns.CaseWidths.CW_60
                     End If
-                ElseIf currentWidth > 126 + EdgePad And currentWidth <= 150 Then
+                ElseIf currentWidth > RW_CASE_60 + EdgePad And currentWidth <= RW_CASE_72 Then
                     Return clsPatterns.CaseWidths.CW_72
-                ElseIf currentWidth > 150 And currentWidth <= 150 + EdgePad Then
+                ElseIf currentWidth > RW_CASE_72 And currentWidth <= RW_CASE_72 + EdgePad Then
                     Return clsPatterns.CaseWidths.CW_72
-                ElseIf currentWidth > 150 + EdgePad And currentWidth <= 174 Then
+                ElseIf currentWidth > RW_CASE_72 + EdgePad And currentWidth <= RW_CASE_84 Then
 
                     If _FileCase(CurrentCaseIndex).HorizontalType = clsPatterns.HorizontalTypes.Shell Or
                         _FileCase(CurrentCaseIndex).HorizontalType = clsPatterns.HorizontalTypes.Horizontal Then
@@ -300,7 +300,7 @@ Partial Public Class frmBuilder
                     Else
                         Return clsPatterns.CaseWidths.CW_84
                     End If
-                ElseIf currentWidth > 174 And currentWidth <= 174 + EdgePad Then
+                ElseIf currentWidth > RW_CASE_84 And currentWidth <= RW_CASE_84 + EdgePad Then
 
                     If _FileCase(CurrentCaseIndex).HorizontalType = clsPatterns.HorizontalTypes.Shell Or
                      _FileCase(CurrentCaseIndex).HorizontalType = clsPatterns.HorizontalTypes.Horizontal Then
@@ -308,9 +308,9 @@ Partial Public Class frmBuilder
                     Else
                         Return clsPatterns.CaseWidths.CW_84
                     End If
-                ElseIf currentWidth > 174 + EdgePad And currentWidth <= 198 + EdgePad * 3 / 2 Then
+                ElseIf currentWidth > RW_CASE_84 + EdgePad And currentWidth <= RW_CASE_96 + EdgePad * 3 / 2 Then
                     Return clsPatterns.CaseWidths.CW_96
-                ElseIf currentWidth > 186 + EdgePad * 3 / 2 And currentWidth < 246 Then
+                ElseIf currentWidth > RW_CASE_90 + EdgePad * 3 / 2 And currentWidth < RW_CASE_120 Then
                     Return clsPatterns.CaseWidths.CW_120
                 Else
                     MsgBox("This is invalid width.", MsgBoxStyle.Critical, "Zalvovex Patterns")
@@ -322,10 +322,10 @@ Partial Public Class frmBuilder
             If PatternType = clsPatterns.PatternTypes.FileEnclosure Then
                 ' Full-case bands are the return-case bands shifted by NewDepth + 6 px. The
                 ' largest size is therefore 348 + NewDepth rather than 342.
-                If currentWidth >= 348 + NewDepth Then
+                If currentWidth >= FW_CASE_168 + NewDepth Then
                     Beep()
                     Return clsPatterns.CaseWidths.CW_168
-                ElseIf currentWidth <= 108 + NewDepth Then
+                ElseIf currentWidth <= FW_CASE_48 + NewDepth Then
                     Beep()
                     If _FileCase(CurrentCaseIndex).DrawerPlaced = True Then
                         Return clsPatterns.CaseWidths.CW_60
@@ -338,7 +338,7 @@ Partial Public Class frmBuilder
                         End Select
                     End If
 
-                ElseIf currentWidth > 108 + NewDepth And currentWidth <= 108 + NewDepth + EdgePad Then
+                ElseIf currentWidth > FW_CASE_48 + NewDepth And currentWidth <= FW_CASE_48 + NewDepth + EdgePad Then
                     If _FileCase(CurrentCaseIndex).DrawerPlaced = True Then
                         Return clsPatterns.CaseWidths.CW_60
                     Else
@@ -349,57 +349,57 @@ Partial Public Class frmBuilder
                                 Return clsPatterns.CaseWidths.CW_48
                         End Select
                     End If
-                ElseIf currentWidth > 108 + NewDepth + EdgePad And currentWidth <= 132 + NewDepth Then
+                ElseIf currentWidth > FW_CASE_48 + NewDepth + EdgePad And currentWidth <= FW_CASE_60 + NewDepth Then
                     Return clsPatterns.CaseWidths.CW_60
-                ElseIf currentWidth > 132 + NewDepth And currentWidth <= 132 + NewDepth + EdgePad Then
+                ElseIf currentWidth > FW_CASE_60 + NewDepth And currentWidth <= FW_CASE_60 + NewDepth + EdgePad Then
                     Return clsPatterns.CaseWidths.CW_60
-                ElseIf currentWidth > 132 + NewDepth + EdgePad And currentWidth <= 156 + NewDepth Then
+                ElseIf currentWidth > FW_CASE_60 + NewDepth + EdgePad And currentWidth <= FW_CASE_72 + NewDepth Then
                     Return clsPatterns.CaseWidths.CW_72
-                ElseIf currentWidth > 156 + NewDepth And currentWidth <= 156 + NewDepth + EdgePad Then
+                ElseIf currentWidth > FW_CASE_72 + NewDepth And currentWidth <= FW_CASE_72 + NewDepth + EdgePad Then
                     Return clsPatterns.CaseWidths.CW_72
-                ElseIf currentWidth > 156 + NewDepth + EdgePad And currentWidth <= 180 + NewDepth Then
+                ElseIf currentWidth > FW_CASE_72 + NewDepth + EdgePad And currentWidth <= FW_CASE_84 + NewDepth Then
                     Return clsPatterns.CaseWidths.CW_84
-                ElseIf currentWidth > 180 + NewDepth And currentWidth <= 180 + NewDepth + EdgePad / 2 Then
+                ElseIf currentWidth > FW_CASE_84 + NewDepth And currentWidth <= FW_CASE_84 + NewDepth + EdgePad / 2 Then
                     Return clsPatterns.CaseWidths.CW_84
 
-                ElseIf currentWidth > 180 + NewDepth + EdgePad / 2 And currentWidth <= 192 + NewDepth Then
+                ElseIf currentWidth > FW_CASE_84 + NewDepth + EdgePad / 2 And currentWidth <= FW_CASE_90 + NewDepth Then
                     Return clsPatterns.CaseWidths.CW_90
-                ElseIf currentWidth > 192 + NewDepth And currentWidth <= 192 + NewDepth + EdgePad * 3 / 2 Then
-                    Return clsPatterns.CaseWidths.CW_90
-
-                ElseIf currentWidth > 180 + NewDepth + EdgePad / 2 And currentWidth <= 204 + NewDepth Then
-                    Return clsPatterns.CaseWidths.CW_90
-                ElseIf currentWidth > 204 + NewDepth And currentWidth <= 192 + NewDepth + EdgePad * 3 / 2 Then
+                ElseIf currentWidth > FW_CASE_90 + NewDepth And currentWidth <= FW_CASE_90 + NewDepth + EdgePad * 3 / 2 Then
                     Return clsPatterns.CaseWidths.CW_90
 
-                ElseIf currentWidth > 192 + NewDepth + EdgePad * 3 / 2 And currentWidth <= 228 + NewDepth Then
+                ElseIf currentWidth > FW_CASE_84 + NewDepth + EdgePad / 2 And currentWidth <= FW_CASE_96 + NewDepth Then
+                    Return clsPatterns.CaseWidths.CW_90
+                ElseIf currentWidth > FW_CASE_96 + NewDepth And currentWidth <= FW_CASE_90 + NewDepth + EdgePad * 3 / 2 Then
+                    Return clsPatterns.CaseWidths.CW_90
+
+                ElseIf currentWidth > FW_CASE_90 + NewDepth + EdgePad * 3 / 2 And currentWidth <= FW_CASE_108 + NewDepth Then
                     Return clsPatterns.CaseWidths.CW_108
-                ElseIf currentWidth > 228 + NewDepth And currentWidth <= 228 + NewDepth + EdgePad Then
+                ElseIf currentWidth > FW_CASE_108 + NewDepth And currentWidth <= FW_CASE_108 + NewDepth + EdgePad Then
                     Return clsPatterns.CaseWidths.CW_108
-                ElseIf currentWidth > 228 + NewDepth + EdgePad And currentWidth <= 252 + NewDepth Then
+                ElseIf currentWidth > FW_CASE_108 + NewDepth + EdgePad And currentWidth <= FW_CASE_120 + NewDepth Then
                     Return clsPatterns.CaseWidths.CW_120
-                ElseIf currentWidth > 252 + NewDepth And currentWidth <= 252 + NewDepth + EdgePad / 2 Then
+                ElseIf currentWidth > FW_CASE_120 + NewDepth And currentWidth <= FW_CASE_120 + NewDepth + EdgePad / 2 Then
                     Return clsPatterns.CaseWidths.CW_120
-                ElseIf currentWidth > 252 + NewDepth + EdgePad / 2 And currentWidth <= 264 + NewDepth Then
+                ElseIf currentWidth > FW_CASE_120 + NewDepth + EdgePad / 2 And currentWidth <= FW_CASE_126 + NewDepth Then
                     Return clsPatterns.CaseWidths.CW_126
-                ElseIf currentWidth > 264 + NewDepth And currentWidth <= 264 + NewDepth + EdgePad * 3 / 2 Then
+                ElseIf currentWidth > FW_CASE_126 + NewDepth And currentWidth <= FW_CASE_126 + NewDepth + EdgePad * 3 / 2 Then
                     Return clsPatterns.CaseWidths.CW_126
-                ElseIf currentWidth > 264 + NewDepth + EdgePad * 3 / 2 And currentWidth <= 300 + NewDepth Then
+                ElseIf currentWidth > FW_CASE_126 + NewDepth + EdgePad * 3 / 2 And currentWidth <= FW_CASE_144 + NewDepth Then
                     Return clsPatterns.CaseWidths.CW_144
-                ElseIf currentWidth > 300 + NewDepth And currentWidth <= 300 + NewDepth + EdgePad * 4 / 2 Then
+                ElseIf currentWidth > FW_CASE_144 + NewDepth And currentWidth <= FW_CASE_144 + NewDepth + EdgePad * 4 / 2 Then
                     Return clsPatterns.CaseWidths.CW_144
 
-                ElseIf currentWidth > 300 + NewDepth + EdgePad * 4 / 2 And currentWidth <= 348 + NewDepth Then
+                ElseIf currentWidth > FW_CASE_144 + NewDepth + EdgePad * 4 / 2 And currentWidth <= FW_CASE_168 + NewDepth Then
                     Return clsPatterns.CaseWidths.CW_168
                 Else
                     MsgBox("This is invalid width.", MsgBoxStyle.Critical, "Zalvovex Patterns")
                     Return currentWidth
                 End If
             ElseIf PatternType = clsPatterns.PatternTypes.Workwall Then
-                If currentWidth >= 252 + NewDepth Then
+                If currentWidth >= FW_CASE_120 + NewDepth Then
                     Beep()
                     Return clsPatterns.CaseWidths.CW_120
-                ElseIf currentWidth <= 108 + NewDepth Then
+                ElseIf currentWidth <= FW_CASE_48 + NewDepth Then
                     Beep()
 
                     If _FileCase(CurrentCaseIndex).HorizontalType = clsPatterns.HorizontalTypes.Shell Or
@@ -409,14 +409,14 @@ Partial Public Class frmBuilder
                         Return clsPatterns.CaseWidths.CW_48
                     End If
 
-                ElseIf currentWidth > 108 + NewDepth And currentWidth <= 108 + NewDepth + EdgePad Then
+                ElseIf currentWidth > FW_CASE_48 + NewDepth And currentWidth <= FW_CASE_48 + NewDepth + EdgePad Then
                     If _FileCase(CurrentCaseIndex).HorizontalType = clsPatterns.HorizontalTypes.Shell Or
                        _FileCase(CurrentCaseIndex).HorizontalType = clsPatterns.HorizontalTypes.Horizontal Then
                         Return clsPatterns.CaseWidths.CW_72
                     Else
                         Return clsPatterns.CaseWidths.CW_48
                     End If
-                ElseIf currentWidth > 108 + NewDepth + EdgePad And currentWidth <= 132 + NewDepth Then
+                ElseIf currentWidth > FW_CASE_48 + NewDepth + EdgePad And currentWidth <= FW_CASE_60 + NewDepth Then
 
                     If _FileCase(CurrentCaseIndex).HorizontalType = clsPatterns.HorizontalTypes.Horizontal Or
                         _FileCase(CurrentCaseIndex).HorizontalType = clsPatterns.HorizontalTypes.Shell Then
@@ -424,18 +424,18 @@ Partial Public Class frmBuilder
                     Else
                         Return clsPatterns.CaseWidths.CW_60
                     End If
-                ElseIf currentWidth > 132 + NewDepth And currentWidth <= 132 + NewDepth + EdgePad Then
+                ElseIf currentWidth > FW_CASE_60 + NewDepth And currentWidth <= FW_CASE_60 + NewDepth + EdgePad Then
                     If _FileCase(CurrentCaseIndex).HorizontalType = clsPatterns.HorizontalTypes.Shell Or
                         _FileCase(CurrentCaseIndex).HorizontalType = clsPatterns.HorizontalTypes.Horizontal Then
                         Return clsPatterns.CaseWidths.CW_72
                     Else
                         Return clsPatterns.CaseWidths.CW_60
                     End If
-                ElseIf currentWidth > 132 + NewDepth + EdgePad And currentWidth <= 156 + NewDepth Then
+                ElseIf currentWidth > FW_CASE_60 + NewDepth + EdgePad And currentWidth <= FW_CASE_72 + NewDepth Then
                     Return clsPatterns.CaseWidths.CW_72
-                ElseIf currentWidth > 156 + NewDepth And currentWidth <= 156 + NewDepth + EdgePad Then
+                ElseIf currentWidth > FW_CASE_72 + NewDepth And currentWidth <= FW_CASE_72 + NewDepth + EdgePad Then
                     Return clsPatterns.CaseWidths.CW_72
-                ElseIf currentWidth > 156 + NewDepth + EdgePad And currentWidth <= 180 + NewDepth Then
+                ElseIf currentWidth > FW_CASE_72 + NewDepth + EdgePad And currentWidth <= FW_CASE_84 + NewDepth Then
 
 
                     If _FileCase(CurrentCaseIndex).HorizontalType = clsPatterns.HorizontalTypes.Shell Or
@@ -444,7 +444,7 @@ Partial Public Class frmBuilder
                     Else
                         Return clsPatterns.CaseWidths.CW_84
                     End If
-                ElseIf currentWidth > 180 + NewDepth And currentWidth <= 180 + NewDepth + EdgePad Then
+                ElseIf currentWidth > FW_CASE_84 + NewDepth And currentWidth <= FW_CASE_84 + NewDepth + EdgePad Then
 
                     If _FileCase(CurrentCaseIndex).HorizontalType = clsPatterns.HorizontalTypes.Shell Or
                          _FileCase(CurrentCaseIndex).HorizontalType = clsPatterns.HorizontalTypes.Horizontal Then
@@ -452,9 +452,9 @@ Partial Public Class frmBuilder
                     Else
                         Return clsPatterns.CaseWidths.CW_84
                     End If
-                ElseIf currentWidth > 180 + NewDepth + EdgePad And currentWidth <= 228 + NewDepth Then
+                ElseIf currentWidth > FW_CASE_84 + NewDepth + EdgePad And currentWidth <= FW_CASE_108 + NewDepth Then
                     Return clsPatterns.CaseWidths.CW_96
-                ElseIf currentWidth > 228 + NewDepth And currentWidth < 252 + NewDepth Then
+                ElseIf currentWidth > FW_CASE_108 + NewDepth And currentWidth < FW_CASE_120 + NewDepth Then
                     Return clsPatterns.CaseWidths.CW_120
                 Else
                     MsgBox("This is invalid width.", MsgBoxStyle.Critical, "Zalvovex Patterns")

@@ -476,7 +476,7 @@ Partial Class frmBuilder
         Me.StatusPanel2.BorderSides = System.Windows.Forms.ToolStripStatusLabelBorderSides.All
         Me.StatusPanel2.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Text
         Me.StatusPanel2.Name = "StatusPanel2"
-        Me.StatusPanel2.Size = New System.Drawing.Size(AccessDoorLabelLength, 17)
+        Me.StatusPanel2.Size = New System.Drawing.Size(80, 17)
         '
         'StatusPanel3
         '
@@ -484,7 +484,7 @@ Partial Class frmBuilder
         Me.StatusPanel3.BorderSides = System.Windows.Forms.ToolStripStatusLabelBorderSides.All
         Me.StatusPanel3.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Text
         Me.StatusPanel3.Name = "StatusPanel3"
-        Me.StatusPanel3.Size = New System.Drawing.Size(AccessDoorLabelLength, 17)
+        Me.StatusPanel3.Size = New System.Drawing.Size(80, 17)
         '
         'StatusLocation
         '
@@ -713,7 +713,7 @@ Partial Class frmBuilder
         Me.pnlError.Location = New System.Drawing.Point(108, 254)
         Me.pnlError.Name = "pnlError"
         Me.pnlError.Size = New System.Drawing.Size(189, 225)
-        Me.pnlError.TabIndex = AccessDoorLabelLength
+        Me.pnlError.TabIndex = 80
         Me.pnlError.Visible = False
         '
         'picErrClose

@@ -397,9 +397,8 @@ Partial Public Class frmBuilder
                 Return "H"
             Case clsPatterns.HorizontalTypes.Horizontal, clsPatterns.HorizontalTypes.Shell
                 If PatternType = clsPatterns.PatternTypes.FileEnclosure Then
-                    ' The threshold compares the numeric value of CaseWidth: 252 or more gives
-                    ' "L", anything smaller gives "H".
-                    If CInt(_FileCase(I).CaseWidth) >= 252 Then
+                    ' CW_126 or wider gives "L", anything narrower gives "H".
+                    If _FileCase(I).CaseWidth >= clsPatterns.CaseWidths.CW_126 Then
                         Return "L"
                     Else : Return "H"
                     End If
