@@ -8,30 +8,30 @@ Public Class cPBU2
     ''' </summary>
     Public Sub LaunchPanelBuilder(ByVal registed As Boolean, Optional ByVal ProjectSpec As Boolean = False)
 
-        Dim cOC As New PBComm.cComm
+        Dim comm As New PBComm.cComm
 
         runInsideProjectSpec = ProjectSpec
-        strPathINI = cOC.iniPath(iniFileName)
-        strTheProjectPath = cOC.INI_Read(iniFileName, "Project Path", strPathINI, "")
-        strTheProjectName = cOC.INI_Read(iniFileName, "Project Name", strPathINI, "")
-        strThe3DSym_Dir = cOC.INI_Read(iniFileName, "3DSym Path", strPathINI, "")
-        strTheSIFFiles_Dir = cOC.INI_Read(iniFileName, "SIF Path", strPathINI, "")
-        CatalogCode = cOC.INI_Read(iniFileName, "Catalog Code", strPathINI, "")
+        strPathINI = comm.iniPath(iniFileName)
+        strTheProjectPath = comm.INI_Read(iniFileName, "Project Path", strPathINI, "")
+        strTheProjectName = comm.INI_Read(iniFileName, "Project Name", strPathINI, "")
+        strThe3DSym_Dir = comm.INI_Read(iniFileName, "3DSym Path", strPathINI, "")
+        strTheSIFFiles_Dir = comm.INI_Read(iniFileName, "SIF Path", strPathINI, "")
+        CatalogCode = comm.INI_Read(iniFileName, "Catalog Code", strPathINI, "")
 
         PMRegistered = registed
         strVersion = FileVersionNumber()
 
-        Dim pi As New frmPanelBuilder
-        pi.ShowDialog()
+        Dim builder As New frmPanelBuilder
+        builder.ShowDialog()
         ' A window that hid for a print preview shows itself again; a closed one is released.
-        If PanelBuilderClosed Then pi.Dispose()
+        If PanelBuilderClosed Then builder.Dispose()
 
     End Sub
 
     Public Function VersionNumber() As String
 
-        Dim i As System.Version = System.Reflection.Assembly.GetExecutingAssembly().GetName().Version
-        Return i.Major.ToString + "." + i.Minor.ToString
+        Dim version As System.Version = System.Reflection.Assembly.GetExecutingAssembly().GetName().Version
+        Return version.Major.ToString + "." + version.Minor.ToString
     End Function
 
     ''' <summary>
@@ -39,16 +39,16 @@ Public Class cPBU2
     ''' Nothing when the file has no version resource.
     ''' </summary>
     Public Function FileVersionNumber() As String
-        Dim i As System.Reflection.Assembly = System.Reflection.Assembly.GetExecutingAssembly()
-        Dim fVers As FileVersionInfo = System.Diagnostics.FileVersionInfo.GetVersionInfo(i.Location)
+        Dim assembly As System.Reflection.Assembly = System.Reflection.Assembly.GetExecutingAssembly()
+        Dim fVers As FileVersionInfo = System.Diagnostics.FileVersionInfo.GetVersionInfo(assembly.Location)
         Return fVers.FileVersion
     End Function
 
     Public Sub RefreshPanelBuilder()
         ' Unlike LaunchPanelBuilder, this opens a new non-modal window on every call and returns
         ' at once.
-        Dim pi As New frmPanelBuilder
-        pi.Show()
+        Dim builder As New frmPanelBuilder
+        builder.Show()
     End Sub
 
     Public ReadOnly Property PanelBuilderIcon() As System.Drawing.Icon

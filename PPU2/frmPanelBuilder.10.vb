@@ -344,7 +344,6 @@ Partial Public Class frmPanelBuilder
                 Exit Sub
             End If
             Dim p As Point
-            p = New Point
             p = PointToClient(MousePosition)
             p.Offset(mouseX - 0 + 2, mouseY - 0 + 2)
             'Controls stick to the center of the mouse during drag
@@ -478,9 +477,9 @@ Partial Public Class frmPanelBuilder
                 If TileEvent Then
                     Dim Response As Integer
                     Response = MsgBox("Are you sure you want to delete this tile?", MsgBoxStyle.YesNo + MsgBoxStyle.Question, "  Confirm Delete")
-                    ' 7 is the MsgBox result for No. Answering No restores the level and face the
-                    ' tile was placed on and snaps it back; Yes clears it.
-                    If Response = 7 Then
+                    ' Answering No restores the level and face the tile was placed on and snaps it
+                    ' back; Yes clears it.
+                    If Response = MsgBoxResult.No Then
                         cTile(Index).Level = cTile(Index).PlacedLevel
                         cTile(Index).PanelLocation = cTile(Index).PlacedLocation
                         SnapTileIntoPlace(Index, cTile(Index).PanelLocation)

@@ -109,22 +109,19 @@ Partial Public Class frmPanelBuilder
 
 	Private Function TileBottomPosition(ByVal Index As Integer) As Integer
 
-		Dim IDeal As Integer ' The theoritical tile bottom position
-		Dim rounder As Integer
+		Dim baseTileBottom As Integer
 		
-		rounder = 4
+		baseTileBottom = 4
 		
 		' Base tiles always report a fixed bottom of 4 whatever their level.
 		If cTile(Index).Type = U2PAD.TileTypes.Fabric_Base Or cTile(Index).Type = U2PAD.TileTypes.WallCovering_Base Or cTile(Index).Type = U2PAD.TileTypes.Translucent_Base Or cTile(Index).Type = U2PAD.TileTypes.Special_Base Or cTile(Index).Type = U2PAD.TileTypes.Wood_Base Then
-			TileBottomPosition = rounder
+			TileBottomPosition = baseTileBottom
 			Exit Function
 		End If
 		
 		' Example: Level value 3 with a height converting to 16 gives (3 + 1 - 2) * 8 = 16. The
 		' division is floating point, so a height of 12 gives (4 - 1.5) * 8 = 20.
-		IDeal = (cTile(Index).Level + 1 - (cmm.ConvertStrToInt(mPanelInfo.ConvertPanelHeight_Str(cTile(Index).TileHeight)) / 8)) * 8
-		
-		TileBottomPosition = IDeal
+		TileBottomPosition = (cTile(Index).Level + 1 - (cmm.ConvertStrToInt(mPanelInfo.ConvertPanelHeight_Str(cTile(Index).TileHeight)) / 8)) * 8
 		
 		
 	End Function
@@ -266,8 +263,8 @@ Partial Public Class frmPanelBuilder
 		
 		Dim rtn As String
 		Dim n As Short
-		Dim AddonCount As Integer
-		Dim Addon_1_Count As Integer
+		Dim fabricAddOnCount As Integer
+		Dim glazedAddOnCount As Integer
 		
         ' Tile slots 0 to 17 are read; slots not marked placed are hidden.
         For n = 0 To 17
@@ -318,12 +315,12 @@ Partial Public Class frmPanelBuilder
                 cPanel(n).pType = cmm.ConvertStrToInt(rtn)
 
                 If cPanel(n).pType = cU2Panel.FrameTypes.AddOn_Fabric Then
-                    AddonCount = AddonCount + 1
-                    lblStackOnIndicator_0.Text = AddonCount
+                    fabricAddOnCount = fabricAddOnCount + 1
+                    lblStackOnIndicator_0.Text = fabricAddOnCount
 
                 ElseIf cPanel(n).pType = cU2Panel.FrameTypes.AddOn_Glazed Then
-                    Addon_1_Count = Addon_1_Count + 1
-                    lblStackOnIndicator_1.Text = Addon_1_Count
+                    glazedAddOnCount = glazedAddOnCount + 1
+                    lblStackOnIndicator_1.Text = glazedAddOnCount
                 End If
                 rtn = cmm.INI_Read("Frames", "Frame_" & n & "_PanelHeight", OpenPath, "")
                 cPanel(n).pPanelHeight = cmm.ConvertStrToInt(rtn) / 15

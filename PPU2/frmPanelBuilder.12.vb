@@ -246,15 +246,15 @@ Partial Public Class frmPanelBuilder
         cboTypes.Focus()
 
         Dim lastslash As Integer
-        Dim Slash As String
+        Dim typeName As String
         ' InStrRev is 1-based, so Substring at that value starts just after the last slash. The
         ' last four characters are then dropped, which assumes a four-character extension, so
         ' "...\A12.pty" becomes "A12".
         lastslash = Math.Max(InStrRev(OpenPath, "\"), InStrRev(OpenPath, IO.Path.DirectorySeparatorChar))
         If lastslash > 0 Then
-            Slash = OpenPath.Substring(lastslash)
-            Slash = New String((Slash.ToCharArray(0, CInt(Len(Slash) - 4))))
-            cboTypes.Text = Slash
+            typeName = OpenPath.Substring(lastslash)
+            typeName = New String((typeName.ToCharArray(0, Len(typeName) - 4)))
+            cboTypes.Text = typeName
         End If
 
         AssignImageOnTile()
@@ -307,15 +307,15 @@ Partial Public Class frmPanelBuilder
         bmpPanelType.Save(jpegFile, FMT)
         jpegFile.Close()
     End Sub
-    Private Sub OptionCheckMarkerOff(ByVal taking As Boolean)
+    Private Sub OptionCheckMarkerOff(ByVal visible As Boolean)
         Dim g As Integer
         For g = 0 To 17
-            If cTile(g).Placed Then cTile(g).picOption.Visible = taking
+            If cTile(g).Placed Then cTile(g).picOption.Visible = visible
         Next
 
         For g = 0 To 4
             If Outsidepanel(g).Visible Then
-                outsidePic(g).Visible = taking
+                outsidePic(g).Visible = visible
             End If
         Next
     End Sub

@@ -6,7 +6,7 @@ Partial Public Class frmPanelBuilder
 
     Private Function SaveMSBFile(ByVal FilePath As String) As Boolean
         Dim SymbolNum As Integer
-        Dim MSBHeight As Integer
+        Dim MSBDepth As Integer
         Dim Start2D3D As String
         Dim X As Integer
         Dim MSBWidth As Integer
@@ -72,7 +72,7 @@ Partial Public Class frmPanelBuilder
             ' Each width produces one 2D and one 3D symbol. For example, 4 usable widths give
             ' NumSym = 8. The maximum is 12, so the odd numbers listed at the 2D test cover every
             ' 2D symbol.
-            NumSym = CShort((NumSym * 2)) 'Put the Symbol factor of 2 in to the NumSym Variable for each component
+            NumSym = NumSym * 2 'Put the Symbol factor of 2 in to the NumSym Variable for each component
 
             ' MSBWidth starts at the smallest usable width. If no width passes, it stays 0 and
             ' NumSym is 0, so no symbol sections are written.
@@ -85,7 +85,7 @@ Partial Public Class frmPanelBuilder
                 End If
             Next Code
             ' The depth value is fixed at 2 and also feeds the W2 extent.
-            MSBHeight = 2
+            MSBDepth = 2
 
             PrintLine(1, "[Global]")
             PrintLine(1, "NumSym=" & NumSym)
@@ -123,9 +123,9 @@ Partial Public Class frmPanelBuilder
                         PrintLine(1, "NumComp=" & ComponentsNeeded)
                         PrintLine(1, "NumAttr=" & NumAttr)
                         ' This writes only the first character, giving "2" or "3".
-                        PrintLine(1, "ST=" + (Start2D3D.ToString).Substring(0, 1))  ' this gets the value as a string and parses off the first character
+                        PrintLine(1, "ST=" + Start2D3D.Substring(0, 1))  ' this gets the value as a string and parses off the first character
                         PrintLine(1, "PW=" & "" & MSBWidth)
-                        PrintLine(1, "PD=" & "" & MSBHeight)
+                        PrintLine(1, "PD=" & "" & MSBDepth)
                         ' This is the lower-left extent corner, which is fixed for every width.
                         PrintLine(1, "W1=" & "-6" & "," & "-6")
 
@@ -133,9 +133,9 @@ Partial Public Class frmPanelBuilder
                             ' The extents run from -6,-6 to width+6 by height+15. A door adds its
                             ' width to the second value, so width 30 gives 36,17 normally and
                             ' 36,47 for a door.
-                            PrintLine(1, "W2=" & CStr((MSBWidth + 6)) & "," & CStr((MSBHeight + 15 + MSBWidth)))
+                            PrintLine(1, "W2=" & CStr((MSBWidth + 6)) & "," & CStr((MSBDepth + 15 + MSBWidth)))
                         Else
-                            PrintLine(1, "W2=" & CStr((MSBWidth + 6)) & "," & CStr((MSBHeight + 15)))
+                            PrintLine(1, "W2=" & CStr((MSBWidth + 6)) & "," & CStr((MSBDepth + 15)))
                         End If
 
                         If Start2D3D = "2D" Then
@@ -181,10 +181,10 @@ Partial Public Class frmPanelBuilder
                                 PrintLine(1, "SN=" + SymbolName3D_Panel(MSBWidth, cU2Panel.FrameTypes.Door, False))
                                 ' A door has one component at height 0 and no raceway, base frame
                                 ' or tiles.
-                                Call Component3D_Codes2(MSBWidth, MSBHeight, 0, 0)
+                                Call Component3D_Codes2(MSBWidth, MSBDepth, 0, 0)
 
                             ElseIf cPanel(0).pType = cU2Panel.FrameTypes.Glazed Then
-                                Call RaceWay3D_Codes(Start2D3D, MSBWidth, MSBHeight)
+                                Call RaceWay3D_Codes(Start2D3D, MSBWidth, MSBDepth)
 
                                 ' now make sure we increase the subpanel factor and print the codes for the Glazed Base Frame
                                 Increase1(X)
@@ -195,7 +195,7 @@ Partial Public Class frmPanelBuilder
                                 ' The glazed base and the glazed insert both sit at 4 with
                                 ' rotation 0. The True argument on the second one selects a
                                 ' different symbol name.
-                                Call Component3D_Codes2(MSBWidth, MSBHeight, 4, 0)
+                                Call Component3D_Codes2(MSBWidth, MSBDepth, 4, 0)
 
                                 ' now remaining 2 3d panels
                                 Increase1(X)
@@ -203,10 +203,10 @@ Partial Public Class frmPanelBuilder
                                 PrintLine(1, "CT=" + Start2D3D + " Glazed")
                                 PrintLine(1, "LC=" + "UTOO3_GLZCLR-111")
                                 PrintLine(1, "SN=" + SymbolName3D_Panel(MSBWidth, cU2Panel.FrameTypes.Glazed, True))
-                                Call Component3D_Codes2(MSBWidth, MSBHeight, 4, 0)
+                                Call Component3D_Codes2(MSBWidth, MSBDepth, 4, 0)
 
                             ElseIf cPanel(0).pType = cU2Panel.FrameTypes.Monolithic Then
-                                Call RaceWay3D_Codes(Start2D3D, MSBWidth, MSBHeight)
+                                Call RaceWay3D_Codes(Start2D3D, MSBWidth, MSBDepth)
 
                                 ' now make sure we increase the subpanel factor and print the codes for the Monolithic Base Frames
                                 Increase1(X)
@@ -214,7 +214,7 @@ Partial Public Class frmPanelBuilder
                                 PrintLine(1, "CT=" + Start2D3D + " Monolithic Base Frame")
                                 PrintLine(1, "LC=" + "UTOO3_" + LayerColor_BasePanel(cPanel(0).pType))
                                 PrintLine(1, "SN=" + SymbolName3D_Panel(MSBWidth, cU2Panel.FrameTypes.Monolithic, False))
-                                Call Component3D_Codes2(MSBWidth, MSBHeight, 4, 0)
+                                Call Component3D_Codes2(MSBWidth, MSBDepth, 4, 0)
 
                                 ' now print the Inside (Interior) Tiles
                                 Increase1(X)
@@ -224,7 +224,7 @@ Partial Public Class frmPanelBuilder
                                 ' a hyphen, and the ACAD colour of the inside face's back colour.
                                 PrintLine(1, "LC=" + "UTOO3_" + FindColorLabel(Insidepanel(0).BackColor) + "-" + cColor.FindACAD_Color(Insidepanel(0).BackColor))
                                 PrintLine(1, "SN=" + SymbolName3D_Tiles(MSBWidth, cPanel(0).pPanelHeight, U2PAD.TileTypes.Fabric_Base))
-                                Call Component3D_Codes2(MSBWidth, MSBHeight, 4, 0)
+                                Call Component3D_Codes2(MSBWidth, MSBDepth, 4, 0)
 
                                 ' now print the Outside (Exterior) Tiles
                                 Increase1(X)
@@ -234,10 +234,10 @@ Partial Public Class frmPanelBuilder
                                 PrintLine(1, "SN=" + SymbolName3D_Tiles(MSBWidth, cPanel(0).pPanelHeight, U2PAD.TileTypes.Fabric_Base))
                                 ' The outside tile uses the same tile symbol as the inside one but
                                 ' is rotated 180 onto the outside face.
-                                Call Component3D_Codes2(MSBWidth, MSBHeight, 4, 180)
+                                Call Component3D_Codes2(MSBWidth, MSBDepth, 4, 180)
 
                             ElseIf cPanel(0).pType = cU2Panel.FrameTypes.Laminate Then
-                                Call RaceWay3D_Codes(Start2D3D, MSBWidth, MSBHeight)
+                                Call RaceWay3D_Codes(Start2D3D, MSBWidth, MSBDepth)
 
                                 ' now make sure we increase the subpanel factor and print the codes for the Laminate Base Frames
                                 Increase1(X)
@@ -245,7 +245,7 @@ Partial Public Class frmPanelBuilder
                                 PrintLine(1, "CT=" + Start2D3D + " Laminate Base Frame")
                                 PrintLine(1, "LC=" + "UTOO3_" + LayerColor_BasePanel(cPanel(0).pType))
                                 PrintLine(1, "SN=" + SymbolName3D_Panel(MSBWidth, cU2Panel.FrameTypes.Laminate, False))
-                                Call Component3D_Codes2(MSBWidth, MSBHeight, 4, 0)
+                                Call Component3D_Codes2(MSBWidth, MSBDepth, 4, 0)
 
                                 ' now print the Inside (Interior) Tiles
                                 Increase1(X)
@@ -253,7 +253,7 @@ Partial Public Class frmPanelBuilder
                                 PrintLine(1, "CT=" + Start2D3D + " Inside Laminate")
                                 PrintLine(1, "LC=" + "UTOO3_" + FindColorLabel(Insidepanel(0).BackColor) + "-" + cColor.FindACAD_Color(Insidepanel(0).BackColor))
                                 PrintLine(1, "SN=" + SymbolName3D_Tiles(MSBWidth, cPanel(0).pPanelHeight, U2PAD.TileTypes.Fabric_Base))
-                                Call Component3D_Codes2(MSBWidth, MSBHeight, 4, 0)
+                                Call Component3D_Codes2(MSBWidth, MSBDepth, 4, 0)
 
                                 ' now print the Outside (Exterior) Tiles
                                 Increase1(X)
@@ -261,10 +261,10 @@ Partial Public Class frmPanelBuilder
                                 PrintLine(1, "CT=" + Start2D3D + " Outside Laminate")
                                 PrintLine(1, "LC=" + "UTOO3_" + FindColorLabel(Outsidepanel(0).BackColor) + "-" + cColor.FindACAD_Color(Outsidepanel(0).BackColor))
                                 PrintLine(1, "SN=" + SymbolName3D_Tiles(MSBWidth, cPanel(0).pPanelHeight, U2PAD.TileTypes.Fabric_Base))
-                                Call Component3D_Codes2(MSBWidth, MSBHeight, 4, 180)
+                                Call Component3D_Codes2(MSBWidth, MSBDepth, 4, 180)
 
                             ElseIf cPanel(0).pType = cU2Panel.FrameTypes.FullHeight Then
-                                Call RaceWay3D_Codes(Start2D3D, MSBWidth, MSBHeight)
+                                Call RaceWay3D_Codes(Start2D3D, MSBWidth, MSBDepth)
 
                                 ' now make sure we increase the subpanel factor and print the codes for the Full_Height Base Frames
                                 Increase1(X)
@@ -272,7 +272,7 @@ Partial Public Class frmPanelBuilder
                                 PrintLine(1, "CT=" + Start2D3D + " FullHeight Base")
                                 PrintLine(1, "LC=" + "UTOO3_" + LayerColor_BasePanel(cPanel(0).pType))
                                 PrintLine(1, "SN=" + SymbolName3D_Panel(MSBWidth, cU2Panel.FrameTypes.FullHeight, False))
-                                Call Component3D_Codes2(MSBWidth, MSBHeight, 4, 0)
+                                Call Component3D_Codes2(MSBWidth, MSBDepth, 4, 0)
 
                                 ' now print the Inside (Interior) Tiles
                                 Increase1(X)
@@ -280,7 +280,7 @@ Partial Public Class frmPanelBuilder
                                 PrintLine(1, "CT=" + Start2D3D + " Inside FH Insert")
                                 PrintLine(1, "LC=" + "UTOO3_" + FindColorLabel(Insidepanel(0).BackColor) + "-" + cColor.FindACAD_Color(Insidepanel(0).BackColor))
                                 PrintLine(1, "SN=" + SymbolName3D_Tiles(MSBWidth, cPanel(0).pPanelHeight, U2PAD.TileTypes.Fabric_Base))
-                                Call Component3D_Codes2(MSBWidth, MSBHeight, 4, 0)
+                                Call Component3D_Codes2(MSBWidth, MSBDepth, 4, 0)
 
                                 ' now print the Outside (Exterior) Tiles
                                 Increase1(X)
@@ -288,11 +288,11 @@ Partial Public Class frmPanelBuilder
                                 PrintLine(1, "CT=" + Start2D3D + " Outside FH Insert")
                                 PrintLine(1, "LC=" + "UTOO3_" + FindColorLabel(Outsidepanel(0).BackColor) + "-" + cColor.FindACAD_Color(Outsidepanel(0).BackColor))
                                 PrintLine(1, "SN=" + SymbolName3D_Tiles(MSBWidth, cPanel(0).pPanelHeight, U2PAD.TileTypes.Fabric_Base))
-                                Call Component3D_Codes2(MSBWidth, MSBHeight, 4, 180)
+                                Call Component3D_Codes2(MSBWidth, MSBDepth, 4, 180)
 
 
                             ElseIf cPanel(0).pType = cU2Panel.FrameTypes.Segmented Then
-                                Call RaceWay3D_Codes(Start2D3D, MSBWidth, MSBHeight)
+                                Call RaceWay3D_Codes(Start2D3D, MSBWidth, MSBDepth)
 
                                 ' now make sure we increase the subpanel factor and print the codes for the Segmented Base Frames
                                 Increase1(X)
@@ -300,13 +300,13 @@ Partial Public Class frmPanelBuilder
                                 PrintLine(1, "CT=" + Start2D3D + " Segmented Base")
                                 PrintLine(1, "LC=" + "UTOO3_" + LayerColor_BasePanel(cPanel(0).pType) & cColor.FindACAD_Color(Outsidepanel(0).BackColor))
                                 PrintLine(1, "SN=" + SymbolName3D_Panel(MSBWidth, cU2Panel.FrameTypes.Segmented, False))
-                                Call Component3D_Codes2(MSBWidth, MSBHeight, 4, 0)
+                                Call Component3D_Codes2(MSBWidth, MSBDepth, 4, 0)
 
                                 ' this section prints the Segmented Frame Center that contains the tack path strip
                                 Increase1(X)
                                 Call Component3D_Codes1(SymbolNum, X)
                                 Call Component3D_Codes_28Insert(Start2D3D, MSBWidth)
-                                Call Component3D_Codes2(MSBWidth, MSBHeight, 4, 0)
+                                Call Component3D_Codes2(MSBWidth, MSBDepth, 4, 0)
 
                                 ' Inside segment inserts stack upward from 32 in 16-unit steps,
                                 ' with an 8 insert on top where needed. For example, PH_72 gives
@@ -317,20 +317,20 @@ Partial Public Class frmPanelBuilder
                                         Increase1(X)
                                         Call Component3D_Codes1(SymbolNum, X)
                                         Call Component3D_Codes_8Insert(Start2D3D, MSBWidth)
-                                        Call Component3D_Codes2(MSBWidth, MSBHeight, 32, 0)
+                                        Call Component3D_Codes2(MSBWidth, MSBDepth, 32, 0)
 
                                     Case cU2Panel.PanelHeights.PH_48
                                         Increase1(X)
                                         Call Component3D_Codes1(SymbolNum, X)
                                         Call Component3D_Codes_16Insert(Start2D3D, MSBWidth)
-                                        Call Component3D_Codes2(MSBWidth, MSBHeight, 32, 0)
+                                        Call Component3D_Codes2(MSBWidth, MSBDepth, 32, 0)
 
                                     Case cU2Panel.PanelHeights.PH_56
                                         'add a 48 segment
                                         Increase1(X)
                                         Call Component3D_Codes1(SymbolNum, X)
                                         Call Component3D_Codes_16Insert(Start2D3D, MSBWidth)
-                                        Call Component3D_Codes2(MSBWidth, MSBHeight, 32, 0)
+                                        Call Component3D_Codes2(MSBWidth, MSBDepth, 32, 0)
 
                                         ' add an 8 segment
                                         Increase1(X)
@@ -338,7 +338,7 @@ Partial Public Class frmPanelBuilder
                                         Call Component3D_Codes_8Insert(Start2D3D, MSBWidth)
                                         ' The 8 insert sits on top of the single 16 insert that
                                         ' starts at 32, so its bottom is 48.
-                                        Call Component3D_Codes2(MSBWidth, MSBHeight, 48, 0)
+                                        Call Component3D_Codes2(MSBWidth, MSBDepth, 48, 0)
 
                                     Case cU2Panel.PanelHeights.PH_64
                                         ' add two 48 segments
@@ -348,7 +348,7 @@ Partial Public Class frmPanelBuilder
                                             Call Component3D_Codes_16Insert(Start2D3D, MSBWidth)
                                             ' The bottom is 32 + (Segment - 1) * 16, so Segment 1
                                             ' sits at 32 and Segment 2 at 48.
-                                            Call Component3D_Codes2(MSBWidth, MSBHeight, 32 + ((Segment - 1) * 16), 0)
+                                            Call Component3D_Codes2(MSBWidth, MSBDepth, 32 + ((Segment - 1) * 16), 0)
                                         Next Segment
 
                                     Case cU2Panel.PanelHeights.PH_72
@@ -357,13 +357,13 @@ Partial Public Class frmPanelBuilder
                                             Increase1(X)
                                             Call Component3D_Codes1(SymbolNum, X)
                                             Call Component3D_Codes_16Insert(Start2D3D, MSBWidth)
-                                            Call Component3D_Codes2(MSBWidth, MSBHeight, 32 + ((Segment - 1) * 16), 0)
+                                            Call Component3D_Codes2(MSBWidth, MSBDepth, 32 + ((Segment - 1) * 16), 0)
                                         Next Segment
                                         ' add one 8 Segment
                                         Increase1(X)
                                         Call Component3D_Codes1(SymbolNum, X)
                                         Call Component3D_Codes_8Insert(Start2D3D, MSBWidth)
-                                        Call Component3D_Codes2(MSBWidth, MSBHeight, 64, 0)
+                                        Call Component3D_Codes2(MSBWidth, MSBDepth, 64, 0)
                                     Case cU2Panel.PanelHeights.PH_80
                                         ' add three 48 Segments
                                         For Segment = 1 To 3
@@ -371,7 +371,7 @@ Partial Public Class frmPanelBuilder
                                             Call Component3D_Codes1(SymbolNum, X)
                                             Call Component3D_Codes_16Insert(Start2D3D, MSBWidth)
                                             ' Three 16 inserts sit at 32, 48 and 64.
-                                            Call Component3D_Codes2(MSBWidth, MSBHeight, 32 + ((Segment - 1) * 16), 0)
+                                            Call Component3D_Codes2(MSBWidth, MSBDepth, 32 + ((Segment - 1) * 16), 0)
                                         Next Segment
 
                                 End Select
@@ -381,7 +381,7 @@ Partial Public Class frmPanelBuilder
                                 Increase1(X)
                                 Call Component3D_Codes1(SymbolNum, X)
                                 Call Component3D_Codes_28Insert(Start2D3D, MSBWidth)
-                                Call Component3D_Codes2(MSBWidth, MSBHeight, 4, 180)
+                                Call Component3D_Codes2(MSBWidth, MSBDepth, 4, 180)
 
                                 ' This mirrors the inside Select case for case, with rotation 180
                                 ' for the outside face. Any change to one Select must be made to
@@ -392,25 +392,25 @@ Partial Public Class frmPanelBuilder
                                         Increase1(X)
                                         Call Component3D_Codes1(SymbolNum, X)
                                         Call Component3D_Codes_8Insert(Start2D3D, MSBWidth)
-                                        Call Component3D_Codes2(MSBWidth, MSBHeight, 32, 180)
+                                        Call Component3D_Codes2(MSBWidth, MSBDepth, 32, 180)
 
                                     Case cU2Panel.PanelHeights.PH_48
                                         Increase1(X)
                                         Call Component3D_Codes1(SymbolNum, X)
                                         Call Component3D_Codes_16Insert(Start2D3D, MSBWidth)
-                                        Call Component3D_Codes2(MSBWidth, MSBHeight, 32, 180)
+                                        Call Component3D_Codes2(MSBWidth, MSBDepth, 32, 180)
 
                                     Case cU2Panel.PanelHeights.PH_56
                                         Increase1(X)
                                         Call Component3D_Codes1(SymbolNum, X)
                                         Call Component3D_Codes_16Insert(Start2D3D, MSBWidth)
-                                        Call Component3D_Codes2(MSBWidth, MSBHeight, 32, 180)
+                                        Call Component3D_Codes2(MSBWidth, MSBDepth, 32, 180)
 
                                         ' add an 8 segment 
                                         Increase1(X)
                                         Call Component3D_Codes1(SymbolNum, X)
                                         Call Component3D_Codes_8Insert(Start2D3D, MSBWidth)
-                                        Call Component3D_Codes2(MSBWidth, MSBHeight, 48, 180)
+                                        Call Component3D_Codes2(MSBWidth, MSBDepth, 48, 180)
 
                                     Case cU2Panel.PanelHeights.PH_64
                                         ' add two 48 Segments
@@ -418,7 +418,7 @@ Partial Public Class frmPanelBuilder
                                             Increase1(X)
                                             Call Component3D_Codes1(SymbolNum, X)
                                             Call Component3D_Codes_16Insert(Start2D3D, MSBWidth)
-                                            Call Component3D_Codes2(MSBWidth, MSBHeight, 32 + ((Segment - 1) * 16), 180)
+                                            Call Component3D_Codes2(MSBWidth, MSBDepth, 32 + ((Segment - 1) * 16), 180)
                                         Next Segment
 
                                     Case cU2Panel.PanelHeights.PH_72
@@ -427,26 +427,26 @@ Partial Public Class frmPanelBuilder
                                             Increase1(X)
                                             Call Component3D_Codes1(SymbolNum, X)
                                             Call Component3D_Codes_16Insert(Start2D3D, MSBWidth)
-                                            Call Component3D_Codes2(MSBWidth, MSBHeight, 32 + ((Segment - 1) * 16), 180)
+                                            Call Component3D_Codes2(MSBWidth, MSBDepth, 32 + ((Segment - 1) * 16), 180)
                                         Next Segment
 
                                         Increase1(X)
                                         Call Component3D_Codes1(SymbolNum, X)
                                         Call Component3D_Codes_8Insert(Start2D3D, MSBWidth)
-                                        Call Component3D_Codes2(MSBWidth, MSBHeight, 64, 180)
+                                        Call Component3D_Codes2(MSBWidth, MSBDepth, 64, 180)
 
                                     Case cU2Panel.PanelHeights.PH_80
                                         For Segment = 1 To 3
                                             Increase1(X)
                                             Call Component3D_Codes1(SymbolNum, X)
                                             Call Component3D_Codes_16Insert(Start2D3D, MSBWidth)
-                                            Call Component3D_Codes2(MSBWidth, MSBHeight, 32 + ((Segment - 1) * 16), 180)
+                                            Call Component3D_Codes2(MSBWidth, MSBDepth, 32 + ((Segment - 1) * 16), 180)
                                         Next Segment
 
                                 End Select
 
                             ElseIf cPanel(0).pType = cU2Panel.FrameTypes.Core Then
-                                Call RaceWay3D_Codes(Start2D3D, MSBWidth, MSBHeight)
+                                Call RaceWay3D_Codes(Start2D3D, MSBWidth, MSBDepth)
 
                                 ' print the Core Base Frame 
                                 Increase1(X)
@@ -454,7 +454,7 @@ Partial Public Class frmPanelBuilder
                                 PrintLine(1, "CT=" + Start2D3D + " Core Base")
                                 PrintLine(1, "LC=" + "UTOO3_" + LayerColor_BasePanel(cPanel(0).pType))
                                 PrintLine(1, "SN=" + SymbolName3D_Panel(MSBWidth, cU2Panel.FrameTypes.Core, False))
-                                Call Component3D_Codes2(MSBWidth, MSBHeight, 4, 0)
+                                Call Component3D_Codes2(MSBWidth, MSBDepth, 4, 0)
                             End If
 
                             'Print Outside Pieces
@@ -471,7 +471,7 @@ Partial Public Class frmPanelBuilder
                                     ' Add-ons stack above the panel height in 16-unit steps. If
                                     ' the panel height string converts to 48, piece 1 sits at 48
                                     ' and piece 3 at 80.
-                                    Call Component3D_Codes2(MSBWidth, MSBHeight, cmm.ConvertStrToInt(ConvertPanelHeight_Str(cPanel(0).pPanelHeight)) + ((Piece - 1) * 16), 0)
+                                    Call Component3D_Codes2(MSBWidth, MSBDepth, cmm.ConvertStrToInt(ConvertPanelHeight_Str(cPanel(0).pPanelHeight)) + ((Piece - 1) * 16), 0)
                                 End If
                             Next Piece
 
@@ -482,7 +482,7 @@ Partial Public Class frmPanelBuilder
                             PrintLine(1, "SN=-U2__" & MSBWidth & "T_3")
                             ' The top cap sits at the total panel height, so it lands above any
                             ' add-on pieces.
-                            Call Component3D_Codes2(MSBWidth, MSBHeight, cPanel(0).pPanelTotalHeight, 0)
+                            Call Component3D_Codes2(MSBWidth, MSBDepth, cPanel(0).pPanelTotalHeight, 0)
 
                             For Piece = 1 To 9
 
@@ -499,7 +499,7 @@ Partial Public Class frmPanelBuilder
                                     ' The third argument is the height the component is placed at.
                                     ' Here it is the tile's own bottom, so each tile lands at its
                                     ' own height.
-                                    Call Component3D_Codes2(MSBWidth, MSBHeight, cTile(TileInside(Piece)).TileBottom, 0) ' moves the 3D Tiles to their specific height)
+                                    Call Component3D_Codes2(MSBWidth, MSBDepth, cTile(TileInside(Piece)).TileBottom, 0) ' moves the 3D Tiles to their specific height)
                                 End If
 
                                 If FoundOutside(Piece) = True Then
@@ -511,7 +511,7 @@ Partial Public Class frmPanelBuilder
                                     ' A rotation of 180 puts the component on the outside face.
                                     ' Every outside tile, outside insert and outside panel face in
                                     ' this routine uses 180, and inside ones use 0.
-                                    Call Component3D_Codes2(MSBWidth, MSBHeight, cTile(TileOutside(Piece)).TileBottom, 180)  'moves the 3D tile to it's specific height and to Outside Face
+                                    Call Component3D_Codes2(MSBWidth, MSBDepth, cTile(TileOutside(Piece)).TileBottom, 180)  'moves the 3D tile to it's specific height and to Outside Face
                                 End If
                             Next Piece
 
@@ -566,7 +566,7 @@ Partial Public Class frmPanelBuilder
                             TextLocX = 0
                             TextLocY = 0
                             TextRotation = 0
-                            Call TextPlacementLocation(AttrNum, MSBWidth, MSBHeight, TextLocX, TextLocY, TextRotation)
+                            Call TextPlacementLocation(AttrNum, MSBWidth, MSBDepth, TextLocX, TextLocY, TextRotation)
                             ' really need to add in some fine tuning to this section
                             TP1 = Trim(CStr(TextLocX)) + "," + Trim(CStr(TextLocY)) + "," + Trim(CStr(TextRotation))
                             ' The position is written as "x,y,rotation" with no spaces.

@@ -48,20 +48,20 @@ Partial Public Class frmPanelBuilder
     End Function
 
     Private Function Component3D() As Int32
-        Dim iTemp As Int32, iTemp2 As Int32
+        Dim count As Int32, index As Int32
         If (Outsidepanel(0).Visible = True) Then
             'Panel is there
-            Increase1(iTemp)    ' Panel
+            Increase1(count)    ' Panel
             ' Doors get no glue-on tape.
-            If (mDeclare.cPanel(0).pType <> cU2Panel.FrameTypes.Door) Then Increase1(iTemp) ' Glue on tape
+            If (mDeclare.cPanel(0).pType <> cU2Panel.FrameTypes.Door) Then Increase1(count) ' Glue on tape
             If (mDeclare.cPanel(0).pType = cU2Panel.FrameTypes.Glazed) Then
-                Increase1(iTemp)    ' Reveal Strip
+                Increase1(count)    ' Reveal Strip
             ElseIf (mDeclare.cPanel(0).pType = cU2Panel.FrameTypes.Monolithic) Or (mDeclare.cPanel(0).pType = cU2Panel.FrameTypes.Laminate) Then
-                Increase1(iTemp)    'Body
-                Increase1(iTemp)    'Insert
+                Increase1(count)    'Body
+                Increase1(count)    'Insert
             ElseIf (mDeclare.cPanel(0).pType = cU2Panel.FrameTypes.FullHeight) Then
-                Increase1(iTemp)    'Full Bumper Strip
-                Increase1(iTemp)    'Insert
+                Increase1(count)    'Full Bumper Strip
+                Increase1(count)    'Insert
             ElseIf (mDeclare.cPanel(0).pType = cU2Panel.FrameTypes.Segmented) Then
                 'Upper Glass
                 'Upper Insert
@@ -69,29 +69,29 @@ Partial Public Class frmPanelBuilder
                 Select Case mDeclare.cPanel(0).pPanelHeight
                     ' Segmented panels add a block of parts by height pair; any other height adds
                     ' none.
-                    Case cU2Panel.PanelHeights.PH_40, cU2Panel.PanelHeights.PH_48 : iTemp = iTemp + 4
-                    Case cU2Panel.PanelHeights.PH_56, cU2Panel.PanelHeights.PH_64 : iTemp = iTemp + 6
-                    Case cU2Panel.PanelHeights.PH_72, cU2Panel.PanelHeights.PH_80 : iTemp = iTemp + 8
+                    Case cU2Panel.PanelHeights.PH_40, cU2Panel.PanelHeights.PH_48 : count = count + 4
+                    Case cU2Panel.PanelHeights.PH_56, cU2Panel.PanelHeights.PH_64 : count = count + 6
+                    Case cU2Panel.PanelHeights.PH_72, cU2Panel.PanelHeights.PH_80 : count = count + 8
                 End Select
             End If
         End If
 
         ' Outsidepanel needs at least five entries and cTile eighteen. Placed tiles of type
         ' None_PT are not counted.
-        For iTemp2 = 1 To 4
-            If (Outsidepanel(iTemp2).Visible = True) Then
-                Increase1(iTemp)
+        For index = 1 To 4
+            If (Outsidepanel(index).Visible = True) Then
+                Increase1(count)
             End If
         Next
-        For iTemp2 = 0 To 17
-            If (mDeclare.cTile(iTemp2).Placed = True) And (mDeclare.cTile(iTemp2).Type <> U2PAD.TileTypes.None_PT) Then
-                Increase1(iTemp)
+        For index = 0 To 17
+            If (mDeclare.cTile(index).Placed = True) And (mDeclare.cTile(index).Type <> U2PAD.TileTypes.None_PT) Then
+                Increase1(count)
             End If
         Next
         ' The result is one more than the parts counted. A visible Glazed panel counts panel, tape
         ' and reveal strip (3). Two visible add-ons make 5, three placed tiles make 8, and 9 is
         ' returned.
-        Return iTemp + 1
+        Return count + 1
     End Function
 
     Private Sub Increase1(
@@ -323,22 +323,22 @@ Partial Public Class frmPanelBuilder
 
     Private Function SymbolName3D_Panel(ByVal bWidth As Int32, ByVal pnlType As cU2Panel.FrameTypes, Optional ByVal IsGlass As Boolean = False) As String
         ' The height always comes from panel 0, whatever pnlType is passed.
-        Dim iTemp As Int32 = cmm.ConvertStrToInt(mPanelInfo.ConvertPanelHeight_Str(mDeclare.cPanel(0).pPanelHeight))
-        iTemp = mPanelInfo.FindRealHeight(iTemp)    'V4.0 Added
+        Dim height As Int32 = cmm.ConvertStrToInt(mPanelInfo.ConvertPanelHeight_Str(mDeclare.cPanel(0).pPanelHeight))
+        height = mPanelInfo.FindRealHeight(height)    'V4.0 Added
         If (IsGlass = False) Then
             Select Case pnlType
-                Case cU2Panel.FrameTypes.Core, cU2Panel.FrameTypes.Monolithic, cU2Panel.FrameTypes.Segmented, cU2Panel.FrameTypes.FullHeight, cU2Panel.FrameTypes.Glazed, cU2Panel.FrameTypes.Laminate : Return "-U2" & iTemp & bWidth & "F_3"
+                Case cU2Panel.FrameTypes.Core, cU2Panel.FrameTypes.Monolithic, cU2Panel.FrameTypes.Segmented, cU2Panel.FrameTypes.FullHeight, cU2Panel.FrameTypes.Glazed, cU2Panel.FrameTypes.Laminate : Return "-U2" & height & bWidth & "F_3"
                 Case cU2Panel.FrameTypes.Door
                     If (mDeclare.cPanel(0).DoorSwingRight = False) And (mDeclare.cPanel(0).DoorKnob = False) Then
                         ' Door names join the height with no space, like every other branch
                         ' here.
-                        Return "-U2" & iTemp & bWidth & "DLL3"
+                        Return "-U2" & height & bWidth & "DLL3"
                     ElseIf (mDeclare.cPanel(0).DoorSwingRight = False) And (mDeclare.cPanel(0).DoorKnob = True) Then
-                        Return "-U2" & iTemp & bWidth & "DLK3"
+                        Return "-U2" & height & bWidth & "DLK3"
                     ElseIf (mDeclare.cPanel(0).DoorSwingRight = True) And (mDeclare.cPanel(0).DoorKnob = False) Then
-                        Return "-U2" & iTemp & bWidth & "DRL3"
+                        Return "-U2" & height & bWidth & "DRL3"
                     ElseIf (mDeclare.cPanel(0).DoorSwingRight = True) And (mDeclare.cPanel(0).DoorKnob = True) Then
-                        Return "-U2" & iTemp & bWidth & "DRK3"
+                        Return "-U2" & height & bWidth & "DRK3"
                     End If
                     Return ""
 
@@ -347,7 +347,7 @@ Partial Public Class frmPanelBuilder
             End Select
         Else
             ' With IsGlass set, pnlType is ignored.
-            Return "-U2" & iTemp & bWidth & "G_3"
+            Return "-U2" & height & bWidth & "G_3"
         End If
     End Function
 
@@ -357,7 +357,7 @@ Partial Public Class frmPanelBuilder
 #Region " Raceway Symbol "
     Private Function SymbolName3D_Raceway(
         ByVal RacewayWidth As Int32) As String
-        Dim strRaceway As String = "", strTemp As String
+        Dim strRaceway As String = ""
         ' An unlisted power option, or a cover not matched below, leaves the code empty, giving
         ' "-U200" & width & "F3".
         Select Case mDeclare.cPanel(0).pPowerOption
@@ -387,8 +387,7 @@ Partial Public Class frmPanelBuilder
         End Select
 
         ' Width 48 with a 3-circuit option gives "-U20048FP3".
-        strTemp = "-U200" & RacewayWidth & "F" & strRaceway & "3"
-        Return strTemp
+        Return "-U200" & RacewayWidth & "F" & strRaceway & "3"
     End Function
 #End Region
 
@@ -405,8 +404,7 @@ Partial Public Class frmPanelBuilder
     Private Function SymbolName3D_FabricInsert(ByVal iWidth As Short, ByVal iHeight As Short) As String
         ' Width comes before height and the feature is always PA: width 24, height 16 gives
         ' "-U22416PA3".
-        Dim strTemp As String = "-U2" & iWidth & iHeight & "PA3"
-        Return strTemp
+        Return "-U2" & iWidth & iHeight & "PA3"
     End Function
 
 #End Region

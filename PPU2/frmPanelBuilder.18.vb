@@ -11,13 +11,13 @@ Partial Public Class frmPanelBuilder
 		
 		'Saves a SIF file for each panel width
 		
-		Dim i, c, d As Integer
+		Dim i As Integer
 		Dim N As Short
 		Dim j As Integer
 		
 		Dim ONsIntoPLInfo As String
 		Dim ON_CountIntoPLInfo As Integer
-		Dim Str_Renamed As String
+		Dim strFileToOpen As String
 		
 		Dim newPW As cU2Panel.PanelWidths
 		Dim strST As String
@@ -45,7 +45,7 @@ Partial Public Class frmPanelBuilder
 							strST = CStr(i) & PanelTypeName
 						End If
 						
-						Str_Renamed = SavePath & "\" & i & PanelTypeName & ".sif"
+						strFileToOpen = SavePath & "\" & i & PanelTypeName & ".sif"
 						
 						If SavePath = "" Then
 							MsgBox("No file path specified to save to.", MsgBoxStyle.OkOnly Or MsgBoxStyle.Exclamation, "  No Save Path Specified")
@@ -53,15 +53,15 @@ Partial Public Class frmPanelBuilder
 							Exit Function
 						End If
 						
-						If Dir(Str_Renamed) <> "" Then
+						If Dir(strFileToOpen) <> "" Then
 							'Kill existing file
-							Kill(Str_Renamed)
+							Kill(strFileToOpen)
 						End If
 						
 						' File number 1 is still open from the previous width's file, so it must
 						' be closed before it is reopened for this width.
 						FileClose(1)
-						FileOpen(1, Str_Renamed, OpenMode.Output)
+						FileOpen(1, strFileToOpen, OpenMode.Output)
 						PrintLine(1, "ST=" & STITLE & " " & i & PanelTypeName & " - " & Now)
 						
 						

@@ -24,15 +24,15 @@ Partial Public Class frmPanelBuilder
             Dim strTag4 As String = ""
 
             ' Widths tried are 24, 30, 36, 42, 48 and 60. 54 is skipped.
-            For count As Integer = 24 To 60 Step 6
-                If count <> 54 Then
-                    PW = mPanelInfo.ConvertWidth_Num_PWType(count)
+            For widthInches As Integer = 24 To 60 Step 6
+                If widthInches <> 54 Then
+                    PW = mPanelInfo.ConvertWidth_Num_PWType(widthInches)
                     If WidthOK(PW) Then
                         ' The tag is rebuilt for each width, e.g. 42 with the type name appended,
                         ' so it matches that width's file name.
-                        If bool_TAG4 Then strTag4 = count & PanelTypeName
+                        If bool_TAG4 Then strTag4 = widthInches & PanelTypeName
                         ' One file per width, e.g. "42" & PanelTypeName & ".sif" under SavePath.
-                        strFileToOpen = SavePath & "\" & count & PanelTypeName & ".sif"
+                        strFileToOpen = SavePath & "\" & widthInches & PanelTypeName & ".sif"
 
                         If strFileToOpen = "" Then
                             MsgBox("No file path specified to save to.", MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, "  No Save Path Specified")
@@ -48,7 +48,7 @@ Partial Public Class frmPanelBuilder
 
                         ' The title line names the width and type and stamps the current time, so
                         ' every save gives different file contents.
-                        PrintLine(1, "ST=" & STITLE & " " & count & PanelTypeName & " - " & Now) '<<<<<------- Save Title 2/
+                        PrintLine(1, "ST=" & STITLE & " " & widthInches & PanelTypeName & " - " & Now) '<<<<<------- Save Title 2/
 
                         'Check the first frame for outside panels
                         If Outsidepanel(0).Visible = True Then
@@ -95,7 +95,7 @@ Partial Public Class frmPanelBuilder
                                         If .pPortedRaceWayCover = cU2Panel.PortedRaceWayCover.OneOutletInSide Or .pPortedRaceWayCover = cU2Panel.PortedRaceWayCover.OneOutletOutSide Or .pPortedRaceWayCover = cU2Panel.PortedRaceWayCover.OneOutletTwoSide Then
                                             'do not print these tags
                                         Else
-                                            PrintLine(1, "PN=" & FindPartNumber_PRC(count)) '<<<<<------- Save Info 2/
+                                            PrintLine(1, "PN=" & FindPartNumber_PRC(widthInches)) '<<<<<------- Save Info 2/
                                             PrintLine(1, "MC=HAW") '<<<<<------- Save Info 2/
                                             PrintLine(1, "QT=1") '<<<<<------- Save Info 2/
                                             PrintLine(1, "T3=" & strSIFtag3)
@@ -108,7 +108,7 @@ Partial Public Class frmPanelBuilder
                                     Or .pPowerOption = cU2Panel.PowerOption.Circuit_3_NRC _
                                     Or .pPowerOption = cU2Panel.PowerOption.Circuit_4_22_NRC _
                                     Or .pPowerOption = cU2Panel.PowerOption.Circuit_4_31_NRC Then
-                                        PrintLine(1, "PN=" & FindPartNumber_PRC(count)) '<<<<<------- Save Info 2/
+                                        PrintLine(1, "PN=" & FindPartNumber_PRC(widthInches)) '<<<<<------- Save Info 2/
                                         PrintLine(1, "MC=HAW") '<<<<<------- Save Info 2/
                                         PrintLine(1, "QT=1") '<<<<<------- Save Info 2/
                                         PrintLine(1, "T3=" & strSIFtag3)
@@ -253,7 +253,7 @@ Partial Public Class frmPanelBuilder
 
                     End If
                 End If
-            Next count
+            Next widthInches
 
             FileClose(1)
 

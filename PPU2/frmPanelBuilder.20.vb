@@ -139,7 +139,7 @@ Partial Public Class frmPanelBuilder
     ''' </summary>
     Private Function FindAvailableTileIndex() As Short
         For I As Short = 0 To 17
-            If Not CType(cTile(I), Control).Visible Then
+            If Not cTile(I).Visible Then
                 FindAvailableTileIndex = I
                 Exit Function
             End If
@@ -214,7 +214,7 @@ Partial Public Class frmPanelBuilder
         StatusBar.Cursor = Cursors.Hand
     End Sub
 #End Region
-#Region "Call option Catalog View by right clicking on the label of the Panel Frame Inside -- Benchmark V18"
+#Region "Call option Catalog View by right clicking on the label of the Panel Frame Inside"
     ''' <summary>
     ''' Right-clicking a frame label records which frame and side the popup menu is for.
     ''' Substring(10, 1) takes the single character after "lblInside_", so "lblInside_3" gives 3.
@@ -226,11 +226,11 @@ Partial Public Class frmPanelBuilder
             ' menu opens.
             currentPanelIndex = cmm.ConvertStrToInt(DirectCast(sender, Label).Name.Substring(10, 1))
             selectedPanelIndex = currentPanelIndex
-            PopUpLocation = CType(2, DragButton.PBDragButton.PanelLocations)
+            PopUpLocation = DragButton.PBDragButton.PanelLocations.Inside
         End If
     End Sub
 #End Region
-#Region "Call option Catalog View by right clicking on the label of the Panel Frame Outside -- Benchmark V18"
+#Region "Call option Catalog View by right clicking on the label of the Panel Frame Outside"
     Private Sub lblOutside_MouseDown(ByVal sender As Object, ByVal e As MouseEventArgs) Handles lblOutside_4.MouseDown, lblOutside_0.MouseDown, lblOutside_1.MouseDown, lblOutside_2.MouseDown, lblOutside_3.MouseDown
         If e.Button = Windows.Forms.MouseButtons.Right Then
             ' "lblOutside_" is one character longer than "lblInside_", so the digit is at position
@@ -238,7 +238,7 @@ Partial Public Class frmPanelBuilder
             currentPanelIndex = cmm.ConvertStrToInt(DirectCast(sender, Label).Name.Substring(11, 1))
             selectedPanelIndex = currentPanelIndex
             ' Location 1 marks the outside face.
-            PopUpLocation = CType(1, DragButton.PBDragButton.PanelLocations)
+            PopUpLocation = DragButton.PBDragButton.PanelLocations.Outside
         End If
     End Sub
 #End Region
@@ -358,7 +358,7 @@ Partial Public Class frmPanelBuilder
     End Sub
 #End Region
 
-#Region "Get All related information for the Onscreen Panel -- Benchmark V18"
+#Region "Get All related information for the Onscreen Panel"
 
     ''' <summary>
     ''' Refreshes a frame's completeness icon after the catalog. With viewPanel False, the catalog
@@ -418,7 +418,7 @@ Partial Public Class frmPanelBuilder
     Private Sub mnuCatalogView_Panel_Click(ByVal sender As System.Object, ByVal e As EventArgs) Handles mnuCatalogView_Panel.Click
         Call CatalogView_Panel(selectedPanelIndex, True, True)
     End Sub
-#Region "Incomplete label for tile and Panel Frame -- Benchmark 18"
+#Region "Incomplete label for tile and Panel Frame"
 
     ''' <summary>
     ''' Writes a one-entry option table so the tooltip and SIF data show a visible placeholder
@@ -472,7 +472,7 @@ Partial Public Class frmPanelBuilder
 #End Region
 
 
-#Region "Show color option as a tooltip-- Benchmark V18"
+#Region "Show color option as a tooltip"
     ''' <summary>
     ''' Builds the option list as a tooltip. Groups run from 1 to the GTable counter and options
     ''' from 1 to the level of each group. With a zero group count only the header is shown. With
@@ -517,7 +517,7 @@ Partial Public Class frmPanelBuilder
     End Function
 
 #End Region
-#Region "Set tool tip -- Benchmark V18"
+#Region "Set tool tip"
 
     ''' <summary>
     ''' The form has one shared ToolTip, so the title and icon set here apply to every control's
@@ -571,7 +571,7 @@ Partial Public Class frmPanelBuilder
         Select Case e.ChangedItem.PropertyDescriptor.Name
             Case "Color"
                 ' Repaints the tile so a colour change shows at once.
-                CType(Tile, Control).Refresh()
+                Tile.Refresh()
             Case "Options"
                 If cTile(intCurrentTile).Type = U2PAD.TileTypes.Special_Base Or cTile(intCurrentTile).Type = U2PAD.TileTypes.Special_Upper Then
                     Call IncompleteOptions(False, intCurrentTile)
@@ -609,7 +609,7 @@ Partial Public Class frmPanelBuilder
                             Me.ElementPropertyGrid.SelectedGridItem.Select()
                         Case "Color"
                             ' Only tiles tagged "Fabric" have an editable colour.
-                            If CType(cTile(intCurrentTile), Control).Tag.ToString() = "Fabric" Then
+                            If cTile(intCurrentTile).Tag.ToString() = "Fabric" Then
                                 Call EditTileColor(cTile(intCurrentTile).ButtonColor, True)
                                 Me.ElementPropertyGrid.SelectedGridItem.Select()
                             End If
@@ -619,7 +619,7 @@ Partial Public Class frmPanelBuilder
         End If
     End Sub
 #End Region
-#Region "Open catalog view from tile popup menu -- Benchmark 18"
+#Region "Open catalog view from tile popup menu"
     ''' <summary>
     ''' Special tiles bypass the catalog and get the "No Options Available" entry. Other tiles open
     ''' the catalog in edit mode when they already have options. Completeness is then taken from
@@ -721,7 +721,7 @@ Partial Public Class frmPanelBuilder
     Private Sub mnuPopupPanel_Opening(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles mnuPopupPanel.Opening
         ' Colour editing is only offered for a known face of a frame type that is not Door, Core,
         ' Glazed, Laminate or AddOn_Glazed. Those types have no fabric colour to change.
-        If PopUpLocation = CType(0, DragButton.PBDragButton.PanelLocations) Then
+        If PopUpLocation = DragButton.PBDragButton.PanelLocations.None_TL Then
             mnucPanelColor.Enabled = False
         ElseIf cPanel(currentPanelIndex).pType = cU2Panel.FrameTypes.Door Or cPanel(currentPanelIndex).pType = cU2Panel.FrameTypes.Core Or cPanel(currentPanelIndex).pType = cU2Panel.FrameTypes.Glazed Or cPanel(currentPanelIndex).pType = cU2Panel.FrameTypes.Laminate Or cPanel(currentPanelIndex).pType = cU2Panel.FrameTypes.AddOn_Glazed Then
             mnucPanelColor.Enabled = False
@@ -734,7 +734,7 @@ Partial Public Class frmPanelBuilder
     Private Sub TextBox_KeyUp(ByVal sender As Object, ByVal e As KeyEventArgs)
         ' Key code 13 is Enter. This handler has no Handles clause, so it only runs where it is
         ' attached in code.
-        If e.KeyCode = 13 Then
+        If e.KeyCode = Keys.Return Then
             If cboTypes.Text <> "" Then
                 SaveFiles()
             End If
@@ -742,7 +742,7 @@ Partial Public Class frmPanelBuilder
 
     End Sub
 
-#Region "PanelTypeDescription -- Benchmark 18"
+#Region "PanelTypeDescription"
 
     ''' <summary>
     ''' The description is kept on frame 0 and pushed to the grid on every keystroke.

@@ -190,7 +190,6 @@ Partial Public Class frmPanelBuilder
     ''' Builds the positions of placed tiles, split into bottom and top.
     ''' </summary>
     Private Function ColorTextLabelTop() As String
-        Dim StrTileColorTextLabelTop As String
         Dim Toplist(16) As Integer
         Dim Bottomlist(16) As Integer
         Dim StrBottompanel As String = ""
@@ -229,8 +228,7 @@ Partial Public Class frmPanelBuilder
 
         ' The result is "bottom|top", each side a comma-separated list in tile index order. Either
         ' side may be empty.
-        StrTileColorTextLabelTop = StrBottompanel & "|" & StrTopPanel
-        Return StrTileColorTextLabelTop
+        Return StrBottompanel & "|" & StrTopPanel
     End Function
 
     ''' <summary>
@@ -238,7 +236,6 @@ Partial Public Class frmPanelBuilder
     ''' ColorTextLabelTop.
     ''' </summary>
     Private Function ColorTextLabel() As String
-        Dim StrTileColorTextLabel As String
         Dim Indext As Integer
         Dim Indexb As Integer
         Dim Bottomlist(16) As String
@@ -271,8 +268,7 @@ Partial Public Class frmPanelBuilder
             End If
             k += 1
         Loop Until k > 17
-        StrTileColorTextLabel = StrBottompanel & "|" & StrTopPanel
-        Return StrTileColorTextLabel
+        Return StrBottompanel & "|" & StrTopPanel
     End Function
 
     ''' <summary>
@@ -416,7 +412,7 @@ Partial Public Class frmPanelBuilder
 
         Dim mstream As System.IO.Stream
         Dim pos As Integer
-        Dim PZip As PPU2.cPBU2
+        Dim panelBuilder As PPU2.cPBU2
         Dim strCopyright As String
         Select Case mnuName
             Case "Open"
@@ -468,8 +464,8 @@ Partial Public Class frmPanelBuilder
                 ShowTips()
             Case "Help"
                 strCopyright = My.Application.Info.Copyright
-                PZip = New PPU2.cPBU2
-                cmm.ShowSplash(True, PZip.PanelBuilderBitmap, "Version: " & strVersion, strCopyright)
+                panelBuilder = New PPU2.cPBU2
+                cmm.ShowSplash(True, panelBuilder.PanelBuilderBitmap, "Version: " & strVersion, strCopyright)
         End Select
     End Sub
 

@@ -50,17 +50,15 @@ Partial Public Class frmPanelBuilder
 
         ' The panel top is converted to form coordinates so it can be compared with tile Top
         ' values.
-        Dim intIn As Integer = Insidepanel(cPanel(0).StackOnCount).Top + pnlGroup.Top + pnlDesign.Top
+        Dim insideTop As Integer = Insidepanel(cPanel(0).StackOnCount).Top + pnlGroup.Top + pnlDesign.Top
 
-        Dim intCT As Integer
-        Dim shortCount As Int16
+        Dim tileIndex As Int16
         ' Tiles occupy slots 0 to 17. Any placed tile whose top is above the new top panel no
         ' longer has a face under it.
-        For shortCount = 0 To 17
-            If cTile(shortCount).Placed Then
-                intCT = cTile(shortCount).Top
-                If intCT < intIn Then
-                    ClearTile(shortCount)
+        For tileIndex = 0 To 17
+            If cTile(tileIndex).Placed Then
+                If cTile(tileIndex).Top < insideTop Then
+                    ClearTile(tileIndex)
                 End If
             End If
         Next
@@ -80,10 +78,10 @@ Partial Public Class frmPanelBuilder
     ''' Removes slot 1 and then slot 2. Each call returns early once StackOnCount is 0.
     ''' </summary>
     Private Sub RemoveAllStackOns()
-        Dim shortCount As Int16
+        Dim slot As Int16
 
-        For shortCount = 1 To 2
-            Remove_StackOn(shortCount)
+        For slot = 1 To 2
+            Remove_StackOn(slot)
         Next
 
     End Sub
@@ -123,14 +121,14 @@ Partial Public Class frmPanelBuilder
         'Get rid of any tiles on the Inside of the panel
         'And patch in tiles that are on the outside of the panel
 
-        Dim intForLoop As Int16
-        Dim intIndex As Int16
+        Dim tileIndex As Int16
+        Dim newIndex As Int16
         Dim intMsgBoxRes As MsgBoxResult
 
 
 
-        For intForLoop = 0 To 17
-            If cTile(intForLoop).Placed Then
+        For tileIndex = 0 To 17
+            If cTile(tileIndex).Placed Then
                 ' The question is asked once, at the first placed tile found. If no tile is
                 ' placed, the result stays 0, which is not No, so the match goes ahead with
                 ' nothing to copy.
@@ -141,67 +139,67 @@ Partial Public Class frmPanelBuilder
 
         If intMsgBoxRes = MsgBoxResult.No Then Exit Sub
 
-        For intForLoop = 0 To 17
-            If cTile(intForLoop).Placed Then
-                If cTile(intForLoop).PanelLocation = DragButton.PBDragButton.PanelLocations.Inside Then
-                    ClearTile(intForLoop)
+        For tileIndex = 0 To 17
+            If cTile(tileIndex).Placed Then
+                If cTile(tileIndex).PanelLocation = DragButton.PBDragButton.PanelLocations.Inside Then
+                    ClearTile(tileIndex)
                 End If
             End If
         Next
 
 
-        For intForLoop = 0 To 17
-            If cTile(intForLoop).Placed Then
-                If cTile(intForLoop).PanelLocation = DragButton.PBDragButton.PanelLocations.Outside Then
+        For tileIndex = 0 To 17
+            If cTile(tileIndex).Placed Then
+                If cTile(tileIndex).PanelLocation = DragButton.PBDragButton.PanelLocations.Outside Then
 
                     ' The loop only copies Outside tiles, so the copies it places as Inside are
                     ' never copied again.
-                    intIndex = FindAvailableTileIndex()
+                    newIndex = FindAvailableTileIndex()
 
                     ' 100 is the value treated here as no free tile slot.
-                    If intIndex <> 100 Then
+                    If newIndex <> 100 Then
 
-                        With cTile(intIndex)
-                            .TileHeight = cTile(intForLoop).TileHeight
-                            .Type = cTile(intForLoop).Type()
-                            .Level = cTile(intForLoop).Level
+                        With cTile(newIndex)
+                            .TileHeight = cTile(tileIndex).TileHeight
+                            .Type = cTile(tileIndex).Type()
+                            .Level = cTile(tileIndex).Level
                             .Placed = True
 
-                            .Placeable = 0
+                            .Placeable = PlacementConstants.Place_Default
                             .PanelLocation = DragButton.PBDragButton.PanelLocations.Inside
 
                             ' The copy keeps the same height on the panel, and its left edge is
                             ' moved onto the inside face.
-                            .Top = cTile(intForLoop).Top
+                            .Top = cTile(tileIndex).Top
                             .Left = insidePanelLeft + 1
 
 
-                            .Width = cTile(intForLoop).Width
+                            .Width = cTile(tileIndex).Width
                             .PlacedTop = .Top
                             .PlacedLeft = .Left
 
-                            .PartNumber = cTile(intForLoop).PartNumber
-                            .Picture = cTile(intForLoop).Picture
-                            .TileBottom = cTile(intForLoop).TileBottom
-                            .Index = intIndex
+                            .PartNumber = cTile(tileIndex).PartNumber
+                            .Picture = cTile(tileIndex).Picture
+                            .TileBottom = cTile(tileIndex).TileBottom
+                            .Index = newIndex
 
-                            .ACADColor = cTile(intForLoop).ACADColor
-                            .ButtonColor = cTile(intForLoop).ButtonColor
+                            .ACADColor = cTile(tileIndex).ACADColor
+                            .ButtonColor = cTile(tileIndex).ButtonColor
 
-                            .MarkerBoard_Tray = cTile(intForLoop).MarkerBoard_Tray
-                            .TileON_Counter = cTile(intForLoop).TileON_Counter 'If conveyouers are built in the tile
-                            .sifData = cTile(intForLoop).sifData
-                            .GTable_Counter = cTile(intForLoop).GTable_Counter
+                            .MarkerBoard_Tray = cTile(tileIndex).MarkerBoard_Tray
+                            .TileON_Counter = cTile(tileIndex).TileON_Counter 'If conveyouers are built in the tile
+                            .sifData = cTile(tileIndex).sifData
+                            .GTable_Counter = cTile(tileIndex).GTable_Counter
 
-                            .TileON_Level = cTile(intForLoop).TileON_Level
-                            .TileOptions = cTile(intForLoop).TileOptions
-                            .TileOptionDescriptions = cTile(intForLoop).TileOptionDescriptions
+                            .TileON_Level = cTile(tileIndex).TileON_Level
+                            .TileOptions = cTile(tileIndex).TileOptions
+                            .TileOptionDescriptions = cTile(tileIndex).TileOptionDescriptions
 
-                            .Complete = cTile(intForLoop).Complete
+                            .Complete = cTile(tileIndex).Complete
 
                             ' Snapping runs after every property is copied, so it works from the
                             ' copied size and position.
-                            SnapTileIntoPlace(intIndex, PanelLocations.Inside)
+                            SnapTileIntoPlace(newIndex, PanelLocations.Inside)
                             .Visible = True
                             .BringToFront()
                         End With
@@ -254,7 +252,7 @@ Partial Public Class frmPanelBuilder
 
     Private Sub DeletPanelTypeSelected()
         Dim intIndex As Integer
-        Dim strPartNumbers() As String
+        Dim strTypeNames() As String
 
 
         If MsgBox("Are you sure you want to delete the panel type(s)?", MsgBoxStyle.Question + vbYesNo, _
@@ -262,13 +260,13 @@ Partial Public Class frmPanelBuilder
 
 
             With lstTypeslist
-                ' Part numbers are stored by list position so the list can shrink in the next loop
+                ' Type names are stored by list position so the list can shrink in the next loop
                 ' without losing them.
-                ReDim strPartNumbers(.Items.Count - 1)
+                ReDim strTypeNames(.Items.Count - 1)
 
                 For intIndex = 0 To .Items.Count - 1
                     If .GetSelected(intIndex) Then
-                        strPartNumbers(intIndex) = .Items.Item(intIndex)
+                        strTypeNames(intIndex) = .Items.Item(intIndex)
                     End If
                 Next
 
@@ -278,12 +276,12 @@ Partial Public Class frmPanelBuilder
 
 
 
-                    cmm.Delete_PanelType(strPartNumbers(intIndex), strTheProjectPath, strThe3DSym_Dir, strTheSIFFiles_Dir)
+                    cmm.Delete_PanelType(strTypeNames(intIndex), strTheProjectPath, strThe3DSym_Dir, strTheSIFFiles_Dir)
 
 
 
                     ' Items are removed by value, not by position.
-                    .Items.Remove(strPartNumbers(intIndex))
+                    .Items.Remove(strTypeNames(intIndex))
                 Next
             End With
 
@@ -635,7 +633,7 @@ Partial Public Class frmPanelBuilder
 
         Dim index As Integer
         ' Tag 2, Segmented, is offered at this size.
-        index = cmm.ConvertStrToInt(CStr(sender.Tag.ToString))
+        index = cmm.ConvertStrToInt(sender.Tag.ToString)
         ResetPicturesToWhite()
 
         Select Case index

@@ -406,8 +406,8 @@ Partial Public Class frmPanelBuilder
     Private Sub CanNotPlace(ByVal Index As Integer)
 
         ' A refused tile loses its side and level, and status items 1 and 2 are blanked to match.
-        mDeclare.cTile(Index).Placeable = 1
-        mDeclare.cTile(Index).PanelLocation = 0
+        mDeclare.cTile(Index).Placeable = PBDragButton.PlacementConstants.Place_NotOK
+        mDeclare.cTile(Index).PanelLocation = PBDragButton.PanelLocations.None_TL
         mDeclare.cTile(Index).Level = 0
 
         With StatusBar

@@ -50,15 +50,15 @@ Module mPanelInfo
         ' Add-ons keep their nominal height. All other types drop 2, so a 16 high add-on writes 16
         ' and a 16 high core writes 14.
         If cPanel(Index).pType <> cU2Panel.FrameTypes.AddOn_Glazed And cPanel(Index).pType <> cU2Panel.FrameTypes.AddOn_Fabric Then
-            mPanelHeight = FindRealHeight(CInt(mPanelHeight))
+            mPanelHeight = FindRealHeight(mPanelHeight)
         End If
 
         ' This string holds width and height together. A one-digit height is padded, so 4 wide and
         ' 6 high gives "406" rather than "46".
         If Len(CStr(mPanelHeight)) < 2 Then
-            Width = CInt(TheWidthInt) & "0" & CInt(mPanelHeight)
+            Width = TheWidthInt & "0" & mPanelHeight
         Else
-            Width = CInt(TheWidthInt) & CInt(mPanelHeight)
+            Width = TheWidthInt & mPanelHeight
         End If
 
 

@@ -132,7 +132,7 @@ Module mTileInfo
         ' Height is padded to two digits. Width 3 with height 8 gives "308", and with height 42
         ' gives "342".
         If Len(CStr(TempHeight)) >= 2 Then
-            PartNumber = CStr(TempWidth & TempHeight)
+            PartNumber = TempWidth & TempHeight
         Else
             PartNumber = CStr(TempWidth) & "0" & CStr(TempHeight)
         End If
@@ -185,7 +185,7 @@ Module mTileInfo
             .Top = 800
 
             .TileBottom = -1
-            .Placeable = 0
+            .Placeable = DragButton.PBDragButton.PlacementConstants.Place_Default
             .Tag = Nothing
             .MarkerBoard_Tray = ""
 
