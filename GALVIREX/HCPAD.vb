@@ -361,24 +361,24 @@ Public Class HCPAD
             ToolTip.ToolTipTitle = PartNumber
             Dim cComm As PBComm.cComm
             Dim i, ii As Integer
-            Dim ts1 As [String]
-            Dim stst As [String] = Nothing
+            Dim header As [String]
+            Dim tipText As [String] = Nothing
             cComm = New PBComm.cComm()
             ' The header row is built with the same call as the option rows and followed by a
             ' dashed rule. Lines are separated by vbCr.
-            ts1 = cComm.OptionsOnToolTip(1, "Option", "Description")
-            ts1 += "-----------------------------------------------------"
-            stst = sifData.PD + vbCr + vbCr
-            stst = stst + ts1 + vbCr
+            header = cComm.OptionsOnToolTip(1, "Option", "Description")
+            header += "-----------------------------------------------------"
+            tipText = sifData.PD + vbCr + vbCr
+            tipText = tipText + header + vbCr
 
             ' Both loops are 1-based. ii runs over GTable_Counter groups and i over that group's
             ' TileON_Level entries, indexing sifData.ONs and ODs as (group, entry).
             For ii = 1 To cTile(Index).GTable_Counter
                 For i = 1 To cTile(Index).TileON_Level(ii)
-                    stst += cComm.OptionsOnToolTip(TileON_Counter, sifData.ONs(ii, i), sifData.ODs(ii, i))
+                    tipText += cComm.OptionsOnToolTip(TileON_Counter, sifData.ONs(ii, i), sifData.ODs(ii, i))
                 Next i
             Next ii
-            ToolTip.SetToolTip(sender, stst)
+            ToolTip.SetToolTip(sender, tipText)
 
         Else
             ' With no options, the empty text clears the tooltip so that text set for an earlier

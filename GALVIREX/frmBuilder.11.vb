@@ -39,15 +39,13 @@ Partial Public Class frmBuilder
     Public Function TextWidth(ByVal e As System.Windows.Forms.PaintEventArgs, ByVal index As Int16) As Single
         Dim s As New SizeF
         s = e.Graphics.MeasureString(cTile(index).Caption, cTile(index).Font)
-        Dim swt As Single = s.Width
-        Return swt
+        Return s.Width
     End Function
 
     Private Function TextHeight(ByVal e As System.Windows.Forms.PaintEventArgs, ByVal index As Int16) As Single
         Dim s As New SizeF
         s = e.Graphics.MeasureString(cTile(index).Caption, cTile(index).Font)
-        Dim swt As Single = s.Height
-        Return swt
+        Return s.Height
     End Function
 
     Private Sub RenderText(ByVal e As System.Windows.Forms.PaintEventArgs, ByVal index As Integer)

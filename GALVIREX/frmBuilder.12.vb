@@ -53,7 +53,7 @@ Partial Public Class frmBuilder
             If CtrL_Down = True Then
                 If Ctrl_Insert = True Then
                     Dim NewSocket As Short
-                    Dim tpd_well As HCPAD
+                    Dim newTile As HCPAD
 
                     NewSocket = FindAvailableTileIndex()
 
@@ -62,9 +62,9 @@ Partial Public Class frmBuilder
                     If NewSocket = 100 Then
                         MsgBox("Ran out of tiles to insert.", MsgBoxStyle.Critical, "  Could Not Find Available Tile")
                     Else
-                        tpd_well = cTile(NewSocket)
+                        newTile = cTile(NewSocket)
 
-                        With tpd_well
+                        With newTile
                             .Enabled = True
                             .Placed = True
                             .Type = cTile(Captured_Index).Type
@@ -259,13 +259,13 @@ Partial Public Class frmBuilder
                 ViewStatusbar()
             Case "Help"
                 Dim strInfo As String
-                Dim within As cPBHC
+                Dim launcher As cPBHC
 
                 strInfo = My.Application.Info.Copyright
 
-                within = New cPBHC
+                launcher = New cPBHC
 
-                Me.cmm.ShowSplash(True, within.PanelBuilderBitmap, "Version: " + strVersion, strInfo)
+                Me.cmm.ShowSplash(True, launcher.PanelBuilderBitmap, "Version: " + strVersion, strInfo)
         End Select
 
     End Sub

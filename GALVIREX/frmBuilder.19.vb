@@ -16,24 +16,24 @@ Partial Public Class frmBuilder
 
     Private Function Save_SIF(ByVal FilePath As String) As Boolean
 
-        Dim hold As Short
-        Dim StarHoldr As String = ""
-        Dim getlim As Integer
-        Dim taskpos As Integer
-        Dim numbers As Integer
-        Dim hd As String
-        Dim into As Integer
-        Dim inice As Integer
-        Dim mis As Integer
-        Dim gery As String = ""
-        Dim billy As Integer
+        Dim index As Short
+        Dim tag4Value As String = ""
+        Dim halfLightBlocks As Integer
+        Dim panelWidth As Integer
+        Dim panelOptionIndex As Integer
+        Dim powerType As String
+        Dim panelIndex As Integer
+        Dim onCounter As Integer
+        Dim tileOptionIndex As Integer
+        Dim optionCodes As String = ""
+        Dim tileIndex As Integer
         Try
             If boolReplaceExistFile = True Then
                 ' This clears the file for every width from 18 to 60, including widths that
                 ' WidthOK now rejects, so no stale file is left behind. Without the flag, only
                 ' widths that pass WidthOK are overwritten, at the Kill further down.
-                For taskpos = 18 To 60 Step 6
-                    Dim BPartPath As String = FilePath & "\" & CStr(taskpos) & cboTypes.Text & ".sif"
+                For panelWidth = 18 To 60 Step 6
+                    Dim BPartPath As String = FilePath & "\" & CStr(panelWidth) & cboTypes.Text & ".sif"
                     If Dir(BPartPath) <> "" Then
                         Kill(BPartPath)
                     End If
@@ -48,15 +48,15 @@ Partial Public Class frmBuilder
                 LB = AdditionalLightBlock()
             End If
 
-            For taskpos = 18 To 60 Step 6
-                If WidthOK(taskpos) Then
+            For panelWidth = 18 To 60 Step 6
+                If WidthOK(panelWidth) Then
 
-                    ' Without the flag, StarHoldr stays empty and every T4 line in every file is
+                    ' Without the flag, tag4Value stays empty and every T4 line in every file is
                     ' blank.
                     If bool_TAG4 = True Then
-                        StarHoldr = CStr(taskpos) & cboTypes.Text
+                        tag4Value = CStr(panelWidth) & cboTypes.Text
                     End If
-                    Dim tPath As String = FilePath & "\" & CStr(taskpos) & cboTypes.Text & ".sif"
+                    Dim tPath As String = FilePath & "\" & CStr(panelWidth) & cboTypes.Text & ".sif"
                     If tPath = "" Then
                         MsgBox("No file path specified to save to.", MsgBoxStyle.Exclamation, "  No Save Path Specified")
                         Return False
@@ -69,47 +69,46 @@ Partial Public Class frmBuilder
                     ' This closes file number 1 if an earlier pass left it open, since FileOpen
                     ' fails on a number that is already in use. Every PrintLine here writes to
                     ' number 1.
-                    Dim Dregs() As Integer = {1}
-                    FileClose(Dregs)
+                    FileClose(1)
                     FileOpen(1, tPath, OpenMode.Output)
 
                     PrintLine(1, "ST=ProjectPanel for  Zalvovex Compose - " & strTheProjectName)
 
                     ' A frame line is written only when its Insidepanel control is visible. The
                     ' tile kits further down test cPanel visibility instead.
-                    For hold = 0 To 2
+                    For index = 0 To 2
 
-                        If Insidepanel(hold).Visible = True Then
+                        If Insidepanel(index).Visible = True Then
 
-                            PrintLine(1, "PN=" & FindPartNumber_Full(cPanel(hold).PartNumber, CStr(taskpos)))
+                            PrintLine(1, "PN=" & FindPartNumber_Full(cPanel(index).PartNumber, CStr(panelWidth)))
 
-                            gery = cPanel(hold).FrameOptions
-                            inice = cPanel(hold).FrameON_Counter
+                            optionCodes = cPanel(index).FrameOptions
+                            onCounter = cPanel(index).FrameON_Counter
 
                             ' The options must be passed in before PriceLineInfo runs, and getPL
                             ' must be read after it. The price is looked up with the part number
                             ' for this width, so it differs from file to file.
-                            cPriceLine.OptionsPassIntoPriceLineInfo(gery, inice)
+                            cPriceLine.OptionsPassIntoPriceLineInfo(optionCodes, onCounter)
 
-                            cPriceLine.PriceLineInfo(FindPartNumber_Full(cPanel(hold).PartNumber, CStr(taskpos)), CatalogCode, gery, runInsideProjectSpec)
-                            cPanel(hold).panelPriceLine = cPriceLine.getPL
+                            cPriceLine.PriceLineInfo(FindPartNumber_Full(cPanel(index).PartNumber, CStr(panelWidth)), CatalogCode, optionCodes, runInsideProjectSpec)
+                            cPanel(index).panelPriceLine = cPriceLine.getPL
 
                             ' An empty PL adds nothing to the total, but its empty PL= line is
                             ' still written.
-                            If cPanel(hold).panelPriceLine.PL <> "" Then
-                                ListPriceTotal = ListPriceTotal + cmm.ConvertStrToDbl(cPanel(hold).panelPriceLine.PL)
+                            If cPanel(index).panelPriceLine.PL <> "" Then
+                                ListPriceTotal = ListPriceTotal + cmm.ConvertStrToDbl(cPanel(index).panelPriceLine.PL)
                             End If
 
-                            PrintLine(1, "PD=" & cPanel(hold).panelPriceLine.PD)
-                            PrintLine(1, "PL=" & cPanel(hold).panelPriceLine.PL)
+                            PrintLine(1, "PD=" & cPanel(index).panelPriceLine.PD)
+                            PrintLine(1, "PL=" & cPanel(index).panelPriceLine.PL)
 
                             PrintLine(1, "MC=HHN")
 
                             PrintLine(1, "QT=1")
                             PrintLine(1, "T3=" & strTag3)
-                            PrintLine(1, "T4=" & StarHoldr)
+                            PrintLine(1, "T4=" & tag4Value)
 
-                            Select Case cPanel(hold).Type
+                            Select Case cPanel(index).Type
 
                                 Case cHCPanel.PanelTypes.PT_Glass
 
@@ -136,48 +135,48 @@ Partial Public Class frmBuilder
                                     PrintLine(1, "T5=Stack Frame")
                             End Select
 
-                            PrintLine(1, "WT=" & cPanel(hold).sifData.WT)
-                            PrintLine(1, "PZ=" & cPanel(hold).sifData.PZ)
-                            PrintLine(1, "IM=" & cPanel(hold).sifData.IM)
-                            PrintLine(1, "CG=" & cPanel(hold).sifData.CG)
-                            PrintLine(1, "VO=" & cPanel(hold).sifData.VO)
+                            PrintLine(1, "WT=" & cPanel(index).sifData.WT)
+                            PrintLine(1, "PZ=" & cPanel(index).sifData.PZ)
+                            PrintLine(1, "IM=" & cPanel(index).sifData.IM)
+                            PrintLine(1, "CG=" & cPanel(index).sifData.CG)
+                            PrintLine(1, "VO=" & cPanel(index).sifData.VO)
 
                             ' Option lines are always written as a group of ON, OD, OG and OL. A
                             ' slot whose ON is blank is skipped completely, and its OL is not
                             ' added to the total.
-                            If cPanel(hold).panelPriceLine.ON_Count > 0 Then
-                                For numbers = 0 To cPanel(hold).panelPriceLine.ON_Count - 1
-                                    If cPanel(hold).panelPriceLine.ONs(numbers).Trim <> "" Then
-                                        PrintLine(1, "ON=" & cPanel(hold).panelPriceLine.ONs(numbers))
-                                        PrintLine(1, "OD=" & cPanel(hold).panelPriceLine.ODs(numbers))
-                                        PrintLine(1, "OG=" & cPanel(hold).panelPriceLine.OGs(numbers))
-                                        PrintLine(1, "OL=" & cPanel(hold).panelPriceLine.OLs(numbers))
-                                        If cPanel(hold).panelPriceLine.OLs(numbers) <> "" Then
-                                            ListPriceTotal = ListPriceTotal + cmm.ConvertStrToDbl(cPanel(hold).panelPriceLine.OLs(numbers))
+                            If cPanel(index).panelPriceLine.ON_Count > 0 Then
+                                For panelOptionIndex = 0 To cPanel(index).panelPriceLine.ON_Count - 1
+                                    If cPanel(index).panelPriceLine.ONs(panelOptionIndex).Trim <> "" Then
+                                        PrintLine(1, "ON=" & cPanel(index).panelPriceLine.ONs(panelOptionIndex))
+                                        PrintLine(1, "OD=" & cPanel(index).panelPriceLine.ODs(panelOptionIndex))
+                                        PrintLine(1, "OG=" & cPanel(index).panelPriceLine.OGs(panelOptionIndex))
+                                        PrintLine(1, "OL=" & cPanel(index).panelPriceLine.OLs(panelOptionIndex))
+                                        If cPanel(index).panelPriceLine.OLs(panelOptionIndex) <> "" Then
+                                            ListPriceTotal = ListPriceTotal + cmm.ConvertStrToDbl(cPanel(index).panelPriceLine.OLs(panelOptionIndex))
                                         End If
                                     End If
-                                Next numbers
+                                Next panelOptionIndex
                             End If
                         End If
-                    Next hold
+                    Next index
 
-                    hd = ""
+                    powerType = ""
                     ' Hardwire on either the raceway or the beltline gives "C". Otherwise a
-                    ' raceway circuit type takes precedence over a beltline one. With neither, hd
+                    ' raceway circuit type takes precedence over a beltline one. With neither, powerType
                     ' stays empty and is still passed to the kit and harness routines.
                     If cPanel(0).pRacewayPowerType = cHCPanel.BaseRacewayPowerType.Hardwire Or cPanel(0).pBeltlinePowerType = cHCPanel.BeltlinePowerType.Hardwire Then
 
-                        hd = "C"
+                        powerType = "C"
                     ElseIf cPanel(0).pRacewayPowerType = cHCPanel.BaseRacewayPowerType.Circuit_3 Or _
                     cPanel(0).pRacewayPowerType = cHCPanel.BaseRacewayPowerType.Circuit_4_2_2 Or _
                     cPanel(0).pRacewayPowerType = cHCPanel.BaseRacewayPowerType.Circuit_4_3_1 Then
 
-                        hd = cPanel(0).pRacewayPowerType
+                        powerType = cPanel(0).pRacewayPowerType
                     ElseIf cPanel(0).pBeltlinePowerType = cHCPanel.BeltlinePowerType.Circuit_3 Or _
                     cPanel(0).pBeltlinePowerType = cHCPanel.BeltlinePowerType.Circuit_4_2_2 Or _
                     cPanel(0).pBeltlinePowerType = cHCPanel.BeltlinePowerType.Circuit_4_3_1 Then
 
-                        hd = cPanel(0).pBeltlinePowerType
+                        powerType = cPanel(0).pBeltlinePowerType
                     End If
 
                     ' Power parts depend on the raceway power code, then on which of the three
@@ -195,22 +194,22 @@ Partial Public Class frmBuilder
                                     ' beltline needs at least 96, and adding standing height needs
                                     ' at least 144.
                                     If cPanel(0).pBelowWorksurface = True And cPanel(0).pBeltlineHeight = False And cPanel(0).pStandingHeight = False Then
-                                        Call HardwirePowerKit(StarHoldr, "1")
+                                        Call HardwirePowerKit(tag4Value, "1")
                                     ElseIf cPanel(0).pBelowWorksurface = True And cPanel(0).pBeltlineHeight = True And cPanel(0).pStandingHeight = False Then
                                         If cPanel(0).pHeight >= 96 Then
-                                            Call HardwirePowerKit(StarHoldr, "1")
+                                            Call HardwirePowerKit(tag4Value, "1")
                                         End If
 
                                     ElseIf cPanel(0).pBelowWorksurface = True And cPanel(0).pBeltlineHeight = False And cPanel(0).pStandingHeight = True Then
                                         ' This is the only combination that passes "2" instead of
                                         ' "1" as the last argument.
                                         If cPanel(0).pHeight >= 144 Then
-                                            Call HardwirePowerKit(StarHoldr, "2")
+                                            Call HardwirePowerKit(tag4Value, "2")
                                         End If
 
                                     ElseIf cPanel(0).pBelowWorksurface = False And cPanel(0).pBeltlineHeight = True And cPanel(0).pStandingHeight = True Then
                                         If cPanel(0).pHeight >= 144 Then
-                                            Call HardwirePowerKit(StarHoldr, "1")
+                                            Call HardwirePowerKit(tag4Value, "1")
                                         End If
                                     End If
 
@@ -220,24 +219,24 @@ Partial Public Class frmBuilder
                                     ' combinations but not for beltline plus standing height.
                                     If cPanel(0).pBelowWorksurface = True And cPanel(0).pBeltlineHeight = False And cPanel(0).pStandingHeight = False Then
                                         'set routine for only non-beltline power
-                                        Call NonBeltlineRetrofitKit(CStr(taskpos), hd, StarHoldr, "1")
-                                        PowerConnector(hd, StarHoldr, CStr(taskpos))
+                                        Call NonBeltlineRetrofitKit(CStr(panelWidth), powerType, tag4Value, "1")
+                                        PowerConnector(powerType, tag4Value, CStr(panelWidth))
                                     ElseIf cPanel(0).pBelowWorksurface = True And cPanel(0).pBeltlineHeight = True And cPanel(0).pStandingHeight = False Then
                                         If cPanel(0).pHeight >= 96 Then
-                                            Call NonBeltlineRetrofitKit(CStr(taskpos), hd, StarHoldr, "1")
-                                            Call BelowWorksurfaceVerticalPowerHarness(hd, StarHoldr)
-                                            PowerConnector(hd, StarHoldr, CStr(taskpos))
+                                            Call NonBeltlineRetrofitKit(CStr(panelWidth), powerType, tag4Value, "1")
+                                            Call BelowWorksurfaceVerticalPowerHarness(powerType, tag4Value)
+                                            PowerConnector(powerType, tag4Value, CStr(panelWidth))
                                         End If
                                     ElseIf cPanel(0).pBelowWorksurface = True And cPanel(0).pBeltlineHeight = False And cPanel(0).pStandingHeight = True Then
                                         If cPanel(0).pHeight >= 144 Then
-                                            Call NonBeltlineRetrofitKit(CStr(taskpos), hd, StarHoldr, "2")
-                                            Call StandingHeightVerticalPowerHarness(hd, StarHoldr)
-                                            PowerConnector(hd, StarHoldr, CStr(taskpos))
+                                            Call NonBeltlineRetrofitKit(CStr(panelWidth), powerType, tag4Value, "2")
+                                            Call StandingHeightVerticalPowerHarness(powerType, tag4Value)
+                                            PowerConnector(powerType, tag4Value, CStr(panelWidth))
                                         End If
                                     ElseIf cPanel(0).pBelowWorksurface = False And cPanel(0).pBeltlineHeight = True And cPanel(0).pStandingHeight = True Then
                                         If cPanel(0).pHeight >= 144 Then
-                                            Call NonBeltlineRetrofitKit(CStr(taskpos), hd, StarHoldr, "1")
-                                            Call BeltlineVerticalPowerHarness(hd, StarHoldr)
+                                            Call NonBeltlineRetrofitKit(CStr(panelWidth), powerType, tag4Value, "1")
+                                            Call BeltlineVerticalPowerHarness(powerType, tag4Value)
                                         End If
                                     End If
                             End Select
@@ -247,24 +246,24 @@ Partial Public Class frmBuilder
                             If cPanel(0).pBeltlinePowerType <> cHCPanel.BeltlinePowerType.none Then
 
                                 If cPanel(0).pBelowWorksurface = True And cPanel(0).pBeltlineHeight = False And cPanel(0).pStandingHeight = False Then
-                                    Call HardwirePowerKit(StarHoldr, "1")
+                                    Call HardwirePowerKit(tag4Value, "1")
                                 ElseIf cPanel(0).pBelowWorksurface = True And cPanel(0).pBeltlineHeight = True And cPanel(0).pStandingHeight = False Then
                                     If cPanel(0).pHeight >= 96 Then
-                                        Call HardwirePowerKit(StarHoldr, "1")
+                                        Call HardwirePowerKit(tag4Value, "1")
                                     End If
                                 ElseIf cPanel(0).pBelowWorksurface = True And cPanel(0).pBeltlineHeight = False And cPanel(0).pStandingHeight = True Then
                                     If cPanel(0).pHeight >= 144 Then
-                                        Call HardwirePowerKit(StarHoldr, "2")
+                                        Call HardwirePowerKit(tag4Value, "2")
                                     End If
                                 ElseIf cPanel(0).pBelowWorksurface = False And cPanel(0).pBeltlineHeight = True And cPanel(0).pStandingHeight = True Then
                                     If cPanel(0).pHeight >= 144 Then
-                                        Call HardwirePowerKit(StarHoldr, "1")
+                                        Call HardwirePowerKit(tag4Value, "1")
                                     End If
                                 ElseIf cPanel(0).pBelowWorksurface = False And cPanel(0).pBeltlineHeight = False And cPanel(0).pStandingHeight = True Then
                                     ' This is an exact match on PH_58, not a minimum. For standing
                                     ' height alone, any other height adds nothing here.
                                     If cPanel(0).pHeight = cHCPanel.PanelHeights.PH_58 Then
-                                        Call HardwirePowerKit(StarHoldr, "1")
+                                        Call HardwirePowerKit(tag4Value, "1")
                                     End If
                                 End If
                             End If
@@ -274,33 +273,33 @@ Partial Public Class frmBuilder
                             If cPanel(0).pBeltlinePowerType <> cHCPanel.BeltlinePowerType.none Then
                                 If cPanel(0).pBelowWorksurface = True And cPanel(0).pBeltlineHeight = False And cPanel(0).pStandingHeight = False Then
 
-                                    Call NonBeltlineRetrofitKit(CStr(taskpos), hd, StarHoldr, "1")
-                                    Call BelowWorksurfaceVerticalPowerHarness(hd, StarHoldr)
+                                    Call NonBeltlineRetrofitKit(CStr(panelWidth), powerType, tag4Value, "1")
+                                    Call BelowWorksurfaceVerticalPowerHarness(powerType, tag4Value)
 
                                 ElseIf cPanel(0).pBelowWorksurface = True And cPanel(0).pBeltlineHeight = True And cPanel(0).pStandingHeight = False Then
                                     If cPanel(0).pHeight >= 96 Then
-                                        Call NonBeltlineRetrofitKit(CStr(taskpos), hd, StarHoldr, "1")
-                                        Call BelowWorksurfaceVerticalPowerHarness(hd, StarHoldr)
+                                        Call NonBeltlineRetrofitKit(CStr(panelWidth), powerType, tag4Value, "1")
+                                        Call BelowWorksurfaceVerticalPowerHarness(powerType, tag4Value)
                                     End If
                                 ElseIf cPanel(0).pBelowWorksurface = True And cPanel(0).pBeltlineHeight = False And cPanel(0).pStandingHeight = True Then
                                     If cPanel(0).pHeight >= 144 Then
-                                        Call NonBeltlineRetrofitKit(CStr(taskpos), hd, StarHoldr, "2")
-                                        Call BelowWorksurfaceVerticalPowerHarness(hd, StarHoldr)
-                                        Call StandingHeightVerticalPowerHarness(hd, StarHoldr)
+                                        Call NonBeltlineRetrofitKit(CStr(panelWidth), powerType, tag4Value, "2")
+                                        Call BelowWorksurfaceVerticalPowerHarness(powerType, tag4Value)
+                                        Call StandingHeightVerticalPowerHarness(powerType, tag4Value)
                                     End If
                                 ElseIf cPanel(0).pBelowWorksurface = False And cPanel(0).pBeltlineHeight = True And cPanel(0).pStandingHeight = True Then
                                     If cPanel(0).pHeight >= 144 Then
-                                        Call NonBeltlineRetrofitKit(CStr(taskpos), hd, StarHoldr, "1")
-                                        Call BeltlineVerticalPowerHarness(hd, StarHoldr)
-                                        Call StandingHeightVerticalPowerHarness(hd, StarHoldr)
+                                        Call NonBeltlineRetrofitKit(CStr(panelWidth), powerType, tag4Value, "1")
+                                        Call BeltlineVerticalPowerHarness(powerType, tag4Value)
+                                        Call StandingHeightVerticalPowerHarness(powerType, tag4Value)
                                     End If
                                 ElseIf cPanel(0).pBelowWorksurface = False And cPanel(0).pBeltlineHeight = False And cPanel(0).pStandingHeight = True Then
                                     If cPanel(0).pHeight = cHCPanel.PanelHeights.PH_58 Then
-                                        Call BeltlinePowerRetrofitKit(CStr(taskpos), hd, StarHoldr)
-                                        Call StandingHeightVerticalPowerHarness(hd, StarHoldr)
+                                        Call BeltlinePowerRetrofitKit(CStr(panelWidth), powerType, tag4Value)
+                                        Call StandingHeightVerticalPowerHarness(powerType, tag4Value)
                                     ElseIf cPanel(0).pHeight >= 168 Then
-                                        Call NonBeltlineRetrofitKit(CStr(taskpos), hd, StarHoldr, "1")
-                                        Call StandingHeightVerticalPowerHarness(hd, StarHoldr)
+                                        Call NonBeltlineRetrofitKit(CStr(panelWidth), powerType, tag4Value, "1")
+                                        Call StandingHeightVerticalPowerHarness(powerType, tag4Value)
                                     End If
                                 End If
                             End If
@@ -308,32 +307,32 @@ Partial Public Class frmBuilder
                     '##########################################################################
                     'This is a light block scenario...
                     '##########################################################################
-                    getlim = HalfLightBlock()
+                    halfLightBlocks = HalfLightBlock()
 
                     ' The half light block is never written into the 18 width file. Its part
                     ' number carries the width, so width 24 gives VZAL-0024-1.
-                    If getlim >= 1 And taskpos > 18 Then
+                    If halfLightBlocks >= 1 And panelWidth > 18 Then
 
-                        PrintLine(1, "PN=VZAL-00" & CStr(taskpos) & "-1")
+                        PrintLine(1, "PN=VZAL-00" & CStr(panelWidth) & "-1")
                         PrintLine(1, "PD=Elec Comp. light block")
                         PrintLine(1, "MC=HHN")
                         PrintLine(1, "QT=1")
                         PrintLine(1, "T3=" & strTag3)
-                        PrintLine(1, "T4=" & StarHoldr)
+                        PrintLine(1, "T4=" & tag4Value)
                         PrintLine(1, "T5=Half Light Block")
                     End If
 
                     ' The full light block has no width limit, so the 18 width file can get
                     ' VZAL-0018. A count below 1 writes nothing.
                     If LB >= 1 Then
-                        PrintLine(1, "PN=VZAL-00" & CStr(taskpos))
+                        PrintLine(1, "PN=VZAL-00" & CStr(panelWidth))
                         PrintLine(1, "PD=Elec Comp. light block")
                         PrintLine(1, "MC=HHN")
                         ' LB is a Double, so a fractional count is written as it is, for example
                         ' 1.5.
                         PrintLine(1, "QT=" & LB)
                         PrintLine(1, "T3=" & strTag3)
-                        PrintLine(1, "T4=" & StarHoldr)
+                        PrintLine(1, "T4=" & tag4Value)
                         PrintLine(1, "T5=Light Block")
                     End If
 
@@ -347,7 +346,7 @@ Partial Public Class frmBuilder
                         PrintLine(1, "MC=HHN")
                         PrintLine(1, "QT=1")
                         PrintLine(1, "T3=" & strTag3)
-                        PrintLine(1, "T4=" & StarHoldr)
+                        PrintLine(1, "T4=" & tag4Value)
 
                         PrintLine(1, "T5=Single Gang")
                     End If
@@ -364,24 +363,24 @@ Partial Public Class frmBuilder
 
                         PrintLine(1, "T3=" & strTag3)
 
-                        PrintLine(1, "T4=" & StarHoldr)
+                        PrintLine(1, "T4=" & tag4Value)
 
                         PrintLine(1, "T5=Single Gang")
                     End If
 
                     ' All 20 tile slots are checked, and every placed tile goes into each width
                     ' file whatever panel it is on.
-                    For hold = 0 To 19
+                    For index = 0 To 19
 
-                        With cTile(hold)
+                        With cTile(index)
                             If .Placed = True Then
-                                PrintLine(1, "PN=" & FindPartNumber_Full(.PartNumber, CStr(taskpos)))
-                                gery = .TileOptions
-                                inice = .TileON_Counter
+                                PrintLine(1, "PN=" & FindPartNumber_Full(.PartNumber, CStr(panelWidth)))
+                                optionCodes = .TileOptions
+                                onCounter = .TileON_Counter
 
-                                cPriceLine.OptionsPassIntoPriceLineInfo(gery, inice)
+                                cPriceLine.OptionsPassIntoPriceLineInfo(optionCodes, onCounter)
 
-                                cPriceLine.PriceLineInfo(FindPartNumber_Full(.PartNumber, CStr(taskpos)), CatalogCode, gery, runInsideProjectSpec)
+                                cPriceLine.PriceLineInfo(FindPartNumber_Full(.PartNumber, CStr(panelWidth)), CatalogCode, optionCodes, runInsideProjectSpec)
                                 .PriceLine = cPriceLine.getPL
 
                                 If .PriceLine.PL <> "" Then
@@ -395,9 +394,9 @@ Partial Public Class frmBuilder
 
                                 PrintLine(1, "QT=1")
                                 PrintLine(1, "T3=" & strTag3)
-                                PrintLine(1, "T4=" & StarHoldr)
+                                PrintLine(1, "T4=" & tag4Value)
                                 If bool_TAG5_IsColor = True Then
-                                    PrintLine(1, "T5=" & FindTileColorLabel(.ButtonColor, hold))
+                                    PrintLine(1, "T5=" & FindTileColorLabel(.ButtonColor, index))
                                 Else
                                     If .PanelLocation = DragButton.PBDragButton.PanelLocations.Inside Then
                                         PrintLine(1, "T5=" & cboTypes.Text & "I" & CStr(.Level))
@@ -413,87 +412,87 @@ Partial Public Class frmBuilder
                                 PrintLine(1, "VO=" & .sifData.VO)
 
                                 If .PriceLine.ON_Count > 0 Then
-                                    For mis = 0 To .PriceLine.ON_Count - 1
-                                        If .PriceLine.ONs(mis).Trim <> "" Then
-                                            PrintLine(1, "ON=" & .PriceLine.ONs(mis))
-                                            PrintLine(1, "OD=" & .PriceLine.ODs(mis))
-                                            PrintLine(1, "OG=" & .PriceLine.OGs(mis))
-                                            PrintLine(1, "OL=" & .PriceLine.OLs(mis))
-                                            If .PriceLine.OLs(mis) <> "" Then
-                                                ListPriceTotal = ListPriceTotal + cmm.ConvertStrToDbl(.PriceLine.OLs(mis))
+                                    For tileOptionIndex = 0 To .PriceLine.ON_Count - 1
+                                        If .PriceLine.ONs(tileOptionIndex).Trim <> "" Then
+                                            PrintLine(1, "ON=" & .PriceLine.ONs(tileOptionIndex))
+                                            PrintLine(1, "OD=" & .PriceLine.ODs(tileOptionIndex))
+                                            PrintLine(1, "OG=" & .PriceLine.OGs(tileOptionIndex))
+                                            PrintLine(1, "OL=" & .PriceLine.OLs(tileOptionIndex))
+                                            If .PriceLine.OLs(tileOptionIndex) <> "" Then
+                                                ListPriceTotal = ListPriceTotal + cmm.ConvertStrToDbl(.PriceLine.OLs(tileOptionIndex))
                                             End If
                                         End If
-                                    Next mis
+                                    Next tileOptionIndex
                                 End If
                             End If
                         End With
-                    Next hold
+                    Next index
 
                     '####################################################
                     '###############Tile extra things#######################
-                    For into = 0 To 2 Step 1
+                    For panelIndex = 0 To 2 Step 1
                         ' One hardware kit line of quantity 1 is written for each pair of a
                         ' visible panel and a placed open or glass tile at its top position. These
                         ' lines are not merged into a single quantity.
-                        If cPanel(into).Visible = True Then
-                            For billy = 0 To 19 Step 1
-                                If cTile(billy).Placed = True AndAlso _
-                                    (cTile(billy).Type = HCPAD.TileTypes.Open Or cTile(billy).Type = HCPAD.TileTypes.Glass) Then
+                        If cPanel(panelIndex).Visible = True Then
+                            For tileIndex = 0 To 19 Step 1
+                                If cTile(tileIndex).Placed = True AndAlso _
+                                    (cTile(tileIndex).Type = HCPAD.TileTypes.Open Or cTile(tileIndex).Type = HCPAD.TileTypes.Glass) Then
 
-                                    If TileAtTopPositionOfPanelFrame(into, billy) Then
+                                    If TileAtTopPositionOfPanelFrame(panelIndex, tileIndex) Then
                                         PrintLine(1, "PN=VZTI-0000")
                                         PrintLine(1, "PD=Hardware Kit, Top Position Glass/Open")
                                         PrintLine(1, "MC=HHN")
                                         PrintLine(1, "QT=1")
                                         PrintLine(1, "T3=" & strTag3)
-                                        PrintLine(1, "T4=" & StarHoldr)
+                                        PrintLine(1, "T4=" & tag4Value)
                                         PrintLine(1, "T5=Hardware Kit, Top Position Glass/Open")
                                     End If
                                 End If
-                            Next billy
+                            Next tileIndex
                         End If
-                    Next into
+                    Next panelIndex
 
                     ' VZAR is not declared in this method, so it is zeroed again for every width,
-                    ' and couut starts from NeedVZAD_R(). Blank covers are only counted and
+                    ' and dataCoverCount starts from NeedVZAD_R(). Blank covers are only counted and
                     ' written for widths over 18, so an 18 width file never has them, whatever
                     ' NeedVZAD_R returns.
                     VZAR = 0
-                    Dim couut As Integer = NeedVZAD_R()
-                    If taskpos > 18 Then
+                    Dim dataCoverCount As Integer = NeedVZAD_R()
+                    If panelWidth > 18 Then
                         If cPanel(0).pRacewayCover_Outside = "H" Then
 
                             ' At width 24 an "H" cover sets both counts to exactly 1, replacing
                             ' the NeedVZAD_R count. Outside, inside or both set to "H" all give 1
                             ' of each at this width.
-                            If taskpos = 24 Then
+                            If panelWidth = 24 Then
                                 VZAR = 1
-                                couut = 1
+                                dataCoverCount = 1
                             Else
                                 ' At other widths each "H" side adds 2 to both counts. For
                                 ' example, width 36 with both sides "H" and NeedVZAD_R returning 1
                                 ' gives 5 data covers and 4 receptacle covers.
                                 VZAR += 2
-                                couut += 2
+                                dataCoverCount += 2
                             End If
 
                         End If
                         If cPanel(0).pRacewayCover_Inside = "H" Then
-                            If taskpos = 24 Then
+                            If panelWidth = 24 Then
                                 VZAR = 1
-                                couut = 1
+                                dataCoverCount = 1
                             Else
                                 VZAR += 2
-                                couut += 2
+                                dataCoverCount += 2
                             End If
                         End If
-                        If couut > 0 Then
+                        If dataCoverCount > 0 Then
                             PrintLine(1, "PN=VZAD-0000-R")
                             PrintLine(1, "PD=elec Comp. Data blank cover")
                             PrintLine(1, "MC=HHN")
-                            PrintLine(1, "QT=" & couut)
+                            PrintLine(1, "QT=" & dataCoverCount)
                             PrintLine(1, "T3=" & strTag3)
-                            PrintLine(1, "T4=" & StarHoldr)
+                            PrintLine(1, "T4=" & tag4Value)
                             PrintLine(1, "T5=Data Blank Covers")
                         End If
 
@@ -503,7 +502,7 @@ Partial Public Class frmBuilder
                             PrintLine(1, "MC=HHN")
                             PrintLine(1, "QT=" & VZAR)
                             PrintLine(1, "T3=" & strTag3)
-                            PrintLine(1, "T4=" & StarHoldr)
+                            PrintLine(1, "T4=" & tag4Value)
                             PrintLine(1, "T5=Receptacle Covers")
 
                         End If
@@ -512,13 +511,13 @@ Partial Public Class frmBuilder
                     ' Only the first panel's top cap is written. Unlike frames and tiles, it has
                     ' no WT line, and its PZ, IM, CG and VO come from TopTrimOption.
                     If cPanel(0).TopCap <> "N" Then
-                        PrintLine(1, "PN=" & FindPartNumber_Full(cPanel(0).pTopcapPN, CStr(taskpos)))
-                        gery = cPanel(0).TopTrimOptions
-                        inice = cPanel(0).TopTrimON_Counter
+                        PrintLine(1, "PN=" & FindPartNumber_Full(cPanel(0).pTopcapPN, CStr(panelWidth)))
+                        optionCodes = cPanel(0).TopTrimOptions
+                        onCounter = cPanel(0).TopTrimON_Counter
 
-                        cPriceLine.OptionsPassIntoPriceLineInfo(gery, inice)
+                        cPriceLine.OptionsPassIntoPriceLineInfo(optionCodes, onCounter)
 
-                        cPriceLine.PriceLineInfo(FindPartNumber_Full(cPanel(0).pTopcapPN, CStr(taskpos)), CatalogCode, gery, runInsideProjectSpec)
+                        cPriceLine.PriceLineInfo(FindPartNumber_Full(cPanel(0).pTopcapPN, CStr(panelWidth)), CatalogCode, optionCodes, runInsideProjectSpec)
                         cPanel(0).ToptrimPriceLine = cPriceLine.getPL
 
                         If cPanel(0).ToptrimPriceLine.PL <> "" Then
@@ -530,7 +529,7 @@ Partial Public Class frmBuilder
                         PrintLine(1, "MC=HHN")
                         PrintLine(1, "QT=1")
                         PrintLine(1, "T3=" & strTag3)
-                        PrintLine(1, "T4=" & StarHoldr)
+                        PrintLine(1, "T4=" & tag4Value)
                         PrintLine(1, "T5=" & TopcapCaption(cPanel(0).TopCap))
 
                         PrintLine(1, "PZ=" & cPanel(0).TopTrimOption.PZ)
@@ -539,17 +538,17 @@ Partial Public Class frmBuilder
                         PrintLine(1, "VO=" & cPanel(0).TopTrimOption.VO)
 
                         If cPanel(0).ToptrimPriceLine.ON_Count > 0 Then
-                            For numbers = 0 To cPanel(0).ToptrimPriceLine.ON_Count - 1
-                                If cPanel(0).ToptrimPriceLine.ONs(numbers).Trim <> "" Then
-                                    PrintLine(1, "ON=" & cPanel(0).ToptrimPriceLine.ONs(numbers))
-                                    PrintLine(1, "OD=" & cPanel(0).ToptrimPriceLine.ODs(numbers))
-                                    PrintLine(1, "OG=" & cPanel(0).ToptrimPriceLine.OGs(numbers))
-                                    PrintLine(1, "OL=" & cPanel(0).ToptrimPriceLine.OLs(numbers))
-                                    If cPanel(0).ToptrimPriceLine.OLs(numbers) <> "" Then
-                                        ListPriceTotal = ListPriceTotal + cmm.ConvertStrToDbl(cPanel(0).ToptrimPriceLine.OLs(numbers))
+                            For panelOptionIndex = 0 To cPanel(0).ToptrimPriceLine.ON_Count - 1
+                                If cPanel(0).ToptrimPriceLine.ONs(panelOptionIndex).Trim <> "" Then
+                                    PrintLine(1, "ON=" & cPanel(0).ToptrimPriceLine.ONs(panelOptionIndex))
+                                    PrintLine(1, "OD=" & cPanel(0).ToptrimPriceLine.ODs(panelOptionIndex))
+                                    PrintLine(1, "OG=" & cPanel(0).ToptrimPriceLine.OGs(panelOptionIndex))
+                                    PrintLine(1, "OL=" & cPanel(0).ToptrimPriceLine.OLs(panelOptionIndex))
+                                    If cPanel(0).ToptrimPriceLine.OLs(panelOptionIndex) <> "" Then
+                                        ListPriceTotal = ListPriceTotal + cmm.ConvertStrToDbl(cPanel(0).ToptrimPriceLine.OLs(panelOptionIndex))
                                     End If
                                 End If
-                            Next numbers
+                            Next panelOptionIndex
                         End If
                     End If
 
@@ -559,19 +558,16 @@ Partial Public Class frmBuilder
                     PrintLine(1, "TL=" & ListPriceTotal.ToString)
                     ListPriceTotal = 0
 
-                    Dim tKfd() As Integer = {1}
-
                     ' File number 1 must be closed here before the next width opens it again.
-                    FileClose(tKfd)
+                    FileClose(1)
                 End If
-            Next taskpos
+            Next panelWidth
         Catch ex As Exception
             ' This frees file number 1 so a later save can open it. Files already written for
             ' earlier widths stay on disk. The file for the failing width was deleted before it
             ' was rewritten and may be left partly written. ListPriceTotal is not zeroed on this
             ' path.
-            Dim KfD() As Integer = {1}
-            FileClose(KfD)
+            FileClose(1)
             MsgBox(ex.Message, MsgBoxStyle.Information, "Saving sif Files  - Error")
             Return False
         End Try

@@ -14,8 +14,7 @@ Partial Public Class frmBuilder
         Dim Old_PanelBuild As Boolean
         Dim EmptyColor As Color
 
-        Dim rr As MouseEventArgs = Nothing
-        Dim frmB As Integer
+        Dim groupIndex As Integer
         Dim e As Integer
         Dim tIndex As Short
 
@@ -119,18 +118,18 @@ Partial Public Class frmBuilder
                                 ReDim .TopTrimOption.OGs(.TopTrim_Gtable_Counter, .TopTrimON_Counter)
                                 ReDim .TopTrimOption.OLs(.TopTrim_Gtable_Counter, .TopTrimON_Counter)
 
-                                For frmB = 1 To .TopTrim_Gtable_Counter
-                                    For e = 1 To .TopTrimON_Level(frmB)
-                                        .TopTrimOption.ONs(frmB, e) = cmm.INI_Read("Panels", CStr(0) & "_" & CStr(frmB) + "_" + CStr(e) & "_trON", FilePath, "")
-                                        .TopTrimOption.ODs(frmB, e) = cmm.INI_Read("Panels", CStr(0) & "_" & CStr(frmB) + "_" + CStr(e) & "_trOD", FilePath, "")
-                                        .TopTrimOption.OGs(frmB, e) = cmm.INI_Read("Panels", CStr(0) & "_" & CStr(frmB) + "_" + CStr(e) & "_trOG", FilePath, "")
-                                        .TopTrimOption.OLs(frmB, e) = cmm.INI_Read("Panels", CStr(0) & "_" & CStr(frmB) + "_" + CStr(e) & "_trOL", FilePath, "")
+                                For groupIndex = 1 To .TopTrim_Gtable_Counter
+                                    For e = 1 To .TopTrimON_Level(groupIndex)
+                                        .TopTrimOption.ONs(groupIndex, e) = cmm.INI_Read("Panels", CStr(0) & "_" & CStr(groupIndex) + "_" + CStr(e) & "_trON", FilePath, "")
+                                        .TopTrimOption.ODs(groupIndex, e) = cmm.INI_Read("Panels", CStr(0) & "_" & CStr(groupIndex) + "_" + CStr(e) & "_trOD", FilePath, "")
+                                        .TopTrimOption.OGs(groupIndex, e) = cmm.INI_Read("Panels", CStr(0) & "_" & CStr(groupIndex) + "_" + CStr(e) & "_trOG", FilePath, "")
+                                        .TopTrimOption.OLs(groupIndex, e) = cmm.INI_Read("Panels", CStr(0) & "_" & CStr(groupIndex) + "_" + CStr(e) & "_trOL", FilePath, "")
                                         ' Option numbers and descriptions are joined with a
                                         ' trailing space after each one.
-                                        .TopTrimOptions = .TopTrimOptions & .TopTrimOption.ONs(frmB, e) & " "
-                                        .TopTrimOptiondescriptions = .TopTrimOptiondescriptions & .TopTrimOption.ODs(frmB, e) & " "
+                                        .TopTrimOptions = .TopTrimOptions & .TopTrimOption.ONs(groupIndex, e) & " "
+                                        .TopTrimOptiondescriptions = .TopTrimOptiondescriptions & .TopTrimOption.ODs(groupIndex, e) & " "
                                     Next e
-                                Next frmB
+                                Next groupIndex
 
                                 If .TopTrimOptionComplete = True Then
                                     picTopTrimOption.Image = My.Resources.Complete
@@ -267,16 +266,16 @@ Partial Public Class frmBuilder
                                         ReDim .sifData.OGs(.GTable_Counter, .FrameON_Counter)
                                         ReDim .sifData.OLs(.GTable_Counter, .FrameON_Counter)
 
-                                        For frmB = 1 To .GTable_Counter
-                                            For e = 1 To .FrameON_Level(frmB)
-                                                .sifData.ONs(frmB, e) = cmm.INI_Read("Panels", CStr(tID) & "_" & CStr(frmB) + "_" + CStr(e) & "_pON", FilePath, "")
-                                                .sifData.ODs(frmB, e) = cmm.INI_Read("Panels", CStr(tID) & "_" & CStr(frmB) + "_" + CStr(e) & "_pOD", FilePath, "")
-                                                .FrameOptions = .FrameOptions & cPanel(tID).sifData.ONs(frmB, e) & " "
-                                                .FrameOptionDescriptions = .FrameOptionDescriptions & cPanel(tID).sifData.ODs(frmB, e) & " "
-                                                .sifData.OGs(frmB, e) = cmm.INI_Read("Panels", CStr(tID) & "_" & CStr(frmB) + "_" + CStr(e) & "_pOG", FilePath, "")
-                                                .sifData.OLs(frmB, e) = cmm.INI_Read("Panels", CStr(tID) & "_" & CStr(frmB) + "_" + CStr(e) & "_pOL", FilePath, "")
+                                        For groupIndex = 1 To .GTable_Counter
+                                            For e = 1 To .FrameON_Level(groupIndex)
+                                                .sifData.ONs(groupIndex, e) = cmm.INI_Read("Panels", CStr(tID) & "_" & CStr(groupIndex) + "_" + CStr(e) & "_pON", FilePath, "")
+                                                .sifData.ODs(groupIndex, e) = cmm.INI_Read("Panels", CStr(tID) & "_" & CStr(groupIndex) + "_" + CStr(e) & "_pOD", FilePath, "")
+                                                .FrameOptions = .FrameOptions & cPanel(tID).sifData.ONs(groupIndex, e) & " "
+                                                .FrameOptionDescriptions = .FrameOptionDescriptions & cPanel(tID).sifData.ODs(groupIndex, e) & " "
+                                                .sifData.OGs(groupIndex, e) = cmm.INI_Read("Panels", CStr(tID) & "_" & CStr(groupIndex) + "_" + CStr(e) & "_pOG", FilePath, "")
+                                                .sifData.OLs(groupIndex, e) = cmm.INI_Read("Panels", CStr(tID) & "_" & CStr(groupIndex) + "_" + CStr(e) & "_pOL", FilePath, "")
                                             Next e
-                                        Next frmB
+                                        Next groupIndex
 
                                         If .Complete = True Then
                                             lblFrameOPT(tID).Image = My.Resources.Complete
@@ -382,22 +381,22 @@ Partial Public Class frmBuilder
                                     ReDim .sifData.ODs(.GTable_Counter, .TileON_Counter)
                                     ReDim .sifData.OGs(.GTable_Counter, .TileON_Counter)
                                     ReDim .sifData.OLs(.GTable_Counter, .TileON_Counter)
-                                    For frmB = 1 To .GTable_Counter
-                                        For e = 1 To .TileON_Level(frmB)
+                                    For groupIndex = 1 To .GTable_Counter
+                                        For e = 1 To .TileON_Level(groupIndex)
 
-                                            .sifData.ONs(frmB, e) = cmm.INI_Read("Tiles", "Tile_" + CStr(tID) & "_" & CStr(frmB) + "_" + CStr(e) & "_tON", FilePath, "")
+                                            .sifData.ONs(groupIndex, e) = cmm.INI_Read("Tiles", "Tile_" + CStr(tID) & "_" & CStr(groupIndex) + "_" + CStr(e) & "_tON", FilePath, "")
 
-                                            .sifData.ODs(frmB, e) = cmm.INI_Read("Tiles", "Tile_" + CStr(tID) & "_" & CStr(frmB) + "_" + CStr(e) & "_tOD", FilePath, "")
+                                            .sifData.ODs(groupIndex, e) = cmm.INI_Read("Tiles", "Tile_" + CStr(tID) & "_" & CStr(groupIndex) + "_" + CStr(e) & "_tOD", FilePath, "")
 
-                                            .sifData.OGs(frmB, e) = cmm.INI_Read("Tiles", "Tile_" + CStr(tID) & "_" & CStr(frmB) + "_" + CStr(e) & "_tOG", FilePath, "")
+                                            .sifData.OGs(groupIndex, e) = cmm.INI_Read("Tiles", "Tile_" + CStr(tID) & "_" & CStr(groupIndex) + "_" + CStr(e) & "_tOG", FilePath, "")
 
-                                            .sifData.OLs(frmB, e) = cmm.INI_Read("Tiles", "Tile_" + CStr(tID) & "_" & CStr(frmB) + "_" + CStr(e) & "_tOL", FilePath, "")
+                                            .sifData.OLs(groupIndex, e) = cmm.INI_Read("Tiles", "Tile_" + CStr(tID) & "_" & CStr(groupIndex) + "_" + CStr(e) & "_tOL", FilePath, "")
 
-                                            .TileOptions = .TileOptions & .sifData.ONs(frmB, e) & " "
-                                            .TileOptionDescriptions = .TileOptionDescriptions & .sifData.ODs(frmB, e) & " "
+                                            .TileOptions = .TileOptions & .sifData.ONs(groupIndex, e) & " "
+                                            .TileOptionDescriptions = .TileOptionDescriptions & .sifData.ODs(groupIndex, e) & " "
 
                                         Next e
-                                    Next frmB
+                                    Next groupIndex
                                 End If
 
                                 ' Completion is read after the options so it reflects the saved

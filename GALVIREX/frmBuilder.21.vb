@@ -221,8 +221,8 @@ Partial Public Class frmBuilder
     ''' </summary>
     Private Sub SetupPanelOptionStructure(ByVal m As Integer)
         Dim c As Integer = -1, z As Integer
-        Dim py As Integer = 14 'the level number in the option preview list box for the top cap
-        Dim onlypnl As Integer = 10 'the starting level number in the option preview list box  for panels
+        Dim topCapLevel As Integer = 14 'the level number in the option preview list box for the top cap
+        Dim firstPanelLevel As Integer = 10 'the starting level number in the option preview list box  for panels
         Dim q As Integer, i As Integer
         ' With no frame options, a single empty row is made so index 0 exists for the preview.
         If cPanel(0).FrameON_Counter <= 0 Then
@@ -252,7 +252,7 @@ Partial Public Class frmBuilder
                     With PanelOptionPreview(m)
                         .PN(c) = cPanel(0).pTopcapPN
                         .Side(c) = " "
-                        .IndexLevel(c) = py
+                        .IndexLevel(c) = topCapLevel
                     End With
 
                     For z = 1 To cPanel(0).TopTrim_Gtable_Counter
@@ -300,7 +300,7 @@ Partial Public Class frmBuilder
                                 .Side(c) = " "
                                 ' Panel slots 0..2 map to levels 11..13. The top cap uses level
                                 ' 14.
-                                .IndexLevel(c) = (z + onlypnl + 1)
+                                .IndexLevel(c) = (z + firstPanelLevel + 1)
                             End With
 
                             For q = 1 To cPanel(z).GTable_Counter

@@ -167,18 +167,18 @@ Partial Public Class frmBuilder
         End If
     End Sub
     Private Sub AssignPanelPartNumber(ByVal CNT As Integer) '
-        Dim pp As Integer = 0
+        Dim frameIndex As Integer = 0
         ' Indexes 0 to 2 are the base frame and up to two stack frames. Frames that are not
         ' visible keep their old label text.
-        Do While pp <= 2
-            If Outsidepanel(pp).Visible = True Then
+        Do While frameIndex <= 2
+            If Outsidepanel(frameIndex).Visible = True Then
                 If boolViewPartNumber = True Then
-                    lblFramePN(pp).Text = cPanel(pp).PartNumber ' panel model 
+                    lblFramePN(frameIndex).Text = cPanel(frameIndex).PartNumber ' panel model 
                 Else
-                    lblFramePN(pp).Text = ConvertPanelTypeToStirng(pp)
+                    lblFramePN(frameIndex).Text = ConvertPanelTypeToStirng(frameIndex)
                 End If
             End If
-            pp = pp + 1
+            frameIndex = frameIndex + 1
         Loop
     End Sub
 
