@@ -363,14 +363,10 @@ Module mReadCatalog
 
                             .TopTrimOption.ONs(x, y) = OptionNames(x, y)
 
-                            If .TopTrimOptionComplete = False Or .TopTrimOption.ONs(x, y) = "??" Or _
+                            If .TopTrimOption.ONs(x, y) = "??" Or _
                                .TopTrimOption.ONs(x, y) = "?" Then
 
                                 .TopTrimOptionComplete = False
-
-                            Else
-
-                                .TopTrimOptionComplete = True
 
                             End If
 
@@ -423,14 +419,10 @@ Module mReadCatalog
 
                             .sifData.ONs(x, y) = OptionNames(x, y)
 
-                            If .Complete = False Or .sifData.ONs(x, y) = "??" Or _
+                            If .sifData.ONs(x, y) = "??" Or _
                                .sifData.ONs(x, y) = "?" Then
 
                                 .Complete = False
-
-                            Else
-
-                                .Complete = True
 
                             End If
 
@@ -483,14 +475,10 @@ Module mReadCatalog
                         .sifData.OGs(x, y) = OptionGroups(x, y)
                         .sifData.ONs(x, y) = OptionNames(x, y)
 
-                        If .Complete = False Or .sifData.ONs(x, y) = "??" Or _
+                        If .sifData.ONs(x, y) = "??" Or _
                             .sifData.ONs(x, y) = "?" Then
 
                             .Complete = False
-
-                        Else
-
-                            .Complete = True
 
                         End If
 
