@@ -1660,7 +1660,6 @@ Public Class BaseUnit
         With Me
             Dim med As Integer = .Width / 2
             Dim db As Integer = .Width - 4
-            Dim arrowFont As New Font("Arial", 10, FontStyle.Bold)
             If .Sliding = cStorage.SlidingDoorProud.Right Then
                 Dim rect As Rectangle
                 rect = New Rectangle(2, 3, db - 1, bottomLine - 2 - 1)
@@ -1668,8 +1667,8 @@ Public Class BaseUnit
                 DrawRectangleShadow(g, rect, Me.myLinearBrush)
                 g.DrawLine(pn2, med, 2, med, bottomLine)
                 g.DrawLine(Pens.White, med - 2, 2, med - 2, bottomLine)
-                g.DrawString("=>", arrowFont, Brushes.Blue, New Point(med - 40, bottomLine - 40))
-                g.DrawString("<=", arrowFont, Brushes.Blue, New Point(med + 15, bottomLine - 40))
+                g.DrawString("=>", ArrowFont, Brushes.Blue, New Point(med - 40, bottomLine - 40))
+                g.DrawString("<=", ArrowFont, Brushes.Blue, New Point(med + 15, bottomLine - 40))
                 DrawLocker(g, med - 10, bottomLine - 2, LockOption)
                 g.DrawString(mBaseUnit.BaseUnitText(Me.BaseUnitConfigurationType, True, Me.DoorHeight) & ", Proud Right", Me.Font, txtBrush, New Point(7, lblY_Pos))
             ElseIf .Sliding = cStorage.SlidingDoorProud.Left Then
@@ -1679,8 +1678,8 @@ Public Class BaseUnit
                 DrawRectangleShadow(g, rect, Me.myLinearBrush)
                 g.DrawLine(pn2, med, 2, med, bottomLine)
                 g.DrawLine(Pens.White, med + 1, 2, med + 1, bottomLine)
-                g.DrawString("=>", arrowFont, Brushes.Blue, New Point(med - 40, bottomLine - 40))
-                g.DrawString("<=", arrowFont, Brushes.Blue, New Point(med + 15, bottomLine - 40))
+                g.DrawString("=>", ArrowFont, Brushes.Blue, New Point(med - 40, bottomLine - 40))
+                g.DrawString("<=", ArrowFont, Brushes.Blue, New Point(med + 15, bottomLine - 40))
                 DrawLocker(g, med + 7, bottomLine - 2, LockOption)
                 g.DrawString(mBaseUnit.BaseUnitText(Me.BaseUnitConfigurationType, True, Me.DoorHeight) & ", Proud Left", Me.Font, txtBrush, New Point(7, lblY_Pos))
             ElseIf .Sliding = cStorage.SlidingDoorProud.Center Then
@@ -1697,14 +1696,13 @@ Public Class BaseUnit
                 DrawRectangleShadow(g, rect, Me.myLinearBrush)
                 g.DrawLine(pn2, Quarter * 2, 2, Quarter * 2, bottomLine)
 
-                g.DrawString("<=", arrowFont, Brushes.Blue, New Point(med + 25, bottomLine - 40))
-                g.DrawString("=>", arrowFont, Brushes.Blue, New Point(Quarter * 2 + 25, bottomLine - 40))
+                g.DrawString("<=", ArrowFont, Brushes.Blue, New Point(med + 25, bottomLine - 40))
+                g.DrawString("=>", ArrowFont, Brushes.Blue, New Point(Quarter * 2 + 25, bottomLine - 40))
                 g.DrawString("Open", Me.Font, txtBrush, New Point(7, lblY_Pos))
                 g.DrawString("Hinged Door", Me.Font, txtBrush, New Point(med + 10, lblY_Pos))
                 g.DrawString("Open", Me.Font, txtBrush, New Point(Quarter * 3 + 10, lblY_Pos))
                 DrawLocker(g, Quarter * 2 + 5, bottomLine - 2, LockOption)
             End If
-            arrowFont.Dispose()
         End With
     End Sub
     ''' <summary>
@@ -1717,7 +1715,6 @@ Public Class BaseUnit
             Dim med As Integer
             Dim W As Integer
             Dim W1 As Integer
-            Dim arrowFont As New Font("Arial", 10, FontStyle.Bold)
             DrawDoubleOpen(g)
 
             med = .Width / 2
@@ -1728,7 +1725,7 @@ Public Class BaseUnit
                 rect = New Rectangle(med + 1, 3, W1 - 1, bottomLine - 2 - 1)
                 Me.myLinearBrush = New LinearGradientBrush(rect, Color.FromArgb(224, 224, 224), Color.FromArgb(74, 37, 0), LinearGradientMode.Horizontal)
                 DrawRectangleShadow(g, rect, Me.myLinearBrush)
-                g.DrawString("<=", arrowFont, Brushes.Blue, New Point(med + 5, bottomLine - 40))
+                g.DrawString("<=", ArrowFont, Brushes.Blue, New Point(med + 5, bottomLine - 40))
                 g.DrawString("Sliding Door", Me.Font, txtBrush, New Point(med + 5, lblY_Pos))
                 DrawLocker(g, med + 5, bottomLine - 2, LockOption)
             Else
@@ -1736,11 +1733,10 @@ Public Class BaseUnit
                 rect = New Rectangle(3, 3, W1 - 1, bottomLine - 2 - 1)
                 Me.myLinearBrush = New LinearGradientBrush(rect, Color.FromArgb(74, 37, 0), Color.FromArgb(224, 224, 224), LinearGradientMode.Horizontal)
                 DrawRectangleShadow(g, rect, Me.myLinearBrush)
-                g.DrawString("=>", arrowFont, Brushes.Blue, New Point(med - 30, bottomLine - 40))
+                g.DrawString("=>", ArrowFont, Brushes.Blue, New Point(med - 30, bottomLine - 40))
                 g.DrawString("Sliding Door", Me.Font, txtBrush, New Point(7, lblY_Pos))
                 DrawLocker(g, med - 10, bottomLine - 2, LockOption)
             End If
-            arrowFont.Dispose()
 
         End With
     End Sub

@@ -12,7 +12,6 @@ Public Class Overhead
     ''' </summary>
     Dim BottomThickness As Integer = 4
     Dim BlueBrush As Brush = Brushes.Blue
-    Shared ReadOnly ArrowFont As New Font("Arial", 10, FontStyle.Bold)
     Dim bottomLine As Integer
     ''' <summary>
     ''' Values are not in declaration order (the double sliding door is 3, the full hinged door 4);
@@ -166,8 +165,7 @@ Public Class Overhead
             ' odd width of 125 gives 62.5 and xx = 62, while 127 gives 63.5 and xx = 64.
             Dim xx As Integer = Me.Width / 2
             FillPolygonShadow(g, New Point(xx, 2), New Point(xx - 20 - 1, 2), New Point(xx - 20 - 1, bottomLine - 20 - 1), New Point(xx, bottomLine), Storage.StoragePaintComponents.Open)
-            Dim p As Pen = Pens.Black
-            g.DrawLine(p, xx + 1, 2, xx + 1, bottomLine)
+            g.DrawLine(Pens.Black, xx + 1, 2, xx + 1, bottomLine)
         End With
     End Sub
     Private Sub DrawRectangleShadow(ByVal g As Graphics, ByVal rect As Rectangle, ByVal brush As Brush)

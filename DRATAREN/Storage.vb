@@ -260,6 +260,10 @@ Public Class Storage
 
     End Sub
     Public pn2 As New Pen(Brushes.Black, 2)
+    ''' <summary>
+    ''' The bold arrows that show which way a sliding door runs.
+    ''' </summary>
+    Protected Shared ReadOnly ArrowFont As New Font("Arial", 10, FontStyle.Bold)
     Private Sub Storage_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.LostFocus
         ' Losing focus drops the selection frame.
         SelectCase = False
