@@ -33,9 +33,11 @@ Partial Public Class frmBuilder
         Dim c, i, j, k As Integer
         ' Create Identical Shelf To Other Bases
 
-        cStanchionKit(currentStanchionIndex).BeforeShort = cBase(If(workingOnSide = StorageSide.Front, b + theSpan, b - theSpan)).BeforeShort
-        cStanchionKit(currentStanchionIndex).BeforeTall = cBase(If(workingOnSide = StorageSide.Front, b + theSpan, b - theSpan)).BeforeTall
-        cStanchionKit(currentStanchionIndex).IsLastCase = cBase(If(workingOnSide = StorageSide.Front, b + theSpan, b - theSpan)).IsLastCase
+        ' The span's far base lies after b on the front side and before it on the back.
+        Dim farBase As Integer = If(workingOnSide = StorageSide.Front, b + theSpan, b - theSpan)
+        cStanchionKit(currentStanchionIndex).BeforeShort = cBase(farBase).BeforeShort
+        cStanchionKit(currentStanchionIndex).BeforeTall = cBase(farBase).BeforeTall
+        cStanchionKit(currentStanchionIndex).IsLastCase = cBase(farBase).IsLastCase
 
         cStanchionKit(currentStanchionIndex).Span = theSpan
 
@@ -153,9 +155,11 @@ Partial Public Class frmBuilder
     ''' </summary>
     Private Sub StanchionKitSpan2BaseUnits(ByVal b As Integer, ByVal theSpan As Integer)
         Dim c, i, j, k, z As Integer
-        cStanchionKit(currentStanchionIndex).BeforeShort = cBase(If(workingOnSide = StorageSide.Front, b + theSpan, b - theSpan)).BeforeShort
-        cStanchionKit(currentStanchionIndex).BeforeTall = cBase(If(workingOnSide = StorageSide.Front, b + theSpan, b - theSpan)).BeforeTall
-        cStanchionKit(currentStanchionIndex).IsLastCase = cBase(If(workingOnSide = StorageSide.Front, b + theSpan, b - theSpan)).IsLastCase
+        ' The span's far base lies after b on the front side and before it on the back.
+        Dim farBase As Integer = If(workingOnSide = StorageSide.Front, b + theSpan, b - theSpan)
+        cStanchionKit(currentStanchionIndex).BeforeShort = cBase(farBase).BeforeShort
+        cStanchionKit(currentStanchionIndex).BeforeTall = cBase(farBase).BeforeTall
+        cStanchionKit(currentStanchionIndex).IsLastCase = cBase(farBase).IsLastCase
         cStanchionKit(currentStanchionIndex).Span = theSpan
 
         If workingOnSide = StorageSide.Front Then
@@ -433,9 +437,11 @@ Partial Public Class frmBuilder
         Dim c, i, k As Integer
         Try
             '' Create Identical Storage To Other Bases
-            cStorageTop(currentBaseTopIndex).BeforeShort = cBase(If(workingOnSide = StorageSide.Front, b + theSpan, b - theSpan)).BeforeShort
-            cStorageTop(currentBaseTopIndex).BeforeTall = cBase(If(workingOnSide = StorageSide.Front, b + theSpan, b - theSpan)).BeforeTall
-            cStorageTop(currentBaseTopIndex).IsLastCase = cBase(If(workingOnSide = StorageSide.Front, b + theSpan, b - theSpan)).IsLastCase
+            ' The span's far base lies after b on the front side and before it on the back.
+            Dim farBase As Integer = If(workingOnSide = StorageSide.Front, b + theSpan, b - theSpan)
+            cStorageTop(currentBaseTopIndex).BeforeShort = cBase(farBase).BeforeShort
+            cStorageTop(currentBaseTopIndex).BeforeTall = cBase(farBase).BeforeTall
+            cStorageTop(currentBaseTopIndex).IsLastCase = cBase(farBase).IsLastCase
 
 
             For c = 1 To theSpan
