@@ -266,14 +266,16 @@ Partial Public Class frmBuilder
 
 #End Region
 
+    ''' <summary>
+    ''' Frame size passed to the catalog for a panel: "24" for a glass panel, otherwise "36".
+    ''' </summary>
+    Private Function CatalogFrameSize(ByVal index As Integer) As String
+        If cPanel(index).Type = cHWPanel.PanelTypes.PT_GlassPanel Then Return "24"
+        Return "36"
+    End Function
+
     Private Sub mnuCatalogView_Panel_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles mnuCatalogView_Panel.MouseDown
-        ' Frame size passed to the catalog is "36", or "24" when the selected panel is a glass
-        ' panel.
-        Dim strFrameSize As String = "36"
-        If cPanel(selectedPanelIndex).Type = cHWPanel.PanelTypes.PT_GlassPanel Then
-            strFrameSize = "24"
-        End If
-        CatalogView_Panel(selectedPanelIndex, True, True, strFrameSize, False)
+        CatalogView_Panel(selectedPanelIndex, True, True, CatalogFrameSize(selectedPanelIndex), False)
 
         ' For the base frame with kit part numbers shown, the frame's SIF data and options are
         ' copied onto the first tile in cTile(0..14) whose StackOnLevel is 0.
@@ -686,7 +688,7 @@ Partial Public Class frmBuilder
 
 
         If detailProperty = "Options" Then
-            CatalogView_Panel(selectedPanelIndex, True, True, If(cPanel(selectedPanelIndex).Type = cHWPanel.PanelTypes.PT_GlassPanel, "24", "36"), False)
+            CatalogView_Panel(selectedPanelIndex, True, True, CatalogFrameSize(selectedPanelIndex), False)
 
         ElseIf detailProperty = "Color" Then
             If cPanel(selectedPanelIndex).Type = cHWPanel.PanelTypes.PT_Monolithic Then

@@ -478,7 +478,7 @@ Partial Public Class frmBuilder
             ' tiles on opposite sides can change part numbers, so all part numbers are reassigned
             ' whenever those two sides differ.
             If Not NewPanel Then
-                CatalogView_Panel(Idx_All, boolCatalogView, True, If(cPanel(Idx_All).Type = cHWPanel.PanelTypes.PT_GlassPanel, "24", "36"), False)
+                CatalogView_Panel(Idx_All, boolCatalogView, True, CatalogFrameSize(Idx_All), False)
 
                 'Check for partnumber change for tqb on-off 5/4/6
                 If cPanel(Idx_All).Type = cHWPanel.PanelTypes.PT_Super Then

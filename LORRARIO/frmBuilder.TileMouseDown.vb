@@ -188,7 +188,7 @@ Partial Public Class frmBuilder
     Handles picNRCOption.MouseDown
         If e.Button = MouseButtons.Left Then
 
-            CatalogView_Panel(0, True, True, If(cPanel(0).Type = cHWPanel.PanelTypes.PT_GlassPanel, "24", "36"), True)
+            CatalogView_Panel(0, True, True, CatalogFrameSize(0), True)
         End If
     End Sub
     ''' <summary>
