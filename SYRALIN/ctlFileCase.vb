@@ -1218,9 +1218,8 @@ Public Class ctlFileCase
     End Sub
 
     Private Sub DrawSegmentLine(ByVal g As Graphics, ByVal x1 As Integer, ByVal y1 As Integer, ByVal x2 As Integer, ByVal y2 As Integer)
-        Dim Spen As Pen = Pens.Gray
         ' Only CW_126, CW_144 and CW_168 get a seam; every other width draws nothing.
-        If Case_Width = clsPatterns.CaseWidths.CW_126 Or Case_Width = clsPatterns.CaseWidths.CW_144 Or Case_Width = clsPatterns.CaseWidths.CW_168 Then g.DrawLine(Spen, x1, y1, x2, y2)
+        If Case_Width = clsPatterns.CaseWidths.CW_126 Or Case_Width = clsPatterns.CaseWidths.CW_144 Or Case_Width = clsPatterns.CaseWidths.CW_168 Then g.DrawLine(Pens.Gray, x1, y1, x2, y2)
     End Sub
 
     Private Sub DrawAccessDoor(ByVal g As Graphics, ByVal x1 As Integer, ByVal y1 As Integer, ByVal dp As clsPatterns.Depth, Optional ByVal pwVertical As Boolean = False)
