@@ -772,7 +772,6 @@ Public Class AssignSymbol
     ''' inserts that definition directly, without a combined block, and leaves layers and
     ''' attribute visibility as they are.
     ''' </summary>
-    <CommandMethod("Place2DSymbol")>
     Public Sub Place2DSymbol(ByVal strPanelType As String)
         Dim acBlkTbl As BlockTable
         Dim btrId2d As ObjectId
