@@ -143,11 +143,11 @@ Module mPanelInfo
             Case cU2Panel.FrameTypes.FullHeight
                 Framing = "FF"
             Case cU2Panel.FrameTypes.Door
-                ' As written, the suffix is "KL" when DoorKnob is true and "HL" when it is false.
+                ' The suffix is "K" with a knob, else "H", then the swing side, "R" or "L".
                 If cPanel(0).DoorKnob = True And cPanel(0).DoorSwingRight = True Then
-                    DoorSwing = "KL"
+                    DoorSwing = "KR"
                 ElseIf cPanel(0).DoorKnob = False And cPanel(0).DoorSwingRight = True Then
-                    DoorSwing = "HL"
+                    DoorSwing = "HR"
                 ElseIf cPanel(0).DoorKnob = True And cPanel(0).DoorSwingRight = False Then
                     DoorSwing = "KL"
                 ElseIf cPanel(0).DoorKnob = False And cPanel(0).DoorSwingRight = False Then
@@ -176,8 +176,8 @@ Module mPanelInfo
                 BaseType = "E2D"
                 FindPartNumber_Frame = BaseType & Power & "-" & Width & "-" & PowerOpt & Framing
             Case cU2Panel.FrameTypes.Door
-                ' Doors take no power code. A 36 wide, 80 high door with DoorKnob true gives
-                ' "E2DS-3678-BKL".
+                ' Doors take no power code. A 36 wide, 80 high door with a knob and left swing
+                ' gives "E2DS-3678-BKL".
                 FindPartNumber_Frame = "E2DS" & "-" & Width & "-B" & DoorSwing
             Case cU2Panel.FrameTypes.AddOn_Fabric
                 ' Fabric add-ons use the unreduced height, e.g. 48 wide and 16 high gives

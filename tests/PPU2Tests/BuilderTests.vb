@@ -236,8 +236,13 @@ Public Class BuilderTests
                    [Call](f, "Timer_Tick", Nothing, EventArgs.Empty)
                    Find(f, "cboTypes").Text = "D1"
                    Assert.True([Call](f, "SaveFiles"))
+                   Panels()(0).DoorSwingRight = True
+                   Find(f, "cboTypes").Text = "D2"
+                   Assert.True([Call](f, "SaveFiles"))
                End Sub)
         Assert.Contains("SN=-U27836DLL3", File.ReadAllLines(Path.Combine(Folder("sym"), "D1.msb")))
+        Assert.Contains("PN=E2DS-3678-BHL", File.ReadAllLines(Path.Combine(Folder("sif"), "36D1.sif")))
+        Assert.Contains("PN=E2DS-3678-BHR", File.ReadAllLines(Path.Combine(Folder("sif"), "36D2.sif")))
     End Sub
 
     <Fact>
