@@ -93,7 +93,7 @@ Partial Public Class frmBuilder
 
                 Case HWPAD.TileTypes.Off_Mdl_Perforated
 
-                    Return "Off_MDP"
+                    Return "Off_MDH"
 
                 Case HWPAD.TileTypes.Slat
 

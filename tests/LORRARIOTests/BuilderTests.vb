@@ -145,6 +145,14 @@ Public Class BuilderTests
                 DropPad(builder, HWPAD.TileTypes.Wood, HWPAD.TileHeights.height_32in, True)
                 Assert.Equal("NJFW-32xx-SN", Invoke(builder, "FindPartNumber_Panel"))
             End Sub)
+        ' Off-modular perforated and painted pads, on a grooved top cap, get labels of their own.
+        Run(Sub(builder)
+                Answer = Sub(d) All(d).OfType(Of RadioButton)().Single(Function(c) c.Name = "optTopCap_PaintedGrooved").Checked = True
+                ChooseBase(builder, "picSuperBase32")
+                Dim perforated As Integer = DropPad(builder, HWPAD.TileTypes.Off_Mdl_Perforated, HWPAD.TileHeights.height_32in, False)
+                Dim painted As Integer = DropPad(builder, HWPAD.TileTypes.Off_Mdl_Painted, HWPAD.TileHeights.height_32in, True)
+                Assert.Equal({"Off_MDH", "Off_MDP"}, {perforated, painted}.Select(Function(i) CStr(Invoke(builder, "FindColorLabel", Color.Empty, i))))
+            End Sub)
     End Sub
 
     ''' <summary>A finished super base with fabric on both faces, saved through Save As as "T1.pty".</summary>
