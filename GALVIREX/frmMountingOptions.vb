@@ -3,7 +3,7 @@ Public Class frmMountingOptions
     Private panelIndex As Integer
 
     Private Sub frmMountingOptions_FormClosed(sender As Object, e As FormClosedEventArgs) Handles Me.FormClosed
-
+        If Me.DialogResult <> Windows.Forms.DialogResult.OK Then Exit Sub
 
 
         If optD.Checked = True Then
@@ -91,8 +91,9 @@ Public Class frmMountingOptions
     End Sub
 
     Private Sub cmdOK_Click(sender As Object, e As EventArgs) Handles cmdOK.Click
-        ' Closing by either button raises FormClosed, which writes the checked options back to the
-        ' panel, so Close and OK both save.
+        ' Only OK marks the result that lets FormClosed write the checked options back to the panel;
+        ' Close leaves the panel as it was.
+        Me.DialogResult = Windows.Forms.DialogResult.OK
         Me.Close()
     End Sub
 End Class
