@@ -95,6 +95,7 @@ Partial Public Class frmBuilder
             shelf = Nothing
         End If
         m_Drag = False ' Allow mouse-move events to move the picturebox.
+        Ok_Place = False
     End Sub
 
     ''' <summary>

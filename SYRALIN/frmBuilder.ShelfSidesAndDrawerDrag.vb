@@ -441,8 +441,8 @@ Partial Public Class frmBuilder
             End With
             ' Shows -1 when the cursor is not over a case.
             StatusLocation.Text = _Drawer(CurrentDrawerIndex).BaseCaseIndex.ToString
-            ' Ok_Place keeps the verdict from the most recent move. picDrawer_MouseUp places or
-            ' discards the drawer based on it alone.
+            ' Ok_Place keeps the verdict from the most recent move of this drag. picDrawer_MouseUp
+            ' places or discards the drawer based on it alone, then clears it.
             Ok_Place = CheckOkPlace(CurrentDrawerIndex, True)
 
             If Not Ok_Place Then
@@ -557,6 +557,7 @@ Partial Public Class frmBuilder
             End With
 
             m_Drag = False
+            Ok_Place = False
             picDrawer.Cursor = cCursors.customCursors(1)
             StatusHelptext.Text = ""
             StatusHelptext.Image = My.Resources.Button_Default

@@ -153,7 +153,8 @@ Public Class frmShelfOptions
 
     Private Sub cobShelfHeight_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles _
         cobShelfHeight.TextChanged
-        If cobShelfHeight.Text = "16 inch" And Not cobShelfOptions.Text = "Glass" Then
+        If cobShelfHeight.Text = "16 inch" And Not cobShelfOptions.Text = "Glass" And
+            AlloweDoorOptions(_Shelf(CurrentShelfIndex).BaseCaseIndex, CurrentShelfIndex) Then
             grpDoor.Enabled = True
         Else
             grpDoor.Enabled = False

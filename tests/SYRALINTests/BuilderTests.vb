@@ -117,6 +117,10 @@ Public Class BuilderTests
                    Assert.True(Cases()(0).DrawerPlaced)
                    Assert.Equal(clsFileEnclosure.PullStyles.Ellipse, drawer.Pull)
                    Assert.False(CBool([Call](f, "CheckOkPlace", index, True)))
+                   ' A press and release on the palette with no move between places nothing.
+                   [Call](f, "picDrawer_MouseDown", Find(f, "picDrawer"), New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0))
+                   [Call](f, "picDrawer_MouseUp", Find(f, "picDrawer"), New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0))
+                   Assert.Equal(1, [Global]("DrawerCount"))
 
                    Dim thirteen As Control = Find(f, "Drawer13")
                    GetType(Control).GetMethod("OnMouseDown", Flags).Invoke(thirteen, {New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0)})
@@ -180,11 +184,30 @@ Public Class BuilderTests
                        f.GetType().GetField("Ok_Place", Flags).SetValue(f, True)
                        [Call](f, "picShelf_MouseUp", Find(f, pic), New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0))
                    Next
+                   ' A press and release on the palette with no move between places nothing.
+                   [Call](f, "picShelf_MouseDown", Find(f, "picShelf0"), New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0))
+                   [Call](f, "picShelf_MouseUp", Find(f, "picShelf0"), New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0))
                    Assert.Equal(2, Cases()(0).ShelfCounts)
                    [Call](f, "mnuPopupShelvesDeleteAllFromRun_Click", Nothing, EventArgs.Empty)
                    Assert.True(Cases()(0).ShelfPlaced)
                    [Call](f, "mnuEditClearAllShelves_Click", Nothing, EventArgs.Empty)
                    Assert.False(Cases()(0).ShelfPlaced)
+
+                   ' Under a glass shelf the case takes no door, also once 16 inch is picked.
+                   For Each surface As String In {"Glass", "Veneer"}
+                       Answer = Sub(d)
+                                    Dim height As ComboBox = CType(Find(d, "cobShelfHeight"), ComboBox)
+                                    Find(d, "cobShelfOptions").Text = surface
+                                    height.SelectedItem = "24 inch"
+                                    If surface = "Veneer" Then height.SelectedItem = "16 inch"
+                                    If Find(d, "grpDoor").Enabled Then Find(d, "cobShelfDoor").Text = "Veneer"
+                                End Sub
+                       [Call](f, "picShelf_MouseDown", Find(f, "picShelf0"), New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0))
+                       CType([Global]("_Shelf"), ctlShelves())(CInt([Global]("CurrentShelfIndex"))).BaseCaseIndex = 0
+                       f.GetType().GetField("Ok_Place", Flags).SetValue(f, True)
+                       [Call](f, "picShelf_MouseUp", Find(f, "picShelf0"), New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0))
+                   Next
+                   Assert.Equal(ctlShelves.ShelfDoorOptions.None, CType([Global]("_Shelf"), ctlShelves())(CInt([Global]("CurrentShelfIndex"))).ShelfDoor)
                End Sub)
     End Sub
 
