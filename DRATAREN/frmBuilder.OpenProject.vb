@@ -611,13 +611,14 @@ Partial Public Class frmBuilder
         ' Get the amount of Storage top objects we need created. 
         storageTopCount = cmm.INI_Read("Storage Top Info", "Storage Top Count", fileName)
 
-        ' Create a for loop.  We cycle though this for loop the number of times revieved above.
-        ' Note: Since we are working with Arrays the first Storage top will begin at 0 and the remaining will count up (0, 1, 2, 3)
-        For k = 0 To storageTopCount - 1
+        ' Every slot the save can write is read, since removing an earlier one leaves its slot
+        ' empty, and a slot not saved as placed is skipped.
+        For k = 0 To 9
             With cStorageTop(k)
 
                 ' Reading from the Ini file to assign information to the Storage Top Objects
                 .Placed = cmm.ConvertStrToBool(cmm.INI_Read("Storage Top Info", "Placed_" & k.ToString, fileName))
+                If Not .Placed Then Continue For
 
                 .TopWidth = ConvertStorageWidth_Str_BW(cmm.INI_Read("Storage Top Info", "Width_" & k.ToString, fileName))
 
@@ -732,7 +733,6 @@ Partial Public Class frmBuilder
                     picOptionBaseTop(k).Image = My.Resources.Incomplete
                 End If
 
-                ' Every slot below the count is made visible, whatever Placed was read as.
                 .Visible = True
                 .Refresh()
 
@@ -762,12 +762,13 @@ Partial Public Class frmBuilder
         '-------------------------------------------------------------------------------------------------------------------------------------------------
         ' Get the amount of Stanchion Kits created and need to be loaded.
         stanchionKitCount = cmm.ConvertStrToInt(cmm.INI_Read("Stanchion Kits", "Stanchon Kits Count", fileName))
-        ' Create a for loop.  We cycle though this for loop the number of times revieved above.
-        ' Note: Since we are working with Arrays the first Stanchion Kit will begin at 0 and the remaining will count up (0, 1, 2, 3)
-        For k = 0 To stanchionKitCount - 1
+        ' Every slot the save can write is read, since removing an earlier one leaves its slot
+        ' empty, and a slot not saved as placed is skipped.
+        For k = 0 To 30
             With cStanchionKit(k)
                 ' Reading from the Ini file to assign information to the Stanchon Kit Objects
                 .Placed = cmm.ConvertStrToBool(cmm.INI_Read("Stanchion Kits", "Placed_" & k.ToString, fileName))
+                If Not .Placed Then Continue For
                 .Index = k
                 .kitWidth = ConvertStorageWidth_Str_BW(cmm.INI_Read("Stanchion Kits", "Width_" & k.ToString, fileName))
                 .Level = cmm.ConvertStrToInt(cmm.INI_Read("Stanchion Kits", "Level_" & k.ToString, fileName))
@@ -933,12 +934,13 @@ Partial Public Class frmBuilder
         ' Last Performed changes 2/14/12
         ' Get the amount of Hutch Shelves created and need to be loaded.
         HutchShelfCount = cmm.ConvertStrToInt(cmm.INI_Read("Hutchshelf", "Hutchshelf Count", fileName))
-        ' Create a for loop.  We cycle though this for loop the number of times revieved above.
-        ' Note: Since we are working with Arrays the first Hutch Shelf will begin at 0 and the remaining will count up (0, 1, 2, 3)
-        For k = 0 To HutchShelfCount - 1
+        ' Every slot the save can write is read, since removing an earlier one leaves its slot
+        ' empty, and a slot not saved as placed is skipped.
+        For k = 0 To 30
             With cHutchShelf(k)
                 ' Reading from the Ini file to assign information to the Hutch Shelf Objects
                 .Placed = cmm.ConvertStrToBool(cmm.INI_Read("Hutchshelf", "Placed_" & k.ToString, fileName))
+                If Not .Placed Then Continue For
                 .HutchWidth = ConvertStorageWidth_Str_BW(cmm.INI_Read("Hutchshelf", "Width_" & k.ToString, fileName))
                 .Partnumber = cmm.INI_Read("Hutchshelf", "Partnumber_" & k.ToString, fileName)
                 .inTheMeddle = cmm.ConvertStrToBool(cmm.INI_Read("Hutchshelf", "inTheMeddle_" & k.ToString, fileName))
@@ -1047,12 +1049,13 @@ Partial Public Class frmBuilder
         ' Last Performed changes 2/14
         ' Get the amount of Overhead objects created and need to be loaded.
         OverheadCount = cmm.ConvertStrToInt(cmm.INI_Read("Overhead", "Overhead count", fileName))
-        ' Create a for loop.  We cycle though this for loop the number of times revieved above.
-        ' Note: Since we are working with Arrays the first Overhead will begin at 0 and the remaining will count up (0, 1, 2, 3)
-        For k = 0 To OverheadCount - 1
+        ' Every slot the save can write is read, since removing an earlier one leaves its slot
+        ' empty, and a slot not saved as placed is skipped.
+        For k = 0 To 9
             With cOverhead(k)
                 ' Reading from the Ini file to assign information to the Overhead Objects
                 .Placed = cmm.ConvertStrToBool(cmm.INI_Read("Overhead", "Placed_" & k.ToString, fileName))
+                If Not .Placed Then Continue For
                 .Unit = cmm.ConvertStrToInt(cmm.INI_Read("Overhead", "Unit_" & k.ToString, fileName))
                 .OverHeadWidth = ConvertStorageWidth_Str_BW(cmm.INI_Read("Overhead", "Width_" & k.ToString, fileName))
                 .Partnumber = cmm.INI_Read("Overhead", "Partnumber_" & k.ToString, fileName)

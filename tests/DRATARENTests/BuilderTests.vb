@@ -140,6 +140,14 @@ Public Class BuilderTests
                    Assert.Equal("QBRA-1824-WKG", text("lblTopPartnumber"))
                    OpenFromList(f, "T2.pty")
                    Assert.Equal(2, [Global]("baseCount"))
+                   ' With the first unit's top taken off, the second unit's top opens again too.
+                   [Global]("currentBaseIndex") = 0
+                   [Call](f, "mnuPopupBase_Opened", Nothing, EventArgs.Empty)
+                   box("mnuCboChangeStorageTop").Text = "No Top"
+                   SaveAs(f, "T2")
+                   [Call](f, "Menu_Click", "New")
+                   OpenFromList(f, "T2.pty")
+                   Assert.True(DirectCast([Global]("cStorageTop"), BaseUnitTop())(1).Placed)
                    PlaceOpenBase(f)
                    OpenFromList(f, "T2.pty")
                    Assert.Equal(3, [Global]("baseCount"))
