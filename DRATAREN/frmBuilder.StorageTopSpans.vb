@@ -10,10 +10,12 @@ Partial Public Class frmBuilder
     ''' </summary>
     Private Sub StorageTopSpan2BaseUnits(ByVal b As Integer, ByVal theSpan As Integer)
         Dim ts As cStorage.StorageSide = workingOnSide
+        ' The span's far base lies after b on the front side and before it on the back.
+        Dim farBase As Integer = If(ts = cStorage.StorageSide.Front, b + theSpan, b - theSpan)
 
-        cStorageTop(currentBaseTopIndex).BeforeShort = cBase(b + theSpan).BeforeShort
-        cStorageTop(currentBaseTopIndex).BeforeTall = cBase(b + theSpan).BeforeTall
-        cStorageTop(currentBaseTopIndex).IsLastCase = cBase(b + theSpan).IsLastCase
+        cStorageTop(currentBaseTopIndex).BeforeShort = cBase(farBase).BeforeShort
+        cStorageTop(currentBaseTopIndex).BeforeTall = cBase(farBase).BeforeTall
+        cStorageTop(currentBaseTopIndex).IsLastCase = cBase(farBase).IsLastCase
         ' Front covers b+1 up to b+theSpan, the other side b-1 down to b-theSpan, and each covered
         ' unit takes the anchor's height. The caller must keep these indices inside cBase and the
         ' label array, since this loop does not check them.
@@ -100,9 +102,11 @@ Partial Public Class frmBuilder
     ''' </summary>
     Private Sub StorageTopSpan1BaseUnit(ByVal b As Integer, ByVal theSpan As Integer)
         Dim ts As cStorage.StorageSide = workingOnSide
-        cStorageTop(currentBaseTopIndex).BeforeShort = cBase(b + theSpan).BeforeShort
-        cStorageTop(currentBaseTopIndex).BeforeTall = cBase(b + theSpan).BeforeTall
-        cStorageTop(currentBaseTopIndex).IsLastCase = cBase(b + theSpan).IsLastCase
+        ' The span's far base lies after b on the front side and before it on the back.
+        Dim farBase As Integer = If(ts = cStorage.StorageSide.Front, b + theSpan, b - theSpan)
+        cStorageTop(currentBaseTopIndex).BeforeShort = cBase(farBase).BeforeShort
+        cStorageTop(currentBaseTopIndex).BeforeTall = cBase(farBase).BeforeTall
+        cStorageTop(currentBaseTopIndex).IsLastCase = cBase(farBase).IsLastCase
         If ts = cStorage.StorageSide.Front Then
             ' Only the single unit theSpan places away is marked, while the slot list below
             ' records every index in between. The two agree when theSpan is 1.
@@ -211,9 +215,9 @@ Partial Public Class frmBuilder
     End Sub
     ''' <summary>
     ''' Releases unit n only when it carries the current top, without checking Placed. b supplies
-    ''' only the height and the label row.
+    ''' only the height and the label row, and slot is the span slot that holds n.
     ''' </summary>
-    Private Sub ClearSpanedStorageTop(ByVal b As Integer, ByVal n As Integer)
+    Private Sub ClearSpanedStorageTop(ByVal b As Integer, ByVal n As Integer, ByVal slot As Integer)
 
         With cBase(n)
             If .hasStorageTop And .StorageTopIndex = currentBaseTopIndex Then
@@ -222,7 +226,7 @@ Partial Public Class frmBuilder
                 .TotalHeight = cBase(b).TotalHeight - 1.09
                 lblTotalStorageHeight(n).Location = New Point(.Left, lblTotalStorageHeight(b).Top)
                 lblTotalStorageHeight(n).Text = .TotalHeight.ToString & "'' H"
-                cStorageTop(currentBaseTopIndex).spanBaseIndex(1) = -1
+                cStorageTop(currentBaseTopIndex).spanBaseIndex(slot) = -1
             End If
         End With
 
@@ -385,7 +389,7 @@ Partial Public Class frmBuilder
         ' This runs after SetSpanedBaseIndex, so a unit released here ends with no top even if the
         ' call above marked it.
         If n3 >= 0 Then
-            ClearSpanedStorageTop(b, n3)
+            ClearSpanedStorageTop(b, n3, 3)
         End If
 
     End Sub
@@ -410,10 +414,10 @@ Partial Public Class frmBuilder
 
         If n2 >= 0 Then
             ' n2 and n3 lie beyond a one-unit span and are released if they still carry this top.
-            ClearSpanedStorageTop(b, n2)
+            ClearSpanedStorageTop(b, n2, 2)
         End If
         If n3 >= 0 Then
-            ClearSpanedStorageTop(b, n3)
+            ClearSpanedStorageTop(b, n3, 3)
         End If
 
     End Sub
@@ -438,13 +442,13 @@ Partial Public Class frmBuilder
 
         ' An anchor-only top releases every following link that still carries it.
         If n1 >= 0 Then
-            ClearSpanedStorageTop(b, n1)
+            ClearSpanedStorageTop(b, n1, 1)
         End If
         If n2 >= 0 Then
-            ClearSpanedStorageTop(b, n2)
+            ClearSpanedStorageTop(b, n2, 2)
         End If
         If n3 >= 0 Then
-            ClearSpanedStorageTop(b, n3)
+            ClearSpanedStorageTop(b, n3, 3)
         End If
 
     End Sub

@@ -213,6 +213,35 @@ Public Class BuilderTests
     End Sub
 
     <Fact>
+    Public Sub AResizedTopCoversTheUnitsBesideItOnEitherSide()
+        ' In line on the back, a top widened toward index 0 takes its flags from the far unit.
+        Launch(Sub(f)
+                   For i = 1 To 3 : PlaceOpenBase(f) : Next
+                   [Call](f, "lblSide_Click", Nothing, EventArgs.Empty)
+                   Dim bases = DirectCast([Global]("cBase"), BaseUnit())
+                   For b = 1 To 2
+                       Dim top = DirectCast([Global]("cStorageTop"), BaseUnitTop())(bases(b).StorageTopIndex)
+                       [Global]("currentBaseTopIndex") = bases(b).StorageTopIndex
+                       top.Width = bases(0).Width * (b + 1)
+                       [Call](f, "ResizeStorageTopToTheBase")
+                       Assert.True(top.IsLastCase)
+                   Next
+               End Sub)
+        ' Back to back, a top narrowed from three linked units to two keeps the second one listed.
+        Launch(Sub(f)
+                   DirectCast(Find(f, "optBackToBack"), RadioButton).Checked = True
+                   For i = 1 To 3 : PlaceOpenBase(f) : Next
+                   Dim top = DirectCast([Global]("cStorageTop"), BaseUnitTop())(0)
+                   [Global]("currentBaseTopIndex") = 0
+                   For n = 3 To 2 Step -1
+                       top.Width = DirectCast([Global]("cBase"), BaseUnit())(0).Width * n
+                       [Call](f, "ResizedStorageTopToTheBase_2")
+                   Next
+                   Assert.Equal({0, 1, -1, -1}, top.spanBaseIndex)
+               End Sub)
+    End Sub
+
+    <Fact>
     Public Sub OverheadAndHutchShelfOptionsRebuildTheirOwnPartNumbers()
         Launch(Sub(f)
                    Dim overhead = DirectCast([Global]("cOverhead"), Overhead())(0)
